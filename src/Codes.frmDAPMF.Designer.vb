@@ -1,0 +1,52 @@
+Partial Class frmDAPMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents tsSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbInstaprint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuSaveAndStay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbGridOutput As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveAndReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuChange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInspect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClearForm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrintScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGridOutput As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInstaprint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbChange As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbInspect As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrintScreen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbClearForm As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSaveandStay As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSaveandReturn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsInfo As System.Windows.Forms.ToolStrip
+    Friend WithEvents TeltanorLabel1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtPosition As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents cboSelectPosition As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel2 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtName As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel3 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtAbbr As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel4 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel5 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboJobCode As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel6 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboCategory As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtComment As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel8 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents dtpBoardApprDate As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents TeltanorLabel9 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents dtpAppClose As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+End Class

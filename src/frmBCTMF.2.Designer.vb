@@ -1,0 +1,51 @@
+Partial Class frmBCTMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuClear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPrintScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsInfo As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbFirst As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrevious As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbLast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrintScreen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ssStatus As System.Windows.Forms.StatusStrip
+    Friend WithEvents tslStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslAudit As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TeltanorLabel41 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtBenName1 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName2 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName4 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName3 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName8 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName7 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName6 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName5 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName12 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName11 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName10 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName9 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName24 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName23 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName22 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName21 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName20 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName19 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtBenName18 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+End Class

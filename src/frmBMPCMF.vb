@@ -1,0 +1,8 @@
+Option Explicit On
+
+''' <summary>
+''' Controls, menus and layout for this form are declared in its designer partial.
+''' </summary>
+Public Class frmBMPCMF
+
+End Class

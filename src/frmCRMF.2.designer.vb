@@ -1,0 +1,56 @@
+Partial Public Class frmCRMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFirst As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuClear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPrintScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsInfo As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbFirst As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrevious As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbLast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrintScreen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ssStatus As System.Windows.Forms.StatusStrip
+    Friend WithEvents tslStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslAudit As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TeltanorLabel41 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtAbbr As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel3 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtName As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtCode As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents cboSiblings As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents lblSiblings As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbCertType As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel2 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbCertLevel As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel4 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents qcmbSubject18 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel20 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbSubject12 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel21 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbSubject6 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel22 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbSubject17 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+End Class

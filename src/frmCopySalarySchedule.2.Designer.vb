@@ -1,0 +1,57 @@
+Partial Class frmCopySalarySchedule
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents qtbDi As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qlSiblings As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qddSiblings As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents grpIncrease As System.Windows.Forms.GroupBox
+    Friend WithEvents qmbIncrease As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents optIncreasePercent As System.Windows.Forms.RadioButton
+    Friend WithEvents optIncreaseDollar As System.Windows.Forms.RadioButton
+    Friend WithEvents qddFromYear As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents qddToYear As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents qlDi As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlFromYear As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlToYear As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlFY As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtbFY As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents grpYears As System.Windows.Forms.GroupBox
+    Friend WithEvents tsInfo As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbSaveandReturn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSaveandStay As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbClearForm As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrintScreen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbGridOutput As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbInstaprint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbVerify As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFile_OverridePW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFile_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_SaveAndReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_SaveAndStay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_ClearForm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_PrintScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_GridOutput As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Instaprint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_Verify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents qddBargUnit As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents qgSelect As TELTANORSystem.GUI.Controls.TELTANORGridNET
+    Friend WithEvents TeltanorLabel1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents grpCopyRule As System.Windows.Forms.GroupBox
+    Friend WithEvents optCopySchedules As System.Windows.Forms.RadioButton
+    Friend WithEvents optCopyBargUnits As System.Windows.Forms.RadioButton
+    Friend WithEvents optCopyAll As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlCopyRuleA As System.Windows.Forms.Panel
+    Friend WithEvents qgCopyBU As TELTANORSystem.GUI.Controls.TELTANORGridNET
+    Friend WithEvents TeltanorLabel4 As TELTANORSystem.GUI.Controls.TELTANORLabel
+End Class

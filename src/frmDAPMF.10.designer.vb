@@ -1,0 +1,57 @@
+Partial Class frmDAPMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents colBenefits_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colVol_Ded_No As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colVol_Ded_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents qmbAcctFTETotal As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbAcctPctTotal As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel53 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel52 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlSeniorityNotOnFile As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents tsmOverrideOdometer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbOverrideOdometer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UcD_Dist_Position1 As VelriLia.ucD_Dist_Position
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents DebugToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlatToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PopupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StandardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DrawComboTextBoxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmHighlightRequired As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSortPositionList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tabApproval As System.Windows.Forms.TabPage
+    Friend WithEvents _ApprovalBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents grdApproval As TELTANORSystem.GUI.Controls.TELTANORGridNET
+    Friend WithEvents tsmClearAccountLine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbClearAccountLine As System.Windows.Forms.ToolStripButton
+    Friend WithEvents qlNoPermissions As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents lblDevNote As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmSearchForEmployees As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSearchForEmployees As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Placement1 As VelriLia.uctlPlacement
+    Friend WithEvents qlFY As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents chkMultiplierEnabled As TELTANORSystem.GUI.Controls.TELTANORCheckBox
+    Friend WithEvents TeltanorLabel54 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel7 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtFTEMultiplier As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents tabList As TabPage
+End Class

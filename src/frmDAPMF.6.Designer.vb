@@ -1,0 +1,51 @@
+Partial Class frmDAPMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dtpPosStart As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents dtpAppOpen As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents TeltanorLabel13 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel10 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents dtpPosEnd As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents TeltanorLabel11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel12 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TabAddresses As System.Windows.Forms.TabControl
+    Friend WithEvents tabDesc As System.Windows.Forms.TabPage
+    Friend WithEvents tabReq1 As System.Windows.Forms.TabPage
+    Friend WithEvents tabAccounts As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TeltanorLabel14 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboStatus As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel15 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboRollover As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel16 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboLocation As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel17 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboWorkCalendar As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel18 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtMonthYear As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel19 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtDaysYear As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel20 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtHoursDay As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel21 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtDaysWeek As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel22 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtWorkShift As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel23 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtFTE As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents cboCalculateFlag As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel27 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtProjectionAmt As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel28 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboPosBenefits As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel29 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboProjOpen As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel30 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboJobSharing As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel31 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboContractType As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel32 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboExperience As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel33 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboSeniority As TELTANORSystem.GUI.Controls.TELTANORComboBox
+End Class

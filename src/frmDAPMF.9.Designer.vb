@@ -1,0 +1,49 @@
+Partial Class frmDAPMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtTest2 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents txtTest5 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtYears3 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents txtYears2 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents txtYears1 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents cboExperience3 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExperience2 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExperience1 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExpRequired3 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExpRequired2 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExpRequired1 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel47 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel46 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel45 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents tsbAddNoPreload As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuAddNoPreload As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents mnuRefreshMasterfiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshJobCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshJobCat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshPosition As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshLocation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshWorkCalendar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshExperience As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshContractType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshSeniorityClass As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshBonusCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mneRefreshCredentials As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshDegreeTypes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshSubjectCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshSkillCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshTestMasterCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDefaultRequirements As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents grdBenefits As TELTANORSystem.GUI.Controls.TELTANORGridNET
+    Friend WithEvents colBenefitIndex As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSelectFlag As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colBenefitType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colBaseAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colLimitAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colProjectionType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colProjectAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colBenefits_No As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmDAPNMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboExperience3 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExperience2 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExperience1 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExpRequired3 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExpRequired2 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents cboExpRequired1 As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel47 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel46 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel45 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents tsbAddNoPreload As ToolStripButton
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents tabList As System.Windows.Forms.TabPage
+    Friend WithEvents btnSearch As TELTANORSystem.GUI.Controls.TELTANORCommandButton
+    Friend WithEvents TeltanorLabel51 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents cboFY As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents grdList As TELTANORSystem.GUI.Controls.TELTANORGridNET
+    Friend WithEvents tabBenefits As System.Windows.Forms.TabPage
+    Friend WithEvents grdBenefits As TELTANORSystem.GUI.Controls.TELTANORGridNET
+    Friend WithEvents colBenefitIndex As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSelectFlag As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colBenefitType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colBaseAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colLimitAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colProjectionType As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colProjectAmount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colBenefits_No As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colBenefits_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colVol_Ded_No As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colVol_Ded_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TeltanorLabel53 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel52 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbAcctFTETotal As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbAcctPctTotal As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents tabFunctions As System.Windows.Forms.TabPage
+    Friend WithEvents grdFunctions As TELTANORSystem.GUI.Controls.TELTANORGridNET
+    Friend WithEvents ImageList1 As ImageList
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents tsmCalculateAllocationDurations As ToolStripMenuItem
+    Friend WithEvents BindingSource1 As BindingSource
+    Friend WithEvents TeltanorLabel55 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbAllocationPercentageTotal As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+End Class

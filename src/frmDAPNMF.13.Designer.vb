@@ -1,0 +1,51 @@
+Partial Class frmDAPNMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents colPcpaWork_day6 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colPcpaWork_startTime6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPcpaWork_endTime6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPcpaWork_day7 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colPcpaWork_startTime7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPcpaWork_endTime7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPcpaAuditId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPcpaAuditDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPcpaAuditTime As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmOverrideOdometer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmReloadAfterUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveAndReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveAndStay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddNoPreload As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuChange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInspect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsSepAddAllocation1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmAddAllocation1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuClearForm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDefaultRequirements As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshMasterfiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshBonusCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshContractType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mneRefreshCredentials As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshDegreeTypes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshExperience As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshJobCat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshJobCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshLocation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshPosition As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshProgram As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshSeniorityClass As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshSkillCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshSubjectCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshTestMasterCodes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRefreshWorkCalendar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPrintScreen As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmMasterFileSelect
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents qlblLevel12 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel10 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel9 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel8 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel7 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel6 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblColHeading2 As System.Windows.Forms.Label
+    Friend WithEvents qlblLevel5 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel4 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel3 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel2 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlblLevel1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlstbx19 As System.Windows.Forms.ListBox
+    Friend WithEvents qlstbx18 As System.Windows.Forms.ListBox
+    Friend WithEvents qlstbx17 As System.Windows.Forms.ListBox
+    Friend WithEvents qlstbx16 As System.Windows.Forms.ListBox
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmSortByAbbrAscending As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSortByAbbrAscending As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmApplyFilter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmFilterOff As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmFilterByCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmFilterByName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmFilterByAbbreviation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents tsmSortByCodeDescending As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSortByNameDescending As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmSortByAbbrDescending As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbSortByCodeDescending As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSortbyNameDescending As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSortByAbbrDescending As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tslFilter As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsdFilterType As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsbFilterByCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFilterByName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFilterByAbbreviation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tslFrom As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstFilterFrom As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tslTo As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstFilterTo As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tsbApplyFilter As System.Windows.Forms.ToolStripButton
+End Class

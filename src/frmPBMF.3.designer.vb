@@ -1,0 +1,50 @@
+Partial Class frmPBMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents qchkAddBase As System.Windows.Forms.CheckBox
+    Friend WithEvents qchkAddBaseInclude As System.Windows.Forms.CheckBox
+    Friend WithEvents TeltanorLabel8 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtInclHist As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel9 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtRFU1 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel10 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtRFU2 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qcmbPayrollLoad As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbPayType As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel12 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel13 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorTextBox4 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents lblLevel1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents lblAmount1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel16 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtLevel1 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtAmount1 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtAmount2 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtLevel2 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel17 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents lblAmount2 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents lblLevel2 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel20 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel21 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel22 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel23 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtAmount4 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtLevel4 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtAmount3 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtLevel3 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel24 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel25 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtAmount6 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtLevel6 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtAmount5 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtLevel5 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel26 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel27 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtAmount8 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtLevel8 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtAmount7 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents qtxtLevel7 As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel28 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel29 As TELTANORSystem.GUI.Controls.TELTANORLabel
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmPSMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As Global.System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSave As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDelete As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFirst As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrevious As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNext As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLast As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuClear As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPrintScreen As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsInfo As Global.System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbSave As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbExit As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbClear As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbDelete As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbFirst As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrevious As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbNext As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbLast As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrintScreen As Global.System.Windows.Forms.ToolStripButton
+    Friend WithEvents ssStatus As Global.System.Windows.Forms.StatusStrip
+    Friend WithEvents tslStatus As Global.System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tslAudit As Global.System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cboSiblings As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents lblSiblings As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtPaySchedule As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel2 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtFY As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel3 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents txtName As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents grpBox1 As Global.System.Windows.Forms.GroupBox
+    Friend WithEvents qcmbCycle As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel4 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qchkCycle As TELTANORSystem.GUI.Controls.TELTANORCheckBox
+    Friend WithEvents TeltanorLabel5 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents rbSupplemental As Global.System.Windows.Forms.RadioButton
+    Friend WithEvents rbRegular As Global.System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As Global.System.Windows.Forms.GroupBox
+    Friend WithEvents TeltanorLabel8 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbPayback As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel6 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qcmbDefPay As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TeltanorLabel7 As TELTANORSystem.GUI.Controls.TELTANORLabel
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmTT01MF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents tsInfo As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbSaveandReturn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSaveandStay As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbChange As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbInspect As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbClearForm As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrintScreen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbGridOutput As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbInstaprint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFile_OverridePW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFile_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_SaveAndReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_SaveAndStay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Change As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Inspect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_ClearForm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_PrintScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_GridOutput As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Instaprint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents qdpTxfit00EffDate As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents qlSiblings As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qddSiblings As TELTANORSystem.GUI.Controls.TELTANORComboBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageNewEIC As System.Windows.Forms.TabPage
+    Friend WithEvents TeltanorLabel10 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmTT01MF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TeltanorLabel9 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel8 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicAMax_Over As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00EicAMax As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00EicAMin As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00EicAMin_Over As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel12 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicAMinPct As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00EicAMaxPct As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel16 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel17 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00EicAMax_Over As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel15 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel13 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel14 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicAMaxAmt_Also As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00EicAMaxAmt As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00EicBMinPct As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel18 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicBMaxPct As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00EicBMin_Over As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel30 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicBMin As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel29 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicBMax As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qlTxfit00EicBMax_Over As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicBMaxAmt As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel27 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicBMaxAmt_Also As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel26 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00EicBMax_Over As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel25 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel21 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel24 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel22 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel23 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents btnLine1a As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents qlTxfit00Over9 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over8 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over7 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over6 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over5 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over4 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over3 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over2 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel31 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel28 As TELTANORSystem.GUI.Controls.TELTANORLabel
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmTT01MF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents qmbTxfit00TaxBase4 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00NotOver4 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00Over4 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00TaxBase3 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00NotOver3 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00Over3 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00TaxBase2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00NotOver2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00Over2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00NotOver1 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00Over1 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00NotOver0 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel19 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel7 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents qlTxfit00Over19 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over18 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over17 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over16 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over15 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over14 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over13 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00Over12 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlTxfit00TaxBase11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel61 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00TaxPct19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00TaxPct18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00TaxPct17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00TaxPct16 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel62 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00TaxPct15 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel63 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00TaxPct14 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel64 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00TaxPct13 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel65 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmbTxfit00TaxPct11 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxfit00TaxPct12 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel66 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel67 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel68 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel69 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel70 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel71 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel72 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel73 As TELTANORSystem.GUI.Controls.TELTANORLabel
+End Class

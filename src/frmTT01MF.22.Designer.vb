@@ -1,0 +1,53 @@
+Partial Class frmTT01MF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ql20WSOver24 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver23 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver21 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver22 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel60 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel85 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct26 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel86 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct25 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel87 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct24 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel88 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct23 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel89 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct21 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct22 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel90 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel91 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel92 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel93 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel94 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel95 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel96 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel97 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel98 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel99 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel100 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel101 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel102 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel103 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel104 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel105 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel106 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxBase29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxBase28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxBase27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxBase26 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver26 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver26 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxBase25 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmTT01MF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents qmb20WSTaxBase5 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver5 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver5 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxBase4 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver4 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver4 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxBase3 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver3 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver3 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxBase2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver1 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSOver1 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSNotOver0 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel191 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel192 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents WitholdMarriedOld As System.Windows.Forms.GroupBox
+    Friend WithEvents ql20WSOver19 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver18 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver17 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver16 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver15 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver14 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver13 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WSOver12 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel202 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel203 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct16 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel204 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct15 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel205 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct14 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel206 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct13 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel207 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WSTaxPct11 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WSTaxPct12 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel208 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel209 As TELTANORSystem.GUI.Controls.TELTANORLabel
+End Class

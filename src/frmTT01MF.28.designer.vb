@@ -1,0 +1,55 @@
+Partial Class frmTT01MF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ql20WCOver29 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver28 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver27 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver26 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver25 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver24 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver23 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver21 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver22 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel236 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel237 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct26 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel238 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct25 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel239 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct24 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel240 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct23 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel241 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct21 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct22 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel242 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel243 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel244 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel245 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel246 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel247 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel248 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel249 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel250 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel251 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel252 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel253 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel254 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel255 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel256 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel257 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel258 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxBase29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCNotOver29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCOver29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxBase28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCNotOver28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCOver28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxBase27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCNotOver27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCOver27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxBase26 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmTT01MF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TeltanorLabel328 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents WitholdMarriedNew As System.Windows.Forms.GroupBox
+    Friend WithEvents ql20WCOver19 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver18 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver17 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver16 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver15 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver14 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver13 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents ql20WCOver12 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel270 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel271 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct16 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel272 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct15 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel273 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct14 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel274 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct13 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel275 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxPct11 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxPct12 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TeltanorLabel276 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel277 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel278 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel279 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel280 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel281 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel282 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel283 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel284 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel285 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel286 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel287 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel288 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel289 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel290 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel291 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel292 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qmb20WCTaxBase19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCNotOver19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCOver19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxBase18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCNotOver18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCOver18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCTaxBase17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCNotOver17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmb20WCOver17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmTT06MF
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents qmbTxsit05TaxBase10 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase11 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase12 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase13 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase14 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase15 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase16 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+	Friend WithEvents qmbTxsit05TaxBase20 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05SupRate As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05NotOver9 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05TaxBase1 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05TaxBase2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05TaxBase0 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over0 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over1 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over2 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over3 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over4 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over5 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over6 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over7 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over8 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over9 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over10 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over11 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over12 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over13 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over14 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over15 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over16 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over17 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over18 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over19 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over20 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over21 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over22 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over23 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over24 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over25 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over26 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over27 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over28 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents qmbTxsit05Over29 As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmTT15MF
+    Inherits System.Windows.Forms.Form
+    Implements _IComplicatedMasterFile
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFile_OverridePW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFile_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_SaveAndReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_SaveAndStay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Change As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Inspect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_ClearForm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuOptions_PrintScreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions_Instaprint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsInfo As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbSaveandReturn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSaveandStay As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbChange As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbInspect As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbClearForm As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPrintScreen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbInstaprint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ccInstaPrintLines As TELTANORSystem.GUI.Controls.TELTANORControlContainer
+    Friend WithEvents inpMain As TELTANORSystem.TELTANORInstaPrint
+    Friend WithEvents TeltanorLabel5 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qdpTxsit45EffDate As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents qtbTxsit45Comment As TELTANORSystem.GUI.Controls.TELTANORTextBox
+    Friend WithEvents TeltanorLabel1 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel54 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents TeltanorLabel14 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtMarriedAmountPerAllowance As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TeltanorLabel11 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qtxtSingleAmountPerAllowance As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TeltanorLabel19 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel7 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TeltanorLabel84 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qlSiblings As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents qddSiblings As TELTANORSystem.GUI.Controls.TELTANORComboBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmWCMF
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dtpCalendarFrom As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents dtpCalendarTo As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents TeltanorLabel7 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel8 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel9 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents TeltanorLabel10 As TELTANORSystem.GUI.Controls.TELTANORLabel
+    Friend WithEvents grpGrid As System.Windows.Forms.GroupBox
+    Friend WithEvents tsCalendar As System.Windows.Forms.ToolStrip
+    Friend WithEvents uctlCalendar1 As uctlNewCalendar
+    Friend WithEvents tsbView As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mnuCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mnuJan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuApr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuJun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuJul As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAug As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSep As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNov As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDec As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbMergeHolidays As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSelectColor As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsbRW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbHW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbNW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbPH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbSN As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbRelease As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb4EditColor As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsbEditRW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbEditHW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbEditNW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbEditPH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbEditSN As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbPrintCalendar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuMassChangeOptions As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsbUndoChanges As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuUndoChanges As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbViewChanges As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuViewChanges As System.Windows.Forms.ToolStripMenuItem
+End Class

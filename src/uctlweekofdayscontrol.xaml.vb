@@ -1,0 +1,5 @@
+Option Explicit On
+
+Partial Public Class uctlWeekOfDaysControl
+
+End Class
