@@ -244,7 +244,7 @@ Partial Public Class frmACMF
             If Mode = MODE_ZERO Then Exit Sub
             ' Clears any earlier message before SaveData posts its own.
             DisplayMessage("")
-            SaveData()
+            _SAVE()
 
         Catch ex As Exception
             Exit Sub
@@ -294,7 +294,7 @@ Partial Public Class frmACMF
             ' The flag makes _SAVE issue a delete and skip validation. It is reset once SaveData
             ' returns normally.
             _boofromDelete = True
-            SaveData()
+            _SAVE()
             _boofromDelete = False
 
         Catch ex As Exception
@@ -533,7 +533,7 @@ Partial Public Class frmACMF
             ' must still convert.
             If _boofromDelete = False Then
                 ErrorString = ""
-                If VerifyData(ErrorString) = False Then
+                If Verify(ErrorString) = False Then
                     Return False
                 End If
             End If

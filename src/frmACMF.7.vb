@@ -13,19 +13,8 @@ Partial Public Class frmACMF
 
   'Seting the grid constants
 
-  ''' <summary>
-  ''' Column indexes: the twelve monthly columns run from 10 (_GRD_J) to 21 (_GRD_J3), then 22 and
-  ''' 23 are the work calendar columns. _GRD_J, _GRD_A and _GRD_S also serve as plain numbers
-  ''' elsewhere (month offsets, twelve service-year slots, a default band width of 10), so changing
-  ''' them changes more than column positions.
-  ''' </summary>
-  Private Const _GRD_J3 As Integer = _GRD_J + 11
-  Private Const _GRD_WORK_CAL As Integer = _GRD_J + 12
-  Private Const _GRD_WORK_CAL2 As Integer = _GRD_J + 13
 
 #End Region
-
-  Public Property Dirty() As Boolean
 
   Public Sub Setdata(ByVal pvarData As Object) Implements _IComplicatedMasterFile.Setdata
 

@@ -95,6 +95,8 @@ Partial Public Class frmACMF
 
     'holds the current mode of this form
     Private _Mode As TELTANOREnumerations.DATA_FORM_MODE  'holds the current mode of this form
+    Private Const MODE_ADDNEW As TELTANOREnumerations.DATA_FORM_MODE = TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE
+    Private Const MODE_ZERO As TELTANOREnumerations.DATA_FORM_MODE = TELTANOREnumerations.DATA_FORM_MODE.UNDEFINED_MODE
     Private _Dirty As Boolean 'track form dirty state
     Private _MyTitle As String
 

@@ -249,8 +249,8 @@ Partial Public Class frmAFMF
         Try
             Me.Cursor = Cursors.WaitCursor
             If Me.Mode <> DATA_FORM_MODE.eModeReadOnly Then
-                Me.DisplayMessage("")
-                SaveData()
+                Me._IComplicatedMasterFile_DisplayMessage("")
+                _IComplicatedMasterFile_Save()
             End If
         Catch ex As Exception
         Finally
@@ -285,7 +285,7 @@ Partial Public Class frmAFMF
             ' This steers _IComplicatedMasterFile_Save to the delete option. It is cleared
             ' afterwards so the next save is an add or update.
             _boofromDelete = True
-            SaveData()
+            _IComplicatedMasterFile_Save()
             _boofromDelete = False
         Catch ex As Exception
         Finally
@@ -446,12 +446,12 @@ Partial Public Class frmAFMF
             Dim lstrVerifyMsg As String = ""
             ' Verify sorts the ranges and rewrites the grid before it returns. The slots read
             ' below are therefore in ascending From order, with no gaps between them.
-            If VerifyData(lstrVerifyMsg) = False Then
+            If _IComplicatedMasterFile_Verify(lstrVerifyMsg) = False Then
                 Return False
             End If
             If Me.Mode = DATA_FORM_MODE.eModeAdd Then
                 If DoesRecordExist() Then
-                    Me.DisplayMessage(Trim(Me.txtCode.Text) & " already exists")
+                    Me._IComplicatedMasterFile_DisplayMessage(Trim(Me.txtCode.Text) & " already exists")
                     Me.txtCode.Focus()
                     Me.Cursor = Cursors.Default
                     Return False
@@ -557,11 +557,11 @@ Partial Public Class frmAFMF
                 ' Delete is disabled in add mode by EnableDisableFields, so checking add first
                 ' cannot hide a delete message.
                 If Me.Mode = DATA_FORM_MODE.eModeAdd Then
-                    Me.DisplayMessage("Add complete.")
+                    Me._IComplicatedMasterFile_DisplayMessage("Add complete.")
                 ElseIf _boofromDelete = True Then
-                    Me.DisplayMessage("Delete complete.")
+                    Me._IComplicatedMasterFile_DisplayMessage("Delete complete.")
                 Else
-                    Me.DisplayMessage("Update complete.")
+                    Me._IComplicatedMasterFile_DisplayMessage("Update complete.")
                 End If
                 Me.Dirty = False
                 Me.Cursor = Cursors.Default
@@ -586,7 +586,7 @@ Partial Public Class frmAFMF
         Try
 
             If Me.txtCode.Text.Length = 0 Then
-                Me.DisplayMessage("Code is required")
+                Me._IComplicatedMasterFile_DisplayMessage("Code is required")
                 Me.txtCode.Focus()
                 Return False
             End If
@@ -606,25 +606,25 @@ Partial Public Class frmAFMF
 
                         If Me.qgFTE.Rows(grid_index).Cells.Item(0).Value.ToString <> "" Then
                             If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(0).Value.ToString) > 1 Then
-                                Me.DisplayMessage("From value may not be greater than 1.0000.")
+                                Me._IComplicatedMasterFile_DisplayMessage("From value may not be greater than 1.0000.")
                                 Return False
                             End If
 
                             If Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString = "" Then
-                                Me.DisplayMessage("To value is required if From value is entered.")
+                                Me._IComplicatedMasterFile_DisplayMessage("To value is required if From value is entered.")
                                 Return False
                             End If
                             If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString) > 1 Then
-                                Me.DisplayMessage("To value may not be greater than 1.0000.")
+                                Me._IComplicatedMasterFile_DisplayMessage("To value may not be greater than 1.0000.")
                                 Return False
                             End If
 
                             If Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString = "" Then
-                                Me.DisplayMessage("FTE value is required if From value is entered.")
+                                Me._IComplicatedMasterFile_DisplayMessage("FTE value is required if From value is entered.")
                                 Return False
                             End If
                             If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString) > 1 Then
-                                Me.DisplayMessage("FTE value may not be greater than 1.0000.")
+                                Me._IComplicatedMasterFile_DisplayMessage("FTE value may not be greater than 1.0000.")
                                 Return False
                             End If
 
@@ -638,7 +638,7 @@ Partial Public Class frmAFMF
 
                         Else
                             If Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString <> "" OrElse Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString <> "" Then
-                                Me.DisplayMessage("From value is required if To or FTE value is entered.")
+                                Me._IComplicatedMasterFile_DisplayMessage("From value is required if To or FTE value is entered.")
                                 Return False
                             End If
 
@@ -646,25 +646,25 @@ Partial Public Class frmAFMF
 
                         If Me.qgFTE.Rows(grid_index).Cells.Item(3).Value.ToString <> "" Then
                             If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(3).Value.ToString) > 1 Then
-                                Me.DisplayMessage("From value may not be greater than 1.0000.")
+                                Me._IComplicatedMasterFile_DisplayMessage("From value may not be greater than 1.0000.")
                                 Return False
                             End If
 
                             If Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString = "" Then
-                                Me.DisplayMessage("To value is required if From value is entered.")
+                                Me._IComplicatedMasterFile_DisplayMessage("To value is required if From value is entered.")
                                 Return False
                             End If
                             If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString) > 1 Then
-                                Me.DisplayMessage("To value may not be greater than 1.0000.")
+                                Me._IComplicatedMasterFile_DisplayMessage("To value may not be greater than 1.0000.")
                                 Return False
                             End If
 
                             If Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString = "" Then
-                                Me.DisplayMessage("FTE value is required if From value is entered.")
+                                Me._IComplicatedMasterFile_DisplayMessage("FTE value is required if From value is entered.")
                                 Return False
                             End If
                             If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString) > 1 Then
-                                Me.DisplayMessage("FTE value may not be greater than 1.0000.")
+                                Me._IComplicatedMasterFile_DisplayMessage("FTE value may not be greater than 1.0000.")
                                 Return False
                             End If
 
@@ -677,7 +677,7 @@ Partial Public Class frmAFMF
 
                         Else
                             If Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString <> "" OrElse Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString <> "" Then
-                                Me.DisplayMessage("From value is required if To or FTE value is entered.")
+                                Me._IComplicatedMasterFile_DisplayMessage("From value is required if To or FTE value is entered.")
                                 Return False
                             End If
 
@@ -688,7 +688,7 @@ Partial Public Class frmAFMF
 
                     ' A code with no ranges at all is refused.
                     If _HoldFTEDates.Rows.Count = 0 Then
-                        Me.DisplayMessage("At least one range must be entered.")
+                        Me._IComplicatedMasterFile_DisplayMessage("At least one range must be entered.")
                         Return False
                     End If
 
@@ -713,7 +713,7 @@ Partial Public Class frmAFMF
                         ' while 0.5001–1.0000 passes. The -1 start lets a first range that begins
                         ' at 0.0000 pass.
                         If dbl_last_row_starting_value >= CDbl(drNew("PerFrom").ToString) Then
-                            Me.DisplayMessage("Overlapping values found.")
+                            Me._IComplicatedMasterFile_DisplayMessage("Overlapping values found.")
                             Return False
                         Else
                             dbl_last_row_starting_value = CDbl(drNew("PerFrom").ToString)
@@ -1015,10 +1015,10 @@ Partial Public Class frmAFMF
                     Catch ex As Exception
                     End Try
                 Case "04" 'MF_RECALL_RECORD_NOT_FOUND
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
                 Case Else
                     'MF_RECALL_ERROR
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End Select
 
             If Not IsNothing(_FTETable) Then

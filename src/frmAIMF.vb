@@ -2,7 +2,7 @@ Imports QSSSystem.QSSNetBase
 Imports QSSSystem.GUI.Controls
 Imports QSSSystem.ConstantsAndStructures
 
-Public Class frmAIMF
+Partial Public Class frmAIMF
     Implements _IComplicatedMasterFile
 
 
@@ -658,7 +658,7 @@ Public Class frmAIMF
 
             If Mode <> QSSEnumerations.DATA_FORM_MODE.QssFormMode_View Then
                 DisplayMessage("")
-                SaveData()
+                Save()
             End If
 
 
@@ -704,7 +704,7 @@ Public Class frmAIMF
         Try
             Me.Cursor = Cursors.WaitCursor
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
         Catch ex As Exception
 
@@ -922,7 +922,7 @@ Public Class frmAIMF
             Dim holdOpt As GlobalServerCalls.MFOption
             Dim holdErrMsg As String = ""
 
-            If VerifyData(holdErrMsg) = False Then
+            If Verify(holdErrMsg) = False Then
                 Return False
             End If
             ' DO NOT WRITE CODE TO CLEAR ALL FIELDS ON CANCEL - STOPS ENTIRE PROCESS

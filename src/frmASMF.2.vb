@@ -244,7 +244,7 @@ Partial Public Class frmASMF
             ' This clears any message left over from an earlier attempt.
             DisplayMessage("")  'reset
 
-            SaveData()
+            Save()
         Catch ex As Exception
             'nothing
         Finally
@@ -287,7 +287,7 @@ Partial Public Class frmASMF
             ' The flag is raised around SaveData so that the same routine handles the delete. It
             ' is cleared again once SaveData returns.
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
 
         Catch ex As Exception

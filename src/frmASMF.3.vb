@@ -236,7 +236,7 @@ Partial Public Class frmASMF
 
 			If _boofromDelete = False Then
 				lstrMessage = ""
-				If Not VerifyData(lstrMessage) Then
+				If Not Verify(lstrMessage) Then
 					'' invalid data in one of the fields
 					Return False
 				End If

@@ -2,7 +2,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.TELTANORNetBase
 
 
-Public Class frmAddSSNRange
+Partial Public Class frmAddSSNRange
 
     ''' <summary>
     ''' A handler sets Cancel to True to keep the dialog open after Save and Return. Save and Stay

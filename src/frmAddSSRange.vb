@@ -1,7 +1,7 @@
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.ConstantsAndStructures
 Imports System.ComponentModel
-Public Class frmAddSSRange
+Partial Public Class frmAddSSRange
     Private Sub mnuFile_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_Exit.Click
         Me.Close()
     End Sub

@@ -1,4 +1,4 @@
-Public Class frmAddTT01
+Partial Public Class frmAddTT01
     Friend Event AddTT01(ByVal EffectiveDate As Date, ByVal Description As String, ByVal SourceTaxTable As String, ByVal AddFrom As Boolean, ByRef Cancel As Boolean)
     Friend Event AddTT01Cancelled()
     Private WithEvents qdpE As TELTANORSystem.GUI.Controls.TELTANORTextBox

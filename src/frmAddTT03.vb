@@ -4,7 +4,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.GUI.Controls.SharedClasses
 Imports TELTANORSystem.ConstantsAndStructures
 
-Public Class frmAddTT03
+Partial Public Class frmAddTT03
 
     ''' <summary>
     ''' Handlers set Cancel to True to keep the dialog open. Otherwise it is marked saved and

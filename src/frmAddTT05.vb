@@ -3,7 +3,7 @@ Imports QSSSystem.GUI
 Imports QSSSystem.QSSNetBase
 Imports QSSSystem.ConstantsAndStructures
 
-Public Class frmAddTT05
+Partial Public Class frmAddTT05
     ''' <summary>
     ''' Handlers set Cancel to True to keep the dialog open; otherwise it is marked saved and
     ''' closed. SourceTaxTable is the combo text ("date : description", or blank).

@@ -6,7 +6,7 @@ Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.GUI.Controls.SharedClasses
 Imports Microsoft.Win32
 
-Public Class frmAddTT06
+Partial Public Class frmAddTT06
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -3,7 +3,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.GUI.Controls.SharedClasses
 Imports TELTANORSystem.TELTANORNetBase
 
-Public Class frmAddTT07
+Partial Public Class frmAddTT07
     Inherits System.Windows.Forms.Form
 
 #Region " Event Definitions "

@@ -1,7 +1,7 @@
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.TELTANORNetBase
 
-Public Class frmAddTT08
+Partial Public Class frmAddTT08
     Private zerodate As Date = TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2.ZERO_DATE
     Private _OriginalTaxTable As String = ""
     ''' <summary>

@@ -5,7 +5,7 @@ Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.TELTANORNetBase.CoreRoutines
 
-Public Class frmAddTT09
+Partial Public Class frmAddTT09
 
     Friend Event AddTT09(ByVal EffectiveDate As Date, ByVal Description As String, ByVal SourceTaxTable As String, ByVal AddFrom As Boolean, ByRef Cancel As Boolean)
     Friend Event AddTT09Cancelled()

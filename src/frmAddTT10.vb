@@ -9,7 +9,7 @@ Imports TELTANORSystem.UserSecurity
 Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.GUI.StatusStrips
 
-Public Class frmAddTT10
+Partial Public Class frmAddTT10
 
 
 #Region "Private Class Members"

@@ -4,7 +4,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports System.Windows.Forms
 Imports System.ComponentModel
 
-Public Class frmAddTT11
+Partial Public Class frmAddTT11
 
     ''' <summary>
     ''' Handlers may set Cancel to True to keep the dialog open; it starts False, so with no handler

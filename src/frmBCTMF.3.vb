@@ -92,7 +92,7 @@ Partial Public Class frmBCTMF
                 Exit Sub
             End If
             DisplayMessage("") 'clear status bar
-            SaveData()
+            Save()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
         Finally
@@ -129,7 +129,7 @@ Partial Public Class frmBCTMF
             ' Save reads this flag to skip VerifyData and send a delete. It must be set before
             ' SaveData and cleared afterwards, or the next plain save would delete.
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
             Me.Cursor = Cursors.Default
         Catch ex As Exception
@@ -184,7 +184,7 @@ Partial Public Class frmBCTMF
             End If
 
             If _boofromDelete = False Then
-                If VerifyData() = False Then
+                If Verify() = False Then
                     Return False
                 End If
             End If

@@ -10,7 +10,7 @@ Imports QSSSystem.QSSNetBase
 ''' ten-by-five grid. It reads, adds, updates and deletes the record through the master file server
 ''' calls.
 ''' </summary>
-Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _IComplicatedMasterFile
+Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _IComplicatedMasterFile
 
     Private _MasterFile As CMasterfile
 

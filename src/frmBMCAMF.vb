@@ -13,7 +13,7 @@ Imports TELTANORSystem.Databases.TAXMGT
 Imports TELTANORNetDatabases
 Imports TELTANORSystem.ConstantsAndStructures.TELTANORConstants
 
-Public Class frmBMCAMF
+Partial Public Class frmBMCAMF
     Implements _IComplicatedMasterFile
 
 #Region " General declarations "

@@ -2,7 +2,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.Miscellaneous
 Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.TELTANORNetBase
-Public Class frmBMCLMF
+Partial Public Class frmBMCLMF
     Implements _IComplicatedMasterFile
     Private _MasterFile As CMasterfile
     Private _SSManager As TELTANORStatusStripManager

@@ -1,6 +1,6 @@
 Option Explicit On
 
-Public Class frmBMFTMF
+Partial Public Class frmBMFTMF
 
     Implements _IComplicatedMasterFile
 

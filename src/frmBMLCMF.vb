@@ -8,7 +8,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 ''' Maintenance form for one level-code master file record. The main form's grid supplies the
 ''' current row, and the master-file server does the add, update, delete and fetch.
 ''' </summary>
-Public Class frmBMLCMF
+Partial Public Class frmBMLCMF
     Implements _IComplicatedMasterFile
 
 #Region "Private Members"

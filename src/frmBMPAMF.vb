@@ -2,7 +2,7 @@ Imports TELTANORSystem.Databases
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
-Public Class frmBMPAMF
+Partial Public Class frmBMPAMF
     Implements _IComplicatedMasterFile
     'implements the data access interface
 

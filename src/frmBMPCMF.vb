@@ -3,6 +3,6 @@ Option Explicit On
 ''' <summary>
 ''' Controls, menus and layout for this form are declared in its designer partial.
 ''' </summary>
-Public Class frmBMPCMF
+Partial Public Class frmBMPCMF
 
 End Class

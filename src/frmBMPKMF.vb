@@ -5,7 +5,7 @@ Imports QSSSystem.Databases.BENMGT
 Imports QSSSystem.Databases.PERPAY
 Imports QSSSystem.QSSNetBase
 
-Public Class frmBMPKMF
+Partial Public Class frmBMPKMF
     Implements _IComplicatedMasterFile
 
     Private _MasterFile As CMasterfile

@@ -7,7 +7,7 @@ Imports TELTANORSystem.Databases
 ''' Edits one benefit projected rate table for a district, fiscal year and benefit table. Rows are
 ''' shown flat in the grid but stored four to a RATE record.
 ''' </summary>
-Public Class frmBPRMF
+Partial Public Class frmBPRMF
     Implements _IComplicatedMasterFile
     '***************************************************************************
     'Form to handle BPRMF records

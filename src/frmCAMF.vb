@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 Imports System.Drawing
 Imports TELTANORSystem.Databases.PERPAY
 
-Public Class frmCAMF
+Partial Public Class frmCAMF
     Implements _IComplicatedMasterFile
 
     Private _MasterFile As CMasterfile

@@ -13,7 +13,7 @@ Imports TELTANORSystem.ConstantsAndStructures
 ''' followed by up to 96 description lines of 62 characters each, and records are exchanged with the
 ''' server through GlobalServerCalls.
 ''' </summary>
-Public Class frmCBMF
+Partial Public Class frmCBMF
     Implements _IComplicatedMasterFile
     '=========================================================================================
     ' frmCBMF - Standard Form template for maintenance of CBMF

@@ -169,7 +169,7 @@ Partial Public Class frmCRMF
             If Mode <> TELTANOREnumerations.DATA_FORM_MODE.NONE Then
                 ' Clears any earlier message before the save reports its own.
                 DisplayMessage("")
-                SaveData()
+                Save()
             End If
         Catch exc As Exception
         Finally
@@ -210,7 +210,7 @@ Partial Public Class frmCRMF
             ' Delete goes through SaveData with this flag raised, while a plain save leaves it
             ' False.
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
         Catch exc As Exception
         Finally

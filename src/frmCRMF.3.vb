@@ -242,7 +242,7 @@ Partial Public Class frmCRMF
             ' With no record loaded there is nothing to save.
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.dfNone Then Return False
             Dim strMsg As String = ""
-            If VerifyData(strMsg) = False Then
+            If Verify(strMsg) = False Then
                 Return False
             End If
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.dfAdd Then

@@ -3,7 +3,7 @@ Imports QSSSystem.Databases.PERPAY
 Imports QSSSystem.ConstantsAndStructures.QSSEnumerations
 Imports QSSSystem.GUI.Controls
 
-Public Class frmCVMF
+Partial Public Class frmCVMF
     Implements _IComplicatedMasterFile
     Private _MasterFile As CMasterfile
     Private _SSManager As QSSStatusStripManager
@@ -138,7 +138,7 @@ Public Class frmCVMF
             Me.Cursor = Cursors.WaitCursor
             If Mode <> DATA_FORM_MODE.ModeNoMode Then     'SAVE DATA FOR AN EDIT OR AN ADD
                 DisplayMessage("")
-                SaveData()
+                Save()
             End If
         Catch ex As Exception
         Finally
@@ -176,7 +176,7 @@ Public Class frmCVMF
             ' Save reads this flag to send the delete option instead of add or update. It must be
             ' set before the save and cleared after.
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
         Catch ex As Exception
         Finally
@@ -352,7 +352,7 @@ Public Class frmCVMF
 #Region "VALIDATE"
             ' In view-only mode nothing is sent and False is returned.
             If Mode = DATA_FORM_MODE.ModeNoMode Then Return False
-            If Not VerifyData(strError) Then Return False
+            If Not Verify(strError) Then Return False
 
             'SET LOOKUP SENTINEL
             If Mode = DATA_FORM_MODE.ModeAdd Then

@@ -11,7 +11,7 @@ Imports TELTANORSystem.TELTANORNetBase.CoreRoutines
 Imports TELTANORSystem.TELTANORNetBase.TELTANORGlobal
 Imports TELTANORSystem.TELTANORNetBase.SaveCustomSettings
 Imports TELTANORSystem.GUI.Controls
-Public Class frmCWMF
+Partial Public Class frmCWMF
     Implements _IComplicatedMasterFile
     Private _MasterFile As CMasterfile
     Private _SSManager As TELTANORStatusStripManager

@@ -2,7 +2,7 @@
 ''' Form that copies district authorized positions from one fiscal year to another, one at a time or
 ''' in bulk from the grid. Copies are numbered by the server (the odometer) or by the user.
 ''' </summary>
-Public Class frmCopyDAPN
+Partial Public Class frmCopyDAPN
     Private _MySetup As Boolean
     Private _FY2 As String
     Private _FY4 As String

@@ -540,14 +540,6 @@ Partial Public Class frmDAPMF
         End If
     End Sub
 
-    Private Structure EmployeeList
-        Dim SSN As String
-        Dim Name As String
-        Dim StartDate As String
-        Dim EndDate As String
-        Dim FTE As String
-    End Structure
-
     Private Sub AddNotOnFileToCombo(ByVal cbo As TELTANORComboBox, ByVal dt As DataTable, ByVal value As String, Optional ByVal description As String = "**Not on file**", Optional ByVal othervalues() As String = Nothing)
         ' A row is added only when nothing is selected, so an existing match is never duplicated.
         If cbo.SelectedIndex = -1 Then

@@ -211,7 +211,7 @@ Partial Public Class frmDAPMF
             End If
             If PlacIndex = -1 Then
                 Loc = 4
-                PlacIndex = TabAddresses.TabPages.IndexOf(tabPlacement)
+                PlacIndex = TabAddresses.TabPages.IndexOf(tabDesc)
             End If
             If BenefitsIndex = -1 Then
                 Loc = 5

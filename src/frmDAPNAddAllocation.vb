@@ -4,7 +4,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem
 Imports TELTANORSystem.Databases.PERPAY
 
-Public Class frmDAPNAddAllocation
+Partial Public Class frmDAPNAddAllocation
 #Region "Member Variables"
     Private _SSManager As TELTANORStatusStripManager
 

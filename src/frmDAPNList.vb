@@ -18,7 +18,7 @@ Imports System.ComponentModel
 ''' list is passed back through SelectionMade. Closing only hides the form, so one instance and its
 ''' loaded grid are reused across openings.
 ''' </summary>
-Public Class frmDAPNList
+Partial Public Class frmDAPNList
 
 #Region "Local Variables"
 

@@ -69,15 +69,15 @@ Partial Class frmDAPNMF
         Me.GroupBox4.Controls.Add(Me.txtCredLevel3)
         Me.GroupBox4.Controls.Add(Me.txtCredLevel2)
         Me.GroupBox4.Controls.Add(Me.txtCredLevel1)
-        Me.GroupBox4.Controls.Add(Me.QssLabel42)
-        Me.GroupBox4.Controls.Add(Me.QssLabel43)
-        Me.GroupBox4.Controls.Add(Me.QssLabel44)
+        Me.GroupBox4.Controls.Add(Me.TeltanorLabel42)
+        Me.GroupBox4.Controls.Add(Me.TeltanorLabel43)
+        Me.GroupBox4.Controls.Add(Me.TeltanorLabel44)
         Me.GroupBox4.Controls.Add(Me.txtCredType3)
         Me.GroupBox4.Controls.Add(Me.txtCredType2)
         Me.GroupBox4.Controls.Add(Me.txtCredType1)
-        Me.GroupBox4.Controls.Add(Me.QssLabel41)
-        Me.GroupBox4.Controls.Add(Me.QssLabel40)
-        Me.GroupBox4.Controls.Add(Me.QssLabel39)
+        Me.GroupBox4.Controls.Add(Me.TeltanorLabel41)
+        Me.GroupBox4.Controls.Add(Me.TeltanorLabel40)
+        Me.GroupBox4.Controls.Add(Me.TeltanorLabel39)
         Me.GroupBox4.Controls.Add(Me.cboCredentials3)
         Me.GroupBox4.Controls.Add(Me.cboCredentials2)
         Me.GroupBox4.Controls.Add(Me.cboCredentials1)
@@ -181,47 +181,47 @@ Partial Class frmDAPNMF
         Me.txtCredLevel1.StripTabsFromClipboardText = True
         Me.txtCredLevel1.TabIndex = 5
         '
-        'QssLabel42
+        'TeltanorLabel42
         '
-        Me.QssLabel42.AutoSize = True
-        Me.QssLabel42.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel42.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel42.BorderWidth = 1.3!
-        Me.QssLabel42.Location = New System.Drawing.Point(537, 83)
-        Me.QssLabel42.Name = "QssLabel42"
-        Me.QssLabel42.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel42.Size = New System.Drawing.Size(36, 13)
-        Me.QssLabel42.TabIndex = 16
-        Me.QssLabel42.Text = "Level:"
-        Me.QssLabel42.WillDrawBorder = True
+        Me.TeltanorLabel42.AutoSize = True
+        Me.TeltanorLabel42.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel42.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel42.BorderWidth = 1.3!
+        Me.TeltanorLabel42.Location = New System.Drawing.Point(537, 83)
+        Me.TeltanorLabel42.Name = "TeltanorLabel42"
+        Me.TeltanorLabel42.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel42.Size = New System.Drawing.Size(36, 13)
+        Me.TeltanorLabel42.TabIndex = 16
+        Me.TeltanorLabel42.Text = "Level:"
+        Me.TeltanorLabel42.WillDrawBorder = True
         '
-        'QssLabel43
+        'TeltanorLabel43
         '
-        Me.QssLabel43.AutoSize = True
-        Me.QssLabel43.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel43.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel43.BorderWidth = 1.3!
-        Me.QssLabel43.Location = New System.Drawing.Point(537, 56)
-        Me.QssLabel43.Name = "QssLabel43"
-        Me.QssLabel43.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel43.Size = New System.Drawing.Size(36, 13)
-        Me.QssLabel43.TabIndex = 10
-        Me.QssLabel43.Text = "Level:"
-        Me.QssLabel43.WillDrawBorder = True
+        Me.TeltanorLabel43.AutoSize = True
+        Me.TeltanorLabel43.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel43.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel43.BorderWidth = 1.3!
+        Me.TeltanorLabel43.Location = New System.Drawing.Point(537, 56)
+        Me.TeltanorLabel43.Name = "TeltanorLabel43"
+        Me.TeltanorLabel43.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel43.Size = New System.Drawing.Size(36, 13)
+        Me.TeltanorLabel43.TabIndex = 10
+        Me.TeltanorLabel43.Text = "Level:"
+        Me.TeltanorLabel43.WillDrawBorder = True
         '
-        'QssLabel44
+        'TeltanorLabel44
         '
-        Me.QssLabel44.AutoSize = True
-        Me.QssLabel44.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel44.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel44.BorderWidth = 1.3!
-        Me.QssLabel44.Location = New System.Drawing.Point(537, 28)
-        Me.QssLabel44.Name = "QssLabel44"
-        Me.QssLabel44.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel44.Size = New System.Drawing.Size(36, 13)
-        Me.QssLabel44.TabIndex = 4
-        Me.QssLabel44.Text = "Level:"
-        Me.QssLabel44.WillDrawBorder = True
+        Me.TeltanorLabel44.AutoSize = True
+        Me.TeltanorLabel44.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel44.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel44.BorderWidth = 1.3!
+        Me.TeltanorLabel44.Location = New System.Drawing.Point(537, 28)
+        Me.TeltanorLabel44.Name = "TeltanorLabel44"
+        Me.TeltanorLabel44.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel44.Size = New System.Drawing.Size(36, 13)
+        Me.TeltanorLabel44.TabIndex = 4
+        Me.TeltanorLabel44.Text = "Level:"
+        Me.TeltanorLabel44.WillDrawBorder = True
         '
         'txtCredType3
         '
@@ -313,47 +313,47 @@ Partial Class frmDAPNMF
         Me.txtCredType1.StripTabsFromClipboardText = True
         Me.txtCredType1.TabIndex = 3
         '
-        'QssLabel41
+        'TeltanorLabel41
         '
-        Me.QssLabel41.AutoSize = True
-        Me.QssLabel41.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel41.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel41.BorderWidth = 1.3!
-        Me.QssLabel41.Location = New System.Drawing.Point(457, 81)
-        Me.QssLabel41.Name = "QssLabel41"
-        Me.QssLabel41.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel41.Size = New System.Drawing.Size(34, 13)
-        Me.QssLabel41.TabIndex = 14
-        Me.QssLabel41.Text = "Type:"
-        Me.QssLabel41.WillDrawBorder = True
+        Me.TeltanorLabel41.AutoSize = True
+        Me.TeltanorLabel41.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel41.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel41.BorderWidth = 1.3!
+        Me.TeltanorLabel41.Location = New System.Drawing.Point(457, 81)
+        Me.TeltanorLabel41.Name = "TeltanorLabel41"
+        Me.TeltanorLabel41.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel41.Size = New System.Drawing.Size(34, 13)
+        Me.TeltanorLabel41.TabIndex = 14
+        Me.TeltanorLabel41.Text = "Type:"
+        Me.TeltanorLabel41.WillDrawBorder = True
         '
-        'QssLabel40
+        'TeltanorLabel40
         '
-        Me.QssLabel40.AutoSize = True
-        Me.QssLabel40.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel40.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel40.BorderWidth = 1.3!
-        Me.QssLabel40.Location = New System.Drawing.Point(457, 54)
-        Me.QssLabel40.Name = "QssLabel40"
-        Me.QssLabel40.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel40.Size = New System.Drawing.Size(34, 13)
-        Me.QssLabel40.TabIndex = 8
-        Me.QssLabel40.Text = "Type:"
-        Me.QssLabel40.WillDrawBorder = True
+        Me.TeltanorLabel40.AutoSize = True
+        Me.TeltanorLabel40.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel40.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel40.BorderWidth = 1.3!
+        Me.TeltanorLabel40.Location = New System.Drawing.Point(457, 54)
+        Me.TeltanorLabel40.Name = "TeltanorLabel40"
+        Me.TeltanorLabel40.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel40.Size = New System.Drawing.Size(34, 13)
+        Me.TeltanorLabel40.TabIndex = 8
+        Me.TeltanorLabel40.Text = "Type:"
+        Me.TeltanorLabel40.WillDrawBorder = True
         '
-        'QssLabel39
+        'TeltanorLabel39
         '
-        Me.QssLabel39.AutoSize = True
-        Me.QssLabel39.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel39.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel39.BorderWidth = 1.3!
-        Me.QssLabel39.Location = New System.Drawing.Point(457, 27)
-        Me.QssLabel39.Name = "QssLabel39"
-        Me.QssLabel39.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel39.Size = New System.Drawing.Size(34, 13)
-        Me.QssLabel39.TabIndex = 2
-        Me.QssLabel39.Text = "Type:"
-        Me.QssLabel39.WillDrawBorder = True
+        Me.TeltanorLabel39.AutoSize = True
+        Me.TeltanorLabel39.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel39.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel39.BorderWidth = 1.3!
+        Me.TeltanorLabel39.Location = New System.Drawing.Point(457, 27)
+        Me.TeltanorLabel39.Name = "TeltanorLabel39"
+        Me.TeltanorLabel39.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel39.Size = New System.Drawing.Size(34, 13)
+        Me.TeltanorLabel39.TabIndex = 2
+        Me.TeltanorLabel39.Text = "Type:"
+        Me.TeltanorLabel39.WillDrawBorder = True
         '
         'cboCredentials3
         '
@@ -501,9 +501,9 @@ Partial Class frmDAPNMF
         '
         'GroupBox9
         '
-        Me.GroupBox9.Controls.Add(Me.QssLabel47)
-        Me.GroupBox9.Controls.Add(Me.QssLabel46)
-        Me.GroupBox9.Controls.Add(Me.QssLabel45)
+        Me.GroupBox9.Controls.Add(Me.TeltanorLabel47)
+        Me.GroupBox9.Controls.Add(Me.TeltanorLabel46)
+        Me.GroupBox9.Controls.Add(Me.TeltanorLabel45)
         Me.GroupBox9.Controls.Add(Me.txtYears3)
         Me.GroupBox9.Controls.Add(Me.txtYears2)
         Me.GroupBox9.Controls.Add(Me.txtYears1)
@@ -520,47 +520,47 @@ Partial Class frmDAPNMF
         Me.GroupBox9.TabStop = False
         Me.GroupBox9.Text = "Experience"
         '
-        'QssLabel47
+        'TeltanorLabel47
         '
-        Me.QssLabel47.AutoSize = True
-        Me.QssLabel47.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel47.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel47.BorderWidth = 1.3!
-        Me.QssLabel47.Location = New System.Drawing.Point(417, 82)
-        Me.QssLabel47.Name = "QssLabel47"
-        Me.QssLabel47.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel47.Size = New System.Drawing.Size(34, 13)
-        Me.QssLabel47.TabIndex = 11
-        Me.QssLabel47.Text = "Years"
-        Me.QssLabel47.WillDrawBorder = True
+        Me.TeltanorLabel47.AutoSize = True
+        Me.TeltanorLabel47.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel47.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel47.BorderWidth = 1.3!
+        Me.TeltanorLabel47.Location = New System.Drawing.Point(417, 82)
+        Me.TeltanorLabel47.Name = "TeltanorLabel47"
+        Me.TeltanorLabel47.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel47.Size = New System.Drawing.Size(34, 13)
+        Me.TeltanorLabel47.TabIndex = 11
+        Me.TeltanorLabel47.Text = "Years"
+        Me.TeltanorLabel47.WillDrawBorder = True
         '
-        'QssLabel46
+        'TeltanorLabel46
         '
-        Me.QssLabel46.AutoSize = True
-        Me.QssLabel46.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel46.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel46.BorderWidth = 1.3!
-        Me.QssLabel46.Location = New System.Drawing.Point(417, 55)
-        Me.QssLabel46.Name = "QssLabel46"
-        Me.QssLabel46.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel46.Size = New System.Drawing.Size(34, 13)
-        Me.QssLabel46.TabIndex = 7
-        Me.QssLabel46.Text = "Years"
-        Me.QssLabel46.WillDrawBorder = True
+        Me.TeltanorLabel46.AutoSize = True
+        Me.TeltanorLabel46.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel46.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel46.BorderWidth = 1.3!
+        Me.TeltanorLabel46.Location = New System.Drawing.Point(417, 55)
+        Me.TeltanorLabel46.Name = "TeltanorLabel46"
+        Me.TeltanorLabel46.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel46.Size = New System.Drawing.Size(34, 13)
+        Me.TeltanorLabel46.TabIndex = 7
+        Me.TeltanorLabel46.Text = "Years"
+        Me.TeltanorLabel46.WillDrawBorder = True
         '
-        'QssLabel45
+        'TeltanorLabel45
         '
-        Me.QssLabel45.AutoSize = True
-        Me.QssLabel45.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel45.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel45.BorderWidth = 1.3!
-        Me.QssLabel45.Location = New System.Drawing.Point(417, 29)
-        Me.QssLabel45.Name = "QssLabel45"
-        Me.QssLabel45.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel45.Size = New System.Drawing.Size(34, 13)
-        Me.QssLabel45.TabIndex = 3
-        Me.QssLabel45.Text = "Years"
-        Me.QssLabel45.WillDrawBorder = True
+        Me.TeltanorLabel45.AutoSize = True
+        Me.TeltanorLabel45.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel45.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel45.BorderWidth = 1.3!
+        Me.TeltanorLabel45.Location = New System.Drawing.Point(417, 29)
+        Me.TeltanorLabel45.Name = "TeltanorLabel45"
+        Me.TeltanorLabel45.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel45.Size = New System.Drawing.Size(34, 13)
+        Me.TeltanorLabel45.TabIndex = 3
+        Me.TeltanorLabel45.Text = "Years"
+        Me.TeltanorLabel45.WillDrawBorder = True
         '
         'txtYears3
         '

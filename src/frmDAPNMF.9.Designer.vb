@@ -42,6 +42,4 @@ Partial Class frmDAPNMF
     Friend WithEvents cboSubject4 As TELTANORSystem.GUI.Controls.TELTANORComboBox
     Friend WithEvents cboSubRequired6 As TELTANORSystem.GUI.Controls.TELTANORComboBox
     Friend WithEvents cboSubRequired5 As TELTANORSystem.GUI.Controls.TELTANORComboBox
-
-    Public Property Dirty As Boolean
 End Class

@@ -10,7 +10,7 @@ Imports VelriLia.modGlobal
 ''' Form for one district record, driven by the main form's grid through _IComplicatedMasterFile.
 ''' Navigation moves the grid, and the record is then fetched from the server by the grid row's key.
 ''' </summary>
-Public Class frmDPMF
+Partial Public Class frmDPMF
     Implements _IComplicatedMasterFile
 #Region "Members"
 
@@ -202,7 +202,7 @@ Public Class frmDPMF
                 ' The old status message is cleared first, so a stale "complete" text cannot sit
                 ' beside a new error.
                 Me.DisplayMessage("")
-                Me.SaveData()
+                Me.Save()
             End If
 
         Catch ex As Exception
@@ -264,7 +264,7 @@ Public Class frmDPMF
             ' Save reads this flag to send a delete in place of an add or update, and to skip the
             ' field checks.
             _boofromDelete = True
-            Me.SaveData()
+            Me.Save()
             _boofromDelete = False
 
         Catch ex As Exception
@@ -618,7 +618,7 @@ Public Class frmDPMF
                 ' still be deleted.
                 If Not _boofromDelete Then
                     strError = ""
-                    If VerifyData(strError) = False Then Return False
+                    If Verify(strError) = False Then Return False
                 End If
 
                 Dim dr() As DataRow

@@ -6,7 +6,7 @@ Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.TELTANORNetBase
 
-Public Class frmDSMF
+Partial Public Class frmDSMF
     Implements _IComplicatedMasterFile
 
 #Region "Class Constants"

@@ -7,7 +7,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports System.Windows.Forms
 
 
-Public Class frmDeleteSS
+Partial Public Class frmDeleteSS
     Public Event ScheduleModel_Deleted(ByVal Schedule As String, ByVal Model As String)
     Public Event Range_Deleted(ByVal Schedule As String, ByVal Model As String, ByVal RangeNo As String)
     Public Event DeleteFailed(ByVal msg As String)

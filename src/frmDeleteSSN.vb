@@ -5,7 +5,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.TELTANORNetBase.CoreRoutines
 Imports TELTANORSystem.Databases
 
-Public Class frmDeleteSSN
+Partial Public Class frmDeleteSSN
     Public Event ScheduleModel_Deleted(ByVal Schedule As String, ByVal Model As String)
     Public Event Range_Deleted(ByVal Schedule As String, ByVal Model As String, ByVal RangeNo As String)
 

@@ -1,4 +1,4 @@
-Public Class frmDeleteTT01
+Partial Public Class frmDeleteTT01
 
     Public Event FederalTaxTable_Deleted(ByVal DeletedItem As String)
     Public Event DeleteFailed(ByVal msg As String)

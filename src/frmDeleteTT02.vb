@@ -9,7 +9,7 @@ Imports TELTANORSystem.TELTANORNetBase.TELTANORGlobal
 Imports TELTANORSystem.TELTANORNetBase.TELTANORStatusStripManager
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 
-Public Class frmDeleteTT02
+Partial Public Class frmDeleteTT02
     Inherits System.Windows.Forms.Form
 
 #Region "Class Variables"

@@ -5,7 +5,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports System.Collections.Generic
 
 
-Public Class frmDeleteTT03
+Partial Public Class frmDeleteTT03
   ''' <summary>
   ''' Raised after the server confirms the delete, before the item leaves the list.
   ''' </summary>

@@ -3,7 +3,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.TELTANORNetBase
 
-Public Class frmDeleteTT04
+Partial Public Class frmDeleteTT04
     Public Event ArizonaRetirementTable_Deleted(ByVal DeletedItem As String)
     Public Event DeleteFailed(ByVal msg As String)
 

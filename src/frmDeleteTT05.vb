@@ -1,6 +1,6 @@
 Option Explicit On
 Option Strict On
-Public Class frmDeleteTT05
+Partial Public Class frmDeleteTT05
 
     Public Event TXWCMPTable_Deleted(ByVal DeletedItem As String)
     Public Event DeleteFailed(ByVal msg As String)

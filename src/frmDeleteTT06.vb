@@ -5,7 +5,7 @@ Option Explicit On
 
 #End Region
 
-Public Class frmDeleteTT06
+Partial Public Class frmDeleteTT06
 
 #Region " Delegates and Events "
 

@@ -12,7 +12,7 @@ Imports TELTANORSystem.CustomEvents
 Imports TELTANORSystem.GUI.Controls
 
 
-Public Class frmDeleteTT07
+Partial Public Class frmDeleteTT07
 
 
     Public Event TXSUI05Table_Deleted(ByVal DeletedItem As String)

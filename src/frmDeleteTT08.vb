@@ -8,7 +8,7 @@ Imports QSSSystem.GUI.Controls
 '''Last Modified:   01/24/2017   
 ''' </summary>
 ''' <remarks></remarks>
-Public Class frmDeleteTT08
+Partial Public Class frmDeleteTT08
     Public Event TXCAPERSTable_Deleted(ByVal DeletedItem As String)
     Public Event DeleteFailed(ByVal msg As String)
 

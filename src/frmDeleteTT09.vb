@@ -2,7 +2,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.ConstantsAndStructures
 
-Public Class frmDeleteTT09
+Partial Public Class frmDeleteTT09
     Private _SSManager As TELTANORStatusStripManager
     Public Event TXCASTRSTable_Deleted(ByVal DeletedItem As String)
     Public Event DeleteFailed(ByVal msg As String)

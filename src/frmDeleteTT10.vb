@@ -4,7 +4,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.GUI.Controls.SharedClasses
 
 
-Public Class frmDeleteTT10
+Partial Public Class frmDeleteTT10
 
     Public Event TXCARSTable_Deleted(DeletedItem As String)
     Public Event DeleteFailed(msg As String)

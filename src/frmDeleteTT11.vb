@@ -5,7 +5,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.GUI.Controls.SharedClasses
 Imports System.Collections.Generic
 
-Public Class frmDeleteTT11
+Partial Public Class frmDeleteTT11
 
     Private zerodate As DateTime = TELTANORDateTimePicker2.ZERO_DATE
 

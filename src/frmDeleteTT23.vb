@@ -2,7 +2,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.GUI.Controls.SharedClasses
 Imports TELTANORSystem.ConstantsAndStructures
-Public Class frmDeleteTT23
+Partial Public Class frmDeleteTT23
 #Region " Variables / Enumerations "
     Public Event TXCASTRHTable_Deleted(ByVal DeletedItem As String)
     Public Event DeleteFailed(ByVal msg As String)

@@ -1,7 +1,7 @@
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.TELTANORNetBase.CoreRoutines
 Imports TELTANORSystem.GUI.Controls
-Public Class frmErrReport
+Partial Public Class frmErrReport
     Private _MasterFile As CMasterfile
     Private _SSManager As TELTANORSystem.TELTANORNetBase.TELTANORStatusStripManager
     Private _CallingProgram As frmSimpleQuery

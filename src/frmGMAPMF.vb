@@ -6,7 +6,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports System.Globalization
 Imports TELTANORSystem.TELTANORNetDatabases
 
-Public Class frmGMAPMF
+Partial Public Class frmGMAPMF
     Implements _IComplicatedMasterFile
 #Region " Windows Form Designer generated code "
 

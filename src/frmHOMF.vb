@@ -6,7 +6,7 @@ Imports TELTANORSystem.Databases.PERPAY
 Imports VelriLia.modGlobal
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 
-Public Class frmHOMF
+Partial Public Class frmHOMF
     Inherits Form
     Implements _IComplicatedMasterFile
 
@@ -173,7 +173,7 @@ Public Class frmHOMF
             'There must be some changes on the form.
             If Mode <> DATA_FORM_MODE.NONE_MODE Then
                 Call DisplayMessage("")
-                SaveData()
+                Save()
             End If
 
         Catch ex As Exception
@@ -220,7 +220,7 @@ Public Class frmHOMF
             ' This flag makes Save send a delete instead of an add or update. It must be cleared
             ' again so a later Save is not treated as a delete.
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
 
 
@@ -537,7 +537,7 @@ Public Class frmHOMF
             ' Nothing is saved while browsing. Verify must also pass before any field is copied
             ' into the record.
             If Mode = DATA_FORM_MODE.NONE_MODE Then Return False 'There must be some changes on the form.
-            If Not VerifyData("") Then Return False
+            If Not Verify("") Then Return False
             If Mode = DATA_FORM_MODE.ADD_MODE Then
                 '  Critical edit-test the new entry version:
 

@@ -496,7 +496,7 @@ Partial Public Class frmIRMF
                 ' attempt.
                 If Mode <> TELTANOREnumerations.DATA_FORM_MODE.AC_NOP Then
                     DisplayMessage("")
-                    SaveData()
+                    Save()
                 End If
             Catch ex As Exception
 
@@ -548,7 +548,7 @@ Partial Public Class frmIRMF
                 ' This flag makes SaveData treat the call as a delete. It is set back to False
                 ' once SaveData returns normally.
                 _boofromDelete = True
-                SaveData()
+                Save()
                 _boofromDelete = False
             Catch ex As Exception
 

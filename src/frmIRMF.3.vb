@@ -219,7 +219,7 @@ Partial Public Class frmIRMF
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.DATA_FORM_MODE_NONE Then Return False
 
             sErrMsg = ""
-            If Not VerifyData(sErrMsg) Then
+            If Not Verify(sErrMsg) Then
                 Return False
             End If
 

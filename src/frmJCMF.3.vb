@@ -189,8 +189,8 @@ Partial Public Class frmJCMF
                 Cursor = Cursors.WaitCursor
                 ' Inquire mode never saves, even from the menu item.
                 If Me.Mode <> DATA_FORM_MODE.MODE_INQUIRE Then
-                    DisplayMessage("")
-                    SaveData()
+                    DisplayStatusMessage("")
+                    IComplicatedMasterFileSave()
                 End If
 
             Catch ex As Exception
@@ -233,7 +233,7 @@ Partial Public Class frmJCMF
                 ' True while SaveData runs from Delete. It is set back after a normal return only,
                 ' so an exception in SaveData leaves it True.
                 _boofromDelete = True
-                SaveData()
+                IComplicatedMasterFileSave()
                 _boofromDelete = False
             Catch ex As Exception
             Finally

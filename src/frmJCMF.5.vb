@@ -23,7 +23,7 @@ Partial Public Class frmJCMF
 
             Dim msg As String = ""
             ' A failed check stops the save before any field of _JobCode is changed.
-            If VerifyData(msg) = False Then
+            If IComplicatedMasterFileVerify(msg) = False Then
                 Return False
             End If
 
@@ -34,7 +34,7 @@ Partial Public Class frmJCMF
                 drow = _Siblings.Select("Key = '" + Trim(txtCode.Text) + "'")
                 If Not drow Is Nothing Then
                     If drow.Length > 0 Then
-                        DisplayMessage(txtCode.Text & " already exists")
+                        DisplayStatusMessage(txtCode.Text & " already exists")
                         txtCode.Focus()
                         Return False
                     End If
@@ -307,11 +307,11 @@ Partial Public Class frmJCMF
             End With
 
             If Me.Mode = DATA_FORM_MODE.ADD_MODE Then
-                DisplayMessage("Add complete.")
+                DisplayStatusMessage("Add complete.")
             ElseIf _boofromDelete Then
-                DisplayMessage("Delete complete.")
+                DisplayStatusMessage("Delete complete.")
             Else
-                DisplayMessage("Update complete.")
+                DisplayStatusMessage("Update complete.")
             End If
 
             ' Dirty is cleared only after SaveRecord succeeds.
@@ -329,19 +329,19 @@ Partial Public Class frmJCMF
 
         Try
             If txtCode.Text.Length = 0 Then
-                DisplayMessage("Code is required")
+                DisplayStatusMessage("Code is required")
                 txtCode.Focus()
                 Return False
             End If
             If txtName.Text.Length = 0 Then
-                DisplayMessage("Name is required")
+                DisplayStatusMessage("Name is required")
                 txtName.Focus()
                 Return False
             End If
             ' If no category is selected, SelectedValue is Nothing and ToString throws. The Catch
             ' then returns False without showing a message.
             If cmbJobCat.SelectedValue.ToString = "" Then
-                DisplayMessage("Job Category is required")
+                DisplayStatusMessage("Job Category is required")
                 cmbJobCat.Focus()
                 Return False
             End If

@@ -149,9 +149,9 @@ Partial Public Class frmJCMF
                     Catch ex As Exception
                     End Try
                 Case "04"
-                    DisplayMessage("Server did not respond")
+                    DisplayStatusMessage("Server did not respond")
                 Case Else
-                    DisplayMessage("Server did not respond")
+                    DisplayStatusMessage("Server did not respond")
             End Select
 
             If Not IsNothing(_JobCode) Then

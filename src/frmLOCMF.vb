@@ -7,7 +7,7 @@ Imports TELTANORSystem.ConstantsAndStructures
 ''' This is the location master file screen. The main form's grid drives which record is shown, and
 ''' saves go to the server as one LOCATION plus M_LOCATION_EXT record.
 ''' </summary>
-Public Class frmLOCMF
+Partial Public Class frmLOCMF
     Implements _IComplicatedMasterFile  ' Interface to implement for a complicated master file
 #Region "Public Properties for the User Defined Control  "
     Public Property Dirty As Boolean

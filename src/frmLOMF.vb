@@ -10,7 +10,7 @@ Imports TELTANORSystem.Databases.PERPAY
 ''' name and an abbreviation. The segment layout comes from the server at load time, and records are
 ''' read and written through the master-file server calls.
 ''' </summary>
-Public Class frmLOMF
+Partial Public Class frmLOMF
     Implements _IComplicatedMasterFile
 
 #Region " Property Routines "

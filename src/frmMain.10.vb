@@ -8,11 +8,7 @@ Imports TELTANORSystem.TELTANORNetBase.TELTANORClass
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
     Implements ITerminator
-
-    ''' <summary>
-    ''' FromOle reads this as BGR, giving red 255, green 200, blue 200.
-    ''' </summary>
-    Private Const ROW_COLOR As Int32 = &HC8C8FF
+    Implements _IMainForm
 
     'this will also set the maxlength of the "code" text box to the max available code length
 

@@ -14,13 +14,8 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
     Implements TELTANORSystem.TELTANORNetBase.ITerminator
 
-    Private Const SWP_FLAGS = &H27
-
 #Region "routines to resize"
 
-    Private Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer) As Integer
-    Private Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
-    Private Declare Function SetWindowPos Lib "user32" Alias "SetWindowPos" (ByVal hWnd As Integer, ByVal hWndInsertAfter As Integer, ByVal x As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
 
 #End Region
 

@@ -22,18 +22,18 @@ Partial Class frmMain
         Me.Frame1 = New System.Windows.Forms.Panel()
         Me.qchkHideInactive = New System.Windows.Forms.CheckBox()
         Me.qcboFilter = New QSSSystem.GUI.Controls.QSSComboBox()
-        Me.QssLabel2 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel2 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qtbCodeTo = New QSSSystem.GUI.Controls.QSSTextBox()
-        Me.QssLabel6 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel6 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qtbCodeFrom = New QSSSystem.GUI.Controls.QSSTextBox()
-        Me.QssLabel7 = New QSSSystem.GUI.Controls.QSSLabel()
-        Me.QssLabel5 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel7 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel5 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qtbCode = New QSSSystem.GUI.Controls.QSSTextBox()
-        Me.QssLabel4 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel4 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qtbName = New QSSSystem.GUI.Controls.QSSTextBox()
-        Me.QssLabel3 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel3 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qtbDiNo = New QSSSystem.GUI.Controls.QSSTextBox()
-        Me.QssLabel1 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel1 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.Toolbar1 = New System.Windows.Forms.ToolStrip()
         Me.tsbSave = New System.Windows.Forms.ToolStripButton()
         Me.tsbProcess = New System.Windows.Forms.ToolStripButton()
@@ -98,7 +98,7 @@ Partial Class frmMain
         Me.imgTree = New System.Windows.Forms.ImageList(Me.components)
         Me.imgOther = New System.Windows.Forms.ImageList(Me.components)
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
-        Me.QssSearchBoxWF1 = New QSSSystem.QSSSearchBoxWF()
+        Me.TeltanorSearchBoxWF1 = New QSSSystem.QSSSearchBoxWF()
         Me.fraMain.SuspendLayout()
         CType(Me.qgrdMasterFileData, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Frame1.SuspendLayout()
@@ -256,18 +256,18 @@ Partial Class frmMain
         Me.Frame1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Frame1.Controls.Add(Me.qchkHideInactive)
         Me.Frame1.Controls.Add(Me.qcboFilter)
-        Me.Frame1.Controls.Add(Me.QssLabel2)
+        Me.Frame1.Controls.Add(Me.TeltanorLabel2)
         Me.Frame1.Controls.Add(Me.qtbCodeTo)
-        Me.Frame1.Controls.Add(Me.QssLabel6)
+        Me.Frame1.Controls.Add(Me.TeltanorLabel6)
         Me.Frame1.Controls.Add(Me.qtbCodeFrom)
-        Me.Frame1.Controls.Add(Me.QssLabel7)
-        Me.Frame1.Controls.Add(Me.QssLabel5)
+        Me.Frame1.Controls.Add(Me.TeltanorLabel7)
+        Me.Frame1.Controls.Add(Me.TeltanorLabel5)
         Me.Frame1.Controls.Add(Me.qtbCode)
-        Me.Frame1.Controls.Add(Me.QssLabel4)
+        Me.Frame1.Controls.Add(Me.TeltanorLabel4)
         Me.Frame1.Controls.Add(Me.qtbName)
-        Me.Frame1.Controls.Add(Me.QssLabel3)
+        Me.Frame1.Controls.Add(Me.TeltanorLabel3)
         Me.Frame1.Controls.Add(Me.qtbDiNo)
-        Me.Frame1.Controls.Add(Me.QssLabel1)
+        Me.Frame1.Controls.Add(Me.TeltanorLabel1)
         Me.Frame1.Location = New System.Drawing.Point(8, 8)
         Me.Frame1.Name = "Frame1"
         Me.Frame1.Size = New System.Drawing.Size(596, 116)
@@ -305,19 +305,19 @@ Partial Class frmMain
         Me.qcboFilter.Size = New System.Drawing.Size(55, 21)
         Me.qcboFilter.TabIndex = 3
         '
-        'QssLabel2
+        'TeltanorLabel2
         '
-        Me.QssLabel2.AutoSize = True
-        Me.QssLabel2.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel2.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel2.BorderWidth = 1.3!
-        Me.QssLabel2.Location = New System.Drawing.Point(47, 13)
-        Me.QssLabel2.Name = "QssLabel2"
-        Me.QssLabel2.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel2.Size = New System.Drawing.Size(20, 13)
-        Me.QssLabel2.TabIndex = 2
-        Me.QssLabel2.Text = "FY"
-        Me.QssLabel2.WillDrawBorder = True
+        Me.TeltanorLabel2.AutoSize = True
+        Me.TeltanorLabel2.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel2.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel2.BorderWidth = 1.3!
+        Me.TeltanorLabel2.Location = New System.Drawing.Point(47, 13)
+        Me.TeltanorLabel2.Name = "TeltanorLabel2"
+        Me.TeltanorLabel2.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel2.Size = New System.Drawing.Size(20, 13)
+        Me.TeltanorLabel2.TabIndex = 2
+        Me.TeltanorLabel2.Text = "FY"
+        Me.TeltanorLabel2.WillDrawBorder = True
         '
         'qtbCodeTo
         '
@@ -346,19 +346,19 @@ Partial Class frmMain
         Me.qtbCodeTo.StripTabsFromClipboardText = True
         Me.qtbCodeTo.TabIndex = 12
         '
-        'QssLabel6
+        'TeltanorLabel6
         '
-        Me.QssLabel6.AutoSize = True
-        Me.QssLabel6.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel6.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel6.BorderWidth = 1.3!
-        Me.QssLabel6.Location = New System.Drawing.Point(314, 63)
-        Me.QssLabel6.Name = "QssLabel6"
-        Me.QssLabel6.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel6.Size = New System.Drawing.Size(20, 13)
-        Me.QssLabel6.TabIndex = 11
-        Me.QssLabel6.Text = "To"
-        Me.QssLabel6.WillDrawBorder = True
+        Me.TeltanorLabel6.AutoSize = True
+        Me.TeltanorLabel6.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel6.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel6.BorderWidth = 1.3!
+        Me.TeltanorLabel6.Location = New System.Drawing.Point(314, 63)
+        Me.TeltanorLabel6.Name = "TeltanorLabel6"
+        Me.TeltanorLabel6.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel6.Size = New System.Drawing.Size(20, 13)
+        Me.TeltanorLabel6.TabIndex = 11
+        Me.TeltanorLabel6.Text = "To"
+        Me.TeltanorLabel6.WillDrawBorder = True
         '
         'qtbCodeFrom
         '
@@ -387,33 +387,33 @@ Partial Class frmMain
         Me.qtbCodeFrom.StripTabsFromClipboardText = True
         Me.qtbCodeFrom.TabIndex = 10
         '
-        'QssLabel7
+        'TeltanorLabel7
         '
-        Me.QssLabel7.AutoSize = True
-        Me.QssLabel7.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel7.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel7.BorderWidth = 1.3!
-        Me.QssLabel7.Location = New System.Drawing.Point(94, 86)
-        Me.QssLabel7.Name = "QssLabel7"
-        Me.QssLabel7.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel7.Size = New System.Drawing.Size(67, 13)
-        Me.QssLabel7.TabIndex = 8
-        Me.QssLabel7.Text = "Code Range"
-        Me.QssLabel7.WillDrawBorder = True
+        Me.TeltanorLabel7.AutoSize = True
+        Me.TeltanorLabel7.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel7.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel7.BorderWidth = 1.3!
+        Me.TeltanorLabel7.Location = New System.Drawing.Point(94, 86)
+        Me.TeltanorLabel7.Name = "TeltanorLabel7"
+        Me.TeltanorLabel7.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel7.Size = New System.Drawing.Size(67, 13)
+        Me.TeltanorLabel7.TabIndex = 8
+        Me.TeltanorLabel7.Text = "Code Range"
+        Me.TeltanorLabel7.WillDrawBorder = True
         '
-        'QssLabel5
+        'TeltanorLabel5
         '
-        Me.QssLabel5.AutoSize = True
-        Me.QssLabel5.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel5.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel5.BorderWidth = 1.3!
-        Me.QssLabel5.Location = New System.Drawing.Point(167, 63)
-        Me.QssLabel5.Name = "QssLabel5"
-        Me.QssLabel5.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel5.Size = New System.Drawing.Size(30, 13)
-        Me.QssLabel5.TabIndex = 9
-        Me.QssLabel5.Text = "From"
-        Me.QssLabel5.WillDrawBorder = True
+        Me.TeltanorLabel5.AutoSize = True
+        Me.TeltanorLabel5.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel5.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel5.BorderWidth = 1.3!
+        Me.TeltanorLabel5.Location = New System.Drawing.Point(167, 63)
+        Me.TeltanorLabel5.Name = "TeltanorLabel5"
+        Me.TeltanorLabel5.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel5.Size = New System.Drawing.Size(30, 13)
+        Me.TeltanorLabel5.TabIndex = 9
+        Me.TeltanorLabel5.Text = "From"
+        Me.TeltanorLabel5.WillDrawBorder = True
         '
         'qtbCode
         '
@@ -442,19 +442,19 @@ Partial Class frmMain
         Me.qtbCode.StripTabsFromClipboardText = True
         Me.qtbCode.TabIndex = 7
         '
-        'QssLabel4
+        'TeltanorLabel4
         '
-        Me.QssLabel4.AutoSize = True
-        Me.QssLabel4.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel4.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel4.BorderWidth = 1.3!
-        Me.QssLabel4.Location = New System.Drawing.Point(314, 10)
-        Me.QssLabel4.Name = "QssLabel4"
-        Me.QssLabel4.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel4.Size = New System.Drawing.Size(32, 13)
-        Me.QssLabel4.TabIndex = 6
-        Me.QssLabel4.Text = "Code"
-        Me.QssLabel4.WillDrawBorder = True
+        Me.TeltanorLabel4.AutoSize = True
+        Me.TeltanorLabel4.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel4.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel4.BorderWidth = 1.3!
+        Me.TeltanorLabel4.Location = New System.Drawing.Point(314, 10)
+        Me.TeltanorLabel4.Name = "TeltanorLabel4"
+        Me.TeltanorLabel4.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel4.Size = New System.Drawing.Size(32, 13)
+        Me.TeltanorLabel4.TabIndex = 6
+        Me.TeltanorLabel4.Text = "Code"
+        Me.TeltanorLabel4.WillDrawBorder = True
         '
         'qtbName
         '
@@ -483,19 +483,19 @@ Partial Class frmMain
         Me.qtbName.StripTabsFromClipboardText = True
         Me.qtbName.TabIndex = 5
         '
-        'QssLabel3
+        'TeltanorLabel3
         '
-        Me.QssLabel3.AutoSize = True
-        Me.QssLabel3.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel3.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel3.BorderWidth = 1.3!
-        Me.QssLabel3.Location = New System.Drawing.Point(108, 11)
-        Me.QssLabel3.Name = "QssLabel3"
-        Me.QssLabel3.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel3.Size = New System.Drawing.Size(35, 13)
-        Me.QssLabel3.TabIndex = 4
-        Me.QssLabel3.Text = "Name"
-        Me.QssLabel3.WillDrawBorder = True
+        Me.TeltanorLabel3.AutoSize = True
+        Me.TeltanorLabel3.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel3.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel3.BorderWidth = 1.3!
+        Me.TeltanorLabel3.Location = New System.Drawing.Point(108, 11)
+        Me.TeltanorLabel3.Name = "TeltanorLabel3"
+        Me.TeltanorLabel3.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel3.Size = New System.Drawing.Size(35, 13)
+        Me.TeltanorLabel3.TabIndex = 4
+        Me.TeltanorLabel3.Text = "Name"
+        Me.TeltanorLabel3.WillDrawBorder = True
         '
         'qtbDiNo
         '
@@ -524,19 +524,19 @@ Partial Class frmMain
         Me.qtbDiNo.StripTabsFromClipboardText = True
         Me.qtbDiNo.TabIndex = 1
         '
-        'QssLabel1
+        'TeltanorLabel1
         '
-        Me.QssLabel1.AutoSize = True
-        Me.QssLabel1.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel1.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel1.BorderWidth = 1.3!
-        Me.QssLabel1.Location = New System.Drawing.Point(14, 12)
-        Me.QssLabel1.Name = "QssLabel1"
-        Me.QssLabel1.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel1.Size = New System.Drawing.Size(18, 13)
-        Me.QssLabel1.TabIndex = 0
-        Me.QssLabel1.Text = "DI"
-        Me.QssLabel1.WillDrawBorder = True
+        Me.TeltanorLabel1.AutoSize = True
+        Me.TeltanorLabel1.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel1.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel1.BorderWidth = 1.3!
+        Me.TeltanorLabel1.Location = New System.Drawing.Point(14, 12)
+        Me.TeltanorLabel1.Name = "TeltanorLabel1"
+        Me.TeltanorLabel1.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel1.Size = New System.Drawing.Size(18, 13)
+        Me.TeltanorLabel1.TabIndex = 0
+        Me.TeltanorLabel1.Text = "DI"
+        Me.TeltanorLabel1.WillDrawBorder = True
         '
         'Toolbar1
         '
@@ -1037,7 +1037,7 @@ Partial Class frmMain
         '
         'SplitContainer1.Panel1
         '
-        Me.SplitContainer1.Panel1.Controls.Add(Me.QssSearchBoxWF1)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.TeltanorSearchBoxWF1)
         Me.SplitContainer1.Panel1.Controls.Add(Me.tvMasterfiles)
         '
         'SplitContainer1.Panel2
@@ -1047,17 +1047,17 @@ Partial Class frmMain
         Me.SplitContainer1.SplitterDistance = 272
         Me.SplitContainer1.TabIndex = 3
         '
-        'QssSearchBoxWF1
+        'TeltanorSearchBoxWF1
         '
-        Me.QssSearchBoxWF1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.TeltanorSearchBoxWF1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.QssSearchBoxWF1.BackColor = System.Drawing.SystemColors.GradientActiveCaption
-        Me.QssSearchBoxWF1.Location = New System.Drawing.Point(0, 0)
-        Me.QssSearchBoxWF1.Margin = New System.Windows.Forms.Padding(4)
-        Me.QssSearchBoxWF1.Name = "QssSearchBoxWF1"
-        Me.QssSearchBoxWF1.PanelColor = System.Drawing.SystemColors.GradientActiveCaption
-        Me.QssSearchBoxWF1.Size = New System.Drawing.Size(270, 32)
-        Me.QssSearchBoxWF1.TabIndex = 1
+        Me.TeltanorSearchBoxWF1.BackColor = System.Drawing.SystemColors.GradientActiveCaption
+        Me.TeltanorSearchBoxWF1.Location = New System.Drawing.Point(0, 0)
+        Me.TeltanorSearchBoxWF1.Margin = New System.Windows.Forms.Padding(4)
+        Me.TeltanorSearchBoxWF1.Name = "TeltanorSearchBoxWF1"
+        Me.TeltanorSearchBoxWF1.PanelColor = System.Drawing.SystemColors.GradientActiveCaption
+        Me.TeltanorSearchBoxWF1.Size = New System.Drawing.Size(270, 32)
+        Me.TeltanorSearchBoxWF1.TabIndex = 1
         '
         'frmMain
         '

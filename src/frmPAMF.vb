@@ -12,7 +12,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 ''' Maintenance form for one PAF category record. It navigates through the main form's grid and
 ''' saves through the master file server.
 ''' </summary>
-Public Class frmPAMF
+Partial Public Class frmPAMF
     Implements _IComplicatedMasterFile
 
 #Region "Class Variables and Objects "

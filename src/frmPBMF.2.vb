@@ -179,7 +179,7 @@ Partial Public Class frmPBMF
             ' Save does nothing when no record mode is active.
             If Mode <> TELTANOREnumerations.DATA_FORM_MODE.NONE_MODE Then
                 DisplayMessage("")
-                SaveData()
+                Save()
             End If
         Catch ex As Exception
         Finally
@@ -217,7 +217,7 @@ Partial Public Class frmPBMF
             ' SaveData reads this flag to treat the call as a delete. It is set only for the
             ' duration of that call.
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
 
         Catch ex As Exception

@@ -308,7 +308,7 @@ Partial Public Class frmPBMF
             Dim Option_Renamed As GlobalServerCalls.MFOption
 
             Dim ErrMsg As String = ""
-            If VerifyData(ErrMsg) = False Then
+            If Verify(ErrMsg) = False Then
                 Return False
             End If
 

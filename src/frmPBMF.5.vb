@@ -5,8 +5,6 @@ Partial Public Class frmPBMF
     Inherits System.Windows.Forms.Form
     Implements _IComplicatedMasterFile
 
-    Public Property Dirty As Boolean
-
     ''' <summary>
     ''' Rows 1 to pintEndAt become editable with their text kept. Later rows are blanked and locked,
     ''' and pblnDisable blanks and locks all 20. For example, 5 leaves rows 1-5 open and clears rows

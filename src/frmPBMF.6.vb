@@ -9,10 +9,6 @@ Partial Public Class frmPBMF
 
 #Region "Properties"
 
-    ''' <summary>
-    ''' Set to True by every edit handler on this form; nothing in this file sets it back to False.
-    ''' </summary>
-    Public Property Dirty() As Boolean
 #End Region
 
 #Region "Private Methods"

@@ -8,7 +8,7 @@ Imports TELTANORSystem.ConstantsAndStructures
 ''' edits it, and saves, adds or deletes it on the server through the complicated master-file
 ''' interface.
 ''' </summary>
-Public Class frmPDMF
+Partial Public Class frmPDMF
     Implements _IComplicatedMasterFile
     Private _MasterFile As CMasterfile
     Private _SSManager As TELTANORSystem.TELTANORNetBase.TELTANORStatusStripManager
@@ -232,7 +232,7 @@ Public Class frmPDMF
             'Save data to database'
             If Me.Mode <> DATA_FORM_MODE.eModeUndefined Then
                 DisplayMessage("")
-                SaveData()
+                Save()
             End If
         Catch ex As Exception
         Finally
@@ -271,7 +271,7 @@ Public Class frmPDMF
             Me.Cursor = Cursors.WaitCursor
             'Delete the record on the server'
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
         Catch ex As Exception
         Finally
@@ -462,7 +462,7 @@ Public Class frmPDMF
 
             'Verify data'
             Dim MFErr As String = ""
-            If Not VerifyData(MFErr) Then
+            If Not Verify(MFErr) Then
                 Return False
             End If
             'Get option'

@@ -6,7 +6,7 @@ Imports System.Drawing.Drawing2D
 Imports TELTANORSystem.Databases
 Imports TELTANORSystem.Databases.PERPAY
 
-Public Class frmPEMF
+Partial Public Class frmPEMF
     Implements _IComplicatedMasterFile
 
     Private _MasterFile As CMasterfile
@@ -518,7 +518,7 @@ Public Class frmPEMF
             ' message is not left next to the new result.
             If Mode <> TELTANOREnumerations.DATA_FORM_MODE.DM_LOCKED Then
                 DisplayMessage("")
-                SaveData()
+                Save()
 
             End If
         Catch ex As Exception
@@ -562,7 +562,7 @@ Public Class frmPEMF
             ' While this flag is set, Save skips verification and sends a delete instead of an add
             ' or update.
             _boofromDelete = True
-            SaveData()
+            Save()
 
             _boofromDelete = False
 
@@ -777,7 +777,7 @@ Public Class frmPEMF
             ' A delete skips verification, so a record that no longer passes the current rules can
             ' still be removed.
             If _boofromDelete = False Then
-                If Not VerifyData(strNEFE) Then
+                If Not Verify(strNEFE) Then
                     Return False
                 End If
             End If

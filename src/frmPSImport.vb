@@ -5,7 +5,7 @@ Imports QSSSystem.ConstantsAndStructures
 Imports System.Drawing.Imaging
 Imports System.ComponentModel
 
-Public Class frmPSImport
+Partial Public Class frmPSImport
     Implements _IComplicatedMasterFile
     ' Module Level Variable Declarations
 #Region "Master File Variables"
@@ -427,7 +427,7 @@ Public Class frmPSImport
     End Function
 
     Private Sub tsbSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbSave.Click, mnuSave.Click
-        SaveData()
+        Save()
     End Sub
     Private Sub tsbExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbExit.Click, mnuExit.Click
         ' The wait cursor doubles as a busy flag, so a second click during Close is ignored.

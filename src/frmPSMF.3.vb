@@ -14,8 +14,6 @@ Partial Public Class frmPSMF
 	Inherits System.Windows.Forms.Form
 	Implements VelriLia._IComplicatedMasterFile
 
-	Public Property Dirty As Boolean
-
 	''' <summary>
 	''' Columns are added to the tables held in the fields, so this must run only once. A second
 	''' call would throw on the duplicate column names.
@@ -129,8 +127,8 @@ Partial Public Class frmPSMF
 		Try
 			Me.Cursor = Cursors.WaitCursor
 			If Mode <> DATA_FORM_MODE.FIND_MODE Then
-				DisplayMessage("")
-				SaveData()
+				_IComplicatedMasterFile_DisplayMessage("")
+				Save()
 			End If
 		Catch myException As Exception
 			Return
@@ -172,7 +170,7 @@ Partial Public Class frmPSMF
 			' Save reads this flag to skip validation and send a delete instead of an add or
 			' update.
 			Me._boofromDelete = True
-			SaveData()
+			Save()
 			Me._boofromDelete = False
 		Catch myException As Exception
 			Return
@@ -358,7 +356,7 @@ Partial Public Class frmPSMF
 			' removed.
 			If Me._boofromDelete = False Then
 				Dim holdString As String = ""
-				If VerifyData(holdString) = False Then
+				If _IComplicatedMasterFile_Verify(holdString) = False Then
 					Return False
 				End If
 			End If
@@ -367,7 +365,7 @@ Partial Public Class frmPSMF
 				' and the schedule text as typed.
 				Dim mf_key_tmp As String = "00" & Me.txtFY.Text & Me.txtPaySchedule.Text
 				If DoesRecordExist(mf_key_tmp) = True Then
-					DisplayMessage("This record already exists")
+					_IComplicatedMasterFile_DisplayMessage("This record already exists")
 					Me.Cursor = Cursors.Default
 					Return False
 				End If
@@ -506,11 +504,11 @@ Partial Public Class frmPSMF
 			End With
 
 			If Mode = DATA_FORM_MODE.ADD_MODE Then
-				DisplayMessage("Add complete.")
+				_IComplicatedMasterFile_DisplayMessage("Add complete.")
 			ElseIf Me._boofromDelete = True Then
-				DisplayMessage("Delete complete.")
+				_IComplicatedMasterFile_DisplayMessage("Delete complete.")
 			Else
-				DisplayMessage("Update complete.")
+				_IComplicatedMasterFile_DisplayMessage("Update complete.")
 			End If
 			' Dirty is cleared only after SaveRecord succeeds. A failed save keeps the prompt
 			' about abandoning changes.

@@ -20,27 +20,27 @@ Partial Public Class frmPSMF
 
             'Pay Schedule Business rules -- Fiscal Year is required
             If txtFY.Text = "" Then
-                DisplayMessage("Fiscal Year is required")
+                _IComplicatedMasterFile_DisplayMessage("Fiscal Year is required")
                 txtFY.Focus()
                 Return False
             End If
 
             'Pay Schedule Business rules -- Pay Schedule Code is required
             If txtPaySchedule.Text = "" Then
-                DisplayMessage("Pay Schedule Code is required")
+                _IComplicatedMasterFile_DisplayMessage("Pay Schedule Code is required")
                 txtPaySchedule.Focus()
                 Return False
             End If
 
             'Pay Schedule Business rules -- Pay Schedule Name is required
             If txtName.Text = "" Then
-                DisplayMessage("Pay Schedule Name is required")
+                _IComplicatedMasterFile_DisplayMessage("Pay Schedule Name is required")
                 txtName.Focus()
                 Return False
             End If
 
             If rbRegular.Checked = False AndAlso rbSupplemental.Checked = False Then
-                DisplayMessage("Regular or Supplemental is required")
+                _IComplicatedMasterFile_DisplayMessage("Regular or Supplemental is required")
                 rbRegular.Focus()
                 Return False
             End If
@@ -57,19 +57,19 @@ Partial Public Class frmPSMF
                     ' text CDate can't read or a Nothing cell or SelectedValue, goes to the Catch
                     ' and returns False with no status message.
                     If isZeroDate(qgrdPayrolls.Item(2, intCount).Value.ToString) = True Then
-                        DisplayMessage("Start Date is required")
+                        _IComplicatedMasterFile_DisplayMessage("Start Date is required")
                         qgrdPayrolls.Focus()
                         qgrdPayrolls.GotoCell(intCount, 2, True)
                         Return False
                     End If
                     If isZeroDate(qgrdPayrolls.Item(3, intCount).Value.ToString) = True Then
-                        DisplayMessage("End Date is required")
+                        _IComplicatedMasterFile_DisplayMessage("End Date is required")
                         qgrdPayrolls.Focus()
                         qgrdPayrolls.GotoCell(intCount, 3, True)
                         Return False
                     End If
                     If isZeroDate(qgrdPayrolls.Item(4, intCount).Value.ToString) = True Then
-                        DisplayMessage("Paid Date is required")
+                        _IComplicatedMasterFile_DisplayMessage("Paid Date is required")
                         qgrdPayrolls.Focus()
                         qgrdPayrolls.GotoCell(intCount, 4, True)
                         Return False
@@ -77,7 +77,7 @@ Partial Public Class frmPSMF
                     ' Only a start date later than the end date fails. A start and end on the same
                     ' day passes.
                     If CDate(qgrdPayrolls.Item(2, intCount).Value.ToString) > CDate(qgrdPayrolls.Item(3, intCount).Value.ToString) Then
-                        DisplayMessage("Start Date may not be greater than End date")
+                        _IComplicatedMasterFile_DisplayMessage("Start Date may not be greater than End date")
                         qgrdPayrolls.Focus()
                         qgrdPayrolls.GotoCell(intCount, 2, True)
                         Return False
@@ -85,14 +85,14 @@ Partial Public Class frmPSMF
                     ' The paid date is compared with the start date, not the end date, so a paid
                     ' date before the end date passes as long as it isn't before the start.
                     If CDate(qgrdPayrolls.Item(2, intCount).Value.ToString) > CDate(qgrdPayrolls.Item(4, intCount).Value.ToString) Then
-                        DisplayMessage("Start Date may not be greater than Paid date")
+                        _IComplicatedMasterFile_DisplayMessage("Start Date may not be greater than Paid date")
                         qgrdPayrolls.Focus()
                         qgrdPayrolls.GotoCell(intCount, 2, True)
                         Return False
                     End If
                     'Pay Schedule business rules -- Deferred is required for each payroll line
                     If Trim(qgrdPayrolls.Item(1, intCount).Value.ToString) = "" Then
-                        DisplayMessage("Deferred is required")
+                        _IComplicatedMasterFile_DisplayMessage("Deferred is required")
                         qgrdPayrolls.Focus()
                         qgrdPayrolls.GotoCell(intCount, 1, True)
                         Return False
@@ -112,7 +112,7 @@ Partial Public Class frmPSMF
                         If qgrdPayrolls.Item(1, intCount).Value.ToString = "R" Then
                             _booDeferredEntered = True
                             If qcmbDefPay.SelectedValue.ToString <> qcmbPayback.SelectedValue.ToString Then Exit For
-                            DisplayMessage("Def Pay value can't be the same as Payback value")
+                            _IComplicatedMasterFile_DisplayMessage("Def Pay value can't be the same as Payback value")
                             qcmbDefPay.Focus()
                             Return False
                         End If
@@ -375,9 +375,9 @@ Partial Public Class frmPSMF
                     Catch dumb As Exception
                     End Try
                 Case "04"
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
                 Case Else
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
 
             End Select
             ' The form is filled only when the first slot received a year. On any other response

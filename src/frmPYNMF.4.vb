@@ -104,10 +104,10 @@ Partial Public Class frmPYNMF
             If Mode = DATA_FORM_MODE.NO_MODE Then
             Else
                 ' Clear the message bar
-                DisplayMessage("")
+                _IComplicatedMasterFile_DisplayMessage("")
 
                 ' Save the data
-                SaveData()
+                Save()
 
             End If
 
@@ -185,7 +185,7 @@ Partial Public Class frmPYNMF
             ' The flag makes Save skip validation and send a delete. It must be cleared afterwards
             ' so that later saves validate again.
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
 
         Catch ex As Exception
@@ -508,7 +508,7 @@ Partial Public Class frmPYNMF
             ' Validation runs only for add and update. A delete sends the record without it.
             If _boofromDelete = False Then
                 hldResp = ""
-                If VerifyData(hldResp) = False Then
+                If _Verify(hldResp) = False Then
                     Return (False)
                 End If
             End If
@@ -520,7 +520,7 @@ Partial Public Class frmPYNMF
                 strKey = txtFY.Text & txtPayrollName.Text
 
                 If DoesRecordExist(strKey) Then
-                    Me.DisplayMessage("This record already exists")
+                    Me._IComplicatedMasterFile_DisplayMessage("This record already exists")
                     Me.Cursor = Cursors.Default
                     Return (False)
                 End If
@@ -706,11 +706,11 @@ Partial Public Class frmPYNMF
             End If
 
             If Mode = DATA_FORM_MODE.ADD_MODE Then
-                DisplayMessage("Add complete.")
+                _IComplicatedMasterFile_DisplayMessage("Add complete.")
             ElseIf _boofromDelete = True Then
-                DisplayMessage("Delete complete.")
+                _IComplicatedMasterFile_DisplayMessage("Delete complete.")
             Else
-                DisplayMessage("Update complete.")
+                _IComplicatedMasterFile_DisplayMessage("Update complete.")
             End If
 
             ' Clear the dirty flag

@@ -17,12 +17,12 @@ Partial Public Class frmPYNMF
         ValidateChildren()
         Try
             If txtFY.Text = "" Then
-                DisplayMessage("Fiscal Year is required")
+                _IComplicatedMasterFile_DisplayMessage("Fiscal Year is required")
                 txtFY.Focus()
                 Return False
             End If
             If txtPayrollName.Text = "" Then
-                DisplayMessage("Payroll Name is required")
+                _IComplicatedMasterFile_DisplayMessage("Payroll Name is required")
                 txtPayrollName.Focus()
                 Return False
             End If
@@ -44,7 +44,7 @@ Partial Public Class frmPYNMF
                             ' Without one it throws, and the Catch below turns that into a silent
                             ' failure.
                             If _PayCodeDataTable.Rows.Find(qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString) Is Nothing Then
-                                DisplayMessage("Invalid Pay Code: " & qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString)
+                                _IComplicatedMasterFile_DisplayMessage("Invalid Pay Code: " & qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString)
                                 tabctrlSchedules.SelectedIndex = 0
                                 qgrdPaySchedules.Focus()
                                 qgrdPaySchedules.GotoCell(intRow, intPayCodeCtr, True)
@@ -58,7 +58,7 @@ Partial Public Class frmPYNMF
                                     If Trim(qgrdPaySchedules.Item(intPayCodeCtr2, intRow).Value.ToString) <> "" Then
                                         If Trim(qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString) =
                                                 Trim(qgrdPaySchedules.Item(intPayCodeCtr2, intRow).Value.ToString) Then
-                                            DisplayMessage("Duplicate Pay Codes are not allowed")
+                                            _IComplicatedMasterFile_DisplayMessage("Duplicate Pay Codes are not allowed")
                                             tabctrlSchedules.SelectedIndex = 0
                                             qgrdPaySchedules.Focus()
                                             qgrdPaySchedules.GotoCell(intRow, intPayCodeCtr2, True)
@@ -72,7 +72,7 @@ Partial Public Class frmPYNMF
                     Next
                     ' A named schedule with every pay code column blank is rejected.
                     If Not booPayCodeEntered Then
-                        DisplayMessage("At least one Pay Code is required for each Pay Schedule")
+                        _IComplicatedMasterFile_DisplayMessage("At least one Pay Code is required for each Pay Schedule")
                         qgrdPaySchedules.Focus()
                         Return False
                     End If
@@ -81,7 +81,7 @@ Partial Public Class frmPYNMF
             ' At least one named regular schedule is required. Deferred schedules have no matching
             ' check, so they may all be blank.
             If Not booPayScheduleEntered Then
-                DisplayMessage("At least one Pay Schedule is required")
+                _IComplicatedMasterFile_DisplayMessage("At least one Pay Schedule is required")
                 qgrdPaySchedules.Focus()
                 Return False
             End If
@@ -94,7 +94,7 @@ Partial Public Class frmPYNMF
                             ' code. The regular flag is set as soon as a row has a name.
                             booDefPayScheduleEntered = True
                             If _PayCodeDataTable.Rows.Find(qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString) Is Nothing Then
-                                DisplayMessage("Invalid Pay Code: " & qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString)
+                                _IComplicatedMasterFile_DisplayMessage("Invalid Pay Code: " & qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString)
                                 tabctrlSchedules.SelectedIndex = 1
                                 qgrdDeferredPaySchedule.Focus()
                                 qgrdDeferredPaySchedule.GotoCell(intRow, intPayCodeCtr, True)
@@ -105,7 +105,7 @@ Partial Public Class frmPYNMF
                                     If Trim(qgrdDeferredPaySchedule.Item(intPayCodeCtr2, intRow).Value.ToString) <> "" Then
                                         If Trim(qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString) =
                                                 Trim(qgrdDeferredPaySchedule.Item(intPayCodeCtr2, intRow).Value.ToString) Then
-                                            DisplayMessage("Duplicate Pay Codes are not allowed")
+                                            _IComplicatedMasterFile_DisplayMessage("Duplicate Pay Codes are not allowed")
                                             tabctrlSchedules.SelectedIndex = 1
                                             qgrdDeferredPaySchedule.Focus()
                                             qgrdDeferredPaySchedule.GotoCell(intRow, intPayCodeCtr2, True)
@@ -118,7 +118,7 @@ Partial Public Class frmPYNMF
                         End If
                     Next
                     If Not booPayCodeEntered Then
-                        DisplayMessage("At least one Pay Code is required for each Deferred Pay Schedule")
+                        _IComplicatedMasterFile_DisplayMessage("At least one Pay Code is required for each Deferred Pay Schedule")
                         qgrdDeferredPaySchedule.Focus()
                         Return False
                     End If
@@ -132,7 +132,7 @@ Partial Public Class frmPYNMF
                         If Trim(qgrdPaySchedules.Item(0, intSecondRow).Value.ToString) <> "" Then
                             If Trim(qgrdPaySchedules.Item(0, intSecondRow).Value.ToString) =
                                             Trim(qgrdPaySchedules.Item(0, intFirstRow).Value.ToString) Then
-                                DisplayMessage("Duplicate Pay Schedules are not allowed")
+                                _IComplicatedMasterFile_DisplayMessage("Duplicate Pay Schedules are not allowed")
                                 tabctrlSchedules.SelectedIndex = 0
                                 qgrdPaySchedules.Focus()
                                 qgrdPaySchedules.GotoCell(intSecondRow, 0, True)
@@ -148,7 +148,7 @@ Partial Public Class frmPYNMF
                         If Trim(qgrdDeferredPaySchedule.Item(0, intSecondRow).Value.ToString) <> "" Then
                             If Trim(qgrdDeferredPaySchedule.Item(0, intSecondRow).Value.ToString) =
                                             Trim(qgrdDeferredPaySchedule.Item(0, intFirstRow).Value.ToString) Then
-                                DisplayMessage("Duplicate Deferred Pay Schedules are not allowed")
+                                _IComplicatedMasterFile_DisplayMessage("Duplicate Deferred Pay Schedules are not allowed")
                                 tabctrlSchedules.SelectedIndex = 1
                                 qgrdDeferredPaySchedule.Focus()
                                 qgrdDeferredPaySchedule.GotoCell(intSecondRow, 0, True)
@@ -485,9 +485,9 @@ Partial Public Class frmPYNMF
                     End Try
                     'processed ok 
                 Case "04"
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
                 Case Else
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End Select
             '*** was a record found
             If Not IsNothing(_PayName(0).Yr) Then

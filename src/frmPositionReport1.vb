@@ -9,7 +9,7 @@ Imports TELTANORSystem.TELTANORNetBase
 ''' Collects report options and sends one fixed-width record to the back-end task. The reply is
 ''' shown in the status strip and a message box.
 ''' </summary>
-Friend Class frmPositionReport1
+Partial Friend Class frmPositionReport1
     Inherits System.Windows.Forms.Form
     '***********************************************
     'Object       : Position Report.

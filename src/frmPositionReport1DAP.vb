@@ -2,7 +2,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.GUI.Controls
 
-Friend Class frmPositionReport1DAP
+Partial Friend Class frmPositionReport1DAP
 	Inherits System.Windows.Forms.Form
 
 #Region "Form Variable Declarations"

@@ -7,7 +7,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures
 Imports Microsoft.VisualBasic.FileIO.FileSystem
 
-Friend Class frmPositionReport2
+Partial Friend Class frmPositionReport2
 
     Private _SSManager As TELTANORStatusStripManager
 

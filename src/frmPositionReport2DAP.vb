@@ -10,7 +10,7 @@ Imports TELTANORSystem.GUI.Forms
 ''' Collects the parameters for standard position report 2, sends them to the server as one
 ''' fixed-width record, and waits on this thread until the server answers or times out.
 ''' </summary>
-Friend Class frmPositionReport2DAP
+Partial Friend Class frmPositionReport2DAP
     Inherits System.Windows.Forms.Form
 
 #Region "Private Controls"

@@ -4,7 +4,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.TELTANORNetBase.TELTANORSocketProxy
 Imports TELTANORSystem.GUI.Controls
 
-Friend Class frmPositionReport3
+Partial Friend Class frmPositionReport3
     Inherits System.Windows.Forms.Form
     Private _SSManager As TELTANORSystem.TELTANORNetBase.TELTANORStatusStripManager
     Private _FYDataSet As New DataTable("FYDataSet")

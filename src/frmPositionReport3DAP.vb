@@ -4,7 +4,7 @@ Imports TELTANORSystem.TELTANORNetBase.CoreRoutines
 Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.TELTANORNetBase
 
-Friend Class frmPositionReport3DAP
+Partial Friend Class frmPositionReport3DAP
 	Inherits System.Windows.Forms.Form
 	
 	Private _SSManager As TELTANORSystem.TELTANORNetBase.TELTANORStatusStripManager

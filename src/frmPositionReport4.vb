@@ -3,7 +3,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures
 
-Friend Class frmPositionReport4 : Inherits System.Windows.Forms.Form
+Partial Friend Class frmPositionReport4 : Inherits System.Windows.Forms.Form
     Private _SSManager As TELTANORStatusStripManager
 
 

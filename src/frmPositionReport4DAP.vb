@@ -2,7 +2,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.ConstantsAndStructures
 Imports System.ComponentModel
 
-Friend Class frmPositionReport4DAP
+Partial Friend Class frmPositionReport4DAP
     Inherits System.Windows.Forms.Form
 
     Private _SSManager As TELTANORStatusStripManager

@@ -8,7 +8,7 @@ Imports TELTANORSystem.TELTANORNetBase.TELTANORClass
 Imports TELTANORSystem.TELTANORNetBase
 #End Region
 
-Friend Class frmPositionReport5
+Partial Friend Class frmPositionReport5
     Inherits System.Windows.Forms.Form
 
 #Region "Private Declarations"

@@ -4,7 +4,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.TELTANORNetBase
 #End Region
 
-Friend Class frmPositionReport5DAP
+Partial Friend Class frmPositionReport5DAP
 
 #Region "Class Variables..."
     Dim _SSManager As TELTANORStatusStripManager

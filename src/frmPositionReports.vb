@@ -9,7 +9,7 @@ Imports TELTANORSystem
 ''' Menu window that opens one of five position reports, choosing the enhanced form or the DAP form
 ''' for each by the mode given at construction.
 ''' </summary>
-Public Class frmPositionReports
+Partial Public Class frmPositionReports
 
     ''' <summary>
     ''' Stays False when the parameterless constructor is used, so that path opens the DAP reports

@@ -7,7 +7,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures
 ''' RS, AC, PC and CC. Mode decides what the user can do: ADD creates a record, EDIT updates or
 ''' deletes one, and NORMAL only displays and browses.
 ''' </summary>
-Public Class frmREMF
+Partial Public Class frmREMF
     Implements _IComplicatedMasterFile
 #Region " Member Variables"
     Private _MasterFile As CMasterfile

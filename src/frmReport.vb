@@ -4,7 +4,7 @@ Imports TELTANORSystem.TELTANORNetBase.TELTANORGlobal
 Imports TELTANORSystem.TELTANORNetBase.QSSXDSProxy
 Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.GUI.Controls.SharedClasses
-Friend Class frmReport
+Partial Friend Class frmReport
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -5,7 +5,7 @@ Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.GUI.Controls
 
-Friend Class frmRptWC
+Partial Friend Class frmRptWC
     Inherits System.Windows.Forms.Form
 
 #Region "Form Level Variable Declarations"

@@ -9,7 +9,7 @@ Imports TELTANORSystem.Databases.PERPAY
 ''' name and ref entries, shown as 10 grid rows of three sets and sent to the server as three
 ''' records of ten slots.
 ''' </summary>
-Public Class frmSDMF
+Partial Public Class frmSDMF
     Implements _IComplicatedMasterFile
     '-------------------------------------------------------------------------------
     '   frmSDMF - designed to handle complicated masterfile records. This 

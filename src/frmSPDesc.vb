@@ -2,7 +2,7 @@ Imports TELTANORSystem.Databases
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.GUI.Controls
 
-Public Class frmSPDesc
+Partial Public Class frmSPDesc
 
     Private _MyTitle As String
     ''' <summary>

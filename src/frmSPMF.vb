@@ -11,7 +11,7 @@ Imports CS = TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 ''' Maintenance form for one statutory deduction profile. A profile is stored as two ten-slot
 ''' records and shown as a 10-row grid of two code groups.
 ''' </summary>
-Public Class frmSPMF
+Partial Public Class frmSPMF
     Implements _IComplicatedMasterFile
 
     Private _MasterFile As CMasterfile

@@ -7,7 +7,7 @@ Imports TELTANORSystem.GUI.Controls.SharedClasses
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 
-Friend Class frmSSNReport
+Partial Friend Class frmSSNReport
     Inherits System.Windows.Forms.Form
 
 #Region " Constants and Variables   "

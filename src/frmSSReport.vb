@@ -12,7 +12,7 @@ Imports TELTANORSystem.GUI.Controls
 ''' Report request form. The menu, the toolbar and the shortcuts all lead into RespondToToolBar, and
 ''' the schedule list is reloaded from the server whenever the fiscal year changes.
 ''' </summary>
-Friend Class frmSSReport
+Partial Friend Class frmSSReport
 
     Private Const COOL_PROCESS As Short = 0
     Private Const COOL_CANCEL As Short = 1

@@ -11,7 +11,7 @@ Imports System.Runtime.InteropServices
 ''' Maintenance screen for one master-file code list. The grid on _mainForm holds the current row,
 ''' and each fetch reads its key from that grid.
 ''' </summary>
-Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
+Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
     Implements _IComplicatedMasterFile
 
 #Region " Master File Form Declarations"

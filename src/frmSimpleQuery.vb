@@ -4,7 +4,7 @@ Imports TELTANORSystem.TELTANORNetBase.CoreRoutines
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.TELTANORNetBase.TELTANORFormPrinter
 Imports TELTANORSystem.GUI.Controls
-Public Class frmSimpleQuery
+Partial Public Class frmSimpleQuery
 #Region "Member Variables"
     Private _MasterFile As CMasterfile
     Private _SSManager As TELTANORStatusStripManager

@@ -5,7 +5,7 @@ Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 Imports TELTANORSystem.GUI.Controls
 #End Region
 
-Friend Class frmSimpleReport
+Partial Friend Class frmSimpleReport
 #Region "Declarations and Setups"
 
     #Region "Constants"

@@ -22,8 +22,8 @@ Partial Class frmTT01MF
         Me.WitholdHOHOld.Controls.Add(Me.qmb20WSNotOver21)
         Me.WitholdHOHOld.Controls.Add(Me.qmb20WSOver21)
         Me.WitholdHOHOld.Controls.Add(Me.qmb20WSNotOver20)
-        Me.WitholdHOHOld.Controls.Add(Me.QssLabel107)
-        Me.WitholdHOHOld.Controls.Add(Me.QssLabel108)
+        Me.WitholdHOHOld.Controls.Add(Me.TeltanorLabel107)
+        Me.WitholdHOHOld.Controls.Add(Me.TeltanorLabel108)
         Me.WitholdHOHOld.Dock = System.Windows.Forms.DockStyle.Left
         Me.WitholdHOHOld.Location = New System.Drawing.Point(3, 3)
         Me.WitholdHOHOld.Name = "WitholdHOHOld"
@@ -158,33 +158,33 @@ Partial Class frmTT01MF
         Me.ql20WSOver22.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.ql20WSOver22.WillDrawBorder = True
         '
-        'QssLabel60
+        'TeltanorLabel60
         '
-        Me.QssLabel60.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel60.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel60.BorderWidth = 1.3!
-        Me.QssLabel60.Location = New System.Drawing.Point(216, 81)
-        Me.QssLabel60.Name = "QssLabel60"
-        Me.QssLabel60.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel60.Size = New System.Drawing.Size(75, 13)
-        Me.QssLabel60.TabIndex = 5
-        Me.QssLabel60.Text = "$0"
-        Me.QssLabel60.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.QssLabel60.WillDrawBorder = True
+        Me.TeltanorLabel60.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel60.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel60.BorderWidth = 1.3!
+        Me.TeltanorLabel60.Location = New System.Drawing.Point(216, 81)
+        Me.TeltanorLabel60.Name = "TeltanorLabel60"
+        Me.TeltanorLabel60.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel60.Size = New System.Drawing.Size(75, 13)
+        Me.TeltanorLabel60.TabIndex = 5
+        Me.TeltanorLabel60.Text = "$0"
+        Me.TeltanorLabel60.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.TeltanorLabel60.WillDrawBorder = True
         '
-        'QssLabel85
+        'TeltanorLabel85
         '
-        Me.QssLabel85.AutoSize = True
-        Me.QssLabel85.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel85.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel85.BorderWidth = 1.3!
-        Me.QssLabel85.Location = New System.Drawing.Point(206, 55)
-        Me.QssLabel85.Name = "QssLabel85"
-        Me.QssLabel85.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel85.Size = New System.Drawing.Size(197, 13)
-        Me.QssLabel85.TabIndex = 2
-        Me.QssLabel85.Text = "The amount of income tax to withhold is:"
-        Me.QssLabel85.WillDrawBorder = True
+        Me.TeltanorLabel85.AutoSize = True
+        Me.TeltanorLabel85.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel85.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel85.BorderWidth = 1.3!
+        Me.TeltanorLabel85.Location = New System.Drawing.Point(206, 55)
+        Me.TeltanorLabel85.Name = "TeltanorLabel85"
+        Me.TeltanorLabel85.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel85.Size = New System.Drawing.Size(197, 13)
+        Me.TeltanorLabel85.TabIndex = 2
+        Me.TeltanorLabel85.Text = "The amount of income tax to withhold is:"
+        Me.TeltanorLabel85.WillDrawBorder = True
         '
         'qmb20WSTaxPct29
         '
@@ -310,19 +310,19 @@ Partial Class frmTT01MF
         Me.qmb20WSTaxPct26.UnformattedValue = "0000005678"
         Me.qmb20WSTaxPct26.WordWrap = False
         '
-        'QssLabel86
+        'TeltanorLabel86
         '
-        Me.QssLabel86.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel86.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel86.BorderWidth = 1.3!
-        Me.QssLabel86.Location = New System.Drawing.Point(385, 339)
-        Me.QssLabel86.Name = "QssLabel86"
-        Me.QssLabel86.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel86.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel86.TabIndex = 68
-        Me.QssLabel86.Text = "%"
-        Me.QssLabel86.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel86.WillDrawBorder = True
+        Me.TeltanorLabel86.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel86.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel86.BorderWidth = 1.3!
+        Me.TeltanorLabel86.Location = New System.Drawing.Point(385, 339)
+        Me.TeltanorLabel86.Name = "TeltanorLabel86"
+        Me.TeltanorLabel86.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel86.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel86.TabIndex = 68
+        Me.TeltanorLabel86.Text = "%"
+        Me.TeltanorLabel86.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel86.WillDrawBorder = True
         '
         'qmb20WSTaxPct25
         '
@@ -355,19 +355,19 @@ Partial Class frmTT01MF
         Me.qmb20WSTaxPct25.UnformattedValue = "0000005678"
         Me.qmb20WSTaxPct25.WordWrap = False
         '
-        'QssLabel87
+        'TeltanorLabel87
         '
-        Me.QssLabel87.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel87.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel87.BorderWidth = 1.3!
-        Me.QssLabel87.Location = New System.Drawing.Point(385, 313)
-        Me.QssLabel87.Name = "QssLabel87"
-        Me.QssLabel87.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel87.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel87.TabIndex = 61
-        Me.QssLabel87.Text = "%"
-        Me.QssLabel87.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel87.WillDrawBorder = True
+        Me.TeltanorLabel87.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel87.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel87.BorderWidth = 1.3!
+        Me.TeltanorLabel87.Location = New System.Drawing.Point(385, 313)
+        Me.TeltanorLabel87.Name = "TeltanorLabel87"
+        Me.TeltanorLabel87.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel87.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel87.TabIndex = 61
+        Me.TeltanorLabel87.Text = "%"
+        Me.TeltanorLabel87.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel87.WillDrawBorder = True
         '
         'qmb20WSTaxPct24
         '
@@ -400,19 +400,19 @@ Partial Class frmTT01MF
         Me.qmb20WSTaxPct24.UnformattedValue = "0000005678"
         Me.qmb20WSTaxPct24.WordWrap = False
         '
-        'QssLabel88
+        'TeltanorLabel88
         '
-        Me.QssLabel88.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel88.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel88.BorderWidth = 1.3!
-        Me.QssLabel88.Location = New System.Drawing.Point(385, 287)
-        Me.QssLabel88.Name = "QssLabel88"
-        Me.QssLabel88.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel88.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel88.TabIndex = 54
-        Me.QssLabel88.Text = "%"
-        Me.QssLabel88.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel88.WillDrawBorder = True
+        Me.TeltanorLabel88.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel88.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel88.BorderWidth = 1.3!
+        Me.TeltanorLabel88.Location = New System.Drawing.Point(385, 287)
+        Me.TeltanorLabel88.Name = "TeltanorLabel88"
+        Me.TeltanorLabel88.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel88.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel88.TabIndex = 54
+        Me.TeltanorLabel88.Text = "%"
+        Me.TeltanorLabel88.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel88.WillDrawBorder = True
         '
         'qmb20WSTaxPct23
         '
@@ -445,19 +445,19 @@ Partial Class frmTT01MF
         Me.qmb20WSTaxPct23.UnformattedValue = "0000005678"
         Me.qmb20WSTaxPct23.WordWrap = False
         '
-        'QssLabel89
+        'TeltanorLabel89
         '
-        Me.QssLabel89.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel89.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel89.BorderWidth = 1.3!
-        Me.QssLabel89.Location = New System.Drawing.Point(385, 261)
-        Me.QssLabel89.Name = "QssLabel89"
-        Me.QssLabel89.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel89.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel89.TabIndex = 47
-        Me.QssLabel89.Text = "%"
-        Me.QssLabel89.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel89.WillDrawBorder = True
+        Me.TeltanorLabel89.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel89.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel89.BorderWidth = 1.3!
+        Me.TeltanorLabel89.Location = New System.Drawing.Point(385, 261)
+        Me.TeltanorLabel89.Name = "TeltanorLabel89"
+        Me.TeltanorLabel89.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel89.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel89.TabIndex = 47
+        Me.TeltanorLabel89.Text = "%"
+        Me.TeltanorLabel89.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel89.WillDrawBorder = True
         '
         'qmb20WSTaxPct21
         '
@@ -521,243 +521,243 @@ Partial Class frmTT01MF
         Me.qmb20WSTaxPct22.UnformattedValue = "0000005678"
         Me.qmb20WSTaxPct22.WordWrap = False
         '
-        'QssLabel90
+        'TeltanorLabel90
         '
-        Me.QssLabel90.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel90.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel90.BorderWidth = 1.3!
-        Me.QssLabel90.Location = New System.Drawing.Point(385, 235)
-        Me.QssLabel90.Name = "QssLabel90"
-        Me.QssLabel90.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel90.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel90.TabIndex = 40
-        Me.QssLabel90.Text = "%"
-        Me.QssLabel90.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel90.WillDrawBorder = True
+        Me.TeltanorLabel90.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel90.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel90.BorderWidth = 1.3!
+        Me.TeltanorLabel90.Location = New System.Drawing.Point(385, 235)
+        Me.TeltanorLabel90.Name = "TeltanorLabel90"
+        Me.TeltanorLabel90.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel90.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel90.TabIndex = 40
+        Me.TeltanorLabel90.Text = "%"
+        Me.TeltanorLabel90.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel90.WillDrawBorder = True
         '
-        'QssLabel91
+        'TeltanorLabel91
         '
-        Me.QssLabel91.AutoSize = True
-        Me.QssLabel91.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel91.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel91.BorderWidth = 1.3!
-        Me.QssLabel91.Location = New System.Drawing.Point(406, 111)
-        Me.QssLabel91.Name = "QssLabel91"
-        Me.QssLabel91.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel91.Size = New System.Drawing.Size(79, 13)
-        Me.QssLabel91.TabIndex = 8
-        Me.QssLabel91.Text = "of excess over-"
-        Me.QssLabel91.WillDrawBorder = True
+        Me.TeltanorLabel91.AutoSize = True
+        Me.TeltanorLabel91.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel91.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel91.BorderWidth = 1.3!
+        Me.TeltanorLabel91.Location = New System.Drawing.Point(406, 111)
+        Me.TeltanorLabel91.Name = "TeltanorLabel91"
+        Me.TeltanorLabel91.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel91.Size = New System.Drawing.Size(79, 13)
+        Me.TeltanorLabel91.TabIndex = 8
+        Me.TeltanorLabel91.Text = "of excess over-"
+        Me.TeltanorLabel91.WillDrawBorder = True
         '
-        'QssLabel92
+        'TeltanorLabel92
         '
-        Me.QssLabel92.AutoSize = True
-        Me.QssLabel92.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel92.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel92.BorderWidth = 1.3!
-        Me.QssLabel92.Location = New System.Drawing.Point(106, 111)
-        Me.QssLabel92.Name = "QssLabel92"
-        Me.QssLabel92.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel92.Size = New System.Drawing.Size(68, 13)
-        Me.QssLabel92.TabIndex = 7
-        Me.QssLabel92.Text = "But not over-"
-        Me.QssLabel92.WillDrawBorder = True
+        Me.TeltanorLabel92.AutoSize = True
+        Me.TeltanorLabel92.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel92.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel92.BorderWidth = 1.3!
+        Me.TeltanorLabel92.Location = New System.Drawing.Point(106, 111)
+        Me.TeltanorLabel92.Name = "TeltanorLabel92"
+        Me.TeltanorLabel92.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel92.Size = New System.Drawing.Size(68, 13)
+        Me.TeltanorLabel92.TabIndex = 7
+        Me.TeltanorLabel92.Text = "But not over-"
+        Me.TeltanorLabel92.WillDrawBorder = True
         '
-        'QssLabel93
+        'TeltanorLabel93
         '
-        Me.QssLabel93.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel93.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel93.BorderWidth = 1.3!
-        Me.QssLabel93.Location = New System.Drawing.Point(385, 209)
-        Me.QssLabel93.Name = "QssLabel93"
-        Me.QssLabel93.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel93.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel93.TabIndex = 33
-        Me.QssLabel93.Text = "%"
-        Me.QssLabel93.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel93.WillDrawBorder = True
+        Me.TeltanorLabel93.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel93.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel93.BorderWidth = 1.3!
+        Me.TeltanorLabel93.Location = New System.Drawing.Point(385, 209)
+        Me.TeltanorLabel93.Name = "TeltanorLabel93"
+        Me.TeltanorLabel93.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel93.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel93.TabIndex = 33
+        Me.TeltanorLabel93.Text = "%"
+        Me.TeltanorLabel93.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel93.WillDrawBorder = True
         '
-        'QssLabel94
+        'TeltanorLabel94
         '
-        Me.QssLabel94.AutoSize = True
-        Me.QssLabel94.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel94.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel94.BorderWidth = 1.3!
-        Me.QssLabel94.Location = New System.Drawing.Point(12, 111)
-        Me.QssLabel94.Name = "QssLabel94"
-        Me.QssLabel94.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel94.Size = New System.Drawing.Size(33, 13)
-        Me.QssLabel94.TabIndex = 6
-        Me.QssLabel94.Text = "Over-"
-        Me.QssLabel94.WillDrawBorder = True
+        Me.TeltanorLabel94.AutoSize = True
+        Me.TeltanorLabel94.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel94.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel94.BorderWidth = 1.3!
+        Me.TeltanorLabel94.Location = New System.Drawing.Point(12, 111)
+        Me.TeltanorLabel94.Name = "TeltanorLabel94"
+        Me.TeltanorLabel94.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel94.Size = New System.Drawing.Size(33, 13)
+        Me.TeltanorLabel94.TabIndex = 6
+        Me.TeltanorLabel94.Text = "Over-"
+        Me.TeltanorLabel94.WillDrawBorder = True
         '
-        'QssLabel95
+        'TeltanorLabel95
         '
-        Me.QssLabel95.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel95.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel95.BorderWidth = 1.3!
-        Me.QssLabel95.Location = New System.Drawing.Point(385, 183)
-        Me.QssLabel95.Name = "QssLabel95"
-        Me.QssLabel95.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel95.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel95.TabIndex = 26
-        Me.QssLabel95.Text = "%"
-        Me.QssLabel95.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel95.WillDrawBorder = True
+        Me.TeltanorLabel95.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel95.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel95.BorderWidth = 1.3!
+        Me.TeltanorLabel95.Location = New System.Drawing.Point(385, 183)
+        Me.TeltanorLabel95.Name = "TeltanorLabel95"
+        Me.TeltanorLabel95.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel95.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel95.TabIndex = 26
+        Me.TeltanorLabel95.Text = "%"
+        Me.TeltanorLabel95.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel95.WillDrawBorder = True
         '
-        'QssLabel96
+        'TeltanorLabel96
         '
-        Me.QssLabel96.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel96.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel96.BorderWidth = 1.3!
-        Me.QssLabel96.Location = New System.Drawing.Point(385, 131)
-        Me.QssLabel96.Name = "QssLabel96"
-        Me.QssLabel96.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel96.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel96.TabIndex = 12
-        Me.QssLabel96.Text = "%"
-        Me.QssLabel96.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel96.WillDrawBorder = True
+        Me.TeltanorLabel96.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel96.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel96.BorderWidth = 1.3!
+        Me.TeltanorLabel96.Location = New System.Drawing.Point(385, 131)
+        Me.TeltanorLabel96.Name = "TeltanorLabel96"
+        Me.TeltanorLabel96.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel96.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel96.TabIndex = 12
+        Me.TeltanorLabel96.Text = "%"
+        Me.TeltanorLabel96.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel96.WillDrawBorder = True
         '
-        'QssLabel97
+        'TeltanorLabel97
         '
-        Me.QssLabel97.AutoSize = True
-        Me.QssLabel97.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel97.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel97.BorderWidth = 1.3!
-        Me.QssLabel97.Location = New System.Drawing.Point(299, 339)
-        Me.QssLabel97.Name = "QssLabel97"
-        Me.QssLabel97.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel97.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel97.TabIndex = 66
-        Me.QssLabel97.Text = "plus"
-        Me.QssLabel97.WillDrawBorder = True
+        Me.TeltanorLabel97.AutoSize = True
+        Me.TeltanorLabel97.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel97.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel97.BorderWidth = 1.3!
+        Me.TeltanorLabel97.Location = New System.Drawing.Point(299, 339)
+        Me.TeltanorLabel97.Name = "TeltanorLabel97"
+        Me.TeltanorLabel97.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel97.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel97.TabIndex = 66
+        Me.TeltanorLabel97.Text = "plus"
+        Me.TeltanorLabel97.WillDrawBorder = True
         '
-        'QssLabel98
+        'TeltanorLabel98
         '
-        Me.QssLabel98.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel98.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel98.BorderWidth = 1.3!
-        Me.QssLabel98.Location = New System.Drawing.Point(385, 157)
-        Me.QssLabel98.Name = "QssLabel98"
-        Me.QssLabel98.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel98.Size = New System.Drawing.Size(11, 13)
-        Me.QssLabel98.TabIndex = 19
-        Me.QssLabel98.Text = "%"
-        Me.QssLabel98.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel98.WillDrawBorder = True
+        Me.TeltanorLabel98.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel98.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel98.BorderWidth = 1.3!
+        Me.TeltanorLabel98.Location = New System.Drawing.Point(385, 157)
+        Me.TeltanorLabel98.Name = "TeltanorLabel98"
+        Me.TeltanorLabel98.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel98.Size = New System.Drawing.Size(11, 13)
+        Me.TeltanorLabel98.TabIndex = 19
+        Me.TeltanorLabel98.Text = "%"
+        Me.TeltanorLabel98.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel98.WillDrawBorder = True
         '
-        'QssLabel99
+        'TeltanorLabel99
         '
-        Me.QssLabel99.AutoSize = True
-        Me.QssLabel99.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel99.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel99.BorderWidth = 1.3!
-        Me.QssLabel99.Location = New System.Drawing.Point(299, 313)
-        Me.QssLabel99.Name = "QssLabel99"
-        Me.QssLabel99.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel99.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel99.TabIndex = 59
-        Me.QssLabel99.Text = "plus"
-        Me.QssLabel99.WillDrawBorder = True
+        Me.TeltanorLabel99.AutoSize = True
+        Me.TeltanorLabel99.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel99.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel99.BorderWidth = 1.3!
+        Me.TeltanorLabel99.Location = New System.Drawing.Point(299, 313)
+        Me.TeltanorLabel99.Name = "TeltanorLabel99"
+        Me.TeltanorLabel99.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel99.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel99.TabIndex = 59
+        Me.TeltanorLabel99.Text = "plus"
+        Me.TeltanorLabel99.WillDrawBorder = True
         '
-        'QssLabel100
+        'TeltanorLabel100
         '
-        Me.QssLabel100.AutoSize = True
-        Me.QssLabel100.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel100.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel100.BorderWidth = 1.3!
-        Me.QssLabel100.Location = New System.Drawing.Point(299, 287)
-        Me.QssLabel100.Name = "QssLabel100"
-        Me.QssLabel100.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel100.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel100.TabIndex = 52
-        Me.QssLabel100.Text = "plus"
-        Me.QssLabel100.WillDrawBorder = True
+        Me.TeltanorLabel100.AutoSize = True
+        Me.TeltanorLabel100.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel100.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel100.BorderWidth = 1.3!
+        Me.TeltanorLabel100.Location = New System.Drawing.Point(299, 287)
+        Me.TeltanorLabel100.Name = "TeltanorLabel100"
+        Me.TeltanorLabel100.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel100.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel100.TabIndex = 52
+        Me.TeltanorLabel100.Text = "plus"
+        Me.TeltanorLabel100.WillDrawBorder = True
         '
-        'QssLabel101
+        'TeltanorLabel101
         '
-        Me.QssLabel101.AutoSize = True
-        Me.QssLabel101.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel101.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel101.BorderWidth = 1.3!
-        Me.QssLabel101.Location = New System.Drawing.Point(299, 261)
-        Me.QssLabel101.Name = "QssLabel101"
-        Me.QssLabel101.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel101.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel101.TabIndex = 45
-        Me.QssLabel101.Text = "plus"
-        Me.QssLabel101.WillDrawBorder = True
+        Me.TeltanorLabel101.AutoSize = True
+        Me.TeltanorLabel101.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel101.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel101.BorderWidth = 1.3!
+        Me.TeltanorLabel101.Location = New System.Drawing.Point(299, 261)
+        Me.TeltanorLabel101.Name = "TeltanorLabel101"
+        Me.TeltanorLabel101.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel101.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel101.TabIndex = 45
+        Me.TeltanorLabel101.Text = "plus"
+        Me.TeltanorLabel101.WillDrawBorder = True
         '
-        'QssLabel102
+        'TeltanorLabel102
         '
-        Me.QssLabel102.AutoSize = True
-        Me.QssLabel102.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel102.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel102.BorderWidth = 1.3!
-        Me.QssLabel102.Location = New System.Drawing.Point(299, 235)
-        Me.QssLabel102.Name = "QssLabel102"
-        Me.QssLabel102.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel102.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel102.TabIndex = 38
-        Me.QssLabel102.Text = "plus"
-        Me.QssLabel102.WillDrawBorder = True
+        Me.TeltanorLabel102.AutoSize = True
+        Me.TeltanorLabel102.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel102.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel102.BorderWidth = 1.3!
+        Me.TeltanorLabel102.Location = New System.Drawing.Point(299, 235)
+        Me.TeltanorLabel102.Name = "TeltanorLabel102"
+        Me.TeltanorLabel102.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel102.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel102.TabIndex = 38
+        Me.TeltanorLabel102.Text = "plus"
+        Me.TeltanorLabel102.WillDrawBorder = True
         '
-        'QssLabel103
+        'TeltanorLabel103
         '
-        Me.QssLabel103.AutoSize = True
-        Me.QssLabel103.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel103.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel103.BorderWidth = 1.3!
-        Me.QssLabel103.Location = New System.Drawing.Point(299, 209)
-        Me.QssLabel103.Name = "QssLabel103"
-        Me.QssLabel103.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel103.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel103.TabIndex = 31
-        Me.QssLabel103.Text = "plus"
-        Me.QssLabel103.WillDrawBorder = True
+        Me.TeltanorLabel103.AutoSize = True
+        Me.TeltanorLabel103.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel103.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel103.BorderWidth = 1.3!
+        Me.TeltanorLabel103.Location = New System.Drawing.Point(299, 209)
+        Me.TeltanorLabel103.Name = "TeltanorLabel103"
+        Me.TeltanorLabel103.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel103.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel103.TabIndex = 31
+        Me.TeltanorLabel103.Text = "plus"
+        Me.TeltanorLabel103.WillDrawBorder = True
         '
-        'QssLabel104
+        'TeltanorLabel104
         '
-        Me.QssLabel104.AutoSize = True
-        Me.QssLabel104.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel104.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel104.BorderWidth = 1.3!
-        Me.QssLabel104.Location = New System.Drawing.Point(299, 183)
-        Me.QssLabel104.Name = "QssLabel104"
-        Me.QssLabel104.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel104.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel104.TabIndex = 24
-        Me.QssLabel104.Text = "plus"
-        Me.QssLabel104.WillDrawBorder = True
+        Me.TeltanorLabel104.AutoSize = True
+        Me.TeltanorLabel104.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel104.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel104.BorderWidth = 1.3!
+        Me.TeltanorLabel104.Location = New System.Drawing.Point(299, 183)
+        Me.TeltanorLabel104.Name = "TeltanorLabel104"
+        Me.TeltanorLabel104.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel104.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel104.TabIndex = 24
+        Me.TeltanorLabel104.Text = "plus"
+        Me.TeltanorLabel104.WillDrawBorder = True
         '
-        'QssLabel105
+        'TeltanorLabel105
         '
-        Me.QssLabel105.AutoSize = True
-        Me.QssLabel105.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel105.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel105.BorderWidth = 1.3!
-        Me.QssLabel105.Location = New System.Drawing.Point(299, 157)
-        Me.QssLabel105.Name = "QssLabel105"
-        Me.QssLabel105.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel105.Size = New System.Drawing.Size(26, 13)
-        Me.QssLabel105.TabIndex = 17
-        Me.QssLabel105.Text = "plus"
-        Me.QssLabel105.WillDrawBorder = True
+        Me.TeltanorLabel105.AutoSize = True
+        Me.TeltanorLabel105.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel105.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel105.BorderWidth = 1.3!
+        Me.TeltanorLabel105.Location = New System.Drawing.Point(299, 157)
+        Me.TeltanorLabel105.Name = "TeltanorLabel105"
+        Me.TeltanorLabel105.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel105.Size = New System.Drawing.Size(26, 13)
+        Me.TeltanorLabel105.TabIndex = 17
+        Me.TeltanorLabel105.Text = "plus"
+        Me.TeltanorLabel105.WillDrawBorder = True
         '
-        'QssLabel106
+        'TeltanorLabel106
         '
-        Me.QssLabel106.AutoSize = True
-        Me.QssLabel106.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel106.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel106.BorderWidth = 1.3!
-        Me.QssLabel106.Location = New System.Drawing.Point(12, 81)
-        Me.QssLabel106.Name = "QssLabel106"
-        Me.QssLabel106.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel106.Size = New System.Drawing.Size(48, 13)
-        Me.QssLabel106.TabIndex = 3
-        Me.QssLabel106.Text = "Not over"
-        Me.QssLabel106.WillDrawBorder = True
+        Me.TeltanorLabel106.AutoSize = True
+        Me.TeltanorLabel106.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel106.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel106.BorderWidth = 1.3!
+        Me.TeltanorLabel106.Location = New System.Drawing.Point(12, 81)
+        Me.TeltanorLabel106.Name = "TeltanorLabel106"
+        Me.TeltanorLabel106.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel106.Size = New System.Drawing.Size(48, 13)
+        Me.TeltanorLabel106.TabIndex = 3
+        Me.TeltanorLabel106.Text = "Not over"
+        Me.TeltanorLabel106.WillDrawBorder = True
         '
         'qmb20WSTaxBase29
         '

@@ -4,7 +4,7 @@ Imports TELTANORSystem.Databases.PERPAY
 Imports TELTANORSystem.GUI.Controls
 Imports TELTANORSystem.TELTANORNetBase
 
-Public Class frmTT02MF
+Partial Public Class frmTT02MF
     Implements _IComplicatedMasterFile
     ''' <summary>
     ''' Upper bound for a rate in percent, as typed on screen.

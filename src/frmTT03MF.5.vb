@@ -1,6 +1,5 @@
 Imports System.Windows.Controls
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-Imports Interop
 Imports QSSSystem.QSSNetBase
 
 Partial Public Class frmTT03MF

@@ -14,7 +14,7 @@ Imports TELTANORSystem.ConstantsAndStructures.VerificationSpecs
 ''' Maintenance screen for effective-dated retirement rate tables, one entry per effective date.
 ''' Rates are shown as percentages and stored as fractions.
 ''' </summary>
-Public Class frmTT04MF
+Partial Public Class frmTT04MF
     Implements _IComplicatedMasterFile
 
     ''' <summary>

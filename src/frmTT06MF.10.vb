@@ -9,7 +9,7 @@ Imports QSSNETShared.DateTimeFunctions
 
 Partial Public Class frmTT06MF
     Inherits System.Windows.Forms.Form
-    Implements TELTANORSystem.Interfaces._IComplicatedMasterFile
+    Implements _IComplicatedMasterFile
 
 #Region " Data Entry Verification "
 

@@ -9,7 +9,7 @@ Partial Public Class frmTT09MF
 
     Dim zerodate As Date = TELTANORDateTimePicker2.ZERO_DATE
     Dim nulldate As Date = System.DateTime.MinValue
-    Dim Header As String = "", DistStr As String = ""
+    Dim Header As String = ""
     Dim _MyDefaultTitle As String = "Payroll Tax Rate Maintenance - STRS California (TT09)"
 
     Public Sub New()

@@ -102,7 +102,7 @@ Partial Public Class frmTT09MF
     Private _ModeAddNoPreload As Boolean
     Private _Dirty As Boolean
     Private _MyTitle As String
-    Private DistStr As String
+    Private DistStr As String = ""
     Private _FormIsClosing As Boolean
     Private _IgnoreQddSiblingsChange As Boolean
     Private _SaveSuceeded As Boolean

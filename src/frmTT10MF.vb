@@ -13,7 +13,7 @@ Imports TELTANORSystem.TELTANORNetBase
 ''' district and fiscal year. It holds four effective dates, PERS and STRS, each for payroll and for
 ''' the final report. PERS dates must match a TT08 rate on file and STRS dates a TT09 rate.
 ''' </summary>
-Public Class frmTT10MF
+Partial Public Class frmTT10MF
 
     Implements _IComplicatedMasterFile
 

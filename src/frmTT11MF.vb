@@ -13,7 +13,7 @@ Imports System.Windows.Forms
 
 Imports System.Text
 
-Public Class frmTT11MF
+Partial Public Class frmTT11MF
     Implements _IComplicatedMasterFile
 
     ''' <summary>

@@ -12,8 +12,6 @@ Partial Public Class frmTT15MF
 #Region "Form level variables & Properties"
     '  Note that some variables are defined in the Designer file
 
-    '  Holds a record of this form's record from the database
-    Private Property txsit45() As TELTANORSystem.Databases.PERPAY.TXSIT45
 #End Region
 
 #Region "Build Grid"

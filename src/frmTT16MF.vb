@@ -11,7 +11,7 @@ Imports TELTANORSystem.Databases.PERPAY
 ''' and the current row; this form loads, saves and deletes the table for the date on screen through
 ''' GlobalServerCalls.
 ''' </summary>
-Public Class frmTT16MF : Implements _IComplicatedMasterFile
+Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
 
 #Region "Form Level Variables"
     Dim _MasterFile As CMasterfile
@@ -374,7 +374,7 @@ Public Class frmTT16MF : Implements _IComplicatedMasterFile
             ' Lookup mode leaves without saving or clearing the message.
             If Mode = DATA_FORM_MODE.DATA_LOOKUP_MODE Then Exit Try
             DisplayMessage("")
-            SaveData()
+            Save()
         Catch ex As Exception
         Finally
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -412,7 +412,7 @@ Public Class frmTT16MF : Implements _IComplicatedMasterFile
         Try
             Me.Cursor = Cursors.WaitCursor
             _boofromDelete = True
-            SaveData()
+            Save()
             _boofromDelete = False
 
         Catch ex As Exception

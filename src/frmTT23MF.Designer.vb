@@ -68,14 +68,14 @@ Partial Class frmTT23MF
         Me.qtbTxcastrhDesc = New QSSSystem.GUI.Controls.QSSTextBox()
         Me.qlTxcastrsComment = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qlSiblings = New QSSSystem.GUI.Controls.QSSLabel()
-        Me.QssLabel5 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel5 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qlEffDate = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qlTxcastrhEffDate = New QSSSystem.GUI.Controls.QSSLabel()
         Me.qddSiblings = New QSSSystem.GUI.Controls.QSSComboBox()
         Me.qgDetails = New QSSSystem.GUI.Controls.QSSGridNET()
         Me.TxcastrhServBeg = New QSSSystem.GUI.Controls.QSSDateTimePicker2Column()
         Me.TxcastrhServEnd = New QSSSystem.GUI.Controls.QSSDateTimePicker2Column()
-        Me.QssLabel1 = New QSSSystem.GUI.Controls.QSSLabel()
+        Me.TeltanorLabel1 = New QSSSystem.GUI.Controls.QSSLabel()
         Me.tsInfo = New System.Windows.Forms.ToolStrip()
         Me.tsbSaveandReturn = New System.Windows.Forms.ToolStripButton()
         Me.tsbSaveandStay = New System.Windows.Forms.ToolStripButton()
@@ -343,19 +343,19 @@ Partial Class frmTT23MF
         Me.qlSiblings.Text = "Tax Tables"
         Me.qlSiblings.WillDrawBorder = True
         '
-        'QssLabel5
+        'TeltanorLabel5
         '
-        Me.QssLabel5.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel5.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel5.BorderWidth = 1.3!
-        Me.QssLabel5.Location = New System.Drawing.Point(133, 92)
-        Me.QssLabel5.Name = "QssLabel5"
-        Me.QssLabel5.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel5.Size = New System.Drawing.Size(239, 28)
-        Me.QssLabel5.TabIndex = 0
-        Me.QssLabel5.Text = "Payroll Tax Rate Maintenance" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Cal. STRS Historical Rates"
-        Me.QssLabel5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.QssLabel5.WillDrawBorder = True
+        Me.TeltanorLabel5.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel5.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel5.BorderWidth = 1.3!
+        Me.TeltanorLabel5.Location = New System.Drawing.Point(133, 92)
+        Me.TeltanorLabel5.Name = "TeltanorLabel5"
+        Me.TeltanorLabel5.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel5.Size = New System.Drawing.Size(239, 28)
+        Me.TeltanorLabel5.TabIndex = 0
+        Me.TeltanorLabel5.Text = "Payroll Tax Rate Maintenance" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Cal. STRS Historical Rates"
+        Me.TeltanorLabel5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.TeltanorLabel5.WillDrawBorder = True
         '
         'qlEffDate
         '
@@ -487,19 +487,19 @@ Partial Class frmTT23MF
         Me.TxcastrhServEnd.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.TxcastrhServEnd.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         '
-        'QssLabel1
+        'TeltanorLabel1
         '
-        Me.QssLabel1.BorderColor = System.Drawing.Color.Blue
-        Me.QssLabel1.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
-        Me.QssLabel1.BorderWidth = 1.3!
-        Me.QssLabel1.Location = New System.Drawing.Point(132, 220)
-        Me.QssLabel1.Name = "QssLabel1"
-        Me.QssLabel1.OnFocusForeColor = System.Drawing.Color.Blue
-        Me.QssLabel1.Size = New System.Drawing.Size(239, 28)
-        Me.QssLabel1.TabIndex = 15
-        Me.QssLabel1.Text = "C columns are Classic Rates" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "P columns are New/PEPRA Rates"
-        Me.QssLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.QssLabel1.WillDrawBorder = True
+        Me.TeltanorLabel1.BorderColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel1.BorderDashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Me.TeltanorLabel1.BorderWidth = 1.3!
+        Me.TeltanorLabel1.Location = New System.Drawing.Point(132, 220)
+        Me.TeltanorLabel1.Name = "TeltanorLabel1"
+        Me.TeltanorLabel1.OnFocusForeColor = System.Drawing.Color.Blue
+        Me.TeltanorLabel1.Size = New System.Drawing.Size(239, 28)
+        Me.TeltanorLabel1.TabIndex = 15
+        Me.TeltanorLabel1.Text = "C columns are Classic Rates" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "P columns are New/PEPRA Rates"
+        Me.TeltanorLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.TeltanorLabel1.WillDrawBorder = True
         '
         'tsInfo
         '
@@ -944,14 +944,14 @@ Partial Class frmTT23MF
         Me.Controls.Add(Me.grpHideTheDate)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.tsInfo)
-        Me.Controls.Add(Me.QssLabel1)
+        Me.Controls.Add(Me.TeltanorLabel1)
         Me.Controls.Add(Me.qgDetails)
         Me.Controls.Add(Me.ccInstaPrintLines)
         Me.Controls.Add(Me.inpMain)
         Me.Controls.Add(Me.qtbTxcastrhDesc)
         Me.Controls.Add(Me.qlTxcastrsComment)
         Me.Controls.Add(Me.qlSiblings)
-        Me.Controls.Add(Me.QssLabel5)
+        Me.Controls.Add(Me.TeltanorLabel5)
         Me.Controls.Add(Me.qlEffDate)
         Me.Controls.Add(Me.qlTxcastrhEffDate)
         Me.Controls.Add(Me.qddSiblings)

@@ -1,4 +1,4 @@
-Public Class frmUserMsg
+Partial Public Class frmUserMsg
     ''' <summary>
     ''' Only the OK handler sets this, so closing any other way returns an empty string.
     ''' </summary>

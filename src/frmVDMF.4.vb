@@ -29,8 +29,8 @@ Partial Public Class frmVDMF
 
             Me.Cursor = Cursors.WaitCursor
             If Me.Mode <> DATA_FORM_MODE.NONE_MODE Then
-                Me.DisplayMessage("")
-                Me.SaveData()
+                Me._IComplicatedMasterFile_DisplayMessage("")
+                Me.Save()
             End If
 
         Catch ex As Exception
@@ -92,7 +92,7 @@ Partial Public Class frmVDMF
             ' This flag makes SaveData skip verification and send the delete option. It is cleared
             ' right after the call so later saves verify again.
             Me._boofromDelete = True
-            Me.SaveData()
+            Me.Save()
             Me._boofromDelete = False
 
 
@@ -336,7 +336,7 @@ Partial Public Class frmVDMF
             ' A delete sends only the key and current values, so field rules are not enforced.
             If _boofromDelete = False Then
                 Dim msg As String = ""
-                If Me.VerifyData(msg) = False Then
+                If Me.Verify(msg) = False Then
                     Return False
                 End If
             End If
@@ -347,7 +347,7 @@ Partial Public Class frmVDMF
                 ' count as different records.
                 Dim myID As String = txtCode.Text.PadLeft(4, "0"c)
                 If Me.DoesRecordExist(myID) = True Then
-                    DisplayMessage("This record already exists")
+                    _IComplicatedMasterFile_DisplayMessage("This record already exists")
                     Me.Cursor = Cursors.Default
                     Return False
                 End If
@@ -412,12 +412,12 @@ Partial Public Class frmVDMF
             End If
 
             If Mode = DATA_FORM_MODE.ADD_MODE Then
-                DisplayMessage("Add complete.")
+                _IComplicatedMasterFile_DisplayMessage("Add complete.")
             Else
                 If _boofromDelete = True Then
-                    DisplayMessage("Delete complete.")
+                    _IComplicatedMasterFile_DisplayMessage("Delete complete.")
                 Else
-                    DisplayMessage("Update complete.")
+                    _IComplicatedMasterFile_DisplayMessage("Update complete.")
                 End If
             End If
             ' Dirty is cleared only after the server accepts the record.
@@ -446,22 +446,22 @@ Partial Public Class frmVDMF
             ' Checks run in this order. The first failure shows its message, moves focus to that
             ' field and stops. msg is never filled in.
             If txtCode.Text = "" Then
-                DisplayMessage("Code is required")
+                _IComplicatedMasterFile_DisplayMessage("Code is required")
                 txtCode.Focus()
                 Return False
             End If
             If qtxtName.Text = "" Then
-                DisplayMessage("Name is required")
+                _IComplicatedMasterFile_DisplayMessage("Name is required")
                 qtxtName.Focus()
                 Return False
             End If
             If qtxtAbbr.Text = "" Then
-                DisplayMessage("Abbr is required")
+                _IComplicatedMasterFile_DisplayMessage("Abbr is required")
                 qtxtAbbr.Focus()
                 Return False
             End If
             If _VDPreset._PayeeNameReqd = True AndAlso qtxtPayeeName.Text = "" Then
-                DisplayMessage("Payee Name is required")
+                _IComplicatedMasterFile_DisplayMessage("Payee Name is required")
                 qtxtPayeeName.Focus()
                 Return False
 
@@ -471,7 +471,7 @@ Partial Public Class frmVDMF
             ' This compares the exact text "00" and runs before the range checks, so a preset that
             ' forbids zero gets this specific message.
             If _VDPreset._ClassZeroAllowed = False AndAlso Me.cmbClass.SelectedValue.ToString = "00" Then
-                DisplayMessage("Class option can't be 00")
+                _IComplicatedMasterFile_DisplayMessage("Class option can't be 00")
                 cmbClass.Focus()
                 Return False
             End If
@@ -479,7 +479,7 @@ Partial Public Class frmVDMF
             ' This is the same rule as the class check, applied to the four-character group value
             ' "0000".
             If _VDPreset._BenefitMappingZeroAllowed = False AndAlso Me.cmbBenefitMappyingGroup.SelectedValue.ToString = "0000" Then
-                DisplayMessage("Benefit Mapping can't be 0000")
+                _IComplicatedMasterFile_DisplayMessage("Benefit Mapping can't be 0000")
                 cmbBenefitMappyingGroup.Focus()
                 Return False
             End If
@@ -488,23 +488,23 @@ Partial Public Class frmVDMF
             ' throw, and the Catch returns False with no message. For example, with a minimum of 1
             ' and a maximum of 10, "05" passes.
             If Me.cmbClass.SelectedValue.ToString = "" OrElse CInt(Me.cmbClass.SelectedValue.ToString) < _VDPreset._ClassMin Then
-                DisplayMessage("Class option can't be less than " & _VDPreset._ClassMin)
+                _IComplicatedMasterFile_DisplayMessage("Class option can't be less than " & _VDPreset._ClassMin)
                 cmbClass.Focus()
                 Return False
             End If
             If CInt(Me.cmbClass.SelectedValue.ToString) > _VDPreset._ClassMax Then
-                DisplayMessage("Class option can't be greater than " & _VDPreset._ClassMax)
+                _IComplicatedMasterFile_DisplayMessage("Class option can't be greater than " & _VDPreset._ClassMax)
                 cmbClass.Focus()
                 Return False
             End If
 
             If Me.cmbBenefitMappyingGroup.SelectedValue.ToString = "" OrElse CInt(Me.cmbBenefitMappyingGroup.SelectedValue.ToString) < _VDPreset._BenefitMappingMin Then
-                DisplayMessage("Benefit Mapping can't be less than " & _VDPreset._BenefitMappingMin)
+                _IComplicatedMasterFile_DisplayMessage("Benefit Mapping can't be less than " & _VDPreset._BenefitMappingMin)
                 cmbBenefitMappyingGroup.Focus()
                 Return False
             End If
             If CInt(Me.cmbBenefitMappyingGroup.SelectedValue.ToString) > _VDPreset._BenefitMappingMax Then
-                DisplayMessage("Benefit Mapping can't be greater than " & _VDPreset._BenefitMappingMax)
+                _IComplicatedMasterFile_DisplayMessage("Benefit Mapping can't be greater than " & _VDPreset._BenefitMappingMax)
                 cmbBenefitMappyingGroup.Focus()
                 Return False
             End If
@@ -512,7 +512,7 @@ Partial Public Class frmVDMF
 
             'If VLD data is enetered then it must be in the range defined within the Voluntary Deduction Preset
             If Me.CheckVLD(Me.cmbVLDOverrideRule.SelectedValue.ToString) = False Then
-                DisplayMessage("Allowed values for VLD are: " & Me.GetAllowedVLD)
+                _IComplicatedMasterFile_DisplayMessage("Allowed values for VLD are: " & Me.GetAllowedVLD)
                 cmbVLDOverrideRule.Focus()
                 Return False
 

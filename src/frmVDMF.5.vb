@@ -228,9 +228,9 @@ Partial Public Class frmVDMF
 
 
             ElseIf strRetCode = "04" Then
-                DisplayMessage("Server did not respond")
+                _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             Else
-                DisplayMessage("Server did not respond")
+                _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End If
 
             ' Setdata runs only when the record has a No.

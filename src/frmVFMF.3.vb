@@ -150,9 +150,9 @@ Partial Public Class frmVFMF
             ' Inquiry mode exits inside the Try, so Finally still restores the cursor.
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.InquiryMode Then Exit Sub
 
-            DisplayMessage("")
+            _IComplicatedMasterFile_DisplayMessage("")
 
-            SaveData()
+            _IComplicatedMasterFile_Save()
 
 
         Catch ex As Exception
@@ -202,7 +202,7 @@ Partial Public Class frmVFMF
             ' The flag makes Save skip VerifyData and send the delete option instead of add or
             ' update. It has to be set before SaveData and cleared after it.
             _boofromDelete = True
-            SaveData()
+            _IComplicatedMasterFile_Save()
 
             _boofromDelete = False
         Catch ex As Exception
@@ -429,7 +429,7 @@ Partial Public Class frmVFMF
                 ' Verification is skipped for deletes, so a record can be deleted even if its
                 ' fields would fail validation.
                 errorMessage = ""
-                If Not VerifyData(errorMessage) Then
+                If Not _IComplicatedMasterFile_Verify(errorMessage) Then
                     Return False
                 End If
             End If
@@ -437,7 +437,7 @@ Partial Public Class frmVFMF
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.AddMode Then
                 primaryKey = txtCode.Text
                 If DoesRecordExist(primaryKey) Then
-                    DisplayMessage("This record already exists")
+                    _IComplicatedMasterFile_DisplayMessage("This record already exists")
                     Me.Cursor = Cursors.Default
                     Return False
                 End If
@@ -498,11 +498,11 @@ Partial Public Class frmVFMF
             ' The message is chosen by mode first, so a delete made while in Add mode reports "Add
             ' complete."
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.AddMode Then
-                DisplayMessage("Add complete.")
+                _IComplicatedMasterFile_DisplayMessage("Add complete.")
             ElseIf _boofromDelete Then
-                DisplayMessage("Delete complete.")
+                _IComplicatedMasterFile_DisplayMessage("Delete complete.")
             Else
-                DisplayMessage("Update complete.")
+                _IComplicatedMasterFile_DisplayMessage("Update complete.")
             End If
 
             ' Clearing the flag only after SaveRecord succeeds keeps the unsaved-changes prompt
@@ -527,19 +527,19 @@ Partial Public Class frmVFMF
             ' Checks stop at the first failure, so only one message shows at a time and focus
             ' moves to that field.
             If txtCode.Text = "" Then
-                DisplayMessage("Code is required")
+                _IComplicatedMasterFile_DisplayMessage("Code is required")
                 txtCode.Focus()
                 Return False
             End If
 
             If qtxtName.Text = "" Then
-                DisplayMessage("Name is required")
+                _IComplicatedMasterFile_DisplayMessage("Name is required")
                 qtxtName.Focus()
                 Return False
             End If
 
             If qtxtAbbr.Text = "" Then
-                DisplayMessage("Abbr is required")
+                _IComplicatedMasterFile_DisplayMessage("Abbr is required")
                 qtxtAbbr.Focus()
                 Return False
             End If
@@ -547,7 +547,7 @@ Partial Public Class frmVFMF
             ' CInt throws on non-numeric text such as "1A"; the Catch below then returns False
             ' with no message shown. A numeric value under 10, e.g. "5", gets the message instead.
             If CInt(txtCode.Text) < 10 Then
-                DisplayMessage("Code value should be from 10 to 99")
+                _IComplicatedMasterFile_DisplayMessage("Code value should be from 10 to 99")
                 txtCode.Focus()
                 Return False
             End If

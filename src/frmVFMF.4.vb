@@ -268,10 +268,10 @@ Partial Public Class frmVFMF
                     End Try
 
                 Case "04"
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
 
                 Case Else
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
 
             End Select
 

@@ -2,7 +2,7 @@ Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.ConstantsAndStructures
 Imports TELTANORSystem.Databases
 Imports TELTANORSystem.GUI.Controls
-Public Class frmVRCMF
+Partial Public Class frmVRCMF
     Implements _IComplicatedMasterFile
     Dim removelater As String
     Private _MasterFile As CMasterfile

@@ -2,7 +2,7 @@ Imports TELTANORSystem.Database
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.GUI.Controls
 
-Public Class frmWCMFChanges
+Partial Public Class frmWCMFChanges
 
     Private _DataTable As DataTable = Nothing
 

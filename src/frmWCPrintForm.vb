@@ -5,7 +5,7 @@ Imports TELTANORSystem.TELTANORNetBase
 ''' set inside FlowLayoutPanelForPrinting that is captured for printing. Every label, calendar or
 ''' visibility change must be applied to both sets, or the printout will differ from the screen.
 ''' </summary>
-Public Class frmWCPrintForm
+Partial Public Class frmWCPrintForm
 
 
     Private _Calendar As DataTable

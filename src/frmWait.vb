@@ -1,6 +1,6 @@
 Option Strict On
 Option Explicit On
-Public Class frmWait
+Partial Public Class frmWait
     '-----------------------------------------------------------------------------------------------------
     ' Module:         frmWait
     ' Description:    Displays a wait form during a lengthy process

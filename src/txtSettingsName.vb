@@ -1,5 +1,5 @@
 Imports TELTANORSystem.TELTANORNetBase.TELTANORGlobal
-Public Class txtSettingsName
+Partial Public Class txtSettingsName
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub

@@ -2,7 +2,7 @@ Imports TELTANORSystem
 Imports TELTANORSystem.TELTANORNetBase
 Imports TELTANORSystem.TELTANORNetBase.CoreRoutines
 
-Public Class ucD_Dist_Position
+Partial Public Class ucD_Dist_Position
 
     ' --------------------------------------------------------------------------
     ' [define custom object model events]

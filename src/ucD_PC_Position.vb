@@ -4,7 +4,7 @@ Imports TELTANORSystem.GUI.Controls
 Imports System.Windows.Forms
 Imports System.ComponentModel
 
-Public Class ucD_PC_Position
+Partial Public Class ucD_PC_Position
     Private Class PosShort
         Public Property Code As Integer
         Public Property Name As String

@@ -3,7 +3,7 @@ Imports TELTANORSystem.GUI
 ''' Grid control whose row heights, colours and fonts, set by the caller before Load, are applied by
 ''' row index when the control loads.
 ''' </summary>
-Public Class ucPVInstaprint
+Partial Public Class ucPVInstaprint
 
     Private _Heights As Dictionary(Of Integer, Integer) = New Dictionary(Of Integer, Integer)
     Private _RowColors As Dictionary(Of Integer, Color) = New Dictionary(Of Integer, Color)

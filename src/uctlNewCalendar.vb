@@ -2,7 +2,7 @@ Imports QSSNETDataBase
 Imports System.Windows
 Imports System.Windows.Input
 
-Public Class uctlNewCalendar
+Partial Public Class uctlNewCalendar
     ''' <summary>
     ''' The WPF calendar is shown through this ElementHost, and every public member below forwards
     ''' to edit.

@@ -9,7 +9,7 @@ Imports TELTANORSystem.Databases.PERPAY
 Imports TELTANOR.SharedFunctions
 Imports VelriLia.DataManager
 
-Public Class uctlPlacement
+Partial Public Class uctlPlacement
     Public Enum EditModes
         Edit
         NoEdits
