@@ -292,8 +292,8 @@ Module EntryPoint
   <STAThread()> _
   Public Sub main(ByVal cmdArgs() As String)
     'Set the function to handle all unhandled exceptions
-    AddHandler System.AppDomain.CurrentDomain.UnhandledException, AddressOf TELTANORSystem.TELTANORNetBase.TELTANORExceptionManager.TELTANORUnhandledApplicationExceptionHandler
-    AddHandler System.Windows.Forms.Application.ThreadException, AddressOf TELTANORSystem.TELTANORNetBase.TELTANORExceptionManager.TELTANORThreadExceptionHandler
+    AddHandler System.AppDomain.CurrentDomain.UnhandledException, AddressOf TELTANORUnhandledExceptionHandler
+    AddHandler System.Windows.Forms.Application.ThreadException, AddressOf TELTANORThreadExceptionHandler
 
     ' Arguments are joined with spaces and parsed as key pairs such as PORT=####. If parsing
     ' fails, the dictionary is left as it was. With no arguments, PORT and SID come from string

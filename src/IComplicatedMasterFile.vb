@@ -67,7 +67,7 @@ Class IComplicatedMasterFile
     ''' <summary>
     ''' The only member whose assigned value is kept.
     ''' </summary>
-    Public Property MasterFile As CMasterfile
+    Public Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -76,7 +76,7 @@ Class IComplicatedMasterFile
         End Set
     End Property
 
-    Public Property Mode As TELTANOREnumerations.DATA_FORM_MODE
+    Public Property Mode As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             ' Nothing converts to the enum's zero value, so Mode always reads as 0.
             Return Nothing

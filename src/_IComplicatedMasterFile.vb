@@ -5,6 +5,8 @@ Imports TELTANORSystem.TELTANORNetBase
 ''' Implementations back the master-file editor that this module's callers drive.
 ''' </summary>
 Friend Interface _IComplicatedMasterFile
+  Property MasterFile As CMasterfile
+  Property Mode As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
   Property InitialRow As Integer
   Property ModeAddNoPreload As Boolean
   Function Save() As Object

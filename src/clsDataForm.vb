@@ -623,6 +623,30 @@ Public Class ValidateAccount
     End Function
 
     ''' <summary>
+    ''' The names the position forms validate a whole account class with (grid cell, account line,
+    ''' save); each does what ValidateAccountClassOldStyle does.
+    ''' </summary>
+    Friend Shared Function ValidateAccountFormat(ByVal strCurDist As String, ByVal strCurYear As String, ByVal AcctClass As String,
+                                                 Optional ByVal PseudoMode As Boolean = False) As String
+        Return ValidateAccountClassOldStyle(strCurDist, strCurYear, AcctClass, PseudoMode)
+    End Function
+
+    Friend Shared Function ValidateAccountString(ByVal strCurDist As String, ByVal strCurYear As String, ByVal AcctClass As String,
+                                                 Optional ByVal PseudoMode As Boolean = False) As String
+        Return ValidateAccountClassOldStyle(strCurDist, strCurYear, AcctClass, PseudoMode)
+    End Function
+
+    Friend Shared Function Validate(ByVal strCurDist As String, ByVal strCurYear As String, ByVal AcctClass As String,
+                                    Optional ByVal PseudoMode As Boolean = False) As String
+        Return ValidateAccountClassOldStyle(strCurDist, strCurYear, AcctClass, PseudoMode)
+    End Function
+
+    Friend Shared Function cd(ByVal strCurDist As String, ByVal strCurYear As String, ByVal AcctClass As String,
+                              Optional ByVal PseudoMode As Boolean = False) As String
+        Return ValidateAccountClassOldStyle(strCurDist, strCurYear, AcctClass, PseudoMode)
+    End Function
+
+    ''' <summary>
     ''' Configures the account control from the district record. Every position starts as "?", and
     ''' fields of type "A" in either case are non-numeric while all others are numeric.
     ''' </summary>

@@ -56,7 +56,7 @@ Partial Public Class frmDAPMF
     End Property
     Public Property ModeAddNoPreload As Boolean Implements _IComplicatedMasterFile.ModeAddNoPreload
     Public Property InitialRow As Integer Implements _IComplicatedMasterFile.InitialRow
-    Friend Property MasterFile As CMasterfile
+    Friend Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -67,7 +67,7 @@ Partial Public Class frmDAPMF
             End If
         End Set
     End Property
-    Friend Property Mode As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

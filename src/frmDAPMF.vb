@@ -79,82 +79,82 @@ Partial Class frmDAPMF
     ''' bound to the same DataTable in one BindingContext share a CurrencyManager, so choosing a
     ''' value in one would move the other. Separate tables keep each selection independent.
     ''' </summary>
-    Friend _TestInfoDataSet As System.Data.DataTable
-    Friend _TestInfo2DataSet As System.Data.DataTable
-    Friend _TestInfo3DataSet As System.Data.DataTable
-    Friend _TestInfo4DataSet As System.Data.DataTable
-    Friend _TestInfo5DataSet As System.Data.DataTable
-    Friend _TestInfo6DataSet As System.Data.DataTable
+    Friend _TestInfoDataSet As New System.Data.DataTable
+    Friend _TestInfo2DataSet As New System.Data.DataTable
+    Friend _TestInfo3DataSet As New System.Data.DataTable
+    Friend _TestInfo4DataSet As New System.Data.DataTable
+    Friend _TestInfo5DataSet As New System.Data.DataTable
+    Friend _TestInfo6DataSet As New System.Data.DataTable
     ''' <summary>
     ''' One flag covers all six test tables together, so it cannot record that only some of them
     ''' have their columns.
     ''' </summary>
     Friend _TestInfoColumnsAdded As Boolean
-    Friend _JobCodeDataSet As System.Data.DataTable
+    Friend _JobCodeDataSet As New System.Data.DataTable
     Friend _JobCodeColumnsAdded As Boolean
-    Friend _XColDataSet As System.Data.DataTable
+    Friend _XColDataSet As New System.Data.DataTable
     Friend _XColColumnsAdded As Boolean
     ''' <summary>
     ''' Shared, unlike the per-instance DataTable declared beside it. The array is Nothing until it
     ''' is first assigned.
     ''' </summary>
     Private Shared _JobCategories() As TELTANORSystem.Databases.PERPAY.M_JOB_CAT
-    Private _JobCategoriesDataSet As System.Data.DataTable
+    Private _JobCategoriesDataSet As New System.Data.DataTable
     Private _JobCategoriesColumnsAdded As Boolean
-    Private _StatusDataTable As System.Data.DataTable
+    Private _StatusDataTable As New System.Data.DataTable
     Private _StatusColumnsAdded As Boolean
     ''' <summary>
     ''' Twenty-four tables, the same count as the Required combo boxes declared above: 3 credential
     ''' + 3 education + 6 subject + 3 skill + 6 test + 3 experience = 24. The single
     ''' _RequiredColumnsAdded flag covers all of them.
     ''' </summary>
-    Private _RequiredDataSet As System.Data.DataTable
-    Private _Required2DataSet As System.Data.DataTable
-    Private _Required3DataSet As System.Data.DataTable
-    Private _Required4DataSet As System.Data.DataTable
-    Private _Required5DataSet As System.Data.DataTable
-    Private _Required6DataSet As System.Data.DataTable
-    Private _Required7DataSet As System.Data.DataTable
-    Private _Required8DataSet As System.Data.DataTable
-    Private _Required9DataSet As System.Data.DataTable
-    Private _Required10DataSet As System.Data.DataTable
-    Private _Required11DataSet As System.Data.DataTable
-    Private _Required12DataSet As System.Data.DataTable
-    Private _Required13DataSet As System.Data.DataTable
-    Private _Required14DataSet As System.Data.DataTable
-    Private _Required15DataSet As System.Data.DataTable
-    Private _Required16DataSet As System.Data.DataTable
-    Private _Required17DataSet As System.Data.DataTable
-    Private _Required18DataSet As System.Data.DataTable
-    Private _Required19DataSet As System.Data.DataTable
-    Private _Required20DataSet As System.Data.DataTable
-    Private _Required21DataSet As System.Data.DataTable
-    Private _Required22DataSet As System.Data.DataTable
-    Private _Required23DataSet As System.Data.DataTable
-    Private _Required24DataSet As System.Data.DataTable
+    Private _RequiredDataSet As New System.Data.DataTable
+    Private _Required2DataSet As New System.Data.DataTable
+    Private _Required3DataSet As New System.Data.DataTable
+    Private _Required4DataSet As New System.Data.DataTable
+    Private _Required5DataSet As New System.Data.DataTable
+    Private _Required6DataSet As New System.Data.DataTable
+    Private _Required7DataSet As New System.Data.DataTable
+    Private _Required8DataSet As New System.Data.DataTable
+    Private _Required9DataSet As New System.Data.DataTable
+    Private _Required10DataSet As New System.Data.DataTable
+    Private _Required11DataSet As New System.Data.DataTable
+    Private _Required12DataSet As New System.Data.DataTable
+    Private _Required13DataSet As New System.Data.DataTable
+    Private _Required14DataSet As New System.Data.DataTable
+    Private _Required15DataSet As New System.Data.DataTable
+    Private _Required16DataSet As New System.Data.DataTable
+    Private _Required17DataSet As New System.Data.DataTable
+    Private _Required18DataSet As New System.Data.DataTable
+    Private _Required19DataSet As New System.Data.DataTable
+    Private _Required20DataSet As New System.Data.DataTable
+    Private _Required21DataSet As New System.Data.DataTable
+    Private _Required22DataSet As New System.Data.DataTable
+    Private _Required23DataSet As New System.Data.DataTable
+    Private _Required24DataSet As New System.Data.DataTable
     Private _RequiredColumnsAdded As Boolean
-    Private _RolloverDataSet As System.Data.DataTable
+    Private _RolloverDataSet As New System.Data.DataTable
     Private _RolloverColumnsAdded As Boolean
-    Private _PosBenefitsDataSet As System.Data.DataTable
+    Private _PosBenefitsDataSet As New System.Data.DataTable
     Private _PosBenefitsColumnsAdded As Boolean
-    Private _ProjectedOpenDataSet As System.Data.DataTable
+    Private _ProjectedOpenDataSet As New System.Data.DataTable
     Private _ProjectedOpenColumnsAdded As Boolean
-    Private _JobSharingDataSet As System.Data.DataTable
+    Private _JobSharingDataSet As New System.Data.DataTable
     Private _JobSharingColumnsAdded As Boolean
-    Private _LocationDataSet As System.Data.DataTable
+    Private _LocationDataSet As New System.Data.DataTable
     ''' <summary>
     ''' A second location table beside _LocationDataSet, in step with the two location combos
     ''' cboLocation and cboAbsenceLoc. Both tables share _LocationColumnsAdded.
     ''' </summary>
-    Private _AbtLocationDataSet As System.Data.DataTable
+    Private _AbtLocationDataSet As New System.Data.DataTable
     Private _LocationColumnsAdded As Boolean
-    Private _WorkCalendarDataSet As System.Data.DataTable
+    Private _WorkCalendarDataSet As New System.Data.DataTable
     Private _WorkCalendarColumnsAdded As Boolean
-    Private _PositionDataSet As System.Data.DataTable
+    Private _PositionDataSet As New System.Data.DataTable
     Private _PositionColumnsAdded As Boolean
-    Private _CalcFlagDataSet As System.Data.DataTable
+    Private _CalcFlagDataSet As New System.Data.DataTable
     Private _CalcFlagColumnsAdded As Boolean
-    Private _ContractTypeDataSet As System.Data.DataTable
+    Private _ContractTypeDataSet As New System.Data.DataTable
     Private _ContractTypeColumnsAdded As Boolean
     ''' <summary>
     ''' The requested flags are Shared, but the tables beside them belong to each form instance. A
@@ -166,76 +166,76 @@ Partial Class frmDAPMF
     ''' Four experience tables against four experience combos: cboExperience plus cboExperience1 to
     ''' cboExperience3.
     ''' </summary>
-    Private _ExperienceDataSet As System.Data.DataTable
-    Private _Experience1DataSet As System.Data.DataTable
-    Private _Experience2DataSet As System.Data.DataTable
-    Private _Experience3DataSet As System.Data.DataTable
+    Private _ExperienceDataSet As New System.Data.DataTable
+    Private _Experience1DataSet As New System.Data.DataTable
+    Private _Experience2DataSet As New System.Data.DataTable
+    Private _Experience3DataSet As New System.Data.DataTable
     Private _ExperienceColumnsAdded As Boolean
-    Private _SeniorityDataSet As System.Data.DataTable
+    Private _SeniorityDataSet As New System.Data.DataTable
     Private _SeniorityColumnsAdded As Boolean
     Private Shared _requestedSeniority As Boolean
     ''' <summary>
     ''' Three tables for cboCredentials1 to cboCredentials3. Degree, program and skills below follow
     ''' the same three-way pattern, and subject follows it six ways.
     ''' </summary>
-    Private _CredentialsDataSet As System.Data.DataTable
-    Private _Credentials2DataSet As System.Data.DataTable
-    Private _Credentials3DataSet As System.Data.DataTable
+    Private _CredentialsDataSet As New System.Data.DataTable
+    Private _Credentials2DataSet As New System.Data.DataTable
+    Private _Credentials3DataSet As New System.Data.DataTable
     Private _CredentialsColumnsAdded As Boolean
     Private Shared _requestedCredentials As Boolean
-    Private _DegreeDataSet As System.Data.DataTable
-    Private _Degree2DataSet As System.Data.DataTable
-    Private _Degree3DataSet As System.Data.DataTable
+    Private _DegreeDataSet As New System.Data.DataTable
+    Private _Degree2DataSet As New System.Data.DataTable
+    Private _Degree3DataSet As New System.Data.DataTable
     Private _DegreeColumnsAdded As Boolean
     Private Shared _requestedDegree As Boolean
-    Private _ProgramDataSet As System.Data.DataTable
-    Private _Program2DataSet As System.Data.DataTable
-    Private _Program3DataSet As System.Data.DataTable
+    Private _ProgramDataSet As New System.Data.DataTable
+    Private _Program2DataSet As New System.Data.DataTable
+    Private _Program3DataSet As New System.Data.DataTable
     Private _ProgramColumnsAdded As Boolean
     Private Shared _requestedProgram As Boolean
-    Private _SubjectDataSet As System.Data.DataTable
-    Private _Subject2DataSet As System.Data.DataTable
-    Private _Subject3DataSet As System.Data.DataTable
-    Private _Subject4DataSet As System.Data.DataTable
-    Private _Subject5DataSet As System.Data.DataTable
-    Private _Subject6DataSet As System.Data.DataTable
+    Private _SubjectDataSet As New System.Data.DataTable
+    Private _Subject2DataSet As New System.Data.DataTable
+    Private _Subject3DataSet As New System.Data.DataTable
+    Private _Subject4DataSet As New System.Data.DataTable
+    Private _Subject5DataSet As New System.Data.DataTable
+    Private _Subject6DataSet As New System.Data.DataTable
     Private _SubjectColumnsAdded As Boolean
     Private Shared _requestedSubject As Boolean
-    Private _SkillsDataSet As System.Data.DataTable
-    Private _Skills2DataSet As System.Data.DataTable
-    Private _Skills3DataSet As System.Data.DataTable
+    Private _SkillsDataSet As New System.Data.DataTable
+    Private _Skills2DataSet As New System.Data.DataTable
+    Private _Skills3DataSet As New System.Data.DataTable
     Private _SkillsColumnsAdded As Boolean
     Private Shared _requestedSkills As Boolean
     ''' <summary>
     ''' Five tables for the five bonus combos cboBonus1 to cboBonus5, with one flag for all of them.
     ''' </summary>
-    Private _BonusCodeDataSet As System.Data.DataTable
-    Private _BonusCode2DataSet As System.Data.DataTable
-    Private _BonusCode3DataSet As System.Data.DataTable
-    Private _BonusCode4DataSet As System.Data.DataTable
-    Private _BonusCode5DataSet As System.Data.DataTable
+    Private _BonusCodeDataSet As New System.Data.DataTable
+    Private _BonusCode2DataSet As New System.Data.DataTable
+    Private _BonusCode3DataSet As New System.Data.DataTable
+    Private _BonusCode4DataSet As New System.Data.DataTable
+    Private _BonusCode5DataSet As New System.Data.DataTable
     Private _BonusCodeColumnsAdded As Boolean
-    Private _FiscalYearDataSet As System.Data.DataTable
+    Private _FiscalYearDataSet As New System.Data.DataTable
     Private _FiscalYearColumnsAdded As Boolean
 #End Region
 
 #Region "Grid Columns"
-    Private internalAcctControl As TELTANORSystem.GUI.Controls.TELTANORAccountClass
-    Private internalMoneyControl As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
-    Private _AcctCol As TELTANORSystem.GUI.Controls.TELTANORAccountClassColumn
+    Private internalAcctControl As New TELTANORSystem.GUI.Controls.TELTANORAccountClass
+    Private internalMoneyControl As New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+    Private _AcctCol As New TELTANORSystem.GUI.Controls.TELTANORAccountClassColumn
     ''' <summary>
     ''' A button column shows a button in each cell, and clicks arrive through the grid's
     ''' CellContentClick or CellClick events rather than through a Button control.
     ''' </summary>
-    Private _LookupCol As System.Windows.Forms.DataGridViewButtonColumn
-    Private _StartCol As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2Column
-    Private _EndCol As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2Column
+    Private _LookupCol As New System.Windows.Forms.DataGridViewButtonColumn
+    Private _StartCol As New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2Column
+    Private _EndCol As New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2Column
     ''' <summary>
     ''' A DataGridViewComboBoxColumn raises the grid's DataError event when a cell holds a value
     ''' missing from the column's items. Every value loaded into this column must already be in its
     ''' item list.
     ''' </summary>
-    Private _XCol As System.Windows.Forms.DataGridViewComboBoxColumn
+    Private _XCol As New System.Windows.Forms.DataGridViewComboBoxColumn
 #End Region
 
 #Region "State"
@@ -304,12 +304,12 @@ Partial Class frmDAPMF
     ''' The same rule as _XCol applies here: a cell value must already be among the column's items,
     ''' or the grid raises DataError.
     ''' </summary>
-    Private _ApprovCol As System.Windows.Forms.DataGridViewComboBoxColumn
+    Private _ApprovCol As New System.Windows.Forms.DataGridViewComboBoxColumn
     ''' <summary>
     ''' Nothing until assigned, the same as _dsEmployeeList.
     ''' </summary>
     Private _Approval_DataSet As System.Data.DataSet
-    Private _PercentCol As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2
+    Private _PercentCol As New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2
     Private GettingMyOwnSiblings As Boolean
 #End Region
 

@@ -105,7 +105,7 @@ Partial Public Class frmDAPNMF
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Set(ByVal Value As CMasterfile)
             _MasterFile = Value
             ' Title and rights display are updated only when the master file has a security ID.
@@ -120,7 +120,7 @@ Partial Public Class frmDAPNMF
     End Property
 
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Set(ByVal Value As DATA_FORM_MODE)
 
             ' A requested mode the user has no rights for drops to inspect. The fields, grid and

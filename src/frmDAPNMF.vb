@@ -185,7 +185,7 @@ Partial Public Class frmDAPNMF
     Private _PosAllocationupdateMsg As String
     Private _SaveStarted As Boolean
 
-    Private _PercentCol As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2
+    Private _PercentCol As New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2
 
     Private _FunctionsTabIsEnabled As Boolean
 
@@ -208,89 +208,89 @@ Partial Public Class frmDAPNMF
 #Region "REQUIRED TAB VARIABLES"
 
     'These are the data tables that hold the information used in the combo boxes.
-    Friend _TestInfoDataSet As DataTable
+    Friend _TestInfoDataSet As New DataTable
     ''' <summary>
     ''' Six test tables in all, counting _TestInfoDataSet, the same count as cboTest1 to cboTest6.
     ''' If two combos were bound to one table under the form's BindingContext, they would share one
     ''' CurrencyManager, and choosing in one would move the other.
     ''' </summary>
-    Friend _TestInfo2DataSet As DataTable
-    Friend _TestInfo3DataSet As DataTable
-    Friend _TestInfo4DataSet As DataTable
-    Friend _TestInfo5DataSet As DataTable
-    Friend _TestInfo6DataSet As DataTable
+    Friend _TestInfo2DataSet As New DataTable
+    Friend _TestInfo3DataSet As New DataTable
+    Friend _TestInfo4DataSet As New DataTable
+    Friend _TestInfo5DataSet As New DataTable
+    Friend _TestInfo6DataSet As New DataTable
     Friend _TestInfoColumnsAdded As Boolean
 
-    Friend _JobCodeDataSet As DataTable
+    Friend _JobCodeDataSet As New DataTable
     Friend _JobCodeColumnsAdded As Boolean
 
-    Friend _XColDataSet As DataTable
+    Friend _XColDataSet As New DataTable
     Friend _XColColumnsAdded As Boolean
 
     'Job categories master code info
     Private Shared _JobCategories() As TELTANORSystem.Databases.PERPAY.M_JOB_CAT
-    Private _JobCategoriesDataSet As DataTable
+    Private _JobCategoriesDataSet As New DataTable
     Private _JobCategoriesColumnsAdded As Boolean
 
-    Private _StatusDataTable As DataTable
+    Private _StatusDataTable As New DataTable
     Private _StatusColumnsAdded As Boolean
 
     'Required information tables
-    Private _RequiredDataSet As DataTable
-    Private _Required2DataSet As DataTable
-    Private _Required3DataSet As DataTable
-    Private _Required4DataSet As DataTable
-    Private _Required5DataSet As DataTable
-    Private _Required6DataSet As DataTable
-    Private _Required7DataSet As DataTable
-    Private _Required8DataSet As DataTable
-    Private _Required9DataSet As DataTable
-    Private _Required10DataSet As DataTable
-    Private _Required11DataSet As DataTable
-    Private _Required12DataSet As DataTable
-    Private _Required13DataSet As DataTable
-    Private _Required14DataSet As DataTable
-    Private _Required15DataSet As DataTable
-    Private _Required16DataSet As DataTable
-    Private _Required17DataSet As DataTable
-    Private _Required18DataSet As DataTable
-    Private _Required19DataSet As DataTable
-    Private _Required20DataSet As DataTable
-    Private _Required21DataSet As DataTable
-    Private _Required22DataSet As DataTable
-    Private _Required23DataSet As DataTable
-    Private _Required24DataSet As DataTable
+    Private _RequiredDataSet As New DataTable
+    Private _Required2DataSet As New DataTable
+    Private _Required3DataSet As New DataTable
+    Private _Required4DataSet As New DataTable
+    Private _Required5DataSet As New DataTable
+    Private _Required6DataSet As New DataTable
+    Private _Required7DataSet As New DataTable
+    Private _Required8DataSet As New DataTable
+    Private _Required9DataSet As New DataTable
+    Private _Required10DataSet As New DataTable
+    Private _Required11DataSet As New DataTable
+    Private _Required12DataSet As New DataTable
+    Private _Required13DataSet As New DataTable
+    Private _Required14DataSet As New DataTable
+    Private _Required15DataSet As New DataTable
+    Private _Required16DataSet As New DataTable
+    Private _Required17DataSet As New DataTable
+    Private _Required18DataSet As New DataTable
+    Private _Required19DataSet As New DataTable
+    Private _Required20DataSet As New DataTable
+    Private _Required21DataSet As New DataTable
+    Private _Required22DataSet As New DataTable
+    Private _Required23DataSet As New DataTable
+    Private _Required24DataSet As New DataTable
     ''' <summary>
     ''' One flag for all 24 Required tables, so it cannot record that only some of them have had
     ''' their columns added.
     ''' </summary>
     Private _RequiredColumnsAdded As Boolean
 
-    Private _RolloverDataSet As DataTable
+    Private _RolloverDataSet As New DataTable
     Private _RolloverColumnsAdded As Boolean
 
-    Private _PosBenefitsDataSet As DataTable
+    Private _PosBenefitsDataSet As New DataTable
     Private _PosBenefitsColumnsAdded As Boolean
 
-    Private _ProjectedOpenDataSet As DataTable
+    Private _ProjectedOpenDataSet As New DataTable
     Private _ProjectedOpenColumnsAdded As Boolean
 
-    Private _JobSharingDataSet As DataTable
+    Private _JobSharingDataSet As New DataTable
     Private _JobSharingColumnsAdded As Boolean
 
-    Private _LocationDataSet As DataTable
+    Private _LocationDataSet As New DataTable
     Private _LocationColumnsAdded As Boolean
 
-    Private _WorkCalendarDataSet As DataTable
+    Private _WorkCalendarDataSet As New DataTable
     Private _WorkCalendarColumnsAdded As Boolean
 
-    Private _PositionDataSet As DataTable
+    Private _PositionDataSet As New DataTable
     Private _PositionColumnsAdded As Boolean
 
-    Private _CalcFlagDataSet As DataTable
+    Private _CalcFlagDataSet As New DataTable
     Private _CalcFlagColumnsAdded As Boolean
 
-    Private _ContractTypeDataSet As DataTable
+    Private _ContractTypeDataSet As New DataTable
     Private _ContractTypeColumnsAdded As Boolean
     ''' <summary>
     ''' Shared, unlike _ContractTypeDataSet beside it. One value serves every open instance of this
@@ -299,14 +299,14 @@ Partial Public Class frmDAPNMF
     ''' </summary>
     Private Shared _requestedContractType As Boolean
 
-    Private _ExperienceDataSet As DataTable
+    Private _ExperienceDataSet As New DataTable
     'The 3 experience tables will hold the data for the experience combos
-    Private _Experience1DataSet As DataTable
-    Private _Experience2DataSet As DataTable
-    Private _Experience3DataSet As DataTable
+    Private _Experience1DataSet As New DataTable
+    Private _Experience2DataSet As New DataTable
+    Private _Experience3DataSet As New DataTable
     Private _ExperienceColumnsAdded As Boolean
 
-    Private _SeniorityDataSet As DataTable
+    Private _SeniorityDataSet As New DataTable
     Private _SeniorityColumnsAdded As Boolean
     ''' <summary>
     ''' Shared like _requestedContractType. One value for all instances, kept after each form
@@ -317,9 +317,9 @@ Partial Public Class frmDAPNMF
     ''' <summary>
     ''' Three credential tables, the same count as cboCredentials1 to cboCredentials3.
     ''' </summary>
-    Private _CredentialsDataSet As DataTable
-    Private _Credentials2DataSet As DataTable
-    Private _Credentials3DataSet As DataTable
+    Private _CredentialsDataSet As New DataTable
+    Private _Credentials2DataSet As New DataTable
+    Private _Credentials3DataSet As New DataTable
     Private _CredentialsColumnsAdded As Boolean
     ''' <summary>
     ''' Shared across all instances and outlives each form. The three credential tables above are
@@ -330,9 +330,9 @@ Partial Public Class frmDAPNMF
     ''' <summary>
     ''' Three degree tables, the same count as cboEdDegree1 to cboEdDegree3.
     ''' </summary>
-    Private _DegreeDataSet As DataTable
-    Private _Degree2DataSet As DataTable
-    Private _Degree3DataSet As DataTable
+    Private _DegreeDataSet As New DataTable
+    Private _Degree2DataSet As New DataTable
+    Private _Degree3DataSet As New DataTable
     Private _DegreeColumnsAdded As Boolean
     ''' <summary>
     ''' Shared across all instances and outlives each form. The three degree tables above are per
@@ -343,9 +343,9 @@ Partial Public Class frmDAPNMF
     ''' <summary>
     ''' Three program tables, the same count as cboEdProgram1 to cboEdProgram3.
     ''' </summary>
-    Private _ProgramDataSet As DataTable
-    Private _Program2DataSet As DataTable
-    Private _Program3DataSet As DataTable
+    Private _ProgramDataSet As New DataTable
+    Private _Program2DataSet As New DataTable
+    Private _Program3DataSet As New DataTable
     Private _ProgramColumnsAdded As Boolean
     ''' <summary>
     ''' Shared across all instances and outlives each form. The three program tables above are per
@@ -357,12 +357,12 @@ Partial Public Class frmDAPNMF
     ''' Six subject tables, the same count as cboSubject1 to cboSubject6, with one
     ''' _SubjectColumnsAdded flag for all six.
     ''' </summary>
-    Private _SubjectDataSet As DataTable
-    Private _Subject2DataSet As DataTable
-    Private _Subject3DataSet As DataTable
-    Private _Subject4DataSet As DataTable
-    Private _Subject5DataSet As DataTable
-    Private _Subject6DataSet As DataTable
+    Private _SubjectDataSet As New DataTable
+    Private _Subject2DataSet As New DataTable
+    Private _Subject3DataSet As New DataTable
+    Private _Subject4DataSet As New DataTable
+    Private _Subject5DataSet As New DataTable
+    Private _Subject6DataSet As New DataTable
     Private _SubjectColumnsAdded As Boolean
     ''' <summary>
     ''' Shared across all instances and outlives each form. The six subject tables above are per
@@ -373,9 +373,9 @@ Partial Public Class frmDAPNMF
     ''' <summary>
     ''' Three skills tables, the same count as cboSkills1 to cboSkills3.
     ''' </summary>
-    Private _SkillsDataSet As DataTable
-    Private _Skills2DataSet As DataTable
-    Private _Skills3DataSet As DataTable
+    Private _SkillsDataSet As New DataTable
+    Private _Skills2DataSet As New DataTable
+    Private _Skills3DataSet As New DataTable
     Private _SkillsColumnsAdded As Boolean
     ''' <summary>
     ''' Shared across all instances and outlives each form. The three skills tables above are per
@@ -383,44 +383,44 @@ Partial Public Class frmDAPNMF
     ''' </summary>
     Private Shared _requestedSkills As Boolean
 
-    Private _SalaryRangeDataSet As DataTable
+    Private _SalaryRangeDataSet As New DataTable
     Private _SalaryRangeColumnsAdded As Boolean
 
     ''' <summary>
     ''' Five bonus code tables, the same count as cboBonus1 to cboBonus5, with one
     ''' _BonusCodeColumnsAdded flag for all five.
     ''' </summary>
-    Private _BonusCodeDataSet As DataTable
-    Private _BonusCode2DataSet As DataTable
-    Private _BonusCode3DataSet As DataTable
-    Private _BonusCode4DataSet As DataTable
-    Private _BonusCode5DataSet As DataTable
+    Private _BonusCodeDataSet As New DataTable
+    Private _BonusCode2DataSet As New DataTable
+    Private _BonusCode3DataSet As New DataTable
+    Private _BonusCode4DataSet As New DataTable
+    Private _BonusCode5DataSet As New DataTable
     Private _BonusCodeColumnsAdded As Boolean
 
     'The following table is being used to hold the information for the fiscal year master code
-    Private _FiscalYearDataSet As DataTable
+    Private _FiscalYearDataSet As New DataTable
     Private _FiscalYearColumnsAdded As Boolean
 
     'this is the table that holds information for the rate type combo in the position allocation child window
-    Private _dtRateType As DataTable
+    Private _dtRateType As New DataTable
 
     ''' <summary>
     ''' Not WithEvents. Handlers on these two controls need AddHandler and are not bound by any
     ''' Handles clause.
     ''' </summary>
-    Private internalAcctControl As TELTANORAccountClass
-    Private internalMoneyControl As TELTANORMoneyTextBoxControl
+    Private internalAcctControl As New TELTANORAccountClass
+    Private internalMoneyControl As New TELTANORMoneyTextBoxControl
 
 
     ''' <summary>
     ''' These five columns are not WithEvents either, nor are _PercentCol and _ApprovCol. Any
     ''' handler on them needs AddHandler, and RemoveHandler when the column object is replaced.
     ''' </summary>
-    Private _AcctCol As TELTANORSystem.GUI.Controls.TELTANORAccountClassColumn
-    Private _LookupCol As DataGridViewButtonColumn
-    Private _StartCol As TELTANORDateTimePicker2Column
-    Private _EndCol As TELTANORDateTimePicker2Column
-    Private _XCol As DataGridViewComboBoxColumn
+    Private _AcctCol As New TELTANORSystem.GUI.Controls.TELTANORAccountClassColumn
+    Private _LookupCol As New DataGridViewButtonColumn
+    Private _StartCol As New TELTANORDateTimePicker2Column
+    Private _EndCol As New TELTANORDateTimePicker2Column
+    Private _XCol As New DataGridViewComboBoxColumn
 #End Region
 
     ''' <summary>
@@ -489,7 +489,7 @@ Partial Public Class frmDAPNMF
     Private _LoadingGrdBenefits As Boolean
     Private _CommittingCboJobCode As Boolean
     Private _TabKeyIsDown As Boolean
-    Private _ApprovCol As DataGridViewComboBoxColumn
+    Private _ApprovCol As New DataGridViewComboBoxColumn
     Private GettingMyOwnSiblings As Boolean
 
     ''' <summary>

@@ -443,7 +443,7 @@ Partial Public Class frmDAPNMF
 
         ' "A - Needs Approval" is offered only when approval mode for the current two-digit
         ' year is nonzero. Otherwise an existing "A" value has no matching row.
-        If USERSEC_PCEAD.ApprovalMode(CurrentYear2Digits) <> 0 Then
+        If UserSecurityManager.USERSEC_PCEAD.ApprovalMode(CurrentYear2Digits) <> 0 Then
             dr = _StatusDataTable.NewRow
             dr.Item("Value") = "A"
             dr.Item("Description") = "A - Needs Approval"

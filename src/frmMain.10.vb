@@ -424,14 +424,15 @@ Partial Public Class frmMain
 
     Private Function GetModeByIndex(ByVal pintIndex As Int16) As TELTANOREnumerations.DATA_FORM_MODE
         Select Case pintIndex
-            ' Index 6 is add, 7 is delete, and 8 and 9 are both edit. Any other index is
+            ' Index 6 is inspect, 7 is change, and 8 and 9 are both add (the toolbar's
+            ' COOL_INSPECT, COOL_UPDATE, COOL_ADD and COOL_ADD_NO_PRELOAD). Any other index is
             ' undefined.
             Case 6
-                Return TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE
+                Return TELTANOREnumerations.DATA_FORM_MODE.INSPECT_MODE
             Case 8, 9
-                Return TELTANOREnumerations.DATA_FORM_MODE.EDIT_MODE
+                Return TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE
             Case 7
-                Return TELTANOREnumerations.DATA_FORM_MODE.DELETE_MODE
+                Return TELTANOREnumerations.DATA_FORM_MODE.EDIT_MODE
             Case Else
                 Return TELTANOREnumerations.DATA_FORM_MODE.UNDEFINED_MODE
         End Select

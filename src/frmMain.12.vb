@@ -33,7 +33,7 @@ Partial Public Class frmMain
                 .MFID = mcmCurrentMasterFile.SecurityID
                 ' Salary schedules take the selected row's key from grid column 1. The tax table
                 ' branches below use column 0.
-                .Sibling(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow()).ToString, "") = GetAllSiblings(1, 2, -1)
+                .ScheduleModels(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow()).ToString, "") = GetAllSiblings(1, 2, -1)
                 ' ShowDialog is modal. The dialog's Deleted and DeleteFailed events are handled
                 ' while this call is still blocked, before DeleteMF returns.
                 .ShowDialog()
@@ -44,7 +44,7 @@ Partial Public Class frmMain
                 .Di = qtbDiNo.Text
                 .FY = VB.Right(qcboFilter.Text, 2)
                 .MFID = mcmCurrentMasterFile.SecurityID
-                .Sibling(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow()).ToString, "") = GetAllSiblings(1, 2, -1)
+                .ScheduleModels(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow()).ToString, "") = GetAllSiblings(1, 2, -1)
                 .ShowDialog()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT01" Then
@@ -170,7 +170,25 @@ Partial Public Class frmMain
                 End If
                 .ShowDialog()
             End With
-        ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT16" Then
+        ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT15" OrElse Trim(mcmCurrentMasterFile.SecurityID) = "TT16" Then
+            ' TT15 and TT16 have no delete dialog: the table of the selected row (column 0 = effective
+            ' date) is deleted here after a confirmation, keyed by CCYYMMDD as the forms key it.
+            If qgrdMasterFileData.CurrentRow Is Nothing Then Exit Sub
+            Dim strItem As String = qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString.Trim
+            If Not IsDate(strItem) Then Exit Sub
+            If MessageBox.Show("Delete " & strItem & "?", "Confirm Delete " & Trim(mcmCurrentMasterFile.Description), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+            Dim strDate As String = CDate(strItem).ToString("yyyyMMdd")
+            Dim strResult As String
+            If Trim(mcmCurrentMasterFile.SecurityID) = "TT15" Then
+                strResult = GlobalServerCalls.CallForUtahStateIncomeTaxTable_Delete(TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo, TELTANORSystem.TELTANORNetBase.TELTANORClass.UserYear, strDate)
+            Else
+                strResult = GlobalServerCalls.CallForUtahStateRetirementTable_Delete(TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo, TELTANORSystem.TELTANORNetBase.TELTANORClass.UserYear, strDate)
+            End If
+            If strResult = "03" Then
+                MFDeleted(mcmCurrentMasterFile.Key)
+            Else
+                DisplayStatus(GlobalServerCalls._LastErrorInfo)
+            End If
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT23" Then
             frmDeleteCASTRHTable = New frmDeleteTT23
             With frmDeleteCASTRHTable

@@ -79,6 +79,52 @@ Partial Public Class frmMain
         Catch ex As Exception
         End Try
     End Sub
+    Private Sub frmDeleteArizonaTaxTable_DeleteFailed(ByVal msg As String) Handles frmDeleteArizonaTaxTable.DeleteFailed
+        DisplayStatus(msg)
+    End Sub
+
+    Private Sub frmDeleteArizonaRetirementTable_DeleteFailed(ByVal msg As String) Handles frmDeleteArizonaRetirementTable.DeleteFailed
+        DisplayStatus(msg)
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the TT01 handler, using the "frmTT04MF" editor.
+    ''' </summary>
+    Private Sub frmDeleteArizonaRetirementTable_ArizonaRetirementTable_Deleted(ByVal DeletedItem As String) Handles frmDeleteArizonaRetirementTable.ArizonaRetirementTable_Deleted
+        RemoveDeletedRecord("frmTT04MF", DeletedItem)
+    End Sub
+
+    Private Sub frmDeleteCASTRHTable_DeleteFailed(ByVal msg As String) Handles frmDeleteCASTRHTable.DeleteFailed
+        DisplayStatus(msg)
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as the TT01 handler, using the "frmTT23MF" editor.
+    ''' </summary>
+    Private Sub frmDeleteCASTRHTable_TXCASTRHTable_Deleted(ByVal DeletedItem As String) Handles frmDeleteCASTRHTable.TXCASTRHTable_Deleted
+        RemoveDeletedRecord("frmTT23MF", DeletedItem)
+    End Sub
+
+    ''' <summary>
+    ''' Refreshes the list of the selected node, then removes the deleted item from the editor of
+    ''' that name when it is open in update (else add) mode.
+    ''' </summary>
+    Private Sub RemoveDeletedRecord(ByVal FormName As String, ByVal DeletedItem As String)
+        Dim e As New System.Windows.Forms.TreeNodeMouseClickEventArgs(tvMasterfiles.SelectedNode, MouseButtons.Left, 0, 0, 0)
+        tvMasterfiles_NodeClick(Nothing, e)
+        Dim SomeForm As Form = Nothing
+        Try
+            If IsComplexFormLoaded(FormName, DATA_FORM_MODE.FORM_MODE_UPDATE) Then
+                SomeForm = GetComplexForm(FormName, DATA_FORM_MODE.FORM_MODE_UPDATE)
+            ElseIf IsComplexFormLoaded(FormName, DATA_FORM_MODE.FORM_MODE_ADD) Then
+                SomeForm = GetComplexForm(FormName, DATA_FORM_MODE.FORM_MODE_ADD)
+            End If
+            If SomeForm IsNot Nothing Then
+                CType(SomeForm, _IComplicatedMasterFile).RemoveARecord(DeletedItem)
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
 #End Region
 
 #Region "frmMain events"

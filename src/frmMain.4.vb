@@ -620,7 +620,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Public Sub ShowStatus()
+    Public Sub ShowStatus() Handles tsmShowStatus.Click
         TELTANORSystem.TELTANORNetBase.TELTANORGlobal.ShowStatus()
     End Sub
 

@@ -200,6 +200,14 @@ Partial Public Class frmMasterFileSelect
     End Sub
 
     Private Sub PopulateRetAccount(ByVal RetSysCodes As String)
+        ' A "useevents" caller supplies its codes, and may change the retirement systems, through
+        ' SetupDataEX.
+        Select Case strCallingForm.ToLower
+            Case "useevents"
+                Dim tempdata(0) As String
+                RaiseEvent SetupDataEX(tempdata, _itemCount, _RetSysCodes)
+                SetValues(tempdata)
+        End Select
     End Sub
 
     Private Sub PopulateFieldMnemonics()

@@ -639,10 +639,7 @@ Partial Public Class frmMasterFileSelect
         tsdFilterType.Text = "Name"
     End Sub
 
-    ''' <summary>
-    ''' This has no Handles clause, so it runs only where it is attached with AddHandler.
-    ''' </summary>
-    Private Sub tstFilterFrom_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tstFilterFrom_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstFilterFrom.Enter
 
         Dim txtCurrent As ToolStripTextBox = CType(sender, ToolStripTextBox)
         txtCurrent.SelectAll()

@@ -171,7 +171,7 @@ Partial Public Class frmTT03MF
             Me._MasterFile = Value
             Me.Header = Value.Name.Trim & " (" & Value.SecurityID.Trim & ")"
             Me.DistStr = modGlobal.GetDistrictName
-            CoreRoutines.SetupFormCaption(Me, Me.Header, Me.DistStr, CurrentUser.ProductNameCaption)
+            CoreRoutines.SetupFormCaption(Me, Me.Header, Me.DistStr, "Contoso/OASIS")
             Me.Title = Me.Header
             Me.SetSecurity()
         End Set

@@ -139,6 +139,13 @@ Partial Public Class frmTT06MF
         End If
     End Sub
 
+    ''' <summary>
+    ''' Saves the table on screen as Save and Stay does (add in Add mode, update in Change mode).
+    ''' </summary>
+    Private Sub SaveAll()
+        SaveandStay_Click(Nothing, EventArgs.Empty)
+    End Sub
+
     Private Sub Inspect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptions_Inspect.Click, tsbInspect.Click
         Me.Mode = TELTANOREnumerations.DATA_FORM_MODE.Inspect
         ' Tables load only when Mode reads back as Inspect after the assignment.

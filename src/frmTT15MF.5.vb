@@ -440,8 +440,14 @@ Partial Public Class frmTT15MF
     End Sub
 
     Private Sub AddTT15()
-
-
+        DisplayMessage("")
+        ' The TT06 add dialog (effective date, description, copy from) serves TT15; one is reused.
+        If _frmAddTT06 Is Nothing Then _frmAddTT06 = New frmAddTT06
+        With _frmAddTT06
+            .OriginalTaxTable = Me.qddSiblings.Text
+            .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
+            .ShowDialog()
+        End With
     End Sub
 
     Private Sub _frmAddTT06_AddTT06Cancelled() Handles _frmAddTT06.AddTT06Cancelled
@@ -537,6 +543,9 @@ Partial Public Class frmTT15MF
             DisplayMessage("Delete Succeeded!")
             MessageBox.Show("Delete Succeeded!", "UpdateUtahStateRetirementTable")
             _SaveSuceeded = True
+            ' The deleted table leaves the list and the main grid (the same steps as the TT16 delete).
+            UtahStateTaxTable_Deleted(qddSiblings.Text.Trim)
+            EntryPoint._mainForm.MFDeleted(MasterFile.Key)
         ElseIf dbStatus = "04" Then  ' otherwise tell why not
             DisplayMessage(Replace(_LastErrorInfo, vbCrLf, ""))
             MessageBox.Show(_LastErrorInfo, "Delete failed", MessageBoxButtons.OK, MessageBoxIcon.Error)

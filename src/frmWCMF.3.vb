@@ -246,8 +246,8 @@ Partial Public Class frmWCMF
             ' In view mode the save is skipped without a message.
             If Mode <> TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.MODE_VIEW Then
                 ' Clears any earlier message before the save starts.
-                DisplayMessage("")
-                SaveData()
+                _IComplicatedMasterFile_DisplayMessage("")
+                _Save()
             End If
         Catch ex As Exception
         Finally
@@ -281,11 +281,11 @@ Partial Public Class frmWCMF
         If Me.Cursor Is Cursors.WaitCursor Then Return
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' Set before SaveData so that this call runs as a delete.
+            ' Set before _Save so that this call runs as a delete.
             _boofromDelete = True
-            SaveData()
+            _Save()
             ' Cleared so the record just removed does not count as an unsaved change when the form
-            ' closes. If SaveData throws, these two lines are skipped and the form stays open.
+            ' closes. If _Save throws, these two lines are skipped and the form stays open.
             Me.Dirty = False
             Me.Close()
         Catch ex As Exception

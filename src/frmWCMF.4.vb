@@ -358,7 +358,7 @@ Partial Public Class frmWCMF
             End Try
 
             Dim msgString As String = ""
-            If Not VerifyData(msgString) Then Return False
+            If Not _Verify(msgString) Then Return False
 
             objWC = New TELTANORSystem.Databases.PERPAY.D_CALENDAR("New")
             objWC.Name = Me.txtName.Text
@@ -448,18 +448,18 @@ Partial Public Class frmWCMF
 
             MyMFData = Nothing
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.MODE_ADD Then
-                DisplayMessage("Add complete.")
+                _IComplicatedMasterFile_DisplayMessage("Add complete.")
                 EntryPoint._mainForm.ReloadGrid()
                 EntryPoint._mainForm.GoToRowForCode(txtCode.Text, 1)
                 EntryPoint._mainForm.MarkRowEdited(EntryPoint._mainForm.GetRowForCode(txtCode.Text, 1), False, 1)
 
                 Me.BringToFront()
             ElseIf _boofromDelete Then
-                DisplayMessage("Delete complete.")
+                _IComplicatedMasterFile_DisplayMessage("Delete complete.")
                 EntryPoint._mainForm.ReloadGrid()
             Else
 
-                DisplayMessage("Update complete.")
+                _IComplicatedMasterFile_DisplayMessage("Update complete.")
 
                 EntryPoint._mainForm.GoToRowForCode(txtCode.Text, 1)
 

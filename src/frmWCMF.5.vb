@@ -126,9 +126,9 @@ Partial Public Class frmWCMF
 
                     End Try
                 Case "04"
-                    DisplayMessage("No 0000 calendar found.")
+                    _IComplicatedMasterFile_DisplayMessage("No 0000 calendar found.")
                 Case Else
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End Select
             ' objD_CALENDAR starts as a new instance, not Nothing. On "04", on any other result,
             ' or on a parse failure, this loop still runs and reads Day from that unfilled
@@ -291,9 +291,9 @@ Partial Public Class frmWCMF
                     Catch ex As Exception
                     End Try
                 Case "04"
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
                 Case Else
-                    DisplayMessage("Server did not respond")
+                    _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End Select
             ' _WorkCalendar is created before the call, so Setdata runs even when the fetch fails.
             ' The only exception is when FromString returns Nothing.

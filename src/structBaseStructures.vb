@@ -37,3 +37,9 @@ Public Structure MonthChangedEventArgs
     ''' </summary>
     Dim NewDisplayStartDate As Date
 End Structure
+
+''' <summary>
+''' An entry shown on a day of the month view; uctlMonthView keeps the month's entries in a list.
+''' </summary>
+Public Class Appointment
+End Class

@@ -1072,6 +1072,12 @@ SkipMe:
 
     Private Sub DayBoxClick(ByVal e As uctlDayBoxControl.DayBoxEventArgs)
 
+        ' Every click on a day box is reported, whether or not a code is selected.
+        Dim clickArgs As New DayClickEventArgs
+        clickArgs.StartDate = e.CurrentDate
+        clickArgs.EndDate = e.CurrentDate
+        RaiseEvent DayBoxClicked(clickArgs)
+
         Try
             ' With no code selected, a click changes nothing.
             If Me.SelectCodeType = CodeTypes.None Then Exit Sub

@@ -1,26 +1,26 @@
-' Stand-in for the vendor's record classes (TELTANORSystem.Databases.BENMGT): fields and methods as the program uses them,
-' each record a fixed-width string (layout engine in MasterfileRecord.vb). Not the vendor's code.
+' Stand-in for the vendor's record classes (TELTANORSystem.Databases.BENMGT):
+' the fields and methods the program uses, each record a fixed-width string (engine in MasterfileRecord.vb).
 
 Namespace TELTANORSystem.Databases.BENMGT
 
     Public Class D_CAP_AMOUNT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_CAP_AMOUNT),
-            "BcaAuditDate:8 BcaAuditId:10 BcaAuditTime:6 BcaBillingBasis:10 BcaCapAmount:11.2 " &
-            "BcaCashOutFlag:1 BcaCode:4 BcaDateEnd:8 BcaDateStart:8 BcaDiNo:2 BcaProrateFlag:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CAP_AMOUNT),
+            "BcaDiNo:2 BcaCode:6 BcaDateStart:8 BcaDateEnd:8 BcaBillingBasis:2 BcaCapAmount:12.2 " &
+            "BcaCashOutFlag:1 BcaProrateFlag:1 BcaAuditDate:8 BcaAuditId:4 BcaAuditTime:8")
 
-        Public BcaAuditDate As Date
-        Public BcaAuditId As String
-        Public BcaAuditTime As Integer
+        Public BcaDiNo As String
+        Public BcaCode As String
+        Public BcaDateStart As Date
+        Public BcaDateEnd As Date
         Public BcaBillingBasis As String
         Public BcaCapAmount As Double
         Public BcaCashOutFlag As String
-        Public BcaCode As String
-        Public BcaDateEnd As Date
-        Public BcaDateStart As Date
-        Public BcaDiNo As String
         Public BcaProrateFlag As String
+        Public BcaAuditDate As Date
+        Public BcaAuditId As String
+        Public BcaAuditTime As Integer
 
         Public Sub New()
         End Sub
@@ -37,20 +37,20 @@ Namespace TELTANORSystem.Databases.BENMGT
     Public Class M_LEVEL_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_LEVEL_CODE),
-            "BlcAgeHigh:10 BlcAgeLow:10 BlcAuditDate:8 BlcAuditId:10 BlcAuditTime:6 BlcDist:2 " &
-            "BlcLevel:10 BlcLevelType:1 BlcName:30 BlcNameAbbr:8")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_LEVEL_CODE),
+            "BlcDist:2 BlcLevel:8 BlcName:30 BlcNameAbbr:8 BlcLevelType:2 BlcAgeLow:2 BlcAgeHigh:2 " &
+            "BlcAuditDate:8 BlcAuditId:4 BlcAuditTime:8")
 
-        Public BlcAgeHigh As String
+        Public BlcDist As String
+        Public BlcLevel As String
+        Public BlcName As String
+        Public BlcNameAbbr As String
+        Public BlcLevelType As String
         Public BlcAgeLow As String
+        Public BlcAgeHigh As String
         Public BlcAuditDate As Date
         Public BlcAuditId As String
         Public BlcAuditTime As Integer
-        Public BlcDist As String
-        Public BlcLevel As String
-        Public BlcLevelType As String
-        Public BlcName As String
-        Public BlcNameAbbr As String
 
         Public Sub New()
         End Sub
@@ -67,15 +67,15 @@ Namespace TELTANORSystem.Databases.BENMGT
     Public Class M_PKG_ASSIGN
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PKG_ASSIGN),
-            "BpaAuditDate:8 BpaAuditId:10 BpaAuditTime:6 BpaDiNo:2 BpaPackage:10 BpaSsNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PKG_ASSIGN),
+            "BpaDiNo:2 BpaSsNo:2 BpaPackage:2 BpaAuditDate:8 BpaAuditId:4 BpaAuditTime:8")
 
+        Public BpaDiNo As String
+        Public BpaSsNo As String
+        Public BpaPackage As String
         Public BpaAuditDate As Date
         Public BpaAuditId As String
         Public BpaAuditTime As Integer
-        Public BpaDiNo As String
-        Public BpaPackage As String
-        Public BpaSsNo As String
 
         Public Sub New()
         End Sub

@@ -1,23 +1,25 @@
-' Stand-in for the vendor's record classes (TELTANORSystem.Databases.GLDSYS): fields and methods as the program uses them,
-' each record a fixed-width string (layout engine in MasterfileRecord.vb). Not the vendor's code.
+' Stand-in for the vendor's record classes (TELTANORSystem.Databases.GLDSYS):
+' the fields and methods the program uses, each record a fixed-width string (engine in MasterfileRecord.vb).
 
 Namespace TELTANORSystem.Databases.GLDSYS
 
     Public Class BATCH
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(BATCH),
-            "Desc:30 Kind:1 No:2 Status:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(BATCH),
+            "No:8 Desc:30 Kind:2 Status:1")
 
+        Public No As String
         Public Desc As String
         Public Kind As String
-        Public No As String
         Public Status As String
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As BATCH
@@ -32,18 +34,21 @@ Namespace TELTANORSystem.Databases.GLDSYS
     Public Class CSSF_OPTION
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(CSSF_OPTION),
-            "Key:10 PayBeg:10 PayEnd:10 PyLiab:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(CSSF_OPTION),
+            "CssfDiNo:2 Key:2 PyLiab:8 PayBeg:8 PayEnd:8")
 
+        Public CssfDiNo As String
         Public Key As String
+        Public PyLiab As String
         Public PayBeg As String
         Public PayEnd As String
-        Public PyLiab As String
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As CSSF_OPTION
@@ -58,43 +63,25 @@ Namespace TELTANORSystem.Databases.GLDSYS
     Public Class DISTRICT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(DISTRICT),
-            "AcctclassLen:10 AcctTitle:10 AcFieldDelim:10*10 AcFieldId:10*10 AcFieldLen:10*10 " &
-            "AcFieldStart:10*10 AcFieldType:1*10 AcNoFields:10 Addr1:10 Addr2:10 AuditDate:8 AuditId:10 " &
-            "AuditTime:6 City:10 FicaId:10 GlDiNo:2 Name:30 No:2 ObjectLoc:10 PersOption:10 " &
-            "PersPercent:11.2 SitId:10 State:10 StrsOption:10 StrsPercent:11.2 SubobjectLoc:10 SuiId:10 " &
-            "WorkCompRate:10 YrNo:10 Zip:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(DISTRICT),
+            "No:2 YrNo:2 GlDiNo:2 Name:30 AcctTitle:30 AcNoFields:2 AcctclassLen:2 ObjectLoc:2 " &
+            "SubobjectLoc:2 AcFieldId:4*16 AcFieldStart:2*16 AcFieldLen:2*16 AcFieldDelim:1*16 " &
+            "AcFieldType:1*16")
 
-        Public AcctclassLen As String
-        Public AcctTitle As String
-        Public AcFieldDelim() As String
-        Public AcFieldId() As String
-        Public AcFieldLen() As String
-        Public AcFieldStart() As String
-        Public AcFieldType() As String
-        Public AcNoFields As String
-        Public Addr1 As String
-        Public Addr2 As String
-        Public AuditDate As Date
-        Public AuditId As String
-        Public AuditTime As Integer
-        Public City As String
-        Public FicaId As String
+        Public No As String
+        Public YrNo As String
         Public GlDiNo As String
         Public Name As String
-        Public No As String
-        Public ObjectLoc As String
-        Public PersOption As String
-        Public PersPercent As Double
-        Public SitId As String
-        Public State As String
-        Public StrsOption As String
-        Public StrsPercent As Double
-        Public SubobjectLoc As String
-        Public SuiId As String
-        Public WorkCompRate As String
-        Public YrNo As String
-        Public Zip As String
+        Public AcctTitle As String
+        Public AcNoFields As Integer
+        Public AcctclassLen As Integer
+        Public ObjectLoc As Integer
+        Public SubobjectLoc As Integer
+        Public AcFieldId() As String
+        Public AcFieldStart() As Integer
+        Public AcFieldLen() As Integer
+        Public AcFieldDelim() As String
+        Public AcFieldType() As String
 
         Public Sub New()
         End Sub
@@ -111,8 +98,8 @@ Namespace TELTANORSystem.Databases.GLDSYS
     Public Class M_FIELD_MASTER
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_FIELD_MASTER),
-            "FieldId:10 FieldMnemonic:10 FieldName:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_FIELD_MASTER),
+            "FieldId:4 FieldMnemonic:8 FieldName:30")
 
         Public FieldId As String
         Public FieldMnemonic As String
@@ -133,15 +120,17 @@ Namespace TELTANORSystem.Databases.GLDSYS
     Public Class PROGRAM_OPTION
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(PROGRAM_OPTION),
-            "Data:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(PROGRAM_OPTION),
+            "Data:100")
 
         Public Data As String
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As PROGRAM_OPTION
@@ -156,19 +145,21 @@ Namespace TELTANORSystem.Databases.GLDSYS
     Public Class VENDOR
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(VENDOR),
-            "IdNo:10 MsgFlag:1 No:2 Ve1099Flag:1 VendorType:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(VENDOR),
+            "No:6 VendorType:2 IdNo:11 MsgFlag:1 Ve1099Flag:1")
 
+        Public No As String
+        Public VendorType As String
         Public IdNo As String
         Public MsgFlag As String
-        Public No As String
         Public Ve1099Flag As String
-        Public VendorType As String
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As VENDOR
@@ -183,16 +174,16 @@ Namespace TELTANORSystem.Databases.GLDSYS
     Public Class VENDOR_RELATIONSHIP
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(VENDOR_RELATIONSHIP),
-            "AuditDate:8 AuditId:10 AuditTime:6 Code:4 Dist:2 Name:30 NameAbbr:8")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(VENDOR_RELATIONSHIP),
+            "Dist:2 Code:8 Name:30 NameAbbr:8 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public Dist As String
+        Public Code As String
+        Public Name As String
+        Public NameAbbr As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public Code As String
-        Public Dist As String
-        Public Name As String
-        Public NameAbbr As String
 
         Public Sub New()
         End Sub

@@ -9,8 +9,9 @@
 '                     place when negative (so width 5.2 holds -9.99 .. 999.99); blank reads as 0
 '   Date              CCYYMMDD; Date.MinValue is "00000000", and "00000000"/blank/invalid read as Date.MinValue
 '   Boolean           "Y" / "N"
+'   Object            (element of an array the program allocates As Object) a Double as above; Nothing is blank
 ' "Name:width*n" is an array field of n elements (element 0 first); callers may ReDim it, missing
-' elements are written blank/zero, extra ones are not written.
+' elements are written blank/zero, extra ones are not written. Fields may be Private (key parts no caller reads).
 Imports System.Globalization
 Imports System.Reflection
 Imports TELTANORSystem.TELTANORNetBase
@@ -44,7 +45,7 @@ Namespace TELTANORSystem.Databases
             End If
             Width = Integer.Parse(rest, CultureInfo.InvariantCulture)
             Me.Offset = offset
-            Member = owner.GetField(Name, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+            Member = owner.GetField(Name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
             If Member Is Nothing Then Throw New ArgumentException(owner.FullName & " has no field " & Name)
             ValueType = Member.FieldType
             If ValueType.IsArray Then ValueType = ValueType.GetElementType()
@@ -71,6 +72,8 @@ Namespace TELTANORSystem.Databases
                 Return d.ToString("yyyyMMdd", CultureInfo.InvariantCulture)
             ElseIf ValueType Is GetType(Boolean) Then
                 Return If(value IsNot Nothing AndAlso CBool(value), "Y", "N")
+            ElseIf ValueType Is GetType(Object) AndAlso value Is Nothing Then
+                Return New String(" "c, Width)
             Else
                 Dim n As Decimal = If(value Is Nothing, 0D, Convert.ToDecimal(value, CultureInfo.InvariantCulture))
                 Dim scaled As Decimal = Math.Round(n * CDec(10 ^ Decimals), 0, MidpointRounding.AwayFromZero)
@@ -94,6 +97,7 @@ Namespace TELTANORSystem.Databases
             End If
             If ValueType Is GetType(Boolean) Then Return text.Trim().ToUpperInvariant() = "Y"
             Dim t As String = text.Trim()
+            If ValueType Is GetType(Object) AndAlso t.Length = 0 Then Return Nothing
             Dim n As Decimal = 0D
             If t.Length > 0 Then
                 Dim negative As Boolean = t.StartsWith("-", StringComparison.Ordinal)
@@ -105,6 +109,8 @@ Namespace TELTANORSystem.Databases
                     n = 0D
                 End If
             End If
+            ' An Object element (an array the program allocates As Object) holds a Double.
+            If ValueType Is GetType(Object) Then Return CDbl(n)
             Return Convert.ChangeType(n, ValueType, CultureInfo.InvariantCulture)
         End Function
 
@@ -114,8 +120,10 @@ Namespace TELTANORSystem.Databases
         End Function
     End Class
 
-    ''' <summary>The ordered fields of one record class and its fixed width.</summary>
+    ''' <summary>The ordered fields of one record class (or structure) and its fixed width.</summary>
     Public NotInheritable Class RecordLayout
+        Private Shared ReadOnly _registry As New Dictionary(Of Type, RecordLayout)
+
         Public ReadOnly RecordType As Type
         Public ReadOnly Fields As IList(Of RecordField)
         Public ReadOnly Size As Integer
@@ -132,7 +140,24 @@ Namespace TELTANORSystem.Databases
             Next
             Fields = list.AsReadOnly()
             Size = offset
+            SyncLock _registry
+                _registry(recordType) = Me
+            End SyncLock
         End Sub
+
+        ''' <summary>The layout of a record type; an older-name class without its own layout uses its base's.</summary>
+        Public Shared Function [Of](recordType As Type) As RecordLayout
+            Dim t As Type = recordType
+            Do While t IsNot Nothing
+                ' Runs the type's Shared initialisers, which create (and so register) its layout.
+                Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(t.TypeHandle)
+                SyncLock _registry
+                    If _registry.ContainsKey(t) Then Return _registry(t)
+                End SyncLock
+                t = t.BaseType
+            Loop
+            Throw New InvalidOperationException(recordType.FullName & " has no record layout")
+        End Function
 
         ''' <summary>The field of that name (case-insensitive), Nothing when the layout has none.</summary>
         Public Function Field(name As String) As RecordField
@@ -141,93 +166,55 @@ Namespace TELTANORSystem.Databases
             Next
             Return Nothing
         End Function
-    End Class
 
-    ''' <summary>Base of every record class: fixed-width string in and out, IMasterfileRetriever.</summary>
-    Public MustInherit Class MasterfileRecord
-        Implements IMasterfileRetriever
-
-        Private Shared ReadOnly _layouts As New Dictionary(Of Type, RecordLayout)
-
-        ''' <summary>Registers the layout of a record class (each class does so once, from its Shared field).</summary>
-        Protected Shared Function Define(recordType As Type, spec As String) As RecordLayout
-            Dim layout As New RecordLayout(recordType, spec)
-            SyncLock _layouts
-                _layouts(recordType) = layout
-            End SyncLock
-            Return layout
-        End Function
-
-        ''' <summary>The layout of a record class; a class without its own layout (an older-name class) uses its base's.</summary>
-        Public Shared Function LayoutOf(recordType As Type) As RecordLayout
-            Dim t As Type = recordType
-            Do While t IsNot Nothing
-                ' Touching a Shared member runs the class's Shared initialisers, which call Define.
-                Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(t.TypeHandle)
-                SyncLock _layouts
-                    If _layouts.ContainsKey(t) Then Return _layouts(t)
-                End SyncLock
-                t = t.BaseType
-            Loop
-            Throw New InvalidOperationException(recordType.FullName & " has no record layout")
-        End Function
-
-        Public ReadOnly Property Layout As RecordLayout
-            Get
-                Return LayoutOf(Me.GetType())
-            End Get
-        End Property
-
-        ''' <summary>A new record holds "" in text fields, 0 in numbers, Date.MinValue in dates, and arrays of its occurs.</summary>
-        Protected Sub New()
-            Clear()
+        ''' <summary>Sets every field of a record (a class instance) to its empty value, arrays to their full occurs.</summary>
+        Public Sub Clear(record As MasterfileRecord)
+            Fill(record, Nothing, Nothing)
         End Sub
 
-        ''' <summary>Sets every field of the layout to its empty value.</summary>
-        Public Sub Clear()
-            For Each f As RecordField In Layout.Fields
+        ''' <summary>Fills the fields of a record (a class instance) from a record string; a short string reads as blank at the end.</summary>
+        Public Sub Load(record As MasterfileRecord, recordString As String)
+            Fill(record, Nothing, If(recordString, ""))
+        End Sub
+
+        ''' <summary>A new record of this layout's type read from a record string (boxed, for a structure).</summary>
+        Public Function Read(recordString As String) As Object
+            Dim record As Object = Activator.CreateInstance(RecordType)
+            ' A boxed structure is handled through a ValueType reference: Visual Basic copies a boxed value
+            ' whenever it is passed on as Object, and the fields would be set in that copy.
+            Dim box As ValueType = TryCast(record, ValueType)
+            Fill(If(box Is Nothing, record, Nothing), box, If(recordString, ""))
+            If box IsNot Nothing Then Return box
+            Return record
+        End Function
+
+        ''' <summary>Sets the fields of record (or of box, a boxed structure) from s, or to their empty values when s is Nothing.</summary>
+        Private Sub Fill(record As Object, box As ValueType, s As String)
+            If s IsNot Nothing AndAlso s.Length < Size Then s = s.PadRight(Size)
+            For Each f As RecordField In Fields
+                Dim value As Object
                 If f.Member.FieldType.IsArray Then
                     Dim arr As Array = Array.CreateInstance(f.ValueType, f.Occurs)
                     For i As Integer = 0 To f.Occurs - 1
-                        arr.SetValue(f.Empty(), i)
+                        arr.SetValue(If(s Is Nothing, f.Empty(), f.Parse(s.Substring(f.Offset + i * f.Width, f.Width))), i)
                     Next
-                    f.Member.SetValue(Me, arr)
+                    value = arr
                 Else
-                    f.Member.SetValue(Me, f.Empty())
+                    value = If(s Is Nothing, f.Empty(), f.Parse(s.Substring(f.Offset, f.Width)))
+                End If
+                If box IsNot Nothing Then
+                    f.Member.SetValue(box, value)
+                Else
+                    f.Member.SetValue(record, value)
                 End If
             Next
         End Sub
 
-        ''' <summary>Fills the fields from a record string (short strings read as blank at the end).</summary>
-        Protected Sub Load(recordString As String)
-            Dim s As String = If(recordString, "")
-            Dim lay As RecordLayout = Layout
-            If s.Length < lay.Size Then s = s.PadRight(lay.Size)
-            For Each f As RecordField In lay.Fields
-                If f.Member.FieldType.IsArray Then
-                    Dim arr As Array = Array.CreateInstance(f.ValueType, f.Occurs)
-                    For i As Integer = 0 To f.Occurs - 1
-                        arr.SetValue(f.Parse(s.Substring(f.Offset + i * f.Width, f.Width)), i)
-                    Next
-                    f.Member.SetValue(Me, arr)
-                Else
-                    f.Member.SetValue(Me, f.Parse(s.Substring(f.Offset, f.Width)))
-                End If
-            Next
-        End Sub
-
-        ''' <summary>Reads a record string into a new record of type T.</summary>
-        Protected Shared Function Read(Of T As {MasterfileRecord, New})(recordString As String) As T
-            Dim r As New T
-            r.Load(recordString)
-            Return r
-        End Function
-
-        ''' <summary>The record as its fixed-width string (GetSize characters).</summary>
-        Public Function AsString(Optional serverDataType As String = "") As String
-            Dim sb As New System.Text.StringBuilder(Layout.Size)
-            For Each f As RecordField In Layout.Fields
-                Dim v As Object = f.Member.GetValue(Me)
+        ''' <summary>The record as its fixed-width string (Size characters).</summary>
+        Public Function Write(record As Object) As String
+            Dim sb As New System.Text.StringBuilder(Size)
+            For Each f As RecordField In Fields
+                Dim v As Object = f.Member.GetValue(record)
                 If f.Member.FieldType.IsArray Then
                     Dim arr As Array = CType(v, Array)
                     For i As Integer = 0 To f.Occurs - 1
@@ -244,30 +231,59 @@ Namespace TELTANORSystem.Databases
             Return sb.ToString()
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return AsString(serverDataType)
+        ''' <summary>A field's text as it stands in the record string, trailing spaces removed; "" for no such field.</summary>
+        Public Function FieldText(record As Object, fieldName As String) As String
+            Dim f As RecordField = Field(fieldName)
+            If f Is Nothing Then Return ""
+            Return Write(record).Substring(f.Offset, f.Size).TrimEnd()
+        End Function
+    End Class
+
+    ''' <summary>Base of every record class: fixed-width string in and out, IMasterfileRetriever.
+    ''' (The few records the program uses as value types are Structures with the same members.)</summary>
+    Public MustInherit Class MasterfileRecord
+        Implements IMasterfileRetriever
+
+        Public ReadOnly Property Layout As RecordLayout
+            Get
+                Return RecordLayout.Of(Me.GetType())
+            End Get
+        End Property
+
+        ''' <summary>A new record holds Nothing in text and array fields, 0 in numbers and Date.MinValue in dates (as the
+        ''' program expects: it tests fields for Nothing to see whether a record was read). New(initialValue) of a record
+        ''' class, FromString and Clear give "" in text fields and arrays of their full occurs.</summary>
+        Protected Sub New()
+        End Sub
+
+        ''' <summary>Reads a record string into a new record of type T.</summary>
+        Protected Shared Function Read(Of T As {MasterfileRecord, New})(recordString As String) As T
+            Dim r As New T
+            r.Layout.Load(r, recordString)
+            Return r
         End Function
 
-        ''' <summary>The key of the record: the text of its first fields up to keyLength characters.</summary>
-        Public Function KeyString(keyLength As Integer) As String
-            Return AsString().Substring(0, Math.Min(keyLength, Layout.Size))
+        ''' <summary>The record as its fixed-width string (GetSize characters).</summary>
+        Public Function AsString(serverDataType As String) As String
+            Return Layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return Layout.Write(Me)
         End Function
 
         Public Function RetrieveFromString(recordString As String, serverDataType As String) As IMasterfileRetriever Implements IMasterfileRetriever.RetrieveFromString
             Dim r As MasterfileRecord = CType(Activator.CreateInstance(Me.GetType()), MasterfileRecord)
-            r.Load(recordString)
+            Layout.Load(r, recordString)
             Return r
         End Function
 
         Public Function RetrieveAsString(serverDataType As String) As String Implements IMasterfileRetriever.RetrieveAsString
-            Return AsString(serverDataType)
+            Return Layout.Write(Me)
         End Function
 
-        ''' <summary>The field's text as it stands in the record string, trailing spaces removed; "" for no such field.</summary>
         Public Function RetrieveFieldValue(fieldName As String) As String Implements IMasterfileRetriever.RetrieveFieldValue
-            Dim f As RecordField = Layout.Field(fieldName)
-            If f Is Nothing Then Return ""
-            Return AsString().Substring(f.Offset, f.Size).TrimEnd()
+            Return Layout.FieldText(Me, fieldName)
         End Function
     End Class
 

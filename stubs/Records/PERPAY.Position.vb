@@ -1,34 +1,40 @@
-' Stand-in for the vendor's record classes (TELTANORSystem.Databases.PERPAY): fields and methods as the program uses them,
-' each record a fixed-width string (layout engine in MasterfileRecord.vb). Not the vendor's code.
+' Stand-in for the vendor's record classes (TELTANORSystem.Databases.PERPAY):
+' the fields and methods the program uses, each record a fixed-width string (engine in MasterfileRecord.vb).
 
 Namespace TELTANORSystem.Databases.PERPAY
 
     Public Class D_ABT_INT_RULES
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_ABT_INT_RULES),
-            "DaiAbsDays1:6 DaiAbsDays2:6 DaiAbsDays3:6 DaiAbsDays4:6 DaiAbsHrs1:6 DaiAbsHrs2:6 " &
-            "DaiAbsHrs3:6 DaiAbsHrs4:6 DaiAuditDate:8 DaiAuditId:10 DaiAuditTime:6 DaiDiNo:2 " &
-            "DaiDistNo:10 DaiDistNo2:10 DaiFromHrs11:6 DaiFromHrs12:6 DaiFromHrs13:6 DaiFromHrs14:6 " &
-            "DaiFromHrs21:6 DaiFromHrs22:6 DaiFromHrs23:6 DaiFromHrs24:6 DaiIgnoreMaxFlag:1 " &
-            "DaiLeaveGroup:10 DaiLoadEmpFlag:1 DaiLoadSiteFlag:1 DaiSite:10 DaiSiteNo:10 " &
-            "DaiSiteNoExt:10 DaiSiteNoSrs:10 DaiToHrs11:6 DaiToHrs12:6 DaiToHrs13:6 DaiToHrs14:6 " &
-            "DaiToHrs21:6 DaiToHrs22:6 DaiToHrs23:6 DaiToHrs24:6 DaiUseMapFlag:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_ABT_INT_RULES),
+            "DaiDiNo:2 DaiDistNo:2 DaiDistNo2:2 DaiSite:4 DaiSiteNo:4 DaiSiteNoExt:4 DaiSiteNoSrs:4 " &
+            "DaiLeaveGroup:4 DaiUseMapFlag:1 DaiIgnoreMaxFlag:1 DaiLoadEmpFlag:1 DaiLoadSiteFlag:1 " &
+            "DaiAbsHrs1:4 DaiAbsHrs2:4 DaiAbsHrs3:4 DaiAbsHrs4:4 DaiAbsDays1:4 DaiAbsDays2:4 " &
+            "DaiAbsDays3:4 DaiAbsDays4:4 DaiFromHrs11:4 DaiFromHrs12:4 DaiFromHrs13:4 DaiFromHrs14:4 " &
+            "DaiFromHrs21:4 DaiFromHrs22:4 DaiFromHrs23:4 DaiFromHrs24:4 DaiToHrs11:4 DaiToHrs12:4 " &
+            "DaiToHrs13:4 DaiToHrs14:4 DaiToHrs21:4 DaiToHrs22:4 DaiToHrs23:4 DaiToHrs24:4 " &
+            "DaiAuditDate:8 DaiAuditId:4 DaiAuditTime:8")
 
-        Public DaiAbsDays1 As Integer
-        Public DaiAbsDays2 As Integer
-        Public DaiAbsDays3 As Integer
-        Public DaiAbsDays4 As Integer
+        Public DaiDiNo As String
+        Public DaiDistNo As String
+        Public DaiDistNo2 As String
+        Public DaiSite As String
+        Public DaiSiteNo As String
+        Public DaiSiteNoExt As String
+        Public DaiSiteNoSrs As String
+        Public DaiLeaveGroup As String
+        Public DaiUseMapFlag As String
+        Public DaiIgnoreMaxFlag As String
+        Public DaiLoadEmpFlag As String
+        Public DaiLoadSiteFlag As String
         Public DaiAbsHrs1 As Integer
         Public DaiAbsHrs2 As Integer
         Public DaiAbsHrs3 As Integer
         Public DaiAbsHrs4 As Integer
-        Public DaiAuditDate As Date
-        Public DaiAuditId As String
-        Public DaiAuditTime As Integer
-        Public DaiDiNo As String
-        Public DaiDistNo As String
-        Public DaiDistNo2 As String
+        Public DaiAbsDays1 As Integer
+        Public DaiAbsDays2 As Integer
+        Public DaiAbsDays3 As Integer
+        Public DaiAbsDays4 As Integer
         Public DaiFromHrs11 As Integer
         Public DaiFromHrs12 As Integer
         Public DaiFromHrs13 As Integer
@@ -37,14 +43,6 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public DaiFromHrs22 As Integer
         Public DaiFromHrs23 As Integer
         Public DaiFromHrs24 As Integer
-        Public DaiIgnoreMaxFlag As String
-        Public DaiLeaveGroup As String
-        Public DaiLoadEmpFlag As String
-        Public DaiLoadSiteFlag As String
-        Public DaiSite As String
-        Public DaiSiteNo As String
-        Public DaiSiteNoExt As String
-        Public DaiSiteNoSrs As String
         Public DaiToHrs11 As Integer
         Public DaiToHrs12 As Integer
         Public DaiToHrs13 As Integer
@@ -53,7 +51,9 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public DaiToHrs22 As Integer
         Public DaiToHrs23 As Integer
         Public DaiToHrs24 As Integer
-        Public DaiUseMapFlag As String
+        Public DaiAuditDate As Date
+        Public DaiAuditId As String
+        Public DaiAuditTime As Integer
 
         Public Sub New()
         End Sub
@@ -70,31 +70,36 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_CALENDAR
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_CALENDAR),
-            "AuditDate:8 AuditId:10 AuditTime:6 Calendar:10 ContractFrom:6 ContractTo:6 Day:10*10 " &
-            "DiNo:2 Dist:2 EndDate:8 HoursPerDay:11.2 MonthsPerYear:11.2 Name:30 Rfu:10 StartDate:8 " &
-            "WorkDays:11.2 Year:10 YrNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CALENDAR),
+            "Dist:3 Year:4 Calendar:4 DiNo:2 YrNo:2 Name:30 StartDate:8 EndDate:8 ContractFrom:8 " &
+            "ContractTo:8 HoursPerDay:6.2 MonthsPerYear:6.2 WorkDays:7.2 Rfu:6 Day:1*366 AuditDate:8 " &
+            "AuditId:4 AuditTime:8")
 
+        Public Dist As Integer
+        Public Year As Integer
+        Public Calendar As String
+        Public DiNo As String
+        Public YrNo As String
+        Public Name As String
+        Public StartDate As Date
+        Public EndDate As Date
+        Public ContractFrom As Integer
+        Public ContractTo As Integer
+        Public HoursPerDay As Double
+        Public MonthsPerYear As Double
+        Public WorkDays As Decimal
+        Public Rfu As String
+        Public Day() As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public Calendar As String
-        Public ContractFrom As Integer
-        Public ContractTo As Integer
-        Public Day() As String
-        Public DiNo As String
-        Public Dist As String
-        Public EndDate As Date
-        Public HoursPerDay As Double
-        Public MonthsPerYear As Double
-        Public Name As String
-        Public Rfu As String
-        Public StartDate As Date
-        Public WorkDays As Decimal
-        Public Year As String
-        Public YrNo As String
 
         Public Sub New()
+        End Sub
+
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
+        Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_CALENDAR
@@ -106,122 +111,140 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class D_CRED_EXP_DESC
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure D_CRED_EXP_DESC
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_CRED_EXP_DESC),
-            "CdedDesc:30 CdedSeqNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CRED_EXP_DESC),
+            "CdedSeqNo:2 CdedDesc:60")
 
-        Public CdedDesc As String
         Public CdedSeqNo As String
-
-        Public Sub New()
-        End Sub
+        Public CdedDesc As String
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_CRED_EXP_DESC
-            Return Read(Of D_CRED_EXP_DESC)(recordString)
+            Return CType(_layout.Read(recordString), D_CRED_EXP_DESC)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class D_DIST_POSITION
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_DIST_POSITION),
-            "AbtLoc:6 ApplCloseDate:8 ApplOpenDate:8 BenMaskX1:10*10 BoardDate:8 Bonus:6 BonusPct:6 " &
-            "BudgetBenefits:6 BudgetPay:11.2 CalcFlag:1 Code:4 CodeFm:6 Comment:10 ContractType:1 " &
-            "DaysWeek:10 DaysYear:11.2 DisallowJobSharing:10 Dist:6 DontProjOpen:10 EndDate:8 " &
-            "ExperienceType:1 FteMultiplier:11.2 HoursDay:11.2 JobCat:10 JobCode:4 JobFte:11.2 " &
-            "Location:10 MaxOverlapDays:6 MonthsYear:11.2 Name:30 NameAbbr:8 Notice:10 PayRate:6 " &
-            "PayType:1 PerDiem:6 PositionStatus:10 RefDi:10 RefDiFm:10 RefYear:10 RefYearFm:10 " &
-            "ReqCr:10*10 ReqCredential:10*10 ReqDegree:10*10 ReqDt:10*10 ReqEx:10*10 " &
-            "ReqExperience:10*10 ReqExpYears:6*10 ReqProgGrad:6*10 ReqSk:10*10 ReqSkill:10*10 " &
-            "ReqSu:10*10 ReqSubject:6*10 ReqTest:10*10 ReqTestScore:6*10 ReqTs:10*10 Rfu:10 Rfu2:10 " &
-            "Rfu3:10 RolloverStatus:10 SchedDi:10 SchedNo:10 SchedRange:10 SchedStep:10 SchedYr:10 " &
-            "SeniorityClass:10 Shift:10 SplitFlag:1 StartDate:8 SupDiNo:2 SupPos:6 UsePosForBens:10 " &
-            "WorkCalendar:10 Year:6")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_DIST_POSITION),
+            "Dist:3 Year:4 Code:6 RefDi:2 RefYear:2 RefDiFm:2 RefYearFm:2 CodeFm:6 Name:30 NameAbbr:8 " &
+            "JobCode:6 JobCat:4 Location:4 WorkCalendar:4 AbtLoc:4 Comment:50 BoardDate:8 StartDate:8 " &
+            "EndDate:8 ApplOpenDate:8 ApplCloseDate:8 PositionStatus:1 RolloverStatus:1 " &
+            "MonthsYear:6.2 DaysYear:7.2 HoursDay:6.2 DaysWeek:2 Shift:1 MaxOverlapDays:3 JobFte:9.4 " &
+            "FteMultiplier:9.4 SchedDi:2 SchedYr:2 SchedNo:2 SchedRange:4 SchedStep:2 CalcFlag:1 " &
+            "BudgetPay:12.2 BudgetBenefits:12.2 Bonus:12.2 BonusPct:6.2 PayRate:12.4 PerDiem:9.2 " &
+            "PayType:1 Notice:3 SplitFlag:1 UsePosForBens:1 DontProjOpen:1 DisallowJobSharing:1 " &
+            "ContractType:2 ExperienceType:2 SeniorityClass:2 SupDiNo:2 SupPos:6 BenMaskX1:1*32 " &
+            "ReqCr:1*3 ReqCredential:8*3 ReqDt:1*3 ReqDegree:2*3 ReqProgGrad:4*3 ReqSu:1*6 " &
+            "ReqSubject:4*6 ReqSk:1*3 ReqSkill:4*3 ReqTs:1*6 ReqTest:4*6 ReqTestScore:4*6 ReqEx:1*3 " &
+            "ReqExperience:2*3 ReqExpYears:2*3 Rfu:10 Rfu2:3 Rfu3:7")
 
-        Public AbtLoc As Integer
-        Public ApplCloseDate As Date
-        Public ApplOpenDate As Date
-        Public BenMaskX1() As String
-        Public BoardDate As Date
-        Public Bonus As Integer
-        Public BonusPct As Integer
-        Public BudgetBenefits As Integer
-        Public BudgetPay As Double
-        Public CalcFlag As String
-        Public Code As String
-        Public CodeFm As Integer
-        Public Comment As String
-        Public ContractType As String
-        Public DaysWeek As String
-        Public DaysYear As Double
-        Public DisallowJobSharing As String
         Public Dist As Integer
-        Public DontProjOpen As String
-        Public EndDate As Date
-        Public ExperienceType As String
-        Public FteMultiplier As Double
-        Public HoursDay As Double
-        Public JobCat As String
-        Public JobCode As String
-        Public JobFte As Double
-        Public Location As String
-        Public MaxOverlapDays As Integer
-        Public MonthsYear As Double
+        Public Year As Integer
+        Public Code As Integer
+        Public RefDi As String
+        Public RefYear As String
+        Public RefDiFm As String
+        Public RefYearFm As String
+        Public CodeFm As Integer
         Public Name As String
         Public NameAbbr As String
-        Public Notice As String
-        Public PayRate As Integer
-        Public PayType As String
-        Public PerDiem As Integer
+        Public JobCode As Integer
+        Public JobCat As Integer
+        Public Location As Integer
+        Public WorkCalendar As Integer
+        Public AbtLoc As Integer
+        Public Comment As String
+        Public BoardDate As Date
+        Public StartDate As Date
+        Public EndDate As Date
+        Public ApplOpenDate As Date
+        Public ApplCloseDate As Date
         Public PositionStatus As String
-        Public RefDi As String
-        Public RefDiFm As String
-        Public RefYear As String
-        Public RefYearFm As String
-        Public ReqCr() As String
-        Public ReqCredential() As String
-        Public ReqDegree() As String
-        Public ReqDt() As String
-        Public ReqEx() As String
-        Public ReqExperience() As String
-        Public ReqExpYears() As Integer
-        Public ReqProgGrad() As Integer
-        Public ReqSk() As String
-        Public ReqSkill() As String
-        Public ReqSu() As String
-        Public ReqSubject() As Integer
-        Public ReqTest() As String
-        Public ReqTestScore() As Integer
-        Public ReqTs() As String
-        Public Rfu As String
-        Public Rfu2 As String
-        Public Rfu3 As String
         Public RolloverStatus As String
+        Public MonthsYear As Double
+        Public DaysYear As Double
+        Public HoursDay As Double
+        Public DaysWeek As String
+        Public Shift As String
+        Public MaxOverlapDays As Integer
+        Public JobFte As Double
+        Public FteMultiplier As Double
         Public SchedDi As String
+        Public SchedYr As String
         Public SchedNo As String
         Public SchedRange As String
         Public SchedStep As String
-        Public SchedYr As String
-        Public SeniorityClass As String
-        Public Shift As String
+        Public CalcFlag As String
+        Public BudgetPay As Double
+        Public BudgetBenefits As Double
+        Public Bonus As Double
+        Public BonusPct As Double
+        Public PayRate As Double
+        Public PerDiem As Double
+        Public PayType As String
+        Public Notice As String
         Public SplitFlag As String
-        Public StartDate As Date
+        Public UsePosForBens As String
+        Public DontProjOpen As String
+        Public DisallowJobSharing As String
+        Public ContractType As String
+        Public ExperienceType As String
+        Public SeniorityClass As String
         Public SupDiNo As String
         Public SupPos As Integer
-        Public UsePosForBens As String
-        Public WorkCalendar As String
-        Public Year As Integer
+        Public BenMaskX1() As String
+        Public ReqCr() As String
+        Public ReqCredential() As String
+        Public ReqDt() As String
+        Public ReqDegree() As String
+        Public ReqProgGrad() As Integer
+        Public ReqSu() As String
+        Public ReqSubject() As Integer
+        Public ReqSk() As String
+        Public ReqSkill() As String
+        Public ReqTs() As String
+        Public ReqTest() As String
+        Public ReqTestScore() As Integer
+        Public ReqEx() As String
+        Public ReqExperience() As String
+        Public ReqExpYears() As Integer
+        Public Rfu As String
+        Public Rfu2 As String
+        Public Rfu3 As String
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_DIST_POSITION
@@ -236,7 +259,7 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_PC_CELL_VALUE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_PC_CELL_VALUE), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_CELL_VALUE), "")
 
 
         Public Sub New()
@@ -254,90 +277,92 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_PC_POSITION
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_PC_POSITION),
-            "ApplCloseDate:8 ApplOpenDate:8 AuditDate:8 AuditId:10 AuditTime:6 BenMaskX1:10*10 " &
-            "BenMaskX2:10*10 BoardDate:8 Bonus:6 BonusCode:4*10 BonusPct:6 BudgetBenefits:6 " &
-            "BudgetPay:11.2 CalcFlag:1 Code:6 CodeFm:6 Comment:10 ContractType:1 DaysWeek:10 " &
-            "DaysYear:11.2 Dist:6 EndDate:8 ExperienceType:1 FlagRfu:10 FteMultiplier:11.2 " &
-            "HoursDay:11.2 JobCat:6 JobCode:6 JobFte:11.2 JobSharingRule:10 Location:6 MaxOverlapDays:6 " &
-            "MonthsYear:11.2 Name:30 NameAbbr:8 Notice:10 OpenProjFlag:1 PayRate:6 PayType:1 PerDiem:6 " &
-            "PositionStatus:10 RefDi:10 RefDiFm:10 RefYear:10 RefYearFm:10 Rfu:10 Rfu2:10 Rfu3:10 " &
-            "Rfu6:10 RolloverStatus:10 SchedDi:10 SchedNo:10 SchedRange:10 SchedStep:10 SchedYr:10 " &
-            "SeniorityClass:10 Shift:10 SplitFlag:1 SSAmount:11.2 SSFteFactor:10 SSType:1 StartDate:8 " &
-            "SupDiNo:2 SupPos:6 UsePosForBens:10 WorkCalendar:6 Year:6")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_POSITION),
+            "Dist:3 Year:4 Code:6 RefDi:2 RefYear:2 RefDiFm:2 RefYearFm:2 CodeFm:6 Name:30 NameAbbr:8 " &
+            "JobCode:6 JobCat:4 Location:4 WorkCalendar:4 Comment:50 BoardDate:8 StartDate:8 " &
+            "EndDate:8 ApplOpenDate:8 ApplCloseDate:8 PositionStatus:1 RolloverStatus:1 " &
+            "MonthsYear:6.2 DaysYear:7.2 HoursDay:6.2 DaysWeek:2 Shift:1 MaxOverlapDays:3 JobFte:9.4 " &
+            "FteMultiplier:9.4 SchedDi:2 SchedYr:2 SchedNo:2 SchedRange:4 SchedStep:2 SSType:1 " &
+            "SSAmount:12.4 SSFteFactor:1 CalcFlag:1 BudgetPay:12.2 BudgetBenefits:12.2 Bonus:12.2 " &
+            "BonusPct:6.2 BonusCode:6*5 PayRate:12.4 PerDiem:9.2 PayType:1 Notice:3 SplitFlag:1 " &
+            "UsePosForBens:1 OpenProjFlag:1 JobSharingRule:1 ContractType:2 ExperienceType:2 " &
+            "SeniorityClass:2 SupDiNo:2 SupPos:6 BenMaskX1:1*32 BenMaskX2:1*32 FlagRfu:10 Rfu:10 " &
+            "Rfu2:3 Rfu3:7 Rfu6:6 AuditDate:8 AuditId:4 AuditTime:8")
 
-        Public ApplCloseDate As Date
-        Public ApplOpenDate As Date
-        Public AuditDate As Date
-        Public AuditId As String
-        Public AuditTime As Integer
-        Public BenMaskX1() As String
-        Public BenMaskX2() As String
-        Public BoardDate As Date
-        Public Bonus As Integer
-        Public BonusCode() As String
-        Public BonusPct As Integer
-        Public BudgetBenefits As Integer
-        Public BudgetPay As Double
-        Public CalcFlag As String
-        Public Code As Integer
-        Public CodeFm As Integer
-        Public Comment As String
-        Public ContractType As String
-        Public DaysWeek As String
-        Public DaysYear As Double
         Public Dist As Integer
-        Public EndDate As Date
-        Public ExperienceType As String
-        Public FlagRfu As String
-        Public FteMultiplier As Double
-        Public HoursDay As Double
-        Public JobCat As Integer
-        Public JobCode As Integer
-        Public JobFte As Double
-        Public JobSharingRule As String
-        Public Location As Integer
-        Public MaxOverlapDays As Integer
-        Public MonthsYear As Double
+        Public Year As Integer
+        Public Code As Integer
+        Public RefDi As String
+        Public RefYear As String
+        Public RefDiFm As String
+        Public RefYearFm As String
+        Public CodeFm As Integer
         Public Name As String
         Public NameAbbr As String
-        Public Notice As String
-        Public OpenProjFlag As String
-        Public PayRate As Integer
-        Public PayType As String
-        Public PerDiem As Integer
+        Public JobCode As Integer
+        Public JobCat As Integer
+        Public Location As Integer
+        Public WorkCalendar As Integer
+        Public Comment As String
+        Public BoardDate As Date
+        Public StartDate As Date
+        Public EndDate As Date
+        Public ApplOpenDate As Date
+        Public ApplCloseDate As Date
         Public PositionStatus As String
-        Public RefDi As String
-        Public RefDiFm As String
-        Public RefYear As String
-        Public RefYearFm As String
+        Public RolloverStatus As String
+        Public MonthsYear As Double
+        Public DaysYear As Double
+        Public HoursDay As Double
+        Public DaysWeek As String
+        Public Shift As String
+        Public MaxOverlapDays As Integer
+        Public JobFte As Double
+        Public FteMultiplier As Double
+        Public SchedDi As String
+        Public SchedYr As String
+        Public SchedNo As String
+        Public SchedRange As String
+        Public SchedStep As String
+        Public SSType As String
+        Public SSAmount As Double
+        Public SSFteFactor As String
+        Public CalcFlag As String
+        Public BudgetPay As Double
+        Public BudgetBenefits As Double
+        Public Bonus As Double
+        Public BonusPct As Double
+        Public BonusCode() As String
+        Public PayRate As Double
+        Public PerDiem As Double
+        Public PayType As String
+        Public Notice As String
+        Public SplitFlag As String
+        Public UsePosForBens As String
+        Public OpenProjFlag As String
+        Public JobSharingRule As String
+        Public ContractType As String
+        Public ExperienceType As String
+        Public SeniorityClass As String
+        Public SupDiNo As String
+        Public SupPos As Integer
+        Public BenMaskX1() As String
+        Public BenMaskX2() As String
+        Public FlagRfu As String
         Public Rfu As String
         Public Rfu2 As String
         Public Rfu3 As String
         Public Rfu6 As String
-        Public RolloverStatus As String
-        Public SchedDi As String
-        Public SchedNo As String
-        Public SchedRange As String
-        Public SchedStep As String
-        Public SchedYr As String
-        Public SeniorityClass As String
-        Public Shift As String
-        Public SplitFlag As String
-        Public SSAmount As Double
-        Public SSFteFactor As String
-        Public SSType As String
-        Public StartDate As Date
-        Public SupDiNo As String
-        Public SupPos As Integer
-        Public UsePosForBens As String
-        Public WorkCalendar As Integer
-        Public Year As Integer
+        Public AuditDate As Date
+        Public AuditId As String
+        Public AuditTime As Integer
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_PC_POSITION
@@ -352,40 +377,42 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_PC_POS_REQ
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_PC_POS_REQ),
-            "Dist:6 Position:10 RefDi:10 RefYear:10 ReqCr:10*10 ReqCredential:10*10 ReqDegree:10*10 " &
-            "ReqDt:10*10 ReqEx:10*10 ReqExperience:10*10 ReqExpYears:6*10 ReqPg:10 ReqProgGrad:6*10 " &
-            "ReqRf:10 ReqRfu:10 ReqSk:10*10 ReqSkill:10*10 ReqSu:10*10 ReqSubject:6*10 ReqTest:10*10 " &
-            "ReqTestScore:6*10 ReqTs:10*10 Year:6")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_POS_REQ),
+            "RefDi:2 RefYear:2 Position:6 Dist:3 Year:4 ReqCr:1*3 ReqCredential:8*3 ReqDt:1*3 " &
+            "ReqDegree:2*3 ReqPg:1*3 ReqProgGrad:4*3 ReqSu:1*6 ReqSubject:4*6 ReqSk:1*3 ReqSkill:4*3 " &
+            "ReqTs:1*6 ReqTest:4*6 ReqTestScore:4*6 ReqEx:1*3 ReqExperience:2*3 ReqExpYears:2*3 " &
+            "ReqRf:1 ReqRfu:10")
 
-        Public Dist As Integer
-        Public Position As String
         Public RefDi As String
         Public RefYear As String
+        Public Position As Integer
+        Public Dist As Integer
+        Public Year As Integer
         Public ReqCr() As String
         Public ReqCredential() As String
-        Public ReqDegree() As String
         Public ReqDt() As String
+        Public ReqDegree() As String
+        Public ReqPg() As String
+        Public ReqProgGrad() As Integer
+        Public ReqSu() As String
+        Public ReqSubject() As Integer
+        Public ReqSk() As String
+        Public ReqSkill() As String
+        Public ReqTs() As String
+        Public ReqTest() As String
+        Public ReqTestScore() As Integer
         Public ReqEx() As String
         Public ReqExperience() As String
         Public ReqExpYears() As Integer
-        Public ReqPg As String
-        Public ReqProgGrad() As Integer
         Public ReqRf As String
         Public ReqRfu As String
-        Public ReqSk() As String
-        Public ReqSkill() As String
-        Public ReqSu() As String
-        Public ReqSubject() As Integer
-        Public ReqTest() As String
-        Public ReqTestScore() As Integer
-        Public ReqTs() As String
-        Public Year As Integer
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_PC_POS_REQ
@@ -400,15 +427,18 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_PC_RANGE_DEF
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_PC_RANGE_DEF),
-            "PraDeletedFlag:1 PraModelNo:10 PraName:30 PraRange:10 PraRankOrder:10 PraSsNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_RANGE_DEF),
+            "PraDiNo:2 PraYrNo:2 PraSsNo:2 PraModelNo:2 PraRange:4 PraName:30 PraRankOrder:5.2 " &
+            "PraDeletedFlag:1")
 
-        Public PraDeletedFlag As String
-        Public PraModelNo As String
-        Public PraName As String
-        Public PraRange As String
-        Public PraRankOrder As String
+        Private PraDiNo As String
+        Private PraYrNo As String
         Public PraSsNo As String
+        Public PraModelNo As String
+        Public PraRange As String
+        Public PraName As String
+        Public PraRankOrder As Double
+        Public PraDeletedFlag As String
 
         Public Sub New()
         End Sub
@@ -425,19 +455,21 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_PC_SCHEDULE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_PC_SCHEDULE),
-            "AdvanceType:1 AdvanceVector:10 BegStep:10 DefaultCalendar:10 DegreeBonusCode:4 Kind:1 " &
-            "LongBonusCode:4 MaxStep:10 No:2")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_SCHEDULE),
+            "DiNo:2 YrNo:2 No:2 Kind:1 AdvanceType:1 AdvanceVector:1 BegStep:2 MaxStep:2 " &
+            "DefaultCalendar:4 DegreeBonusCode:6 LongBonusCode:6")
 
+        Private DiNo As String
+        Private YrNo As String
+        Public No As String
+        Public Kind As String
         Public AdvanceType As String
         Public AdvanceVector As String
         Public BegStep As String
-        Public DefaultCalendar As String
-        Public DegreeBonusCode As String
-        Public Kind As String
-        Public LongBonusCode As String
         Public MaxStep As String
-        Public No As String
+        Public DefaultCalendar As Integer
+        Public DegreeBonusCode As String
+        Public LongBonusCode As String
 
         Public Sub New()
         End Sub
@@ -451,51 +483,68 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class D_POSITION_ACCT
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure D_POSITION_ACCT
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_POSITION_ACCT),
-            "Acctclass:10 Code:4 DateEnd:8 DateStart:8 Dist:2 Percent:11.2 WkLocFlag:1 Year:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_POSITION_ACCT),
+            "Dist:2 Year:2 Code:6 Percent:5.2 Acctclass:60 WkLocFlag:1 DateStart:8 DateEnd:8")
 
-        Public Acctclass As String
-        Public Code As String
-        Public DateEnd As Date
-        Public DateStart As Date
         Public Dist As String
-        Public Percent As Double
-        Public WkLocFlag As String
         Public Year As String
-
-        Public Sub New()
-        End Sub
+        Public Code As Integer
+        Public Percent As Double
+        Public Acctclass As String
+        Public WkLocFlag As String
+        Public DateStart As Date
+        Public DateEnd As Date
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_POSITION_ACCT
-            Return Read(Of D_POSITION_ACCT)(recordString)
+            Return CType(_layout.Read(recordString), D_POSITION_ACCT)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class D_RULE_HEADER
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_RULE_HEADER),
-            "RhdAuditDate:8 RhdAuditId:10 RhdAuditTime:6 RhdDefaultMsg:10 RhdDiNo:2 RhdErrClass:10 " &
-            "RhdErrType:1 RhdName:30 RhdRuleId:10 RhdRuleType:1 RhdUseFlag:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_RULE_HEADER),
+            "RhdDiNo:2 RhdRuleId:8 RhdName:30 RhdRuleType:2 RhdErrType:1 RhdErrClass:2 RhdUseFlag:1 " &
+            "RhdDefaultMsg:60 RhdAuditDate:8 RhdAuditId:4 RhdAuditTime:8")
 
+        Public RhdDiNo As String
+        Public RhdRuleId As String
+        Public RhdName As String
+        Public RhdRuleType As String
+        Public RhdErrType As String
+        Public RhdErrClass As String
+        Public RhdUseFlag As String
+        Public RhdDefaultMsg As String
         Public RhdAuditDate As Date
         Public RhdAuditId As String
         Public RhdAuditTime As Integer
-        Public RhdDefaultMsg As String
-        Public RhdDiNo As String
-        Public RhdErrClass As String
-        Public RhdErrType As String
-        Public RhdName As String
-        Public RhdRuleId As String
-        Public RhdRuleType As String
-        Public RhdUseFlag As String
 
         Public Sub New()
         End Sub
@@ -512,7 +561,7 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_SCHEDULE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_SCHEDULE), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_SCHEDULE), "")
 
 
         Public Sub New()
@@ -530,13 +579,15 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_SCHED_MATRIX
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_SCHED_MATRIX),
-            "RangeNo:10 SsModelNo:10 SsNo:10 SsRange:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_SCHED_MATRIX),
+            "SmDiNo:2 SmYrNo:2 SsNo:2 SsModelNo:2 SsRange:4 RangeNo:4")
 
-        Public RangeNo As String
-        Public SsModelNo As String
+        Private SmDiNo As String
+        Private SmYrNo As String
         Public SsNo As String
+        Public SsModelNo As String
         Public SsRange As String
+        Public RangeNo As String
 
         Public Sub New()
         End Sub
@@ -550,59 +601,80 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class JOB_FUNCTION
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure JOB_FUNCTION
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(JOB_FUNCTION),
-            "IsDirty:1 JbfAuditId:10 JbfDist:2 JbfFunction:10 JbfName:30 JbfNameAbbr:8")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(JOB_FUNCTION),
+            "JbfDist:3 JbfFunction:4 JbfName:30 JbfNameAbbr:8 JbfAuditId:4")
 
-        Public IsDirty As Boolean
-        Public JbfAuditId As String
         Public JbfDist As String
         Public JbfFunction As String
         Public JbfName As String
         Public JbfNameAbbr As String
+        Public JbfAuditId As String
+        Public IsDirty As Boolean
 
-        Public Sub New()
-        End Sub
-
+        ' A record with every text field "" and every array allocated (New() leaves them Nothing).
         Public Sub New(initialValue As String)
+            JbfDist = ""
+            JbfFunction = ""
+            JbfName = ""
+            JbfNameAbbr = ""
+            JbfAuditId = ""
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As JOB_FUNCTION
-            Return Read(Of JOB_FUNCTION)(recordString)
+            Return CType(_layout.Read(recordString), JOB_FUNCTION)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class PC_POS_ALLOCATION
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(PC_POS_ALLOCATION),
-            "PcpaAuditDate:8 PcpaAuditId:10 PcpaAuditTime:6 PcpaComment:10 PcpaDateEnd:8 " &
-            "PcpaDateStart:8 PcpaDiNo:2 PcpaFunction:10 PcpaFundingClass:10 PcpaLocation:10 " &
-            "PcpaPercentage:10 PcpaPosition:10 PcpaWork_day1:10 PcpaWork_day2:10 PcpaWork_day3:10 " &
-            "PcpaWork_day4:10 PcpaWork_day5:10 PcpaWork_day6:10 PcpaWork_day7:10 PcpaWork_endTime1:6 " &
-            "PcpaWork_endTime2:6 PcpaWork_endTime3:6 PcpaWork_endTime4:6 PcpaWork_endTime5:6 " &
-            "PcpaWork_endTime6:6 PcpaWork_endTime7:6 PcpaWork_startTime1:6 PcpaWork_startTime2:6 " &
-            "PcpaWork_startTime3:6 PcpaWork_startTime4:6 PcpaWork_startTime5:6 PcpaWork_startTime6:6 " &
-            "PcpaWork_startTime7:6 PcpaYrNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(PC_POS_ALLOCATION),
+            "PcpaDiNo:3 PcpaYrNo:4 PcpaPosition:6 PcpaLocation:4 PcpaFunction:4 PcpaFundingClass:4 " &
+            "PcpaPercentage:8.4 PcpaDateStart:8 PcpaDateEnd:8 PcpaComment:30 PcpaWork_day1:1 " &
+            "PcpaWork_day2:1 PcpaWork_day3:1 PcpaWork_day4:1 PcpaWork_day5:1 PcpaWork_day6:1 " &
+            "PcpaWork_day7:1 PcpaWork_startTime1:8 PcpaWork_endTime1:8 PcpaWork_startTime2:8 " &
+            "PcpaWork_endTime2:8 PcpaWork_startTime3:8 PcpaWork_endTime3:8 PcpaWork_startTime4:8 " &
+            "PcpaWork_endTime4:8 PcpaWork_startTime5:8 PcpaWork_endTime5:8 PcpaWork_startTime6:8 " &
+            "PcpaWork_endTime6:8 PcpaWork_startTime7:8 PcpaWork_endTime7:8 PcpaAuditDate:8 " &
+            "PcpaAuditId:4 PcpaAuditTime:8")
 
-        Public PcpaAuditDate As Date
-        Public PcpaAuditId As String
-        Public PcpaAuditTime As Integer
-        Public PcpaComment As String
-        Public PcpaDateEnd As Date
-        Public PcpaDateStart As Date
         Public PcpaDiNo As String
+        Public PcpaYrNo As String
+        Public PcpaPosition As String
+        Public PcpaLocation As String
         Public PcpaFunction As String
         Public PcpaFundingClass As String
-        Public PcpaLocation As String
-        Public PcpaPercentage As String
-        Public PcpaPosition As String
+        Public PcpaPercentage As Double
+        Public PcpaDateStart As Date
+        Public PcpaDateEnd As Date
+        Public PcpaComment As String
         Public PcpaWork_day1 As String
         Public PcpaWork_day2 As String
         Public PcpaWork_day3 As String
@@ -610,26 +682,25 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public PcpaWork_day5 As String
         Public PcpaWork_day6 As String
         Public PcpaWork_day7 As String
-        Public PcpaWork_endTime1 As Integer
-        Public PcpaWork_endTime2 As Integer
-        Public PcpaWork_endTime3 As Integer
-        Public PcpaWork_endTime4 As Integer
-        Public PcpaWork_endTime5 As Integer
-        Public PcpaWork_endTime6 As Integer
-        Public PcpaWork_endTime7 As Integer
         Public PcpaWork_startTime1 As Integer
+        Public PcpaWork_endTime1 As Integer
         Public PcpaWork_startTime2 As Integer
+        Public PcpaWork_endTime2 As Integer
         Public PcpaWork_startTime3 As Integer
+        Public PcpaWork_endTime3 As Integer
         Public PcpaWork_startTime4 As Integer
+        Public PcpaWork_endTime4 As Integer
         Public PcpaWork_startTime5 As Integer
+        Public PcpaWork_endTime5 As Integer
         Public PcpaWork_startTime6 As Integer
+        Public PcpaWork_endTime6 As Integer
         Public PcpaWork_startTime7 As Integer
-        Public PcpaYrNo As String
+        Public PcpaWork_endTime7 As Integer
+        Public PcpaAuditDate As Date
+        Public PcpaAuditId As String
+        Public PcpaAuditTime As Integer
 
         Public Sub New()
-        End Sub
-
-        Public Sub New(initialValue As String)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As PC_POS_ALLOCATION
@@ -644,14 +715,30 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class SALARY_SCHEDULE_RANGES_REQUEST_BUFFER
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(SALARY_SCHEDULE_RANGES_REQUEST_BUFFER), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(SALARY_SCHEDULE_RANGES_REQUEST_BUFFER),
+            "District:2 FiscalYear:2 Schedule:2 Mode:1 Filler:20")
 
+        Private District As String
+        Private FiscalYear As String
+        Private Schedule As String
+        Private Mode As String
+        Private Filler As String
 
         Public Sub New()
         End Sub
 
-        Public Sub New(initialValue As String)
+        ''' <summary>The request: district, fiscalYear, schedule, mode, the rest blank.</summary>
+        Public Sub New(district As String, fiscalYear As String, schedule As String, mode As String)
+            Layout.Clear(Me)
+            District = district
+            FiscalYear = fiscalYear
+            Schedule = schedule
+            Mode = mode
         End Sub
+
+        Public Overrides Function ToString() As String
+            Return AsString("")
+        End Function
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As SALARY_SCHEDULE_RANGES_REQUEST_BUFFER
             Return Read(Of SALARY_SCHEDULE_RANGES_REQUEST_BUFFER)(recordString)
@@ -665,14 +752,34 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class SALARY_SCHEDULE_STEPS_REQUEST_BUFFER
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(SALARY_SCHEDULE_STEPS_REQUEST_BUFFER), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(SALARY_SCHEDULE_STEPS_REQUEST_BUFFER),
+            "District:2 FiscalYear:2 Schedule:2 Range:4 StepNo:2 Mode:1 Filler:20")
 
+        Private District As String
+        Private FiscalYear As String
+        Private Schedule As String
+        Private Range As String
+        Private StepNo As String
+        Private Mode As String
+        Private Filler As String
 
         Public Sub New()
         End Sub
 
-        Public Sub New(initialValue As String)
+        ''' <summary>The request: district, fiscalYear, schedule, range, stepNo, mode, the rest blank.</summary>
+        Public Sub New(district As String, fiscalYear As String, schedule As String, range As String, stepNo As String, mode As String)
+            Layout.Clear(Me)
+            District = district
+            FiscalYear = fiscalYear
+            Schedule = schedule
+            Range = range
+            StepNo = stepNo
+            Mode = mode
         End Sub
+
+        Public Overrides Function ToString() As String
+            Return AsString("")
+        End Function
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As SALARY_SCHEDULE_STEPS_REQUEST_BUFFER
             Return Read(Of SALARY_SCHEDULE_STEPS_REQUEST_BUFFER)(recordString)

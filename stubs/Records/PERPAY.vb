@@ -1,60 +1,77 @@
-' Stand-in for the vendor's record classes (TELTANORSystem.Databases.PERPAY): fields and methods as the program uses them,
-' each record a fixed-width string (layout engine in MasterfileRecord.vb). Not the vendor's code.
+' Stand-in for the vendor's record classes (TELTANORSystem.Databases.PERPAY):
+' the fields and methods the program uses, each record a fixed-width string (engine in MasterfileRecord.vb).
 
 Namespace TELTANORSystem.Databases.PERPAY
 
-    Public Class BENEFIT_CTL
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure BENEFIT_CTL
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(BENEFIT_CTL),
-            "AuditDate:8 AuditId:10 AuditTime:6 Bcname:30*10 DiSig:10*10 DiSig1:10*10 Key:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(BENEFIT_CTL),
+            "Key:2 Bcname:8*12 DiSig:1*101 DiSig1:1*101 AuditDate:8 AuditId:4 AuditTime:8")
 
-        Public AuditDate As Date
-        Public AuditId As String
-        Public AuditTime As Integer
+        Public Key As String
         Public Bcname() As String
         Public DiSig() As String
         Public DiSig1() As String
-        Public Key As String
-
-        Public Sub New()
-        End Sub
+        Public AuditDate As Date
+        Public AuditId As String
+        Public AuditTime As Integer
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As BENEFIT_CTL
-            Return Read(Of BENEFIT_CTL)(recordString)
+            Return CType(_layout.Read(recordString), BENEFIT_CTL)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class DISTRICT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(DISTRICT),
-            "Addr1:10 Addr2:10 AuditDate:8 AuditId:10 AuditTime:6 City:10 FicaId:10 Name:30 No:2 " &
-            "PersOption:10 PersPercent:11.2 SitId:10 State:10 StrsOption:10 StrsPercent:11.2 SuiId:10 " &
-            "WorkCompRate:10 Zip:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(DISTRICT),
+            "No:2 Name:30 Addr1:30 Addr2:30 City:18 State:2 Zip:10 SuiId:8 SitId:14 FicaId:14 " &
+            "WorkCompRate:6.4 StrsOption:1 PersOption:1 StrsPercent:6.4 PersPercent:6.4 AuditDate:8 " &
+            "AuditId:4 AuditTime:8")
 
+        Public No As String
+        Public Name As String
         Public Addr1 As String
         Public Addr2 As String
+        Public City As String
+        Public State As String
+        Public Zip As String
+        Public SuiId As String
+        Public SitId As String
+        Public FicaId As String
+        Public WorkCompRate As Double
+        Public StrsOption As String
+        Public PersOption As String
+        Public StrsPercent As Double
+        Public PersPercent As Double
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public City As String
-        Public FicaId As String
-        Public Name As String
-        Public No As String
-        Public PersOption As String
-        Public PersPercent As Double
-        Public SitId As String
-        Public State As String
-        Public StrsOption As String
-        Public StrsPercent As Double
-        Public SuiId As String
-        Public WorkCompRate As String
-        Public Zip As String
 
         Public Sub New()
         End Sub
@@ -71,29 +88,29 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class LOCATION
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(LOCATION),
-            "AreaCode:6 AuditDate:8 AuditId:10 AuditTime:6 City:10 Contact:10 DiNo:2 Filler:10 " &
-            "LastAllowableUseDate:8 Name:30 NameAbbr:8 No:2 PhoneExt:10 PhoneNo:6 State:10 Street:10 " &
-            "UseFlag:1 ZipCode:4")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(LOCATION),
+            "DiNo:2 No:4 Name:30 NameAbbr:8 Street:30 City:18 State:2 ZipCode:10 AreaCode:3 PhoneNo:7 " &
+            "PhoneExt:6 Contact:20 UseFlag:1 Filler:1 LastAllowableUseDate:8 AuditDate:8 AuditId:4 " &
+            "AuditTime:8")
 
+        Public DiNo As String
+        Public No As String
+        Public Name As String
+        Public NameAbbr As String
+        Public Street As String
+        Public City As String
+        Public State As String
+        Public ZipCode As String
         Public AreaCode As Integer
+        Public PhoneNo As Integer
+        Public PhoneExt As String
+        Public Contact As String
+        Public UseFlag As String
+        Public Filler As String
+        Public LastAllowableUseDate As Date
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public City As String
-        Public Contact As String
-        Public DiNo As String
-        Public Filler As String
-        Public LastAllowableUseDate As Date
-        Public Name As String
-        Public NameAbbr As String
-        Public No As String
-        Public PhoneExt As String
-        Public PhoneNo As Integer
-        Public State As String
-        Public Street As String
-        Public UseFlag As String
-        Public ZipCode As String
 
         Public Sub New()
         End Sub
@@ -110,31 +127,31 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_ABT_AC_RULES
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_ABT_AC_RULES),
-            "AcrAuditDate:8 AcrAuditId:10 AcrAuditTime:6 AcrCalcFte:10*10 AcrCarryover:11.2*10 " &
-            "AcrDiNo:2 AcrFteCode:4*10 AcrLvg:10 AcrMax:11.2*10 AcrMoInd:10*10 AcrOverflow:10*10 " &
-            "AcrProbVal:11.2*10 AcrRate:11.2*10 AcrResRule:10*10 AcrResVal:11.2*10 AcrRollCode:4*10 " &
-            "AcrSy:10 AcrWorkCal:10*10 AcrWorkDay:6*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_AC_RULES),
+            "AcrDiNo:2 AcrLvg:4 AcrSy:4 AcrCalcFte:1*11 AcrFteCode:2*11 AcrRate:10.4*11 " &
+            "AcrMax:10.4*11 AcrCarryover:10.4*11 AcrProbVal:10.4*11 AcrResVal:10.4*11 AcrResRule:1*11 " &
+            "AcrOverflow:2*11 AcrRollCode:2*11 AcrWorkCal:4*11 AcrWorkDay:2*21 AcrMoInd:1*121 " &
+            "AcrAuditDate:8 AcrAuditId:4 AcrAuditTime:8")
 
+        Public AcrDiNo As String
+        Public AcrLvg As String
+        Public AcrSy As String
+        Public AcrCalcFte() As String
+        Public AcrFteCode() As String
+        Public AcrRate() As Double
+        Public AcrMax() As Double
+        Public AcrCarryover() As Double
+        Public AcrProbVal() As Double
+        Public AcrResVal() As Double
+        Public AcrResRule() As String
+        Public AcrOverflow() As String
+        Public AcrRollCode() As String
+        Public AcrWorkCal() As String
+        Public AcrWorkDay() As Integer
+        Public AcrMoInd() As String
         Public AcrAuditDate As Date
         Public AcrAuditId As String
         Public AcrAuditTime As Integer
-        Public AcrCalcFte() As String
-        Public AcrCarryover() As Double
-        Public AcrDiNo As String
-        Public AcrFteCode() As String
-        Public AcrLvg As String
-        Public AcrMax() As Double
-        Public AcrMoInd() As String
-        Public AcrOverflow() As String
-        Public AcrProbVal() As Double
-        Public AcrRate() As Double
-        Public AcrResRule() As String
-        Public AcrResVal() As Double
-        Public AcrRollCode() As String
-        Public AcrSy As String
-        Public AcrWorkCal() As String
-        Public AcrWorkDay() As Integer
 
         Public Sub New()
         End Sub
@@ -151,19 +168,19 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_ABT_AC_SCHED
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_ABT_AC_SCHED),
-            "AcsAbbrName:30 AcsAuditDate:8 AcsAuditId:10 AcsAuditTime:6 AcsCode:4 AcsLvgrp:10*10 " &
-            "AcsMonthInd:10*10 AcsName:30 AcsRollCode:4")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_AC_SCHED),
+            "AcsCode:2 AcsName:30 AcsAbbrName:8 AcsRollCode:2 AcsLvgrp:4*21 AcsMonthInd:1*13 " &
+            "AcsAuditDate:8 AcsAuditId:4 AcsAuditTime:8")
 
+        Public AcsCode As String
+        Public AcsName As String
         Public AcsAbbrName As String
+        Public AcsRollCode As String
+        Public AcsLvgrp() As String
+        Public AcsMonthInd() As String
         Public AcsAuditDate As Date
         Public AcsAuditId As String
         Public AcsAuditTime As Integer
-        Public AcsCode As String
-        Public AcsLvgrp() As String
-        Public AcsMonthInd() As String
-        Public AcsName As String
-        Public AcsRollCode As String
 
         Public Sub New()
         End Sub
@@ -180,16 +197,16 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_ABT_LV_GROUP
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_ABT_LV_GROUP),
-            "LvgBucketName:30*10 LvgHrsDysFlag:1 LvgHrsPerDay:10 LvgSyCode:4*10 LvgSyFrom:10*10 " &
-            "LvgSyTo:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_LV_GROUP),
+            "LvgHrsDysFlag:1 LvgHrsPerDay:5.2 LvgBucketName:20*11 LvgSyCode:4*12 LvgSyFrom:2*12 " &
+            "LvgSyTo:2*12")
 
-        Public LvgBucketName() As String
         Public LvgHrsDysFlag As String
-        Public LvgHrsPerDay As String
+        Public LvgHrsPerDay As Double
+        Public LvgBucketName() As String
         Public LvgSyCode() As String
-        Public LvgSyFrom() As String
-        Public LvgSyTo() As String
+        Public LvgSyFrom() As Integer
+        Public LvgSyTo() As Integer
 
         Public Sub New()
         End Sub
@@ -206,7 +223,7 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_ABT_ROLL_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_ABT_ROLL_CODE), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_ROLL_CODE), "")
 
 
         Public Sub New()
@@ -221,38 +238,57 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_BARG_UNIT
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_BARG_UNIT
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_BARG_UNIT),
-            "AuditDate:8 AuditId:10 AuditTime:6 Code:4 Dist:2 Name:30 NameAbbr:8")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_BARG_UNIT),
+            "Dist:2 Code:2 Name:30 NameAbbr:8 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public Dist As String
+        Public Code As String
+        Public Name As String
+        Public NameAbbr As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public Code As String
-        Public Dist As String
-        Public Name As String
-        Public NameAbbr As String
-
-        Public Sub New()
-        End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_BARG_UNIT
-            Return Read(Of M_BARG_UNIT)(recordString)
+            Return CType(_layout.Read(recordString), M_BARG_UNIT)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_BONUS_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_BONUS_CODE),
-            "MbcCode:4 MbcName:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_BONUS_CODE),
+            "MbcDiNo:2 MbcYrNo:2 MbcCode:6 MbcName:30")
 
+        Private MbcDiNo As String
+        Private MbcYrNo As String
         Public MbcCode As String
         Public MbcName As String
 
@@ -271,11 +307,11 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_CONTRACT_TYPE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_CONTRACT_TYPE),
-            "Code:4 Dist:2 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_CONTRACT_TYPE),
+            "Dist:2 Code:2 Name:30")
 
-        Public Code As String
         Public Dist As String
+        Public Code As String
         Public Name As String
 
         Public Sub New()
@@ -293,8 +329,8 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_COUNTRY_STATE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_COUNTRY_STATE),
-            "Code:4 Kind:1 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_COUNTRY_STATE),
+            "Code:2 Kind:2 Name:30")
 
         Public Code As String
         Public Kind As String
@@ -315,14 +351,14 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_CREDENTIAL
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_CREDENTIAL),
-            "Code:4 Kind:1 Level:10 Name:30 NameAbbr:8 Subject:6*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_CREDENTIAL),
+            "Code:8 Name:30 NameAbbr:8 Kind:2 Level:2 Subject:4*19")
 
         Public Code As String
-        Public Kind As String
-        Public Level As String
         Public Name As String
         Public NameAbbr As String
+        Public Kind As String
+        Public Level As String
         Public Subject() As Integer
 
         Public Sub New()
@@ -340,20 +376,20 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_CRED_MASTERS
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_CRED_MASTERS),
-            "CrmAuditDate:8 CrmAuditId:10 CrmAuditTime:6 CrmAutoLoadFlag:1 CrmCode:4 CrmLockNameFlag:1 " &
-            "CrmName:30 CrmNameAbbr:8 CrmRfuFlag:1 CrmType:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_CRED_MASTERS),
+            "CrmType:2 CrmCode:4 CrmName:30 CrmNameAbbr:8 CrmLockNameFlag:1 CrmAutoLoadFlag:1 " &
+            "CrmRfuFlag:1 CrmAuditDate:8 CrmAuditId:4 CrmAuditTime:8")
 
+        Public CrmType As String
+        Public CrmCode As String
+        Public CrmName As String
+        Public CrmNameAbbr As String
+        Public CrmLockNameFlag As String
+        Public CrmAutoLoadFlag As String
+        Public CrmRfuFlag As String
         Public CrmAuditDate As Date
         Public CrmAuditId As String
         Public CrmAuditTime As Integer
-        Public CrmAutoLoadFlag As String
-        Public CrmCode As String
-        Public CrmLockNameFlag As String
-        Public CrmName As String
-        Public CrmNameAbbr As String
-        Public CrmRfuFlag As String
-        Public CrmType As String
 
         Public Sub New()
         End Sub
@@ -367,32 +403,31 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_DED_SCHEDULE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_DED_SCHEDULE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_DED_SCHEDULE),
-            "MdsAuditDate:8 MdsAuditId:10 MdsAuditTime:6 MdsClass:10 MdsDedSched:10 MdsDedSchedDesc:30 " &
-            "MdsDiNo:2 MdsEmpeFactor:11.2*10 MdsEmpeFlag1:10 MdsEmpeFlag10:10 MdsEmpeFlag11:10 " &
-            "MdsEmpeFlag12:10 MdsEmpeFlag13:10 MdsEmpeFlag2:10 MdsEmpeFlag3:10 MdsEmpeFlag4:10 " &
-            "MdsEmpeFlag5:10 MdsEmpeFlag6:10 MdsEmpeFlag7:10 MdsEmpeFlag8:10 MdsEmpeFlag9:10 " &
-            "MdsEmprFactor:11.2*10 MdsEmprFlag1:10 MdsEmprFlag10:10 MdsEmprFlag11:10 MdsEmprFlag12:10 " &
-            "MdsEmprFlag13:10 MdsEmprFlag2:10 MdsEmprFlag3:10 MdsEmprFlag4:10 MdsEmprFlag5:10 " &
-            "MdsEmprFlag6:10 MdsEmprFlag7:10 MdsEmprFlag8:10 MdsEmprFlag9:10 MdsPayroll:10*10 " &
-            "MdsPayrollFlag:1*10 MdsSeqNo:10 MdsUserField:10*10 MdsYrNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_DED_SCHEDULE),
+            "MdsDiNo:2 MdsYrNo:4 MdsDedSched:4 MdsSeqNo:2 MdsDedSchedDesc:30 MdsClass:1 " &
+            "MdsPayroll:2*14 MdsPayrollFlag:1*14 MdsEmpeFactor:9.4*14 MdsEmprFactor:9.4*14 " &
+            "MdsUserField:1*14 MdsEmpeFlag1:1 MdsEmpeFlag2:1 MdsEmpeFlag3:1 MdsEmpeFlag4:1 " &
+            "MdsEmpeFlag5:1 MdsEmpeFlag6:1 MdsEmpeFlag7:1 MdsEmpeFlag8:1 MdsEmpeFlag9:1 " &
+            "MdsEmpeFlag10:1 MdsEmpeFlag11:1 MdsEmpeFlag12:1 MdsEmpeFlag13:1 MdsEmprFlag1:1 " &
+            "MdsEmprFlag2:1 MdsEmprFlag3:1 MdsEmprFlag4:1 MdsEmprFlag5:1 MdsEmprFlag6:1 " &
+            "MdsEmprFlag7:1 MdsEmprFlag8:1 MdsEmprFlag9:1 MdsEmprFlag10:1 MdsEmprFlag11:1 " &
+            "MdsEmprFlag12:1 MdsEmprFlag13:1 MdsAuditDate:8 MdsAuditId:4 MdsAuditTime:8")
 
-        Public MdsAuditDate As Date
-        Public MdsAuditId As String
-        Public MdsAuditTime As Integer
-        Public MdsClass As String
-        Public MdsDedSched As String
-        Public MdsDedSchedDesc As String
         Public MdsDiNo As String
+        Public MdsYrNo As String
+        Public MdsDedSched As String
+        Public MdsSeqNo As String
+        Public MdsDedSchedDesc As String
+        Public MdsClass As String
+        Public MdsPayroll() As String
+        Public MdsPayrollFlag() As String
         Public MdsEmpeFactor() As Double
+        Public MdsEmprFactor() As Double
+        Public MdsUserField() As String
         Public MdsEmpeFlag1 As String
-        Public MdsEmpeFlag10 As String
-        Public MdsEmpeFlag11 As String
-        Public MdsEmpeFlag12 As String
-        Public MdsEmpeFlag13 As String
         Public MdsEmpeFlag2 As String
         Public MdsEmpeFlag3 As String
         Public MdsEmpeFlag4 As String
@@ -401,12 +436,11 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public MdsEmpeFlag7 As String
         Public MdsEmpeFlag8 As String
         Public MdsEmpeFlag9 As String
-        Public MdsEmprFactor() As Double
+        Public MdsEmpeFlag10 As String
+        Public MdsEmpeFlag11 As String
+        Public MdsEmpeFlag12 As String
+        Public MdsEmpeFlag13 As String
         Public MdsEmprFlag1 As String
-        Public MdsEmprFlag10 As String
-        Public MdsEmprFlag11 As String
-        Public MdsEmprFlag12 As String
-        Public MdsEmprFlag13 As String
         Public MdsEmprFlag2 As String
         Public MdsEmprFlag3 As String
         Public MdsEmprFlag4 As String
@@ -415,32 +449,51 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public MdsEmprFlag7 As String
         Public MdsEmprFlag8 As String
         Public MdsEmprFlag9 As String
-        Public MdsPayroll() As String
-        Public MdsPayrollFlag() As String
-        Public MdsSeqNo As String
-        Public MdsUserField() As String
-        Public MdsYrNo As String
-
-        Public Sub New()
-        End Sub
+        Public MdsEmprFlag10 As String
+        Public MdsEmprFlag11 As String
+        Public MdsEmprFlag12 As String
+        Public MdsEmprFlag13 As String
+        Public MdsAuditDate As Date
+        Public MdsAuditId As String
+        Public MdsAuditTime As Integer
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_DED_SCHEDULE
-            Return Read(Of M_DED_SCHEDULE)(recordString)
+            Return CType(_layout.Read(recordString), M_DED_SCHEDULE)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_DEGREE_TYPE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_DEGREE_TYPE),
-            "Code:4 Dist:2 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_DEGREE_TYPE),
+            "Dist:2 Code:2 Name:30")
 
-        Public Code As String
         Public Dist As String
+        Public Code As String
         Public Name As String
 
         Public Sub New()
@@ -458,26 +511,26 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_DICTIONARY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_DICTIONARY),
-            "MdcAuditDate:8 MdcAuditId:10 MdcAuditTime:6 MdcDataSet:10 MdcDataSetType:1 MdcEditType:1 " &
-            "MdcFieldName:30 MdcItemLen:6 MdcItemName:30 MdcItemType:1 MdcName:30 MdcNumDecPlaces:6 " &
-            "MdcRetrievalTime:10 MdcSubItemNumChars:6 MdcSubItemStart:6")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_DICTIONARY),
+            "MdcFieldName:16 MdcName:30 MdcDataSet:16 MdcDataSetType:30 MdcItemName:30 MdcItemType:30 " &
+            "MdcItemLen:4 MdcNumDecPlaces:1 MdcSubItemStart:3 MdcSubItemNumChars:2 MdcEditType:2 " &
+            "MdcRetrievalTime:2 MdcAuditDate:8 MdcAuditId:4 MdcAuditTime:8")
 
+        Public MdcFieldName As String
+        Public MdcName As String
+        Public MdcDataSet As String
+        Public MdcDataSetType As String
+        Public MdcItemName As String
+        Public MdcItemType As String
+        Public MdcItemLen As Integer
+        Public MdcNumDecPlaces As Integer
+        Public MdcSubItemStart As Integer
+        Public MdcSubItemNumChars As Integer
+        Public MdcEditType As String
+        Public MdcRetrievalTime As String
         Public MdcAuditDate As Date
         Public MdcAuditId As String
         Public MdcAuditTime As Integer
-        Public MdcDataSet As String
-        Public MdcDataSetType As String
-        Public MdcEditType As String
-        Public MdcFieldName As String
-        Public MdcItemLen As Integer
-        Public MdcItemName As String
-        Public MdcItemType As String
-        Public MdcName As String
-        Public MdcNumDecPlaces As Integer
-        Public MdcRetrievalTime As String
-        Public MdcSubItemNumChars As Integer
-        Public MdcSubItemStart As Integer
 
         Public Sub New()
         End Sub
@@ -494,8 +547,12 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_EXP_TYPE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_EXP_TYPE), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_EXP_TYPE),
+            "Dist:3 Code:2 Name:30")
 
+        Private Dist As String
+        Public Code As String
+        Public Name As String
 
         Public Sub New()
         End Sub
@@ -512,18 +569,18 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_FTE_TABLE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_FTE_TABLE),
-            "FteAllowed:6*10 FteAuditDate:8 FteAuditId:10 FteAuditTime:6 FteCode:4 FteDiNo:2 " &
-            "FteFromPer:6*10 FteToPer:6*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_FTE_TABLE),
+            "FteDiNo:2 FteCode:2 FteFromPer:6*21 FteToPer:6*21 FteAllowed:6*21 FteAuditDate:8 " &
+            "FteAuditId:4 FteAuditTime:8")
 
-        Public FteAllowed() As Integer
+        Public FteDiNo As String
+        Public FteCode As String
+        Public FteFromPer() As String
+        Public FteToPer() As String
+        Public FteAllowed() As String
         Public FteAuditDate As Date
         Public FteAuditId As String
         Public FteAuditTime As Integer
-        Public FteCode As String
-        Public FteDiNo As String
-        Public FteFromPer() As Integer
-        Public FteToPer() As Integer
 
         Public Sub New()
         End Sub
@@ -540,30 +597,30 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_HOSPITAL
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_HOSPITAL),
-            "AdAreaCode:6 AdPhoneNo:6 AuditDate:8 AuditId:10 AuditTime:6 City:10 Code:4 Comment:10 " &
-            "ContactPerson:10 CtAreaCode:6 CtPhoneNo:6 EmAreaCode:6 EmPhoneNo:6 Kind:1 Name:30 " &
-            "NameAbbr:8 State:10 Street:10 ZipCode:4")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_HOSPITAL),
+            "Code:4 Name:30 NameAbbr:8 Kind:2 Street:30 City:18 State:2 ZipCode:10 ContactPerson:20 " &
+            "AdAreaCode:3 AdPhoneNo:7 CtAreaCode:3 CtPhoneNo:7 EmAreaCode:3 EmPhoneNo:7 Comment:30 " &
+            "AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public Code As String
+        Public Name As String
+        Public NameAbbr As String
+        Public Kind As String
+        Public Street As String
+        Public City As String
+        Public State As String
+        Public ZipCode As String
+        Public ContactPerson As String
         Public AdAreaCode As Integer
         Public AdPhoneNo As Integer
-        Public AuditDate As Date
-        Public AuditId As String
-        Public AuditTime As Integer
-        Public City As String
-        Public Code As String
-        Public Comment As String
-        Public ContactPerson As String
         Public CtAreaCode As Integer
         Public CtPhoneNo As Integer
         Public EmAreaCode As Integer
         Public EmPhoneNo As Integer
-        Public Kind As String
-        Public Name As String
-        Public NameAbbr As String
-        Public State As String
-        Public Street As String
-        Public ZipCode As String
+        Public Comment As String
+        Public AuditDate As Date
+        Public AuditId As String
+        Public AuditTime As Integer
 
         Public Sub New()
         End Sub
@@ -580,10 +637,11 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_JOB_CAT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_JOB_CAT),
-            "Code:4 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_JOB_CAT),
+            "Dist:2 Code:4 Name:30")
 
-        Public Code As String
+        Private Dist As String
+        Public Code As Integer
         Public Name As String
 
         Public Sub New()
@@ -601,41 +659,40 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_JOB_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_JOB_CODE),
-            "AuditDate:8 AuditId:10 AuditTime:6 Category:6 Code:6 Dist:2 Eeo1:10 Eeo2:10 Name:30 " &
-            "NameAbbr:8 ReqCr:10*10 ReqCredential:10*10 ReqDegree:10*10 ReqDt:10*10 ReqEx:10*10 " &
-            "ReqExperience:10*10 ReqExpYears:6*10 ReqPg:10*10 ReqProgGrad:6*10 ReqRf:10 ReqRfu:10 " &
-            "ReqSk:10*10 ReqSkill:10*10 ReqSu:10*10 ReqSubject:6*10 ReqTest:10*10 ReqTestScore:10*10 " &
-            "ReqTs:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_JOB_CODE),
+            "Dist:2 Code:6 Name:30 NameAbbr:8 Category:4 Eeo1:6 Eeo2:6 ReqCr:1*4 ReqCredential:8*4 " &
+            "ReqDt:1*4 ReqDegree:2*4 ReqPg:1*4 ReqProgGrad:4*4 ReqSu:1*7 ReqSubject:4*7 ReqSk:1*4 " &
+            "ReqSkill:4*4 ReqTs:1*7 ReqTest:4*7 ReqTestScore:4*7 ReqEx:1*4 ReqExperience:2*4 " &
+            "ReqExpYears:2*4 ReqRf:1 ReqRfu:10 AuditDate:8 AuditId:4 AuditTime:8")
 
-        Public AuditDate As Date
-        Public AuditId As String
-        Public AuditTime As Integer
-        Public Category As Integer
-        Public Code As Integer
         Public Dist As String
-        Public Eeo1 As String
-        Public Eeo2 As String
+        Public Code As Integer
         Public Name As String
         Public NameAbbr As String
+        Public Category As Integer
+        Public Eeo1 As String
+        Public Eeo2 As String
         Public ReqCr() As String
         Public ReqCredential() As String
-        Public ReqDegree() As String
         Public ReqDt() As String
+        Public ReqDegree() As String
+        Public ReqPg() As String
+        Public ReqProgGrad() As Integer
+        Public ReqSu() As String
+        Public ReqSubject() As Integer
+        Public ReqSk() As String
+        Public ReqSkill() As String
+        Public ReqTs() As String
+        Public ReqTest() As String
+        Public ReqTestScore() As Integer
         Public ReqEx() As String
         Public ReqExperience() As String
         Public ReqExpYears() As Integer
-        Public ReqPg() As String
-        Public ReqProgGrad() As Integer
         Public ReqRf As String
         Public ReqRfu As String
-        Public ReqSk() As String
-        Public ReqSkill() As String
-        Public ReqSu() As String
-        Public ReqSubject() As Integer
-        Public ReqTest() As String
-        Public ReqTestScore() As String
-        Public ReqTs() As String
+        Public AuditDate As Date
+        Public AuditId As String
+        Public AuditTime As Integer
 
         Public Sub New()
         End Sub
@@ -652,8 +709,8 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_LOCATION_EXT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_LOCATION_EXT),
-            "LoeDiNo:2 LoeLoNo:10 LoeOrgLevel:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_LOCATION_EXT),
+            "LoeDiNo:2 LoeLoNo:4 LoeOrgLevel:4*6")
 
         Public LoeDiNo As String
         Public LoeLoNo As String
@@ -674,17 +731,17 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_ORG_LEVEL
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_ORG_LEVEL),
-            "MolAbbr:8 MolAuditDate:8 MolAuditId:10 MolAuditTime:6 MolDiNo:2 MolName:30 " &
-            "MolOrgLevels:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ORG_LEVEL),
+            "MolDiNo:2 MolOrgLevels:6*5 MolName:30 MolAbbr:8 MolAuditDate:8 MolAuditId:4 " &
+            "MolAuditTime:8")
 
+        Public MolDiNo As String
+        Public MolOrgLevels() As String
+        Public MolName As String
         Public MolAbbr As String
         Public MolAuditDate As Date
         Public MolAuditId As String
         Public MolAuditTime As Integer
-        Public MolDiNo As String
-        Public MolName As String
-        Public MolOrgLevels() As String
 
         Public Sub New()
         End Sub
@@ -701,19 +758,19 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_PAF_CATEGORIES
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PAF_CATEGORIES),
-            "AuditDate:8 AuditId:10 AuditTime:6 Code:4 DiNo:2 DistrList:10*10 Name:30 NameAbbr:8 " &
-            "PrintPresetDataFlag:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAF_CATEGORIES),
+            "DiNo:2 Code:2 Name:30 NameAbbr:8 PrintPresetDataFlag:1 DistrList:1*7 AuditDate:8 " &
+            "AuditId:4 AuditTime:8")
 
-        Public AuditDate As Date
-        Public AuditId As String
-        Public AuditTime As Integer
-        Public Code As String
         Public DiNo As String
-        Public DistrList() As String
+        Public Code As String
         Public Name As String
         Public NameAbbr As String
         Public PrintPresetDataFlag As String
+        Public DistrList() As String
+        Public AuditDate As Date
+        Public AuditId As String
+        Public AuditTime As Integer
 
         Public Sub New()
         End Sub
@@ -730,21 +787,21 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_PAF_CODES
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PAF_CODES),
-            "AddDesc:30*10 AuditDate:8 AuditId:10 AuditTime:6 BoardAgenda:10 Code:4 FieldName:30*10 " &
-            "Name:30 NameAbbr:8 PafCategory:10 PafTitle:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAF_CODES),
+            "Code:4 Name:30 NameAbbr:8 PafCategory:2 BoardAgenda:1 PafTitle:24*6 FieldName:16*6 " &
+            "AddDesc:50*3 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public Code As String
+        Public Name As String
+        Public NameAbbr As String
+        Public PafCategory As String
+        Public BoardAgenda As String
+        Public PafTitle() As String
+        Public FieldName() As String
         Public AddDesc() As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public BoardAgenda As String
-        Public Code As String
-        Public FieldName() As String
-        Public Name As String
-        Public NameAbbr As String
-        Public PafCategory As String
-        Public PafTitle() As String
 
         Public Sub New()
         End Sub
@@ -761,8 +818,11 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_PAY_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PAY_CODE), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_CODE),
+            "Code:2 Name:30")
 
+        Private Code As String
+        Private Name As String
 
         Public Sub New()
         End Sub
@@ -776,99 +836,130 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_PAY_NAME
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_PAY_NAME
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PAY_NAME),
-            "AuditDate:8 AuditId:10 AuditTime:6 CancelApd:10 IgnoreSpecialTax:10 Paynam:10 Pc:10*10 " &
-            "PrintLeave:10 Ps:10*10 SeqNo:10 User1:10 User3:10 Yr:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_NAME),
+            "Yr:2 SeqNo:2 Paynam:6 CancelApd:1 IgnoreSpecialTax:1 PrintLeave:1 User1:1 User3:2 " &
+            "Ps:6*11 Pc:2*101 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public Yr As String
+        Public SeqNo As String
+        Public Paynam As String
+        Public CancelApd As String
+        Public IgnoreSpecialTax As String
+        Public PrintLeave As String
+        Public User1 As String
+        Public User3 As String
+        Public Ps() As String
+        Public Pc() As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public CancelApd As String
-        Public IgnoreSpecialTax As String
-        Public Paynam As String
-        Public Pc() As String
-        Public PrintLeave As String
-        Public Ps() As String
-        Public SeqNo As String
-        Public User1 As String
-        Public User3 As String
-        Public Yr As String
-
-        Public Sub New()
-        End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PAY_NAME
-            Return Read(Of M_PAY_NAME)(recordString)
+            Return CType(_layout.Read(recordString), M_PAY_NAME)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class M_PAY_SCHEDULE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PAY_SCHEDULE),
-            "MpsAuditDate:8 MpsAuditId:10 MpsAuditTime:6 MpsClass:10 MpsDateEnd:8*10 MpsDatePaid:8*10 " &
-            "MpsDateStart:8*10 MpsPayCycle:10 MpsPayDays:11.2*10 MpsPayDefer:10*10 MpsPayHours:11.2*10 " &
-            "MpsPayroll:10*10 MpsPaySched:10 MpsPaySchedDesc:30 MpsPayWeeks:11.2*10 MpsSeqNo:10 " &
-            "MpsSTRSPayPeriod:10 MpsUseCycleForTax:10 MpsUserField:10*10 MpsVdNo1:10 MpsVdNo2:10 " &
-            "MpsYrNo:10")
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
 
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure M_PAY_SCHEDULE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
+
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_SCHEDULE),
+            "MpsYrNo:2 MpsPaySched:6 MpsSeqNo:2 MpsPaySchedDesc:30 MpsClass:1 MpsPayCycle:2 " &
+            "MpsUseCycleForTax:1 MpsSTRSPayPeriod:4 MpsVdNo1:4 MpsVdNo2:4 MpsPayroll:2*14 " &
+            "MpsDateStart:8*14 MpsDateEnd:8*14 MpsDatePaid:8*14 MpsPayDays:6.2*14 MpsPayHours:7.2*14 " &
+            "MpsPayWeeks:6.2*14 MpsPayDefer:1*14 MpsUserField:1*14 MpsAuditDate:8 MpsAuditId:4 " &
+            "MpsAuditTime:8")
+
+        Public MpsYrNo As String
+        Public MpsPaySched As String
+        Public MpsSeqNo As String
+        Public MpsPaySchedDesc As String
+        Public MpsClass As String
+        Public MpsPayCycle As String
+        Public MpsUseCycleForTax As String
+        Public MpsSTRSPayPeriod As String
+        Public MpsVdNo1 As String
+        Public MpsVdNo2 As String
+        Public MpsPayroll() As String
+        Public MpsDateStart() As Date
+        Public MpsDateEnd() As Date
+        Public MpsDatePaid() As Date
+        Public MpsPayDays() As Double
+        Public MpsPayHours() As Double
+        Public MpsPayWeeks() As Double
+        Public MpsPayDefer() As String
+        Public MpsUserField() As String
         Public MpsAuditDate As Date
         Public MpsAuditId As String
         Public MpsAuditTime As Integer
-        Public MpsClass As String
-        Public MpsDateEnd() As Date
-        Public MpsDatePaid() As Date
-        Public MpsDateStart() As Date
-        Public MpsPayCycle As String
-        Public MpsPayDays() As Double
-        Public MpsPayDefer() As String
-        Public MpsPayHours() As Double
-        Public MpsPayroll() As String
-        Public MpsPaySched As String
-        Public MpsPaySchedDesc As String
-        Public MpsPayWeeks() As Double
-        Public MpsSeqNo As String
-        Public MpsSTRSPayPeriod As String
-        Public MpsUseCycleForTax As String
-        Public MpsUserField() As String
-        Public MpsVdNo1 As String
-        Public MpsVdNo2 As String
-        Public MpsYrNo As String
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(initialValue As String)
-        End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PAY_SCHEDULE
-            Return Read(Of M_PAY_SCHEDULE)(recordString)
+            Return CType(_layout.Read(recordString), M_PAY_SCHEDULE)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_PAY_TYPE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PAY_TYPE),
-            "AuditDate:8 AuditId:10 Code:4 Kind:1 Name:30 NameAbbr:8")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_TYPE),
+            "Code:4 Name:30 NameAbbr:8 Kind:2 AuditDate:8 AuditId:4")
 
-        Public AuditDate As Date
-        Public AuditId As String
         Public Code As String
-        Public Kind As String
         Public Name As String
         Public NameAbbr As String
+        Public Kind As String
+        Public AuditDate As Date
+        Public AuditId As String
 
         Public Sub New()
         End Sub
@@ -885,39 +976,36 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_PC_BONUS_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PC_BONUS_CODE),
-            "MpbAbbr:8 MpbAmount:6*10 MpbAuditDate:8 MpbAuditId:10 MpbAuditTime:6 MpbClassFlag:1 " &
-            "MpbCode:4 MpbDefPayBonusCode:4 MpbDiNo:2 MpbDPFlag:1 MpbFlagsRfu:10 MpbInclInHistFlag:1 " &
-            "MpbLevel:10*10 MpbLevelBonusCode:4*10 MpbLoadPayType:1 MpbName:30 MpbPayrollLoadFlag:1 " &
-            "MpbProrateFlag:1 MpbRule:10 MpbType:1 MpbUseFteFlag:1 MpbYrNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PC_BONUS_CODE),
+            "MpbDiNo:2 MpbYrNo:2 MpbCode:6 MpbName:30 MpbAbbr:8 MpbType:2 MpbDPFlag:1 MpbClassFlag:1 " &
+            "MpbPayrollLoadFlag:1 MpbLoadPayType:4 MpbDefPayBonusCode:6 MpbInclInHistFlag:1 MpbRule:2 " &
+            "MpbProrateFlag:1 MpbUseFteFlag:1 MpbFlagsRfu:6 MpbLevel:4*21 MpbAmount:12.2*21 " &
+            "MpbLevelBonusCode:6*21 MpbAuditDate:8 MpbAuditId:4 MpbAuditTime:8")
 
+        Public MpbDiNo As String
+        Public MpbYrNo As String
+        Public MpbCode As String
+        Public MpbName As String
         Public MpbAbbr As String
-        Public MpbAmount() As Integer
+        Public MpbType As String
+        Public MpbDPFlag As String
+        Public MpbClassFlag As String
+        Public MpbPayrollLoadFlag As String
+        Public MpbLoadPayType As String
+        Public MpbDefPayBonusCode As String
+        Public MpbInclInHistFlag As String
+        Public MpbRule As String
+        Public MpbProrateFlag As String
+        Public MpbUseFteFlag As String
+        Public MpbFlagsRfu As String
+        Public MpbLevel() As String
+        Public MpbAmount() As Double
+        Public MpbLevelBonusCode() As String
         Public MpbAuditDate As Date
         Public MpbAuditId As String
         Public MpbAuditTime As Integer
-        Public MpbClassFlag As String
-        Public MpbCode As String
-        Public MpbDefPayBonusCode As String
-        Public MpbDiNo As String
-        Public MpbDPFlag As String
-        Public MpbFlagsRfu As String
-        Public MpbInclInHistFlag As String
-        Public MpbLevel() As String
-        Public MpbLevelBonusCode() As String
-        Public MpbLoadPayType As String
-        Public MpbName As String
-        Public MpbPayrollLoadFlag As String
-        Public MpbProrateFlag As String
-        Public MpbRule As String
-        Public MpbType As String
-        Public MpbUseFteFlag As String
-        Public MpbYrNo As String
 
         Public Sub New()
-        End Sub
-
-        Public Sub New(initialValue As String)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PC_BONUS_CODE
@@ -929,39 +1017,56 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_PN_DEF_PAY
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_PN_DEF_PAY
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PN_DEF_PAY),
-            "Paynam:10 PcNo:10*10 Ps:10*10 SeqNo:10 Yr:10 YrNo:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PN_DEF_PAY),
+            "Yr:2 SeqNo:2 Paynam:6 Ps:6*11 YrNo:2*11 PcNo:2*101")
 
-        Public Paynam As String
-        Public PcNo() As String
-        Public Ps() As String
-        Public SeqNo As String
         Public Yr As String
+        Public SeqNo As String
+        Public Paynam As String
+        Public Ps() As String
         Public YrNo() As String
-
-        Public Sub New()
-        End Sub
+        Public PcNo() As String
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PN_DEF_PAY
-            Return Read(Of M_PN_DEF_PAY)(recordString)
+            Return CType(_layout.Read(recordString), M_PN_DEF_PAY)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_PROGRAM_GRAD
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PROGRAM_GRAD),
-            "Code:4 Dist:2 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PROGRAM_GRAD),
+            "Dist:2 Code:4 Name:30")
 
-        Public Code As String
         Public Dist As String
+        Public Code As String
         Public Name As String
 
         Public Sub New()
@@ -979,11 +1084,11 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_SEN_CLASS
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_SEN_CLASS),
-            "Code:4 Dist:2 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_SEN_CLASS),
+            "Dist:2 Code:2 Name:30")
 
-        Public Code As String
         Public Dist As String
+        Public Code As String
         Public Name As String
 
         Public Sub New()
@@ -1001,11 +1106,11 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_SKILL_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_SKILL_CODE),
-            "Code:4 Dist:2 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_SKILL_CODE),
+            "Dist:2 Code:4 Name:30")
 
-        Public Code As String
         Public Dist As String
+        Public Code As String
         Public Name As String
 
         Public Sub New()
@@ -1020,74 +1125,107 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_STA_DEDUCTIONS
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_STA_DEDUCTIONS
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_STA_DEDUCTIONS),
-            "MsdAuditDate:8 MsdAuditId:10 MsdAuditTime:6 MsdSeqNo:10 MsdStaDedCode:4*10 " &
-            "MsdStaDedName:30*10 MsdStaDedRefNo:6*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_STA_DEDUCTIONS),
+            "MsdSeqNo:4 MsdStaDedCode:4*11 MsdStaDedName:16*11 MsdStaDedRefNo:4*11 MsdAuditDate:8 " &
+            "MsdAuditId:4 MsdAuditTime:8")
 
-        Public MsdAuditDate As Date
-        Public MsdAuditId As String
-        Public MsdAuditTime As Integer
         Public MsdSeqNo As String
         Public MsdStaDedCode() As String
         Public MsdStaDedName() As String
         Public MsdStaDedRefNo() As Integer
-
-        Public Sub New()
-        End Sub
+        Public MsdAuditDate As Date
+        Public MsdAuditId As String
+        Public MsdAuditTime As Integer
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_STA_DEDUCTIONS
-            Return Read(Of M_STA_DEDUCTIONS)(recordString)
+            Return CType(_layout.Read(recordString), M_STA_DEDUCTIONS)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class M_STA_DED_PROFLE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_STA_DED_PROFLE),
-            "MspAuditDate:8 MspAuditId:10 MspAuditTime:6 MspCycle:10*10 MspDiNo:2 MspName:30 " &
-            "MspOption:10*10 MspProfile:10 MspProfileUse:10 MspRate:10*10 MspSeqNo:10 " &
-            "MspStaDedCode:4*10")
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
 
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure M_STA_DED_PROFLE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
+
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_STA_DED_PROFLE),
+            "MspDiNo:2 MspProfile:6 MspSeqNo:2 MspName:30 MspProfileUse:1 MspStaDedCode:4*11 " &
+            "MspOption:1*11 MspCycle:1*11 MspRate:8*11 MspAuditDate:8 MspAuditId:4 MspAuditTime:8")
+
+        Public MspDiNo As String
+        Public MspProfile As String
+        Public MspSeqNo As String
+        Public MspName As String
+        Public MspProfileUse As String
+        Public MspStaDedCode() As String
+        Public MspOption() As String
+        Public MspCycle() As String
+        Public MspRate() As String
         Public MspAuditDate As Date
         Public MspAuditId As String
         Public MspAuditTime As Integer
-        Public MspCycle() As String
-        Public MspDiNo As String
-        Public MspName As String
-        Public MspOption() As String
-        Public MspProfile As String
-        Public MspProfileUse As String
-        Public MspRate() As String
-        Public MspSeqNo As String
-        Public MspStaDedCode() As String
-
-        Public Sub New()
-        End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_STA_DED_PROFLE
-            Return Read(Of M_STA_DED_PROFLE)(recordString)
+            Return CType(_layout.Read(recordString), M_STA_DED_PROFLE)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_SUBJECT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_SUBJECT),
-            "Code:4 Dist:2 Name:30")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_SUBJECT),
+            "Dist:2 Code:4 Name:30")
 
-        Public Code As String
         Public Dist As String
+        Public Code As String
         Public Name As String
 
         Public Sub New()
@@ -1105,10 +1243,11 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class PROG_OPTION
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(PROG_OPTION),
-            "DiNo:2 ParmData:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(PROG_OPTION),
+            "DiNo:2 Program:8 ParmData:42")
 
         Public DiNo As String
+        Private Program As String
         Public ParmData As String
 
         Public Sub New()
@@ -1126,66 +1265,66 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class RATE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(RATE),
-            "AuditDate:8 AuditId:10 AuditTime:6 BaseAmt1:10 BaseAmt2:10 BaseAmt3:10 BaseAmt4:10 " &
-            "BenNo1:6 BenNo2:6 BenNo3:6 BenNo4:6 BenType1:10 BenType2:10 BenType3:10 BenType4:10 " &
-            "BigLimitOk1:10 BigLimitOk2:10 BigLimitOk3:10 BigLimitOk4:10 DiNo:2 FyNo:10 LimitAmt1:11.2 " &
-            "LimitAmt2:11.2 LimitAmt3:11.2 LimitAmt4:11.2 LimitBig1:10 LimitBig2:10 LimitBig3:10 " &
-            "LimitBig4:10 Name1:10 Name2:10 Name3:10 Name4:10 PrjType1:10 PrjType2:10 PrjType3:10 " &
-            "PrjType4:10 ProjAmt1:10 ProjAmt2:10 ProjAmt3:10 ProjAmt4:10 RecType:1 Rfu1:10 Rfu2:10 " &
-            "Rfu3:10 Rfu4:10 SeqNo:6 VdNo1:10 VdNo2:10 VdNo3:10 VdNo4:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(RATE),
+            "DiNo:2 FyNo:2 RecType:2 SeqNo:2 Name1:30 BenType1:2 BenNo1:4 VdNo1:4 BaseAmt1:12.2 " &
+            "LimitAmt1:12.2 LimitBig1:12.2 BigLimitOk1:2 PrjType1:1 ProjAmt1:12.2 Rfu1:4 Name2:30 " &
+            "BenType2:2 BenNo2:4 VdNo2:4 BaseAmt2:12.2 LimitAmt2:12.2 LimitBig2:12.2 BigLimitOk2:2 " &
+            "PrjType2:1 ProjAmt2:12.2 Rfu2:4 Name3:30 BenType3:2 BenNo3:4 VdNo3:4 BaseAmt3:12.2 " &
+            "LimitAmt3:12.2 LimitBig3:12.2 BigLimitOk3:2 PrjType3:1 ProjAmt3:12.2 Rfu3:4 Name4:30 " &
+            "BenType4:2 BenNo4:4 VdNo4:4 BaseAmt4:12.2 LimitAmt4:12.2 LimitBig4:12.2 BigLimitOk4:2 " &
+            "PrjType4:1 ProjAmt4:12.2 Rfu4:4 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public DiNo As String
+        Public FyNo As String
+        Public RecType As String
+        Public SeqNo As Integer
+        Public Name1 As String
+        Public BenType1 As String
+        Public BenNo1 As Integer
+        Public VdNo1 As Integer
+        Public BaseAmt1 As Double
+        Public LimitAmt1 As Double
+        Public LimitBig1 As Double
+        Public BigLimitOk1 As String
+        Public PrjType1 As String
+        Public ProjAmt1 As Double
+        Public Rfu1 As String
+        Public Name2 As String
+        Public BenType2 As String
+        Public BenNo2 As Integer
+        Public VdNo2 As Integer
+        Public BaseAmt2 As Double
+        Public LimitAmt2 As Double
+        Public LimitBig2 As Double
+        Public BigLimitOk2 As String
+        Public PrjType2 As String
+        Public ProjAmt2 As Double
+        Public Rfu2 As String
+        Public Name3 As String
+        Public BenType3 As String
+        Public BenNo3 As Integer
+        Public VdNo3 As Integer
+        Public BaseAmt3 As Double
+        Public LimitAmt3 As Double
+        Public LimitBig3 As Double
+        Public BigLimitOk3 As String
+        Public PrjType3 As String
+        Public ProjAmt3 As Double
+        Public Rfu3 As String
+        Public Name4 As String
+        Public BenType4 As String
+        Public BenNo4 As Integer
+        Public VdNo4 As Integer
+        Public BaseAmt4 As Double
+        Public LimitAmt4 As Double
+        Public LimitBig4 As Double
+        Public BigLimitOk4 As String
+        Public PrjType4 As String
+        Public ProjAmt4 As Double
+        Public Rfu4 As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public BaseAmt1 As String
-        Public BaseAmt2 As String
-        Public BaseAmt3 As String
-        Public BaseAmt4 As String
-        Public BenNo1 As Integer
-        Public BenNo2 As Integer
-        Public BenNo3 As Integer
-        Public BenNo4 As Integer
-        Public BenType1 As String
-        Public BenType2 As String
-        Public BenType3 As String
-        Public BenType4 As String
-        Public BigLimitOk1 As String
-        Public BigLimitOk2 As String
-        Public BigLimitOk3 As String
-        Public BigLimitOk4 As String
-        Public DiNo As String
-        Public FyNo As String
-        Public LimitAmt1 As Double
-        Public LimitAmt2 As Double
-        Public LimitAmt3 As Double
-        Public LimitAmt4 As Double
-        Public LimitBig1 As String
-        Public LimitBig2 As String
-        Public LimitBig3 As String
-        Public LimitBig4 As String
-        Public Name1 As String
-        Public Name2 As String
-        Public Name3 As String
-        Public Name4 As String
-        Public PrjType1 As String
-        Public PrjType2 As String
-        Public PrjType3 As String
-        Public PrjType4 As String
-        Public ProjAmt1 As String
-        Public ProjAmt2 As String
-        Public ProjAmt3 As String
-        Public ProjAmt4 As String
-        Public RecType As String
-        Public Rfu1 As String
-        Public Rfu2 As String
-        Public Rfu3 As String
-        Public Rfu4 As String
-        Public SeqNo As Integer
-        Public VdNo1 As String
-        Public VdNo2 As String
-        Public VdNo3 As String
-        Public VdNo4 As String
 
         Public Sub New()
         End Sub
@@ -1202,17 +1341,17 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class RET_EDITS
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(RET_EDITS),
-            "Ac:10 AuditDate:8 AuditId:10 AuditTime:6 Cc:10 Pc:10 Rs:10 Sd:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(RET_EDITS),
+            "Rs:2 Ac:2 Pc:2 Cc:2 Sd:4*8 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public Rs As String
         Public Ac As String
+        Public Pc As String
+        Public Cc As String
+        Public Sd() As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public Cc As String
-        Public Pc As String
-        Public Rs As String
-        Public Sd() As String
 
         Public Sub New()
         End Sub
@@ -1229,29 +1368,29 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class VOL_DEDS
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(VOL_DEDS),
-            "AuditDate:8 AuditId:10 AuditTime:6 Group:10 Ident:10 Kind:1 Name:30 NameAbbr:8 No:2 " &
-            "PayAddr1:10 PayAddr2:10 PayAddr3:10 PayCity:10 PaymentCycle:10 PaymentVdNo:10 PayName:30 " &
-            "PayState:10 PayZip:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(VOL_DEDS),
+            "No:4 Name:30 NameAbbr:8 Kind:2 Group:2 Ident:2 PaymentCycle:1 PaymentVdNo:4 PayName:30 " &
+            "PayAddr1:30 PayAddr2:30 PayAddr3:30 PayCity:18 PayState:2 PayZip:10 AuditDate:8 " &
+            "AuditId:4 AuditTime:8")
 
-        Public AuditDate As Date
-        Public AuditId As String
-        Public AuditTime As Integer
-        Public Group As String
-        Public Ident As String
-        Public Kind As String
+        Public No As String
         Public Name As String
         Public NameAbbr As String
-        Public No As String
+        Public Kind As String
+        Public Group As String
+        Public Ident As String
+        Public PaymentCycle As String
+        Public PaymentVdNo As String
+        Public PayName As String
         Public PayAddr1 As String
         Public PayAddr2 As String
         Public PayAddr3 As String
         Public PayCity As String
-        Public PaymentCycle As String
-        Public PaymentVdNo As String
-        Public PayName As String
         Public PayState As String
         Public PayZip As String
+        Public AuditDate As Date
+        Public AuditId As String
+        Public AuditTime As Integer
 
         Public Sub New()
         End Sub

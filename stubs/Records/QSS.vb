@@ -1,17 +1,17 @@
-' Stand-in for the vendor's record classes (QSSSystem.Databases.BENMGT, QSSSystem.Databases.PERPAY): fields and methods as the program uses them,
-' each record a fixed-width string (layout engine in MasterfileRecord.vb). Not the vendor's code.
+' Stand-in for the vendor's record classes (QSSSystem.Databases.BENMGT, QSSSystem.Databases.PERPAY):
+' the fields and methods the program uses, each record a fixed-width string (engine in MasterfileRecord.vb).
 
 Namespace QSSSystem.Databases.BENMGT
 
     Public Class D_PLAN_LEVEL
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_PLAN_LEVEL),
-            "BplDist:2 BplEmprAmount:10 BplEmprAmtFlag:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PLAN_LEVEL),
+            "BplDist:2 BplEmprAmtFlag:1 BplEmprAmount:12.2")
 
         Public BplDist As String
-        Public BplEmprAmount As String
         Public BplEmprAmtFlag As String
+        Public BplEmprAmount As Double
 
         Public Sub New()
         End Sub
@@ -28,27 +28,27 @@ Namespace QSSSystem.Databases.BENMGT
     Public Class M_BEN_FTE_TBL
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_BEN_FTE_TBL),
-            "BftAllocExt:10 BftAllocOpt:10 BftAuditDate:8 BftAuditId:10 BftAuditTime:6 " &
-            "BftBenEmpeAmt:11.2*10 BftBenEmprAmt:11.2*10 BftBenFteHi:11.2*10 BftBenFteLo:11.2*10 " &
-            "BftBuNo:10 BftDateStart:8 BftDist:2 BftEmpxAmtFlag:1 BftLevel:10 BftPlan:10 BftType:1")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_BEN_FTE_TBL),
+            "BftDist:2 BftPlan:4 BftLevel:4 BftBuNo:2 BftAllocOpt:2 BftAllocExt:2 BftDateStart:8 " &
+            "BftType:1 BftEmpxAmtFlag:1 BftBenFteLo:9.4*21 BftBenFteHi:9.4*21 BftBenEmpeAmt:12.2*21 " &
+            "BftBenEmprAmt:12.2*21 BftAuditDate:8 BftAuditId:4 BftAuditTime:8")
 
-        Public BftAllocExt As String
+        Public BftDist As String
+        Public BftPlan As String
+        Public BftLevel As String
+        Public BftBuNo As String
         Public BftAllocOpt As String
+        Public BftAllocExt As String
+        Public BftDateStart As Date
+        Public BftType As String
+        Public BftEmpxAmtFlag As String
+        Public BftBenFteLo() As Double
+        Public BftBenFteHi() As Double
+        Public BftBenEmpeAmt() As Double
+        Public BftBenEmprAmt() As Double
         Public BftAuditDate As Date
         Public BftAuditId As String
         Public BftAuditTime As Integer
-        Public BftBenEmpeAmt() As Double
-        Public BftBenEmprAmt() As Double
-        Public BftBenFteHi() As Double
-        Public BftBenFteLo() As Double
-        Public BftBuNo As String
-        Public BftDateStart As Date
-        Public BftDist As String
-        Public BftEmpxAmtFlag As String
-        Public BftLevel As String
-        Public BftPlan As String
-        Public BftType As String
 
         Public Sub New()
         End Sub
@@ -65,31 +65,31 @@ Namespace QSSSystem.Databases.BENMGT
     Public Class M_PACKAGE_CODE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PACKAGE_CODE),
-            "BpkAuditDate:8 BpkAuditId:10 BpkAuditTime:6 BpkDftCobra:10 BpkDftEmpxRule:10 " &
-            "BpkDftFteCalc:10 BpkDftFteLock:10 BpkDftLevel:10 BpkDftPrimary:10 BpkDftSalCalc:10 " &
-            "BpkDftSalLock:10 BpkDftSection125:10 BpkDftUserFieldD:10 BpkDftUserFieldM:10 BpkDist:2 " &
-            "BpkName:30 BpkNameAbbr:8 BpkPackage:10 BpkPlan:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PACKAGE_CODE),
+            "BpkDist:2 BpkPackage:2 BpkName:30 BpkNameAbbr:8 BpkPlan:4*21 BpkDftLevel:4 BpkDftCobra:1 " &
+            "BpkDftEmpxRule:1 BpkDftFteCalc:1 BpkDftFteLock:1 BpkDftPrimary:1 BpkDftSalCalc:1 " &
+            "BpkDftSalLock:1 BpkDftSection125:1 BpkDftUserFieldM:2 BpkDftUserFieldD:2 BpkAuditDate:8 " &
+            "BpkAuditId:4 BpkAuditTime:8")
 
-        Public BpkAuditDate As Date
-        Public BpkAuditId As String
-        Public BpkAuditTime As Integer
+        Public BpkDist As String
+        Public BpkPackage As String
+        Public BpkName As String
+        Public BpkNameAbbr As String
+        Public BpkPlan() As String
+        Public BpkDftLevel As String
         Public BpkDftCobra As String
         Public BpkDftEmpxRule As String
         Public BpkDftFteCalc As String
         Public BpkDftFteLock As String
-        Public BpkDftLevel As String
         Public BpkDftPrimary As String
         Public BpkDftSalCalc As String
         Public BpkDftSalLock As String
         Public BpkDftSection125 As String
-        Public BpkDftUserFieldD As String
         Public BpkDftUserFieldM As String
-        Public BpkDist As String
-        Public BpkName As String
-        Public BpkNameAbbr As String
-        Public BpkPackage As String
-        Public BpkPlan() As String
+        Public BpkDftUserFieldD As String
+        Public BpkAuditDate As Date
+        Public BpkAuditId As String
+        Public BpkAuditTime As Integer
 
         Public Sub New()
         End Sub
@@ -107,44 +107,61 @@ End Namespace
 
 Namespace QSSSystem.Databases.PERPAY
 
-    Public Class D_CRED_EXP_DESC
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure D_CRED_EXP_DESC
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(D_CRED_EXP_DESC),
-            "CdedDesc:30 CdedSeqNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CRED_EXP_DESC),
+            "CdedSeqNo:2 CdedDesc:60")
 
-        Public CdedDesc As String
         Public CdedSeqNo As String
-
-        Public Sub New()
-        End Sub
+        Public CdedDesc As String
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_CRED_EXP_DESC
-            Return Read(Of D_CRED_EXP_DESC)(recordString)
+            Return CType(_layout.Read(recordString), D_CRED_EXP_DESC)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_ABT_INDICES
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_ABT_INDICES),
-            "AbiAddlIndFlag:1*10 AbiAddlIndices:6*10 AbiArNo:10 AbiAuditDate:8 AbiAuditId:10 " &
-            "AbiAuditTime:6 AbiDiNo:2 AbiDockRateSource:10 AbiIndices:10*10 AbiLeaveGroup:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_INDICES),
+            "AbiDiNo:2 AbiArNo:4 AbiLeaveGroup:4 AbiDockRateSource:1 AbiIndices:2*11 " &
+            "AbiAddlIndFlag:1*2 AbiAddlIndices:2*91 AbiAuditDate:8 AbiAuditId:4 AbiAuditTime:8")
 
+        Public AbiDiNo As String
+        Public AbiArNo As String
+        Public AbiLeaveGroup As String
+        Public AbiDockRateSource As String
+        Public AbiIndices() As String
         Public AbiAddlIndFlag() As String
         Public AbiAddlIndices() As Integer
-        Public AbiArNo As String
         Public AbiAuditDate As Date
         Public AbiAuditId As String
         Public AbiAuditTime As Integer
-        Public AbiDiNo As String
-        Public AbiDockRateSource As String
-        Public AbiIndices() As String
-        Public AbiLeaveGroup As String
 
         Public Sub New()
         End Sub
@@ -159,43 +176,28 @@ Namespace QSSSystem.Databases.PERPAY
     End Class
 
     Public Class M_ABT_LV_GROUP
-        Inherits TELTANORSystem.Databases.MasterfileRecord
-
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_ABT_LV_GROUP),
-            "LvgBucketName:30*10 LvgHrsDysFlag:1 LvgHrsPerDay:10 LvgSyCode:4*10 LvgSyFrom:10*10 " &
-            "LvgSyTo:10*10")
-
-        Public LvgBucketName() As String
-        Public LvgHrsDysFlag As String
-        Public LvgHrsPerDay As String
-        Public LvgSyCode() As String
-        Public LvgSyFrom() As String
-        Public LvgSyTo() As String
+        Inherits TELTANORSystem.Databases.PERPAY.M_ABT_LV_GROUP
 
         Public Sub New()
         End Sub
 
-        Public Shared Function FromString(recordString As String, serverDataType As String) As M_ABT_LV_GROUP
+        Public Shared Shadows Function FromString(recordString As String, serverDataType As String) As M_ABT_LV_GROUP
             Return Read(Of M_ABT_LV_GROUP)(recordString)
-        End Function
-
-        Public Shared Function GetSize(serverDataType As String) As Integer
-            Return _layout.Size
         End Function
     End Class
 
     Public Class M_BOARD_DATES
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_BOARD_DATES),
-            "MbdAuditDate:8 MbdAuditId:10 MbdAuditTime:6 MbdBoardDate:8*10 MbdDiNo:2 MbdYrNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_BOARD_DATES),
+            "MbdDiNo:2 MbdYrNo:2 MbdBoardDate:8*51 MbdAuditDate:8 MbdAuditId:4 MbdAuditTime:8")
 
+        Public MbdDiNo As String
+        Public MbdYrNo As String
+        Public MbdBoardDate() As Date
         Public MbdAuditDate As Date
         Public MbdAuditId As String
         Public MbdAuditTime As Integer
-        Public MbdBoardDate() As Date
-        Public MbdDiNo As String
-        Public MbdYrNo As String
 
         Public Sub New()
         End Sub
@@ -210,93 +212,91 @@ Namespace QSSSystem.Databases.PERPAY
     End Class
 
     Public Class M_CRED_MASTERS
-        Inherits TELTANORSystem.Databases.MasterfileRecord
-
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_CRED_MASTERS),
-            "CrmAuditDate:8 CrmAuditId:10 CrmAuditTime:6 CrmAutoLoadFlag:1 CrmCode:4 CrmLockNameFlag:1 " &
-            "CrmName:30 CrmNameAbbr:8 CrmRfuFlag:1 CrmType:1")
-
-        Public CrmAuditDate As Date
-        Public CrmAuditId As String
-        Public CrmAuditTime As Integer
-        Public CrmAutoLoadFlag As String
-        Public CrmCode As String
-        Public CrmLockNameFlag As String
-        Public CrmName As String
-        Public CrmNameAbbr As String
-        Public CrmRfuFlag As String
-        Public CrmType As String
+        Inherits TELTANORSystem.Databases.PERPAY.M_CRED_MASTERS
 
         Public Sub New()
         End Sub
 
-        Public Shared Function FromString(recordString As String, serverDataType As String) As M_CRED_MASTERS
+        Public Shared Shadows Function FromString(recordString As String, serverDataType As String) As M_CRED_MASTERS
             Return Read(Of M_CRED_MASTERS)(recordString)
-        End Function
-
-        Public Shared Function GetSize(serverDataType As String) As Integer
-            Return _layout.Size
         End Function
     End Class
 
-    Public Class M_PAY_SCHEDULE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_PAY_SCHEDULE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_PAY_SCHEDULE),
-            "MpsAuditDate:8 MpsAuditId:10 MpsAuditTime:6 MpsClass:10 MpsDateEnd:8*10 MpsDatePaid:8*10 " &
-            "MpsDateStart:8*10 MpsPayCycle:10 MpsPayDays:11.2*10 MpsPayDefer:10*10 MpsPayHours:11.2*10 " &
-            "MpsPayroll:10*10 MpsPaySched:10 MpsPaySchedDesc:30 MpsPayWeeks:11.2*10 MpsSeqNo:10 " &
-            "MpsSTRSPayPeriod:10 MpsUseCycleForTax:10 MpsUserField:10*10 MpsVdNo1:10 MpsVdNo2:10 " &
-            "MpsYrNo:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_SCHEDULE),
+            "MpsYrNo:2 MpsPaySched:6 MpsSeqNo:2 MpsPaySchedDesc:30 MpsClass:1 MpsPayCycle:2 " &
+            "MpsUseCycleForTax:1 MpsSTRSPayPeriod:4 MpsVdNo1:4 MpsVdNo2:4 MpsPayroll:2*14 " &
+            "MpsDateStart:8*14 MpsDateEnd:8*14 MpsDatePaid:8*14 MpsPayDays:6.2*14 MpsPayHours:7.2*14 " &
+            "MpsPayWeeks:6.2*14 MpsPayDefer:1*14 MpsUserField:1*14 MpsAuditDate:8 MpsAuditId:4 " &
+            "MpsAuditTime:8")
 
+        Public MpsYrNo As String
+        Public MpsPaySched As String
+        Public MpsSeqNo As String
+        Public MpsPaySchedDesc As String
+        Public MpsClass As String
+        Public MpsPayCycle As String
+        Public MpsUseCycleForTax As String
+        Public MpsSTRSPayPeriod As String
+        Public MpsVdNo1 As String
+        Public MpsVdNo2 As String
+        Public MpsPayroll() As String
+        Public MpsDateStart() As Date
+        Public MpsDateEnd() As Date
+        Public MpsDatePaid() As Date
+        Public MpsPayDays() As Double
+        Public MpsPayHours() As Double
+        Public MpsPayWeeks() As Double
+        Public MpsPayDefer() As String
+        Public MpsUserField() As String
         Public MpsAuditDate As Date
         Public MpsAuditId As String
         Public MpsAuditTime As Integer
-        Public MpsClass As String
-        Public MpsDateEnd() As Date
-        Public MpsDatePaid() As Date
-        Public MpsDateStart() As Date
-        Public MpsPayCycle As String
-        Public MpsPayDays() As Double
-        Public MpsPayDefer() As String
-        Public MpsPayHours() As Double
-        Public MpsPayroll() As String
-        Public MpsPaySched As String
-        Public MpsPaySchedDesc As String
-        Public MpsPayWeeks() As Double
-        Public MpsSeqNo As String
-        Public MpsSTRSPayPeriod As String
-        Public MpsUseCycleForTax As String
-        Public MpsUserField() As String
-        Public MpsVdNo1 As String
-        Public MpsVdNo2 As String
-        Public MpsYrNo As String
-
-        Public Sub New()
-        End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PAY_SCHEDULE
-            Return Read(Of M_PAY_SCHEDULE)(recordString)
+            Return CType(_layout.Read(recordString), M_PAY_SCHEDULE)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Overloads Function ToString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class VOLDED_FREQ
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(VOLDED_FREQ),
-            "Abbr:8 AuditDate:8 AuditId:10 AuditTime:6 Freq:10 Name:30 PeriodFlags:10*10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(VOLDED_FREQ),
+            "Freq:2 Name:30 Abbr:8 PeriodFlags:1*13 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public Freq As String
+        Public Name As String
         Public Abbr As String
+        Public PeriodFlags() As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public Freq As String
-        Public Name As String
-        Public PeriodFlags() As String
 
         Public Sub New()
         End Sub

@@ -1,17 +1,17 @@
-' Stand-in for the vendor's record classes (TELTANORSystem.Databases.RETSYS): fields and methods as the program uses them,
-' each record a fixed-width string (layout engine in MasterfileRecord.vb). Not the vendor's code.
+' Stand-in for the vendor's record classes (TELTANORSystem.Databases.RETSYS):
+' the fields and methods the program uses, each record a fixed-width string (engine in MasterfileRecord.vb).
 
 Namespace TELTANORSystem.Databases.RETSYS
 
     Public Class M_RCA_DISTRICT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_RCA_DISTRICT),
-            "MrdDiNo:2 MrdPersOption:10 MrdStrsOption:10")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_RCA_DISTRICT),
+            "MrdDiNo:2 MrdStrsOption:1 MrdPersOption:1")
 
         Public MrdDiNo As String
-        Public MrdPersOption As String
         Public MrdStrsOption As String
+        Public MrdPersOption As String
 
         Public Sub New()
         End Sub
@@ -28,19 +28,19 @@ Namespace TELTANORSystem.Databases.RETSYS
     Public Class M_RCA_STRS_CODES
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As TELTANORSystem.Databases.RecordLayout = Define(GetType(M_RCA_STRS_CODES),
-            "AuditDate:8 AuditId:10 AuditTime:6 Code:4 CodeType:1 Name:30 NameAbbr:8 PPPFlag:1 " &
-            "UseCode:4")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_RCA_STRS_CODES),
+            "CodeType:2 Code:4 Name:30 NameAbbr:8 UseCode:1 PPPFlag:1 AuditDate:8 AuditId:4 " &
+            "AuditTime:8")
 
+        Public CodeType As String
+        Public Code As String
+        Public Name As String
+        Public NameAbbr As String
+        Public UseCode As String
+        Public PPPFlag As String
         Public AuditDate As Date
         Public AuditId As String
         Public AuditTime As Integer
-        Public Code As String
-        Public CodeType As String
-        Public Name As String
-        Public NameAbbr As String
-        Public PPPFlag As String
-        Public UseCode As String
 
         Public Sub New()
         End Sub

@@ -1,0 +1,752 @@
+' Stands in for the vendor's grid: QSSSystem.GUI.Controls.QSSGridNET (the one implementation) and
+' TELTANORSystem.GUI.Controls.TELTANORGridNET (the same grid under its later name; a TELTANORGridNET
+' is passed where a QSSGridNET is wanted). There is no printer here: OutputGrid and PrintGrid write
+' the rows as CSV into the folder named by VELRILIA_PRINT_DIR (else the temp folder).
+Imports System.ComponentModel
+Imports System.Drawing
+Imports System.Globalization
+Imports System.IO
+Imports System.Windows.Forms
+Imports TELTANORSystem.GUI.Controls
+
+Namespace QSSSystem.GUI.Controls
+
+    ''' <summary>
+    ''' A DataGridView addressed by (column, row) through GetCellValue/SetCellValue, that raises
+    ''' BeforeColumSort/AfterColumnSort around sorting, Dirty when the user changes it,
+    ''' ValidateCell/ValidateRow while validating, FetchCellValue when a column is shown, writes its
+    ''' rows out (OutputGrid), and reads rows from a delimited file (ImportUserData).
+    ''' </summary>
+    Public Class QSSGridNET
+        Inherits DataGridView
+
+        Public Enum GridColumnType
+            Standard
+            User
+            COMBOBOX
+            ComboTextBox
+            GridTextBoxColumn
+            HomeBound
+        End Enum
+
+        Public Event AfterColumnSort(ByVal sender As Object, ByVal e As EventArgs)
+        Public Event BeforeColumSort(ByVal ColumnNumber As Integer, ByVal Cancel As Boolean)
+        Public Event Dirty(ByVal Reason As String)
+        Public Event FetchCellValue(ByVal ColumnNumber As Integer)
+        Public Event ValidateCell(ByVal Row As Integer, ByVal Column As Integer, ByVal Value As String, ByVal Cancel As Boolean)
+        Public Event ValidateRow(ByVal Row As Integer)
+
+        Private ReadOnly _moneyTextBox As New Global.TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+        Private ReadOnly _accountClass As New Global.TELTANORSystem.GUI.Controls.TELTANORAccountClass
+        Private _gridBold As Boolean
+        Private _headerBold As Boolean
+
+        Public Sub New()
+            _moneyTextBox.DisplayCommas = True
+            _moneyTextBox.MinAmount = 0
+        End Sub
+
+        Public Property AllowAddNew As Boolean
+            Get
+                Return AllowUserToAddRows
+            End Get
+            Set(value As Boolean)
+                AllowUserToAddRows = value
+            End Set
+        End Property
+
+        ''' <summary>Tab moves past read-only cells.</summary>
+        Public Property AutoTabInReadOnlyCell As Boolean
+
+        ''' <summary>A right click makes the clicked cell current.</summary>
+        Public Property ChangeCellOnRightClick As Boolean
+
+        ''' <summary>Kind of the columns SetUpColumns makes.</summary>
+        Public Property ColumnType As Global.TELTANORSystem.GUI.Controls.TELTANORGridNET.GridColumnType
+
+        ''' <summary>False makes the whole grid read-only.</summary>
+        Public Property Editable As Boolean
+            Get
+                Return Not [ReadOnly]
+            End Get
+            Set(value As Boolean)
+                [ReadOnly] = Not value
+            End Set
+        End Property
+
+        ''' <summary>Folder the program keeps its own files in; also where ImportUserData starts looking.</summary>
+        Public Property FileSaveLocation As String
+
+        Public Property GlobalGLDSYSDistrict As Object
+
+        ''' <summary>Settings of the grid's money columns.</summary>
+        Public ReadOnly Property GlobalMoneyTextBox As Global.TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
+            Get
+                Return _moneyTextBox
+            End Get
+        End Property
+
+        ''' <summary>Field layout of the grid's account columns.</summary>
+        Public ReadOnly Property GlobalAccountClass As Global.TELTANORSystem.GUI.Controls.TELTANORAccountClass
+            Get
+                Return _accountClass
+            End Get
+        End Property
+
+        Public Property GridBold As Boolean
+            Get
+                Return _gridBold
+            End Get
+            Set(value As Boolean)
+                _gridBold = value
+                GridFont = GridFont
+            End Set
+        End Property
+
+        Public Property GridFont As Font
+            Get
+                Return DefaultCellStyle.Font
+            End Get
+            Set(value As Font)
+                If value Is Nothing Then Exit Property
+                DefaultCellStyle.Font = If(_gridBold, New Font(value, value.Style Or FontStyle.Bold), value)
+            End Set
+        End Property
+
+        Public Property GrowingCombo As Boolean
+
+        Public Property HeaderBold As Boolean
+            Get
+                Return _headerBold
+            End Get
+            Set(value As Boolean)
+                _headerBold = value
+                HeaderFont = HeaderFont
+            End Set
+        End Property
+
+        Public Property HeaderFont As Font
+            Get
+                Return ColumnHeadersDefaultCellStyle.Font
+            End Get
+            Set(value As Font)
+                If value Is Nothing Then Exit Property
+                ColumnHeadersDefaultCellStyle.Font = If(_headerBold, New Font(value, value.Style Or FontStyle.Bold), value)
+            End Set
+        End Property
+
+        ''' <summary>Tab moves between cells instead of leaving the grid.</summary>
+        Public Property InterceptTabs As Boolean
+            Get
+                Return Not StandardTab
+            End Get
+            Set(value As Boolean)
+                StandardTab = Not value
+            End Set
+        End Property
+
+        Public Property JustCalculateNoOfPages As Boolean
+
+        Public Property Persistence As Boolean
+
+        Public Property PresetNewAccountClassColumnWithWildCards As Boolean
+
+        Public Property ProcessBackTabKeyPressed As Boolean
+
+        Public Property RowHeight As Integer
+            Get
+                Return RowTemplate.Height
+            End Get
+            Set(value As Integer)
+                If value > 0 Then RowTemplate.Height = value
+            End Set
+        End Property
+
+        Public Property SmartCombo As Boolean
+
+        Public Property WordWrap As Boolean
+            Get
+                Return DefaultCellStyle.WrapMode = DataGridViewTriState.True
+            End Get
+            Set(value As Boolean)
+                DefaultCellStyle.WrapMode = If(value, DataGridViewTriState.True, DataGridViewTriState.False)
+            End Set
+        End Property
+
+#Region "Rows and cells"
+
+        ''' <summary>Index of the current column (-1 for none).</summary>
+        Public ReadOnly Property ColIndex As Integer
+            Get
+                If CurrentCell Is Nothing Then Return -1
+                Return CurrentCell.ColumnIndex
+            End Get
+        End Property
+
+        ''' <summary>Index of the current row (-1 for none).</summary>
+        Public ReadOnly Property RowIndex As Integer
+            Get
+                If CurrentCell Is Nothing Then Return -1
+                Return CurrentCell.RowIndex
+            End Get
+        End Property
+
+        Public Function GetCurrentColumn() As Integer
+            Return ColIndex
+        End Function
+
+        Public Function GetCurrentRow() As Integer
+            Return RowIndex
+        End Function
+
+        Public Function GetTotalColumns() As Integer
+            Return Columns.Count
+        End Function
+
+        ''' <summary>Rows holding data (the empty row for new entries not counted).</summary>
+        Public Function GetTotalRows() As Integer
+            If AllowUserToAddRows AndAlso NewRowIndex >= 0 Then Return Rows.Count - 1
+            Return Rows.Count
+        End Function
+
+        Public Function GetCellValue(ByVal Column As Integer, ByVal Row As Integer) As Object
+            If Column < 0 OrElse Column >= Columns.Count OrElse Row < 0 OrElse Row >= Rows.Count Then Return Nothing
+            Return Rows(Row).Cells(Column).Value
+        End Function
+
+        ''' <summary>Sets a cell; rows missing up to Row are added first.</summary>
+        Public Sub SetCellValue(ByVal Column As Integer, ByVal Row As Integer, ByVal Value As Object)
+            If Column < 0 OrElse Column >= Columns.Count OrElse Row < 0 Then Exit Sub
+            If Row >= GetTotalRows() Then
+                If DataSource IsNot Nothing Then Exit Sub
+                AddRow(Row - GetTotalRows() + 1)
+            End If
+            Dim cell As DataGridViewCell = Rows(Row).Cells(Column)
+            If IsCurrentCellInEditMode AndAlso CurrentCell Is cell AndAlso EditingControl IsNot Nothing Then
+                EditingControl.Text = If(Value Is Nothing, "", Value.ToString)
+            End If
+            cell.Value = CellValueFor(cell, Value)
+        End Sub
+
+        ''' <summary>A value turned into what the cell's column holds (text for text cells, Boolean for check boxes).</summary>
+        Private Shared Function CellValueFor(cell As DataGridViewCell, value As Object) As Object
+            If value Is Nothing OrElse value Is DBNull.Value Then Return value
+            If TypeOf value Is Control Then value = DirectCast(value, Control).Text
+            If TypeOf cell Is DataGridViewCheckBoxCell Then
+                If TypeOf value Is Boolean Then Return value
+                Dim s As String = value.ToString.Trim.ToUpperInvariant
+                Return s = "TRUE" OrElse s = "Y" OrElse s = "YES" OrElse s = "1" OrElse s = "X"
+            End If
+            Dim valueType As Type = cell.ValueType
+            If valueType Is Nothing OrElse valueType Is GetType(Object) OrElse valueType.IsInstanceOfType(value) Then Return value
+            If valueType Is GetType(String) Then Return value.ToString
+            Try
+                Return Convert.ChangeType(value, valueType, CultureInfo.CurrentCulture)
+            Catch ex As Exception
+                Return value
+            End Try
+        End Function
+
+        ''' <summary>Adds one row, or Count rows, at the end.</summary>
+        Public Sub AddRow(Optional ByVal Count As Integer = 1)
+            If Count <= 0 Then Exit Sub
+            Dim table As DataTable = BoundTable()
+            If table IsNot Nothing Then
+                For i As Integer = 1 To Count
+                    table.Rows.Add(table.NewRow)
+                Next
+            ElseIf DataSource Is Nothing Then
+                If Columns.Count = 0 Then Exit Sub
+                Rows.Add(Count)
+            End If
+        End Sub
+
+        Public Sub RemoveRow(ByVal Row As Integer)
+            If Row < 0 OrElse Row >= Rows.Count OrElse Rows(Row).IsNewRow Then Exit Sub
+            Dim view = TryCast(Rows(Row).DataBoundItem, DataRowView)
+            If view IsNot Nothing Then
+                view.Delete()
+            ElseIf DataSource Is Nothing Then
+                Rows.RemoveAt(Row)
+            End If
+        End Sub
+
+        ''' <summary>Removes every row (and the binding to a data source).</summary>
+        Public Sub ClearGrid()
+            If DataSource IsNot Nothing Then
+                DataSource = Nothing
+            End If
+            Rows.Clear()
+        End Sub
+
+        ''' <summary>Makes Columns columns and Rows rows, all empty.</summary>
+        Public Sub SetUpColumns(ByVal Columns As Integer, ByVal Rows As Integer)
+            If DataSource IsNot Nothing Then DataSource = Nothing
+            Me.Rows.Clear()
+            Me.Columns.Clear()
+            For i As Integer = 0 To Columns - 1
+                Dim column As New DataGridViewTextBoxColumn
+                column.Name = "Column" & i.ToString(CultureInfo.InvariantCulture)
+                column.HeaderText = ""
+                Me.Columns.Add(column)
+            Next
+            If Columns > 0 AndAlso Rows > 0 Then Me.Rows.Add(Rows)
+        End Sub
+
+        Public Sub ChangeARowsBackColor(ByVal Row As Integer, ByVal Color As Color)
+            If Row < 0 OrElse Row >= Rows.Count Then Exit Sub
+            Rows(Row).DefaultCellStyle.BackColor = Color
+        End Sub
+
+        ''' <summary>Makes the cell current; Edit starts editing it.</summary>
+        Public Sub GotoCell(ByVal Row As Integer, ByVal Column As Integer, ByVal Edit As Boolean)
+            If Row < 0 OrElse Row >= Rows.Count OrElse Column < 0 OrElse Column >= Columns.Count Then Exit Sub
+            Dim cell As DataGridViewCell = Rows(Row).Cells(Column)
+            If Not cell.Visible Then Exit Sub
+            CurrentCell = cell
+            If Edit AndAlso Not cell.ReadOnly Then BeginEdit(True)
+        End Sub
+
+        ''' <summary>Makes the row current and scrolls it into view.</summary>
+        Public Sub GoToRow(ByVal Row As Integer)
+            If Row < 0 OrElse Row >= Rows.Count Then Exit Sub
+            For Each cell As DataGridViewCell In Rows(Row).Cells
+                If cell.Visible Then
+                    CurrentCell = cell
+                    Exit For
+                End If
+            Next
+            If Rows(Row).Visible Then
+                Try
+                    FirstDisplayedScrollingRowIndex = Row
+                Catch ex As InvalidOperationException
+                End Try
+            End If
+        End Sub
+
+        Private Function BoundTable() As DataTable
+            Dim source As Object = DataSource
+            Dim bs = TryCast(source, BindingSource)
+            If bs IsNot Nothing Then source = bs.DataSource
+            If TypeOf source Is DataView Then Return DirectCast(source, DataView).Table
+            If TypeOf source Is DataTable Then Return DirectCast(source, DataTable)
+            Dim ds = TryCast(source, DataSet)
+            If ds IsNot Nothing AndAlso Not String.IsNullOrEmpty(DataMember) AndAlso ds.Tables.Contains(DataMember) Then Return ds.Tables(DataMember)
+            Return Nothing
+        End Function
+
+#End Region
+
+#Region "Sorting and events"
+
+        ''' <summary>
+        ''' Sorts by the column in the order that follows Order: None or Descending sorts
+        ''' ascending, Ascending sorts descending.
+        ''' </summary>
+        Public Sub SortByColumn(ByVal Column As Integer, ByVal Order As SortOrder)
+            If Column < 0 OrElse Column >= Columns.Count Then Exit Sub
+            RaiseEvent BeforeColumSort(Column, False)
+            Dim direction As ListSortDirection = If(Order = SortOrder.Ascending, ListSortDirection.Descending, ListSortDirection.Ascending)
+            Try
+                Sort(Columns(Column), direction)
+            Catch ex As InvalidOperationException
+                RaiseEvent AfterColumnSort(Me, EventArgs.Empty)
+            Catch ex As ArgumentException
+                RaiseEvent AfterColumnSort(Me, EventArgs.Empty)
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnColumnHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
+            If e.ColumnIndex >= 0 AndAlso e.Button = MouseButtons.Left AndAlso Columns(e.ColumnIndex).SortMode = DataGridViewColumnSortMode.Automatic Then
+                RaiseEvent BeforeColumSort(e.ColumnIndex, False)
+            End If
+            MyBase.OnColumnHeaderMouseClick(e)
+        End Sub
+
+        Protected Overrides Sub OnSorted(e As EventArgs)
+            MyBase.OnSorted(e)
+            RaiseEvent AfterColumnSort(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>A column added to a grid that has rows asks for its values.</summary>
+        Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnAdded(e)
+            If GetTotalRows() > 0 AndAlso e.Column.Visible Then RaiseEvent FetchCellValue(e.Column.Index)
+        End Sub
+
+        ''' <summary>A column shown again asks for its values.</summary>
+        Protected Overrides Sub OnColumnStateChanged(e As DataGridViewColumnStateChangedEventArgs)
+            MyBase.OnColumnStateChanged(e)
+            If e.StateChanged = DataGridViewElementStates.Visible AndAlso e.Column.Visible AndAlso GetTotalRows() > 0 Then
+                RaiseEvent FetchCellValue(e.Column.Index)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
+            MyBase.OnCurrentCellDirtyStateChanged(e)
+            If IsCurrentCellDirty AndAlso CurrentCell IsNot Nothing Then
+                RaiseEvent Dirty("Cell " & CurrentCell.ColumnIndex.ToString(CultureInfo.InvariantCulture) & "," & CurrentCell.RowIndex.ToString(CultureInfo.InvariantCulture) & " edited")
+            End If
+        End Sub
+
+        Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+            MyBase.OnUserAddedRow(e)
+            RaiseEvent Dirty("Row added")
+        End Sub
+
+        Protected Overrides Sub OnUserDeletedRow(e As DataGridViewRowEventArgs)
+            MyBase.OnUserDeletedRow(e)
+            RaiseEvent Dirty("Row deleted")
+        End Sub
+
+        Protected Overrides Sub OnCellValidating(e As DataGridViewCellValidatingEventArgs)
+            MyBase.OnCellValidating(e)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                RaiseEvent ValidateCell(e.RowIndex, e.ColumnIndex, If(e.FormattedValue Is Nothing, "", e.FormattedValue.ToString), e.Cancel)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
+            MyBase.OnRowValidating(e)
+            If e.RowIndex >= 0 Then RaiseEvent ValidateRow(e.RowIndex)
+        End Sub
+
+        Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
+            If ChangeCellOnRightClick AndAlso e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                Dim cell As DataGridViewCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
+                If cell.Visible Then CurrentCell = cell
+            End If
+            MyBase.OnCellMouseDown(e)
+        End Sub
+
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If AutoTabInReadOnlyCell AndAlso (keyData And Keys.KeyCode) = Keys.Tab AndAlso Not StandardTab AndAlso CurrentCell IsNot Nothing Then
+                Dim back As Boolean = (keyData And Keys.Shift) = Keys.Shift
+                Dim result As Boolean = MyBase.ProcessDialogKey(keyData)
+                Dim guard As Integer = Columns.Count * Math.Max(Rows.Count, 1)
+                While CurrentCell IsNot Nothing AndAlso CurrentCell.ReadOnly AndAlso guard > 0
+                    guard -= 1
+                    Dim before As DataGridViewCell = CurrentCell
+                    MyBase.ProcessDialogKey(If(back, Keys.Tab Or Keys.Shift, Keys.Tab))
+                    If CurrentCell Is before Then Exit While
+                End While
+                Return result
+            End If
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+#End Region
+
+#Region "Output"
+
+        ''' <summary>Writes the visible columns and rows as CSV into the print folder; returns the file.</summary>
+        Public Function OutputGrid() As String
+            Dim file As String = PrintFolder.NewFile(If(String.IsNullOrEmpty(Name), "Grid", Name), ".csv")
+            Dim visible As New List(Of DataGridViewColumn)
+            For Each column As DataGridViewColumn In Columns
+                If column.Visible Then visible.Add(column)
+            Next
+            visible.Sort(Function(a, b) a.DisplayIndex.CompareTo(b.DisplayIndex))
+            Using writer As New StreamWriter(file, False, System.Text.Encoding.UTF8)
+                writer.WriteLine(String.Join(",", visible.Select(Function(c) Csv(c.HeaderText))))
+                For Each row As DataGridViewRow In Rows
+                    If row.IsNewRow OrElse Not row.Visible Then Continue For
+                    writer.WriteLine(String.Join(",", visible.Select(Function(c) Csv(CellText(row.Cells(c.Index))))))
+                Next
+            End Using
+            Return file
+        End Function
+
+        ''' <summary>No printer here: the rows go to a file, as OutputGrid writes them.</summary>
+        Public Function PrintGrid() As String
+            Return OutputGrid()
+        End Function
+
+        Private Shared Function CellText(cell As DataGridViewCell) As String
+            Dim shown As Object = cell.FormattedValue
+            If shown Is Nothing Then shown = cell.Value
+            If shown Is Nothing OrElse shown Is DBNull.Value Then Return ""
+            Return shown.ToString
+        End Function
+
+        Private Shared Function Csv(text As String) As String
+            If text Is Nothing Then Return ""
+            If text.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then Return """" & text.Replace("""", """""") & """"
+            Return text
+        End Function
+
+#End Region
+
+#Region "Import"
+
+        Private _importColumns As Integer
+        Private _importHeader() As String = {}
+        Private _importRequired() As Boolean = {}
+        Private _importType() As Global.TELTANORSystem.GUI.Controls.TELTANORGridNET.ColumnImportType = {}
+        Private _importMaxLen() As Integer = {}
+        Private _importMinLen() As Integer = {}
+        Private _importFormat() As String = {}
+        Private _importDataName() As String = {}
+        Private ReadOnly _importedRows As New List(Of String())
+
+        Public Property ImportAllowFixedLengthFile As Boolean
+        Public Property ImportAppendData As Boolean
+        Public Property ImportBypassRowsWithDuplicateData As Boolean
+        ''' <summary>The file to read; when it is not an existing file the user is asked for one.</summary>
+        Public Property ImportFileLocation As String
+        Public Property ImportFixedLengthFileFilter As String = ""
+        Public Property ImportFixedLengthFileFilterCol As Integer = -1
+        Public Property ImportMaximumRows As Integer = 10000
+        Public Property ImportProcessEveryAcctLine As Boolean
+        Public Property ImportRemoveHeader As Boolean
+        Public Property ImportReturnFixedLengthFileRow As Boolean
+
+        ''' <summary>Number of columns a row of the import file has.</summary>
+        Public Property ImportColumns As Integer
+            Get
+                Return _importColumns
+            End Get
+            Set(value As Integer)
+                _importColumns = Math.Max(value, 0)
+                ReDim Preserve _importHeader(_importColumns - 1)
+                ReDim Preserve _importRequired(_importColumns - 1)
+                ReDim Preserve _importType(_importColumns - 1)
+                ReDim Preserve _importMaxLen(_importColumns - 1)
+                ReDim Preserve _importMinLen(_importColumns - 1)
+                ReDim Preserve _importFormat(_importColumns - 1)
+                ReDim Preserve _importDataName(_importColumns - 1)
+            End Set
+        End Property
+
+        Private Sub EnsureImportColumn(index As Integer)
+            If index >= _importColumns Then ImportColumns = index + 1
+        End Sub
+
+        Public Property ImportColumnHeader(ByVal Index As Integer) As String
+            Get
+                Return If(Index < _importColumns, _importHeader(Index), Nothing)
+            End Get
+            Set(value As String)
+                EnsureImportColumn(Index)
+                _importHeader(Index) = value
+            End Set
+        End Property
+
+        Public Property ImportColumnRequired(ByVal Index As Integer) As Boolean
+            Get
+                Return Index < _importColumns AndAlso _importRequired(Index)
+            End Get
+            Set(value As Boolean)
+                EnsureImportColumn(Index)
+                _importRequired(Index) = value
+            End Set
+        End Property
+
+        Public Property ImportColumnType(ByVal Index As Integer) As Global.TELTANORSystem.GUI.Controls.TELTANORGridNET.ColumnImportType
+            Get
+                Return If(Index < _importColumns, _importType(Index), Nothing)
+            End Get
+            Set(value As Global.TELTANORSystem.GUI.Controls.TELTANORGridNET.ColumnImportType)
+                EnsureImportColumn(Index)
+                _importType(Index) = value
+            End Set
+        End Property
+
+        Public Property ImportColumnMaxLen(ByVal Index As Integer) As Integer
+            Get
+                Return If(Index < _importColumns, _importMaxLen(Index), 0)
+            End Get
+            Set(value As Integer)
+                EnsureImportColumn(Index)
+                _importMaxLen(Index) = value
+            End Set
+        End Property
+
+        Public Property ImportColumnMinLen(ByVal Index As Integer) As Integer
+            Get
+                Return If(Index < _importColumns, _importMinLen(Index), 0)
+            End Get
+            Set(value As Integer)
+                EnsureImportColumn(Index)
+                _importMinLen(Index) = value
+            End Set
+        End Property
+
+        ''' <summary>A mask of zeros pads numeric values on the left to its length.</summary>
+        Public Property ImportColumnFormat(ByVal Index As Integer) As String
+            Get
+                Return If(Index < _importColumns, _importFormat(Index), Nothing)
+            End Get
+            Set(value As String)
+                EnsureImportColumn(Index)
+                _importFormat(Index) = value
+            End Set
+        End Property
+
+        Public Property ImportColumnDataName(ByVal Index As Integer) As String
+            Get
+                Return If(Index < _importColumns, _importDataName(Index), Nothing)
+            End Get
+            Set(value As String)
+                EnsureImportColumn(Index)
+                _importDataName(Index) = value
+            End Set
+        End Property
+
+        ''' <summary>Rows read by the last ImportUserData.</summary>
+        Public ReadOnly Property ImportRows As Integer
+            Get
+                Return _importedRows.Count
+            End Get
+        End Property
+
+        ''' <summary>The value of the column named DataName (its data name or header) in an imported row.</summary>
+        Public Function ImportGetCellData(ByVal Row As Integer, ByVal DataName As String) As String
+            If Row < 0 OrElse Row >= _importedRows.Count Then Return ""
+            For i As Integer = 0 To _importColumns - 1
+                If String.Equals(_importDataName(i), DataName, StringComparison.OrdinalIgnoreCase) OrElse String.Equals(_importHeader(i), DataName, StringComparison.OrdinalIgnoreCase) Then
+                    Dim values() As String = _importedRows(Row)
+                    Return If(i < values.Length, values(i), "")
+                End If
+            Next
+            Return ""
+        End Function
+
+        ''' <summary>
+        ''' Reads the import file (tab or comma separated, or fixed length when allowed): skips the
+        ''' header row when asked, keeps rows whose required columns are filled and whose values fit
+        ''' their minimum length, pads numbers to their zero mask. False when no file was chosen or
+        ''' it could not be read.
+        ''' </summary>
+        Public Function ImportUserData() As Boolean
+            Dim file As String = ImportFileLocation
+            If String.IsNullOrEmpty(file) OrElse Not System.IO.File.Exists(file) Then
+                Using dialog As New OpenFileDialog
+                    dialog.Filter = "Text files (*.txt;*.csv)|*.txt;*.csv|All files (*.*)|*.*"
+                    If Not String.IsNullOrEmpty(FileSaveLocation) AndAlso Directory.Exists(PrintFolder.Local(FileSaveLocation)) Then dialog.InitialDirectory = PrintFolder.Local(FileSaveLocation)
+                    If dialog.ShowDialog(FindForm) <> DialogResult.OK Then Return False
+                    file = dialog.FileName
+                End Using
+            End If
+            Dim lines() As String
+            Try
+                lines = System.IO.File.ReadAllLines(file)
+            Catch ex As IOException
+                Return False
+            Catch ex As UnauthorizedAccessException
+                Return False
+            End Try
+            If Not ImportAppendData Then _importedRows.Clear()
+            Dim seen As New HashSet(Of String)
+            For i As Integer = If(ImportRemoveHeader, 1, 0) To lines.Length - 1
+                If _importedRows.Count >= ImportMaximumRows AndAlso ImportMaximumRows > 0 Then Exit For
+                Dim line As String = lines(i)
+                If line.Trim = "" Then Continue For
+                If ImportBypassRowsWithDuplicateData AndAlso Not seen.Add(line) Then Continue For
+                Dim values() As String = SplitImportLine(line)
+                If values Is Nothing Then Continue For
+                If ImportRowFits(values) Then _importedRows.Add(values)
+            Next
+            Return True
+        End Function
+
+        Private Function SplitImportLine(line As String) As String()
+            Dim values As New List(Of String)
+            If line.Contains(vbTab) Then
+                values.AddRange(line.Split(ControlChars.Tab))
+            ElseIf line.Contains(",") OrElse Not ImportAllowFixedLengthFile Then
+                Dim field As New System.Text.StringBuilder
+                Dim quoted As Boolean = False
+                For pos As Integer = 0 To line.Length - 1
+                    Dim c As Char = line(pos)
+                    If c = """"c Then
+                        If quoted AndAlso pos + 1 < line.Length AndAlso line(pos + 1) = """"c Then
+                            field.Append(c)
+                            pos += 1
+                        Else
+                            quoted = Not quoted
+                        End If
+                    ElseIf c = ","c AndAlso Not quoted Then
+                        values.Add(field.ToString)
+                        field.Clear()
+                    Else
+                        field.Append(c)
+                    End If
+                Next
+                values.Add(field.ToString)
+            Else
+                If ImportFixedLengthFileFilter <> "" AndAlso ImportFixedLengthFileFilterCol >= 0 AndAlso (line.Length <= ImportFixedLengthFileFilterCol OrElse Not line.Substring(ImportFixedLengthFileFilterCol).StartsWith(ImportFixedLengthFileFilter)) Then Return Nothing
+                Dim start As Integer = 0
+                For col As Integer = 0 To _importColumns - 1
+                    Dim width As Integer = _importMaxLen(col)
+                    If start >= line.Length OrElse width <= 0 Then
+                        values.Add("")
+                    Else
+                        values.Add(line.Substring(start, Math.Min(width, line.Length - start)))
+                    End If
+                    start += width
+                Next
+            End If
+            For col As Integer = 0 To values.Count - 1
+                values(col) = values(col).Trim
+                If col < _importColumns AndAlso _importType(col) = Global.TELTANORSystem.GUI.Controls.TELTANORGridNET.ColumnImportType.gxctNumeric Then
+                    Dim mask As String = _importFormat(col)
+                    If Not String.IsNullOrEmpty(mask) AndAlso values(col) <> "" AndAlso values(col).All(Function(ch) Char.IsDigit(ch)) Then values(col) = values(col).PadLeft(mask.Length, "0"c)
+                End If
+            Next
+            Return values.ToArray
+        End Function
+
+        Private Function ImportRowFits(values() As String) As Boolean
+            For col As Integer = 0 To _importColumns - 1
+                Dim value As String = If(col < values.Length, values(col), "")
+                If _importRequired(col) AndAlso value = "" Then Return False
+                If value.Length < _importMinLen(col) AndAlso (_importRequired(col) OrElse value <> "") Then Return False
+            Next
+            Return True
+        End Function
+
+#End Region
+
+    End Class
+
+End Namespace
+
+Namespace TELTANORSystem.GUI.Controls
+
+    Public Class TELTANORGridNET
+        Inherits QSSSystem.GUI.Controls.QSSGridNET
+
+        Public Shadows Enum GridColumnType
+            [DEFAULT]
+            AllColumns
+            ApproveList
+            ColumnType_None
+            DefinedContent
+            NoColumns
+            None
+            NoRestrictions
+            Normal
+            NormalColumn
+            NotSet
+            NotSpecified
+            Ordinary
+            QSSGRID_MULTIFIELD
+            QSSGRIDTEXT
+            Standard
+            STRING_COLUMN
+            teltaNorTextBox
+            TEXTBOX
+            Typical
+            User
+        End Enum
+
+        ''' <summary>What an import column holds.</summary>
+        Public Enum ColumnImportType
+            gxctText
+            gxctNumeric
+        End Enum
+    End Class
+
+
+End Namespace
