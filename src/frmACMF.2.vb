@@ -115,7 +115,7 @@ Partial Public Class frmACMF
 
     'property used to perform;
     'load,save, previous, next,audit record
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return Me._MasterFile
         End Get
@@ -131,7 +131,7 @@ Partial Public Class frmACMF
     End Property
 
     'property used to specify  local variable behaviour
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return Me._Mode
         End Get

@@ -324,7 +324,7 @@ Partial Public Class frmACMF
 					Me.cboLeaveGroups.Enabled = True
 					Me.cboServiceYears.Enabled = True
 
-				Case DATA_FORM_MODE.OPEN_MODE
+				Case DATA_FORM_MODE.OPEN_MODE, DATA_FORM_MODE.CHANGE_MODE
 
 					mnuClear.Enabled = False
 					tsbClear.Enabled = False

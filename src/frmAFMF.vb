@@ -1122,7 +1122,7 @@ Partial Public Class frmAFMF
 
 #End Region
 #Region " Properties "
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return Me._MasterFile
         End Get
@@ -1131,7 +1131,7 @@ Partial Public Class frmAFMF
             If Not Value.SecurityID Is Nothing Then Me.Title = Trim(Value.Description) & " (" & Trim(Value.SecurityID) & ")"
         End Set
     End Property
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return Me._Mode
         End Get

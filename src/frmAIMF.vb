@@ -104,7 +104,7 @@ Partial Public Class frmAIMF
             _InitialRow = value
         End Set
     End Property
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -119,11 +119,11 @@ Partial Public Class frmAIMF
         End Set
     End Property
 
-    Friend Property Mode() As QSSEnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get
-        Set(ByVal Value As QSSEnumerations.DATA_FORM_MODE)
+        Set(ByVal Value As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
             _Mode = Value
         End Set
     End Property

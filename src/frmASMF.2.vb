@@ -79,7 +79,7 @@ Partial Public Class frmASMF
 
 #Region "Implementation"
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -92,7 +92,7 @@ Partial Public Class frmASMF
         End Set
     End Property
 
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

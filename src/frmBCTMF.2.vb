@@ -16,11 +16,11 @@ Partial Public Class frmBCTMF
     ' Pointer to MasterFile object controlling the current form mode.
     ' This variable when set will extract the title for the form.
 
-    Friend Property MasterFile() As TELTANORSystem.Databases.CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
-        Set(ByVal value As TELTANORSystem.Databases.CMasterfile)
+        Set(ByVal value As CMasterfile)
             _MasterFile = value
             ' Value must not be Nothing. When SecurityID is Nothing the title keeps its previous
             ' text.
@@ -65,7 +65,7 @@ Partial Public Class frmBCTMF
 
     ' Mode of operation.
 
-    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

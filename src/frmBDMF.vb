@@ -75,7 +75,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
     Private _MyTitle As String
 
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -90,11 +90,11 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
         End Set
     End Property
 
-    Friend Property Mode() As QSSEnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get
-        Set(value As QSSEnumerations.DATA_FORM_MODE)
+        Set(value As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
             _Mode = value
         End Set
     End Property

@@ -114,7 +114,7 @@ Partial Public Class frmBMCAMF
 
 #Region "_IComplicatedMasterFile Implementation "
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -127,7 +127,7 @@ Partial Public Class frmBMCAMF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

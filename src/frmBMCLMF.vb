@@ -6,7 +6,7 @@ Partial Public Class frmBMCLMF
     Implements _IComplicatedMasterFile
     Private _MasterFile As CMasterfile
     Private _SSManager As TELTANORStatusStripManager
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -17,7 +17,7 @@ Partial Public Class frmBMCLMF
             If Not value.SecurityID Is Nothing Then Title = Trim(value.Description) & " (" & Trim(value.SecurityID) & ")"
         End Set
     End Property
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
     Private _Dirty As Boolean
     Private _MyTitle As String
     Private Shared _IsProcessing As Boolean

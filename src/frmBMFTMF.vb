@@ -100,7 +100,7 @@ Partial Public Class frmBMFTMF
 
 #Region "Form Properties"
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -114,11 +114,11 @@ Partial Public Class frmBMFTMF
         End Set
     End Property
 
-    Friend Property Mode() As QSSSystem.ConstantsAndStructures.QSSEnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get
-        Set(ByVal value As QSSSystem.ConstantsAndStructures.QSSEnumerations.DATA_FORM_MODE)
+        Set(ByVal value As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
             _Mode = value
         End Set
     End Property

@@ -93,7 +93,7 @@ Partial Public Class frmBMLCMF
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             MasterFile = _MasterFile
         End Get
@@ -109,7 +109,7 @@ Partial Public Class frmBMLCMF
         End Set
     End Property
 
-    Friend Property Mode() As ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Mode = _Mode
         End Get
@@ -792,10 +792,8 @@ EnableDisableFields_ERR:
             ' Only a "03" response is parsed, and only the first GetSize characters of the last
             ' returned record are used.
             Case "03"
-                Try
-                    _LevelCode = _LevelCode.FromString(_LastMFRecord.Substring(0, TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
-                Catch
-                End Try
+                ' A parse failure is skipped by On Error Resume Next (a Try cannot share the method with it).
+                _LevelCode = _LevelCode.FromString(_LastMFRecord.Substring(0, TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
             Case "04"
                 DisplayMessage("Server did not respond")
             Case Else

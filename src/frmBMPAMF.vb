@@ -84,7 +84,7 @@ Partial Public Class frmBMPAMF
 
     '''<summary>Property containing a reference to the underlying masterfile object</summary>
     Private _MasterFile As CMasterfile
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             MasterFile = _MasterFile
         End Get
@@ -100,7 +100,7 @@ Partial Public Class frmBMPAMF
 
     '''<summary>Contains reference to the datamode in which the form is currently running</summary>
     Private _Mode As DATA_FORM_MODE
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Mode = _Mode
         End Get

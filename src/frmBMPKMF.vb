@@ -90,7 +90,7 @@ Partial Public Class frmBMPKMF
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -103,11 +103,11 @@ Partial Public Class frmBMPKMF
             If Not value.SecurityID Is Nothing Then _MyTitle = RTrim(value.Description) & " (" & RTrim(value.SecurityID) & ")"
         End Set
     End Property
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get
-        Set(ByVal Value As DATA_FORM_MODE)
+        Set(ByVal Value As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
             _Mode = Value
         End Set
     End Property

@@ -144,7 +144,7 @@ Partial Public Class frmBPRMF
 
 #Region "Class Procedures"
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Set(ByVal Value As CMasterfile)
             _MasterFile = Value
             If Not Value.SecurityID Is Nothing Then
@@ -157,7 +157,7 @@ Partial Public Class frmBPRMF
         End Get
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Set(ByVal Value As DATA_FORM_MODE)
             _Mode = Value
         End Set

@@ -87,7 +87,7 @@ Partial Public Class frmCAMF
 
 #Region " Properties "
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             MasterFile = _MasterFile
         End Get
@@ -98,7 +98,7 @@ Partial Public Class frmCAMF
             End If
         End Set
     End Property
-    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Mode = _Mode
         End Get

@@ -110,7 +110,7 @@ Partial Public Class frmCBMF
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -122,7 +122,7 @@ Partial Public Class frmCBMF
         End Set
     End Property
 
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

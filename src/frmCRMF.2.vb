@@ -83,7 +83,7 @@ Partial Public Class frmCRMF
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -97,7 +97,7 @@ Partial Public Class frmCRMF
         End Set
     End Property
 
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -76,7 +76,7 @@ Partial Public Class frmCVMF
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -89,11 +89,11 @@ Partial Public Class frmCVMF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get
-        Set(ByVal value As DATA_FORM_MODE)
+        Set(ByVal value As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
             _Mode = value
         End Set
     End Property

@@ -33,7 +33,7 @@ Partial Public Class frmDAPMF
             ' space-padded key is still sent.
             Mid(strKeyData, 1, 2) = CurrentDistrict
             Mid(strKeyData, 3, 2) = _CurrentYear2Digits
-            Mid(strKeyData, 5, 6) = Left(cboSelectPosition.Text, 6)
+            Mid(strKeyData, 5, 6) = Microsoft.VisualBasic.Left(cboSelectPosition.Text, 6)
         Catch ex As Exception
             'Do nothing user has not entered enough info
         End Try
@@ -120,7 +120,7 @@ Partial Public Class frmDAPMF
             strKeyData = strKeyData.PadRight(10, " ")
             Mid(strKeyData, 1, 2) = CurrentDistrict
             Mid(strKeyData, 3, 2) = _CurrentYear2Digits
-            Mid(strKeyData, 5, 6) = Left(cboSelectPosition.Text, 6)
+            Mid(strKeyData, 5, 6) = Microsoft.VisualBasic.Left(cboSelectPosition.Text, 6)
         Catch ex As Exception
             'Do nothing user has not entered enough info
         End Try

@@ -227,7 +227,7 @@ Partial Public Class frmDAPMF
             Else
                 ' Typed text is padded to the 2-character class code. For example, "A" becomes "A
                 ' ", and "ABC" becomes "AB".
-                SeniorityClass = Left(Me.cboSeniority.Text & "  ", 2)
+                SeniorityClass = Microsoft.VisualBasic.Left(Me.cboSeniority.Text & "  ", 2)
                 Me.cboSeniority.SelectedValue = SeniorityClass
                 If Me.cboSeniority.SelectedValue Is Nothing Then
                     ' An unknown code is added as a "**Not on File**" row and selected, so the

@@ -165,7 +165,7 @@ Partial Public Class frmDAPMF
             .Columns.Item(CPercent).Name = "Percent"
             .Columns.Item(CPercent).HeaderText = "Percent"
             .Columns.Item("Percent").Width = 57
-            .Columns.Item("Percent").ReadOnly = False
+            .Columns.Item("Percent").ReadOnly = True
             .Columns.Item("Percent").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("Percent").SortMode = DataGridViewColumnSortMode.NotSortable
 
@@ -181,6 +181,7 @@ Partial Public Class frmDAPMF
             .Columns.Item("AcctLookup").Width = 20
             .Columns("AcctLookup").SortMode = DataGridViewColumnSortMode.NotSortable
 
+            ' The columns start read-only; EnableDisableGrid opens them by mode and account security.
             'Account distribution requires a district
             If _MyDistrictFound = True Then
                 With .GlobalAccountClass
@@ -210,7 +211,7 @@ Partial Public Class frmDAPMF
                 .Columns.Item(CAccount).HeaderText = _MyDistRecord.AcctTitle
             End If
             .Columns.Item("Account").Width = 345
-            .Columns.Item("Account").ReadOnly = False
+            .Columns.Item("Account").ReadOnly = True
             .Columns.Item("Account").HeaderCell.Style.Padding = New System.Windows.Forms.Padding(0)
             PadAccountClassColumn(.Columns.Item("Account"))
             .Columns("Account").SortMode = DataGridViewColumnSortMode.NotSortable

@@ -133,9 +133,9 @@ Partial Public Class frmDAPNMF
                 Dim fromDate As Date
                 ' The software date for the current two-digit year is the only date the active
                 ' test compares against.
-                Dim toDate As Date = TELTANORSystem.GUI.Controls.GlobalServerCalls.GetSoftwareDateGL(CurrentYear2Digits)
-                startDate = TELTANORSystem.GUI.Controls.GlobalServerCalls.GlobalSoftwareDateTo
-                fromDate = TELTANORSystem.GUI.Controls.GlobalServerCalls.GlobalSoftwareDateFrom
+                Dim toDate As Date = GlobalServerCalls.GetSoftwareDateGL(CurrentYear2Digits)
+                startDate = GlobalServerCalls.GlobalSoftwareDateTo
+                fromDate = GlobalServerCalls.GlobalSoftwareDateFrom
                 Dim tmpsu As String
                 ' With two columns or fewer there is nothing to total, and the boxes are not
                 ' touched.

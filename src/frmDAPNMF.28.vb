@@ -423,7 +423,7 @@ Partial Public Class frmDAPNMF
         ' Drops the spare slot. Two tagged controls give length 3 after the loop, 6 after the
         ' fixed adds, and 5 after this trim.
         ReDim Preserve c(c.Length - 2)
-        If c IsNot Nothing AndAlso c.Length <> 0 Then TELTANORSystem.toolkit.RequiredFieldsHighlighter.RegisterForm(Me, c)
+        If c IsNot Nothing AndAlso c.Length <> 0 Then RequiredFieldsHighlighter.RegisterForm(Me, c)
     End Sub
     Private Sub tsmHighlightRequired_Click( _
                 ByVal sender As Object, _
@@ -434,10 +434,10 @@ Partial Public Class frmDAPNMF
             ' breaks the toggle.
             If .Text = "Highlight Required Fields" Then
                 .Text = "Unhighlight Required Fields"
-                TELTANORSystem.toolkit.RequiredFieldsHighlighter.HighlightRequiredFields(Me)
+                RequiredFieldsHighlighter.HighlightRequiredFields(Me)
             Else
                 .Text = "Highlight Required Fields"
-                TELTANORSystem.toolkit.RequiredFieldsHighlighter.UnHighlightRequiredFields(Me)
+                RequiredFieldsHighlighter.UnHighlightRequiredFields(Me)
             End If
         End With
     End Sub

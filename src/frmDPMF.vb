@@ -17,7 +17,7 @@ Partial Public Class frmDPMF
     Private _MasterFile As CMasterfile
     Private _SSManager As TELTANORStatusStripManager
     Private _Mode As DATA_FORM_MODE
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -30,7 +30,7 @@ Partial Public Class frmDPMF
             End If
         End Set
     End Property
-    Friend Property Mode As DATA_FORM_MODE
+    Friend Property Mode As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -59,7 +59,7 @@ Partial Public Class frmDSMF
 
 #Region "Properties"
 
-    Friend Property MasterFile As CMasterfile
+    Friend Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -124,7 +124,7 @@ Partial Public Class frmDSMF
         End Set
     End Property
 
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -118,7 +118,7 @@ Partial Public Class frmGMAPMF
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -132,7 +132,7 @@ Partial Public Class frmGMAPMF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get
@@ -357,7 +357,7 @@ Partial Public Class frmGMAPMF
             Try
                 Select Case MH.strStatus
                     Case "03" ' all done processing 
-                        mDGRec.FromString(records(0), EntryPoint._MySocketProxy.ServerDataType)
+                        mDGRec = mDGRec.FromString(records(0), EntryPoint._MySocketProxy.ServerDataType)
                     Case "04"
                     Case "05" ' empty list
 

@@ -12,7 +12,7 @@ Partial Public Class frmHOMF
 
     'All the properties on the Form
     Private _MasterFile As CMasterfile
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -30,7 +30,7 @@ Partial Public Class frmHOMF
     Private _Mode As DATA_FORM_MODE
     Private _Dirty As Boolean
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -950,7 +950,7 @@ Partial Public Class frmLOCMF
     Private _SSManager As TELTANORStatusStripManager
     Private _Mode As TELTANOREnumerations.DATA_FORM_MODE
     Private _Dirty As Boolean
-    Friend Property MasterFile As CMasterfile
+    Friend Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -961,7 +961,7 @@ Partial Public Class frmLOCMF
             End If
         End Set
     End Property
-    Friend Property Mode As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -103,7 +103,7 @@ Partial Public Class frmLOMF
         End Get
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Set(ByVal value As CMasterfile)
             _MasterFile = value
             ' The title is only set when the master file has a security ID, as "Description (ID)".
@@ -116,7 +116,7 @@ Partial Public Class frmLOMF
         End Get
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Set(ByVal value As DATA_FORM_MODE)
             _Mode = value
         End Set

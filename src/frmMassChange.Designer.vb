@@ -43,17 +43,17 @@ Partial Class frmMassChange
         Me.rbnWholeYear = New System.Windows.Forms.RadioButton
         Me.rbnDateRanges = New System.Windows.Forms.RadioButton
         Me.lblRange1 = New System.Windows.Forms.Label
-        Me.dtpRangeFrom1 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-        Me.dtpRangeTo1 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+        Me.dtpRangeFrom1 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+        Me.dtpRangeTo1 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
         Me.lblRange2 = New System.Windows.Forms.Label
-        Me.dtpRangeFrom2 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-        Me.dtpRangeTo2 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+        Me.dtpRangeFrom2 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+        Me.dtpRangeTo2 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
         Me.lblRange3 = New System.Windows.Forms.Label
-        Me.dtpRangeFrom3 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-        Me.dtpRangeTo3 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+        Me.dtpRangeFrom3 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+        Me.dtpRangeTo3 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
         Me.lblRange4 = New System.Windows.Forms.Label
-        Me.dtpRangeFrom4 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-        Me.dtpRangeTo4 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+        Me.dtpRangeFrom4 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+        Me.dtpRangeTo4 = New TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
         Me.lblSettings = New System.Windows.Forms.Label
         Me.cboSettings = New System.Windows.Forms.ComboBox
         Me.btnSaveSettings = New System.Windows.Forms.Button
@@ -431,17 +431,17 @@ Partial Class frmMassChange
     Friend WithEvents rbnWholeYear As System.Windows.Forms.RadioButton
     Friend WithEvents rbnDateRanges As System.Windows.Forms.RadioButton
     Friend WithEvents lblRange1 As System.Windows.Forms.Label
-    Friend WithEvents dtpRangeFrom1 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-    Friend WithEvents dtpRangeTo1 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+    Friend WithEvents dtpRangeFrom1 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents dtpRangeTo1 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
     Friend WithEvents lblRange2 As System.Windows.Forms.Label
-    Friend WithEvents dtpRangeFrom2 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-    Friend WithEvents dtpRangeTo2 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+    Friend WithEvents dtpRangeFrom2 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents dtpRangeTo2 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
     Friend WithEvents lblRange3 As System.Windows.Forms.Label
-    Friend WithEvents dtpRangeFrom3 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-    Friend WithEvents dtpRangeTo3 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+    Friend WithEvents dtpRangeFrom3 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents dtpRangeTo3 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
     Friend WithEvents lblRange4 As System.Windows.Forms.Label
-    Friend WithEvents dtpRangeFrom4 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
-    Friend WithEvents dtpRangeTo4 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker
+    Friend WithEvents dtpRangeFrom4 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
+    Friend WithEvents dtpRangeTo4 As TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2
     Friend WithEvents lblSettings As System.Windows.Forms.Label
     Friend WithEvents cboSettings As System.Windows.Forms.ComboBox
     Friend WithEvents btnSaveSettings As System.Windows.Forms.Button

@@ -27,7 +27,7 @@ Partial Public Class frmMassChange
             Me.Icon = GetTELTANORIcon("icoQSSPERSONNEL24")
         Catch ex As Exception
         End Try
-        rbnCurrentMonth.Text = "Current Month (" & MonthName(_Month) & " " & _Year.ToString & ")"
+        If _Month >= 1 AndAlso _Month <= 12 Then rbnCurrentMonth.Text = "Current Month (" & MonthName(_Month) & " " & _Year.ToString & ")"
         LoadSettingsNames()
     End Sub
 

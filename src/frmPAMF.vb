@@ -107,7 +107,7 @@ Partial Public Class frmPAMF
 #End Region
 
 #Region "Form Properties"
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -117,7 +117,7 @@ Partial Public Class frmPAMF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -10,7 +10,7 @@ Partial Public Class frmPEMF
     Implements _IComplicatedMasterFile
 
     Private _MasterFile As CMasterfile
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -26,7 +26,7 @@ Partial Public Class frmPEMF
     Private _SSManager As TELTANORStatusStripManager
 
     Private _Mode As TELTANOREnumerations.DATA_FORM_MODE
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -95,7 +95,7 @@ Partial Public Class frmPFMF
         End Set
     End Property
 
-    Friend Property MasterFile As CMasterfile
+    Friend Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -112,7 +112,7 @@ Partial Public Class frmPFMF
         End Set
     End Property
 
-    Friend Property Mode As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

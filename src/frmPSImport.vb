@@ -119,7 +119,7 @@ Partial Public Class frmPSImport
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -132,11 +132,11 @@ Partial Public Class frmPSImport
         End Set
     End Property
 
-    Friend Property Mode() As QSSEnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get
-        Set(ByVal value As QSSEnumerations.DATA_FORM_MODE)
+        Set(ByVal value As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
             _Mode = value
         End Set
     End Property

@@ -77,7 +77,7 @@ Partial Public Class frmPSMF
 
 #Region " Private Properties "
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return Me._MasterFile
         End Get
@@ -92,7 +92,7 @@ Partial Public Class frmPSMF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return Me._Mode
         End Get

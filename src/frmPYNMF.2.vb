@@ -85,7 +85,7 @@ Partial Public Class frmPYNMF
         End Set
     End Property
 
-    Friend Property MasterFile As CMasterfile
+    Friend Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Set(ByVal Value As CMasterfile)
             _MasterFile = Value
             ' The title is set only when SecurityID is present; otherwise it keeps its previous
@@ -98,7 +98,7 @@ Partial Public Class frmPYNMF
             Return _MasterFile
         End Get
     End Property
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Set(ByVal Value As TELTANOREnumerations.DATA_FORM_MODE)
             _Mode = Value
         End Set

@@ -112,7 +112,7 @@ Partial Public Class frmREMF
     ''' Must be set before the form loads. Load builds the caption from Title, and saving and
     ''' fetching read SecurityID. Passing Nothing throws on Value.SecurityID.
     ''' </summary>
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -126,7 +126,7 @@ Partial Public Class frmREMF
             End If
         End Set
     End Property
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return Me._Mode
         End Get

@@ -101,7 +101,7 @@ Partial Public Class frmSDMF
             _MyTitle = Value
         End Set
     End Property
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -116,7 +116,7 @@ Partial Public Class frmSDMF
             End If
         End Set
     End Property
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -149,7 +149,7 @@ Partial Public Class frmSPMF
     End Property
 
 
-    Friend Property MasterFile As CMasterfile
+    Friend Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -161,7 +161,7 @@ Partial Public Class frmSPMF
         End Set
     End Property
 
-    Friend Property Mode As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return Me._Mode
         End Get

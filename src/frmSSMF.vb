@@ -67,7 +67,7 @@ Partial Public Class frmSSMF
 
     Private Sub frmSSMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SetupIcons()
-        _Dist = EntryPoint._mainForm.CurDi()
+        _Dist = EntryPoint._mainForm.CurDi().Trim.PadLeft(2, "0"c)
         _FY = Microsoft.VisualBasic.Right(EntryPoint._mainForm.CurFY(), 2)
         SetupColumnsLocSize(Me, grdRanges, frmSSMF_ColumnWidths_A, frmSSMF_LocSize, grdBenefits, frmSSMF_Benefits_ColumnWidths)
 

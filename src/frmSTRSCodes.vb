@@ -16,7 +16,7 @@ Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
 
 #Region " Master File Form Declarations"
     Private _MasterFile As CMasterfile
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -31,7 +31,7 @@ Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
     End Property
     Private _SSManager As TELTANORStatusStripManager
     Private _Mode As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
-    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -241,9 +241,9 @@ Partial Public Class frmTT01MF
                                 ' the last character, so "qmb...TaxPct4" in GroupBox3 maps to
                                 ' "qmb...TaxPct24" in GroupBox4. Names that don't end in a digit
                                 ' are skipped.
-                                If IsNumeric(Right(qmb.Name, 1)) Then
-                                    iPlus = CInt(Right(qmb.Name, 1)) + 20
-                                    sName = Left(qmb.Name, qmb.Name.Length - 1) & iPlus.ToString
+                                If IsNumeric(Strings.Right(qmb.Name, 1)) Then
+                                    iPlus = CInt(Strings.Right(qmb.Name, 1)) + 20
+                                    sName = Strings.Left(qmb.Name, qmb.Name.Length - 1) & iPlus.ToString
                                     ' ControlCollection's string indexer returns Nothing when no
                                     ' control has that name, and TryCast returns Nothing for a
                                     ' control of another type. Either way the target is skipped
@@ -260,8 +260,8 @@ Partial Public Class frmTT01MF
                                     ' Labels whose names start with "qlTxfit00Over" use the same
                                     ' +20 renumbering as the money boxes, and their Text is copied
                                     ' across.
-                                    iPlus = CInt(Right(ql.Name, 1)) + 20
-                                    sName = Left(ql.Name, ql.Name.Length - 1) & iPlus.ToString
+                                    iPlus = CInt(Strings.Right(ql.Name, 1)) + 20
+                                    sName = Strings.Left(ql.Name, ql.Name.Length - 1) & iPlus.ToString
                                     qlb = TryCast(GroupBox4.Controls.Item(sName), TELTANORLabel)
                                     If qlb IsNot Nothing Then
                                         qlb.Text = ql.Text

@@ -208,7 +208,7 @@ Partial Public Class frmTT02MF
         qlSiblings.Text = (qddSiblings.Items.Count - begin).ToString & " record" & recTxt
     End Sub
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -231,7 +231,7 @@ Partial Public Class frmTT02MF
         End Set
     End Property
 
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -160,7 +160,7 @@ Partial Public Class frmTT03MF
         Me.qlSiblings.Text = (Me.qddSiblings.Items.Count - deduct).ToString & " record" & pluralized
     End Sub
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return Me._MasterFile
         End Get
@@ -177,7 +177,7 @@ Partial Public Class frmTT03MF
         End Set
     End Property
 
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return Me._Mode
         End Get

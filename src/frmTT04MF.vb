@@ -250,7 +250,7 @@ Partial Public Class frmTT04MF
 
     End Sub
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             'Return value
             MasterFile = _MasterFile
@@ -281,7 +281,7 @@ Partial Public Class frmTT04MF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             'Return value
             Mode = _Mode

@@ -167,7 +167,7 @@ Partial Public Class frmTT05MF
 		Me.qlSiblings.Text = (Me.qddSiblings.Items.Count - CvtBlank).ToString & " record" & strAppend & " for District " & Me.qtbDiNo.Text
 	End Sub
 
-	Friend Property MasterFile() As CMasterfile
+	Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
 		Set(ByVal Value As CMasterfile)
 			' Value must not be Nothing, since its Name and SecurityID build the caption as "Name
 			' (SecurityID)".
@@ -184,7 +184,7 @@ Partial Public Class frmTT05MF
 		End Get
 	End Property
 
-	Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
+	Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
 		Set(ByVal Value As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
 			_AddedOnLoad = False
 			Dim boolAdd As Boolean

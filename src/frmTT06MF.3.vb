@@ -106,7 +106,7 @@ Partial Public Class frmTT06MF
 
     Private WithEvents _frmAddTT06 As frmAddTT06
     Private WithEvents _frmDeleteTT06 As frmDeleteTT06
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -125,7 +125,7 @@ Partial Public Class frmTT06MF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -194,7 +194,7 @@ Partial Public Class frmTT07MF
         qlSiblings.Text = (qddSiblings.Items.Count - start).ToString() & " record" & oMsg
     End Sub
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -211,7 +211,7 @@ Partial Public Class frmTT07MF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -157,7 +157,7 @@ Partial Public Class frmTT08MF
         qlSiblings.Text = (qddSiblings.Items.Count - hiddenrows).ToString + " record" + lstrS
     End Sub
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -174,7 +174,7 @@ Partial Public Class frmTT08MF
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

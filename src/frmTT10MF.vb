@@ -111,7 +111,7 @@ Partial Public Class frmTT10MF
     End Sub
 
     ' :: Property MasterFile As CMasterfile ::
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -129,7 +129,7 @@ Partial Public Class frmTT10MF
     End Property
 
     ' :: Property Mode As DATA_FORM_MODE ::
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

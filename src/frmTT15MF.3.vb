@@ -12,7 +12,7 @@ Partial Public Class frmTT15MF
     Private WithEvents _frmDeleteTT06 As frmDeleteTT06
 
 
-    Friend Property MasterFile As CMasterfile
+    Friend Property MasterFile As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -31,7 +31,7 @@ Partial Public Class frmTT15MF
     End Property
 
 
-    Friend Property Mode As DATA_FORM_MODE
+    Friend Property Mode As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -87,7 +87,7 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
         End Set
     End Property
 
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -100,7 +100,7 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
         End Set
     End Property
 
-    Friend Property Mode() As DATA_FORM_MODE
+    Friend Property Mode() As DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

@@ -81,7 +81,7 @@ Partial Public Class frmVDMF
     End Set
   End Property
 
-  Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE
+  Friend Property Mode() As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
     Get
       Return Me._Mode
     End Get
@@ -90,7 +90,7 @@ Partial Public Class frmVDMF
     End Set
   End Property
 
-  Friend Property MasterFile() As CMasterfile
+  Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
     Get
       Return Me._MasterFile
     End Get

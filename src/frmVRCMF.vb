@@ -6,7 +6,7 @@ Partial Public Class frmVRCMF
     Implements _IComplicatedMasterFile
     Dim removelater As String
     Private _MasterFile As CMasterfile
-    Friend Property MasterFile() As CMasterfile
+    Friend Property MasterFile() As CMasterfile Implements _IComplicatedMasterFile.MasterFile
         Get
             Return _MasterFile
         End Get
@@ -64,7 +64,7 @@ Partial Public Class frmVRCMF
         End Set
     End Property
 
-    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE
+    Friend Property Mode() As TELTANOREnumerations.DATA_FORM_MODE Implements _IComplicatedMasterFile.Mode
         Get
             Return _Mode
         End Get

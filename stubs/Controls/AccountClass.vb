@@ -1,8 +1,6 @@
 ' Stands in for the vendor's account class box (TELTANORSystem.GUI.Controls.TELTANORAccountClass): a
 ' combo box for a district's account number, laid out in fields of given lengths joined by
 ' delimiters, with a pseudo mode in which a pseudo code is typed instead.
-Imports System.Windows.Forms
-Imports TELTANORSystem.GUI.Controls.SharedClasses
 
 Namespace TELTANORSystem.GUI.Controls
 
@@ -59,10 +57,10 @@ Namespace TELTANORSystem.GUI.Controls
             Get
                 Dim d As Char
                 If _delimiter.TryGetValue(Index, d) Then Return d
-                Return " "c
+                Return ControlChars.NullChar
             End Get
             Set(value As Char)
-                _delimiter(Index) = If(value = ControlChars.NullChar, " "c, value)
+                _delimiter(Index) = value
             End Set
         End Property
 
@@ -147,7 +145,18 @@ Namespace TELTANORSystem.GUI.Controls
         Private Function FormattedLength() As Integer
             Dim fields = FieldIndexes()
             If fields.Count = 0 Then Return 0
-            Return UnformattedLength() + fields.Count - 1
+            Dim length As Integer = UnformattedLength()
+            For n As Integer = 0 To fields.Count - 2
+                length += Separator(fields(n)).Length
+            Next
+            Return length
+        End Function
+
+        ''' <summary>What follows a field in the formatted account: its delimiter, or nothing when it has none.</summary>
+        Private Function Separator(index As Integer) As String
+            Dim d As Char = FldDelimiter(index)
+            If d = ControlChars.NullChar Then Return ""
+            Return d.ToString
         End Function
 
         ''' <summary>
@@ -169,7 +178,7 @@ Namespace TELTANORSystem.GUI.Controls
                 Dim part As String = If(pos < raw.Length, raw.Substring(pos, Math.Min(FldLen(i), raw.Length - pos)), "")
                 sb.Append(part.PadRight(FldLen(i), FldDefaultFillChar(i)(0)))
                 pos += FldLen(i)
-                If n < fields.Count - 1 Then sb.Append(FldDelimiter(i))
+                If n < fields.Count - 1 Then sb.Append(Separator(i))
             Next
             Return sb.ToString
         End Function
@@ -179,7 +188,9 @@ Namespace TELTANORSystem.GUI.Controls
             Dim pos As Integer = 0
             For n As Integer = 0 To fields.Count - 2
                 pos += FldLen(fields(n))
-                If pos >= text.Length OrElse text(pos) <> FldDelimiter(fields(n)) Then Return False
+                Dim sep As String = Separator(fields(n))
+                If sep = "" Then Continue For
+                If pos >= text.Length OrElse text(pos) <> sep(0) Then Return False
                 pos += 1
             Next
             Return True
@@ -198,7 +209,7 @@ Namespace TELTANORSystem.GUI.Controls
                 For n As Integer = 0 To fields.Count - 1
                     Dim length As Integer = FldLen(fields(n))
                     If pos < formatted.Length Then sb.Append(formatted.Substring(pos, Math.Min(length, formatted.Length - pos)))
-                    pos += length + 1
+                    pos += length + Separator(fields(n)).Length
                 Next
                 Dim result As String = sb.ToString
                 If Not String.IsNullOrEmpty(FldPresetAllFields) AndAlso result = FldPresetAllFields Then Return ""
@@ -248,7 +259,7 @@ Namespace TELTANORSystem.GUI.Controls
 
         Private Function IsDelimiter(c As Char) As Boolean
             For Each i As Integer In FieldIndexes()
-                If FldDelimiter(i) = c Then Return True
+                If Separator(i) = c.ToString Then Return True
             Next
             Return False
         End Function
@@ -257,8 +268,9 @@ Namespace TELTANORSystem.GUI.Controls
         Private Function FieldAt(position As Integer) As Integer
             Dim pos As Integer = 0
             For Each i As Integer In FieldIndexes()
-                If position < pos + FldLen(i) + 1 Then Return i
-                pos += FldLen(i) + 1
+                Dim width As Integer = FldLen(i) + Separator(i).Length
+                If position < pos + Math.Max(width, 1) Then Return i
+                pos += width
             Next
             Return -1
         End Function

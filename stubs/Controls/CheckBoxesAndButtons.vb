@@ -1,9 +1,6 @@
 ' Stands in for the vendor's check box (QSSSystem.GUI.Controls.QSSCheckBox, the one implementation,
 ' and TELTANORSystem.GUI.Controls.TELTANORCheckBox, its later name) and command button
 ' (TELTANORSystem.GUI.Controls.TELTANORCommandButton).
-Imports System.Drawing
-Imports System.Drawing.Drawing2D
-Imports System.Windows.Forms
 
 Namespace QSSSystem.GUI.Controls
 
@@ -98,8 +95,8 @@ Namespace TELTANORSystem.GUI.Controls
         Public Property HighlightWidth As Single = 1.0!
 
         Private Sub ShowImage()
-            Dim wanted As Image = If(Enabled, _enabledImage, If(_disabledImage, _enabledImage))
-            If wanted IsNot Nothing OrElse _enabledImage Is Nothing Then Image = wanted
+            If _enabledImage Is Nothing AndAlso _disabledImage Is Nothing Then Exit Sub
+            Image = If(Enabled, If(_enabledImage, _disabledImage), If(_disabledImage, _enabledImage))
         End Sub
 
         Protected Overrides Sub OnEnabledChanged(e As EventArgs)

@@ -1,11 +1,6 @@
 ' Stands in for the vendor's combo box: QSSSystem.GUI.Controls.QSSComboBox (the one implementation)
 ' and TELTANORSystem.GUI.Controls.TELTANORComboBox (the same box under its later name; designers put
 ' TELTANORComboBox objects into QSSComboBox fields).
-Imports System.Drawing
-Imports System.Windows.Forms
-Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
-Imports TELTANORSystem.GUI.Controls
-Imports TELTANORSystem.GUI.Controls.SharedClasses
 
 Namespace QSSSystem.GUI.Controls
 
@@ -118,13 +113,27 @@ Namespace QSSSystem.GUI.Controls
 
         Public Property IsMasterFile As Boolean
 
-        ''' <summary>Adds a string or a TELTANORListItem.</summary>
+        ''' <summary>Adds an entry; a string becomes a TELTANORListItem that shows it.</summary>
         Public Sub AddItem(ByVal item As Object)
-            Items.Add(item)
+            If TypeOf item Is TELTANORListItem Then
+                Items.Add(item)
+            Else
+                Items.Add(New TELTANORListItem(item))
+            End If
         End Sub
 
+        ''' <summary>Removes the entry at index.</summary>
         Public Sub RemoveItem(ByVal index As Integer)
             If index >= 0 AndAlso index < Items.Count Then Items.RemoveAt(index)
+        End Sub
+
+        ''' <summary>Removes the given entry.</summary>
+        Public Sub RemoveItem(ByVal item As Object)
+            If TypeOf item Is Integer OrElse TypeOf item Is Short OrElse TypeOf item Is Long Then
+                RemoveItem(CInt(item))
+            ElseIf item IsNot Nothing Then
+                Items.Remove(item)
+            End If
         End Sub
 
         ''' <summary>Empties the list and the text.</summary>

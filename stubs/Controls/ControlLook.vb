@@ -1,8 +1,6 @@
 ' Stands in for the vendor's shared control behaviour (TELTANORSystem.GUI.Controls): the look that
 ' its edit controls share - Editable with BackColorOnUnEditable, BackColorOnFocus when
 ' ChangeBackColorOnFocus, and the associated caption label.
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Namespace TELTANORSystem.GUI.Controls
 

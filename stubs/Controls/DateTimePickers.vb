@@ -1,10 +1,6 @@
 ' Stands in for the vendor's date picker: TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2 (the one
 ' implementation) and QSSSystem.GUI.Controls.QSSDateTimePicker2 (the same picker under its older
 ' name; designers put QSSDateTimePicker2 objects into TELTANORDateTimePicker2 fields).
-Imports System.Drawing
-Imports System.Globalization
-Imports System.Windows.Forms
-Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
 
 Namespace TELTANORSystem.GUI.Controls
 
@@ -102,7 +98,9 @@ Namespace TELTANORSystem.GUI.Controls
             Return "MM/dd/yyyy"
         End Function
 
+        ''' <summary>Shows a date (blank for the zero date); raises ValueChanged when the date on screen changes.</summary>
         Private Sub ShowDate(value As Date)
+            Dim before As Date = _date
             _setting = True
             Try
                 If value = Date.MinValue OrElse value.Date = ZERO_DATE Then
@@ -116,6 +114,7 @@ Namespace TELTANORSystem.GUI.Controls
             Finally
                 _setting = False
             End Try
+            If before <> _date Then MyBase.OnValueChanged(EventArgs.Empty)
         End Sub
 
         Private Function TryReadTyped(ByRef d As Date) As Boolean
@@ -154,13 +153,17 @@ Namespace TELTANORSystem.GUI.Controls
             If e.KeyCode = Keys.Enter Then CommitTyped()
         End Sub
 
+        ''' <summary>
+        ''' A Value set in code or picked from the calendar becomes the date on screen. The value the
+        ''' designer sets before the control is created is not a date on screen.
+        ''' </summary>
         Protected Overrides Sub OnValueChanged(eventargs As EventArgs)
-            If Not _setting Then ShowDate(Value)
-            MyBase.OnValueChanged(eventargs)
+            If _setting OrElse Not IsHandleCreated Then Exit Sub
+            ShowDate(Value)
         End Sub
 
         Protected Overrides Sub OnCloseUp(eventargs As EventArgs)
-            ShowDate(Value)
+            If Editable Then ShowDate(Value)
             MyBase.OnCloseUp(eventargs)
         End Sub
 

@@ -4,10 +4,6 @@
 ' TELTANORNullableCalendarColumn), account (TELTANORAccountClassColumn), and, in
 ' TELTANORSystem.TELTANORNetBase, time (DataGridViewTimePickerCellColumn) and grid-in-a-cell
 ' (DataGridViewGridCellColumn, edited with TELTANORSystem.GUI.Controls.DataGridViewGridEditingControl).
-Imports System.Drawing
-Imports System.Globalization
-Imports System.Windows.Forms
-Imports TELTANORSystem.GUI.Controls
 
 Namespace TELTANORSystem.GUI.Controls
 
@@ -31,18 +27,25 @@ Namespace TELTANORSystem.GUI.Controls
             Return copy
         End Function
 
+        ''' <summary>Runs under Mono, where the text cell's own set-up would put a plain text box in place of the editor.</summary>
+        Friend Shared ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
         Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
             Dim grid = TryCast(DataGridView, QSSSystem.GUI.Controls.QSSGridNET)
             Dim money = TryCast(DataGridView.EditingControl, QSSSystem.GUI.Controls.QSSMoneyTextBoxControl)
             If money IsNot Nothing AndAlso grid IsNot Nothing Then money.CopySettingsFrom(grid.GlobalMoneyTextBox)
             Dim account = TryCast(DataGridView.EditingControl, TELTANORAccountClass)
-            If account IsNot Nothing Then
-                If grid IsNot Nothing Then account.CopyLayoutFrom(grid.GlobalAccountClass)
-                account.Text = If(initialFormattedValue Is Nothing, "", initialFormattedValue.ToString)
-                account.Font = dataGridViewCellStyle.Font
-                Exit Sub
+            If account IsNot Nothing AndAlso grid IsNot Nothing Then account.CopyLayoutFrom(grid.GlobalAccountClass)
+            If Not OnMono Then MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+            SetUpEditor(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        End Sub
+
+        ''' <summary>Shows the cell's value in the editor.</summary>
+        Friend Overridable Sub SetUpEditor(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+            Dim editor As Control = DataGridView.EditingControl
+            If TypeOf editor Is TELTANORAccountClass OrElse (OnMono AndAlso TypeOf editor Is TextBoxBase) Then
+                editor.Text = If(initialFormattedValue Is Nothing, "", initialFormattedValue.ToString)
             End If
-            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
         End Sub
 
         ''' <summary>Money cells show their value as the grid's GlobalMoneyTextBox shows amounts; account cells formatted.</summary>
@@ -84,10 +87,10 @@ Namespace TELTANORSystem.GUI.Controls
             Return d.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
         End Function
 
-        Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+        Friend Overrides Sub SetUpEditor(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
             Dim picker = TryCast(DataGridView.EditingControl, TELTANORDateTimePickerEditingControl)
             If picker Is Nothing Then
-                MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+                MyBase.SetUpEditor(rowIndex, initialFormattedValue, dataGridViewCellStyle)
                 Exit Sub
             End If
             picker.Font = dataGridViewCellStyle.Font

@@ -2,12 +2,6 @@
 ' TELTANORSystem.GUI.Controls.TELTANORGridNET (the same grid under its later name; a TELTANORGridNET
 ' is passed where a QSSGridNET is wanted). There is no printer here: OutputGrid and PrintGrid write
 ' the rows as CSV into the folder named by VELRILIA_PRINT_DIR (else the temp folder).
-Imports System.ComponentModel
-Imports System.Drawing
-Imports System.Globalization
-Imports System.IO
-Imports System.Windows.Forms
-Imports TELTANORSystem.GUI.Controls
 
 Namespace QSSSystem.GUI.Controls
 
@@ -38,13 +32,9 @@ Namespace QSSSystem.GUI.Controls
 
         Private ReadOnly _moneyTextBox As New Global.TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
         Private ReadOnly _accountClass As New Global.TELTANORSystem.GUI.Controls.TELTANORAccountClass
+        Private _editing As Boolean
         Private _gridBold As Boolean
         Private _headerBold As Boolean
-
-        Public Sub New()
-            _moneyTextBox.DisplayCommas = True
-            _moneyTextBox.MinAmount = 0
-        End Sub
 
         Public Property AllowAddNew As Boolean
             Get
@@ -386,6 +376,24 @@ Namespace QSSSystem.GUI.Controls
             MyBase.OnCurrentCellDirtyStateChanged(e)
             If IsCurrentCellDirty AndAlso CurrentCell IsNot Nothing Then
                 RaiseEvent Dirty("Cell " & CurrentCell.ColumnIndex.ToString(CultureInfo.InvariantCulture) & "," & CurrentCell.RowIndex.ToString(CultureInfo.InvariantCulture) & " edited")
+            End If
+        End Sub
+
+        Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            MyBase.OnCellBeginEdit(e)
+            _editing = Not e.Cancel
+        End Sub
+
+        Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
+            MyBase.OnCellEndEdit(e)
+            _editing = False
+        End Sub
+
+        ''' <summary>A value the user has edited makes the grid dirty.</summary>
+        Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
+            MyBase.OnCellValueChanged(e)
+            If _editing AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                RaiseEvent Dirty("Cell " & e.ColumnIndex.ToString(CultureInfo.InvariantCulture) & "," & e.RowIndex.ToString(CultureInfo.InvariantCulture) & " changed")
             End If
         End Sub
 

@@ -1,13 +1,13 @@
 ' Stands in for the vendor's caption label controls: QSSSystem.GUI.Controls.QSSLabel (the one
 ' implementation), TELTANORControls.TELTANORLabel and TELTANORSystem.GUI.Controls.TELTANORLabel
 ' (the same label under its later names; designers assign them into each other's fields).
-Imports System.Drawing
-Imports System.Drawing.Drawing2D
-Imports System.Windows.Forms
 
 Namespace QSSSystem.GUI.Controls
 
-    ''' <summary>A label that can draw a border around itself.</summary>
+    ''' <summary>
+    ''' A label that draws a border around itself (WillDrawBorder) while it is laid out in the
+    ''' designer, so that its bounds show there; at run time it shows as a plain label.
+    ''' </summary>
     Public Class QSSLabel
         Inherits Label
 
@@ -61,7 +61,7 @@ Namespace QSSSystem.GUI.Controls
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
-            If _willDrawBorder AndAlso _borderWidth > 0 Then
+            If _willDrawBorder AndAlso _borderWidth > 0 AndAlso DesignMode Then
                 Using pen As New Pen(_borderColor, _borderWidth)
                     pen.DashStyle = _borderDashStyle
                     Dim inset As Integer = CInt(Math.Ceiling(_borderWidth / 2))

@@ -2,10 +2,6 @@
 ' implementation), TELTANORControls.TELTANORMoneyTextBox and
 ' TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl (the same box under its later names; the
 ' designers put TELTANORMoneyTextBoxControl objects into fields of both other types).
-Imports System.Drawing
-Imports System.Globalization
-Imports System.Windows.Forms
-Imports TELTANORSystem.GUI.Controls
 
 Namespace QSSSystem.GUI.Controls
 
@@ -27,6 +23,7 @@ Namespace QSSSystem.GUI.Controls
         Private _displayZeroWhenEmpty As Boolean
         Private _settingText As Boolean
         Private _typed As Boolean
+        Private _quiet As Boolean
 
         Public Sub New()
             Look = New ControlLook(Me)
@@ -37,6 +34,9 @@ Namespace QSSSystem.GUI.Controls
 
         ''' <summary>Kept for the designer, which sets it as a Boolean.</summary>
         Public Shadows Property AutoCompleteCustomSource As Boolean
+
+        ''' <summary>Kept for the designer, which sets it as a Boolean (False, which is no AutoCompleteSource value).</summary>
+        Public Shadows Property AutoCompleteSource As Boolean
 
         ''' <summary>Kept for the designer, which sets it as a Boolean.</summary>
         Public Shadows Property Lines As Boolean
@@ -311,13 +311,16 @@ Namespace QSSSystem.GUI.Controls
         End Function
 
         ''' <summary>Shows the amount formatted, unless the user is typing in the box.</summary>
+        ''' <remarks>Before the box is created (while the designer sets it up) this raises no TextChanged.</remarks>
         Private Sub ShowAmount()
             If _typed Then Exit Sub
             _settingText = True
+            _quiet = Not IsHandleCreated
             Try
                 MyBase.Text = Format(_empty, CurrentAmount)
             Finally
                 _settingText = False
+                _quiet = False
             End Try
         End Sub
 
@@ -337,6 +340,7 @@ Namespace QSSSystem.GUI.Controls
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             If Not _settingText Then _typed = True
+            If _quiet Then Exit Sub
             MyBase.OnTextChanged(e)
         End Sub
 

@@ -4,12 +4,6 @@
 ' box over frmMain's tree), TELTANORSystem.TELTANORNetBase.TELTANORFormPrinter (Print Screen), and
 ' their older QSS names. There is no printer here: what would be printed is written into the folder
 ' named by VELRILIA_PRINT_DIR (else the temp folder) - text as .txt, a form as .png.
-Imports System.Drawing
-Imports System.Globalization
-Imports System.IO
-Imports System.Text
-Imports System.Windows.Forms
-Imports TELTANORSystem.GUI.Controls
 
 Namespace TELTANORSystem.GUI.Controls
 
@@ -283,7 +277,21 @@ Namespace TELTANORSystem.TELTANORNetBase
             If pForm Is Nothing Then Return Nothing
             Dim file As String = PrintFolder.NewFile("PrintScreen_" & pForm.Name, ".png")
             Using image As New Bitmap(Math.Max(pForm.Width, 1), Math.Max(pForm.Height, 1))
-                pForm.DrawToBitmap(image, New Rectangle(0, 0, image.Width, image.Height))
+                Dim onScreen As Rectangle = Rectangle.Intersect(pForm.Bounds, SystemInformation.VirtualScreen)
+                Dim copied As Boolean = False
+                If pForm.Visible AndAlso pForm.WindowState <> FormWindowState.Minimized AndAlso onScreen.Width > 0 AndAlso onScreen.Height > 0 Then
+                    ' What is on the screen, as Print Screen shows it.
+                    pForm.Refresh()
+                    Try
+                        Using g As Graphics = Graphics.FromImage(image)
+                            g.CopyFromScreen(onScreen.Location, New Point(onScreen.X - pForm.Left, onScreen.Y - pForm.Top), onScreen.Size)
+                        End Using
+                        copied = True
+                    Catch ex As InvalidOperationException
+                    Catch ex As System.ComponentModel.Win32Exception
+                    End Try
+                End If
+                If Not copied Then pForm.DrawToBitmap(image, New Rectangle(0, 0, image.Width, image.Height))
                 image.Save(file, Imaging.ImageFormat.Png)
             End Using
             Return file

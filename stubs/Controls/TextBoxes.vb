@@ -1,10 +1,6 @@
 ' Stands in for the vendor's text box controls: TELTANORControls.TELTANORTextBox (the one
 ' implementation), TELTANORSystem.GUI.Controls.TELTANORTextBox and QSSSystem.GUI.Controls.QSSTextBox
 ' (the same box under its other names; a QSSTextBox is put into TELTANORTextBox fields).
-Imports System.Drawing
-Imports System.Windows.Forms
-Imports TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations
-Imports TELTANORSystem.GUI.Controls
 
 Namespace TELTANORControls
 
@@ -117,7 +113,7 @@ Namespace TELTANORControls
 
         ''' <summary>
         ''' What may be typed: a TELTANORTextSpec or QSSTextSpec value (or its number). The value's
-        ''' name decides: numbers, money (numbers with decimals), time, letters, or anything.
+        ''' name decides: numbers, money (numbers with decimals), time, or any text.
         ''' </summary>
         Public Property ContentSpec As Object
             Get
@@ -248,8 +244,6 @@ Namespace TELTANORSystem.GUI.Controls
         Digits
         Money
         Time
-        Letters
-        LettersAndDigits
     End Enum
 
     ''' <summary>Input rules shared by the text, money and grid editing boxes.</summary>
@@ -270,11 +264,8 @@ Namespace TELTANORSystem.GUI.Controls
             name = name.ToUpperInvariant
             If name.Contains("MONEY") OrElse name.Contains("CURRENCY") OrElse name.Contains("FLOAT") OrElse name.Contains("DECIMAL") Then Return TextContentKind.Money
             If name = "TIME" Then Return TextContentKind.Time
-            If name.Contains("ALPHA") OrElse name.Contains("LETTERS") Then
-                If name.Contains("NUM") OrElse name.Contains("NUMBERS") Then Return TextContentKind.LettersAndDigits
-                Return TextContentKind.Letters
-            End If
-            If name.Contains("CAPITALLETTERS") Then Return TextContentKind.LettersAndDigits
+            ' Letters (alphanumeric, text ...) are free text: names and addresses hold punctuation too.
+            If name.Contains("ALPHA") OrElse name.Contains("LETTERS") Then Return TextContentKind.Any
             If (name.Contains("NUMBER") OrElse name.Contains("NUMERIC") OrElse name.Contains("DIGIT") OrElse name = "INTEGER") AndAlso Not name.Contains("ALLOW") Then Return TextContentKind.Digits
             Return TextContentKind.Any
         End Function
@@ -287,10 +278,6 @@ Namespace TELTANORSystem.GUI.Controls
                     Return Char.IsDigit(c) OrElse c = "."c OrElse c = ","c OrElse c = "$"c OrElse (allowNegative AndAlso c = "-"c)
                 Case TextContentKind.Time
                     Return Char.IsDigit(c) OrElse c = ":"c OrElse c = " "c OrElse "AaPpMm".IndexOf(c) >= 0
-                Case TextContentKind.Letters
-                    Return Char.IsLetter(c) OrElse c = " "c
-                Case TextContentKind.LettersAndDigits
-                    Return Char.IsLetterOrDigit(c) OrElse c = " "c
                 Case Else
                     Return True
             End Select

@@ -5,15 +5,16 @@ Imports System.Windows.Forms
 
 Namespace TELTANORSystem.TELTANORNetBase
 
-    Public Class CoreRoutines
+    Public Module CoreRoutines
 
-        ''' <summary>True when the text is Nothing, empty or only blanks.</summary>
-        Public Shared Function BlankStringValue(ByVal value As String) As Boolean
+        ''' <summary>True when the text is Nothing, empty or only blanks (also called as an extension of String).</summary>
+        <System.Runtime.CompilerServices.Extension()>
+        Public Function BlankStringValue(ByVal value As String) As Boolean
             Return value Is Nothing OrElse value.Trim().Length = 0
         End Function
 
         ''' <summary>The value cut or padded to length; padRight pads on the right, else on the left.</summary>
-        Public Shared Function GetFixedLengthString(ByVal value As String, ByVal length As Integer, Optional ByVal padChar As String = " ", Optional ByVal padRight As Boolean = True) As String
+        Public Function GetFixedLengthString(ByVal value As String, ByVal length As Integer, Optional ByVal padChar As String = " ", Optional ByVal padRight As Boolean = True) As String
             Dim s As String = If(value, "")
             Dim c As Char = If(String.IsNullOrEmpty(padChar), " "c, padChar(0))
             If s.Length > length Then Return s.Substring(0, length)
@@ -21,7 +22,7 @@ Namespace TELTANORSystem.TELTANORNetBase
         End Function
 
         ''' <summary>Sets the caption: title - information [system].</summary>
-        Public Shared Sub SetupFormCaption(ByVal frm As Form, ByVal title As String, ByVal information As String, ByVal systemName As String)
+        Public Sub SetupFormCaption(ByVal frm As Form, ByVal title As String, ByVal information As String, Optional ByVal systemName As String = "")
             Dim caption As String = If(title, "")
             If Not BlankStringValue(information) Then caption &= " - " & information.Trim()
             If Not BlankStringValue(systemName) Then caption &= " [" & systemName.Trim() & "]"
@@ -29,11 +30,11 @@ Namespace TELTANORSystem.TELTANORNetBase
         End Sub
 
         ''' <summary>A date as the standard display text, MM/dd/yyyy.</summary>
-        Public Shared Function GetDateInStandardTELTANORFormat(ByVal value As Date) As String
+        Public Function GetDateInStandardTELTANORFormat(ByVal value As Date) As String
             Return value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
         End Function
 
-    End Class
+    End Module
 
     ''' <summary>Conversions of HP-style numeric fields.</summary>
     Public Class QSSHPNET

@@ -1,6 +1,10 @@
 ' Stands in for the vendor framework's TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures: the task and
 ' command of one request to an application server.
-Namespace TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures
+Namespace TELTANORSystem.ConstantsAndStructures
+
+    ''' <summary>A module, so that its types are also reached where only ConstantsAndStructures is imported.</summary>
+    Public Module TELTANORDataStructures
+
 
     ''' <summary>Application, module and task of a server. A Structure: EntryPoint fills one field by field
     ''' without New.</summary>
@@ -43,5 +47,7 @@ Namespace TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures
             Me.Data = data
         End Sub
     End Class
+
+    End Module
 
 End Namespace

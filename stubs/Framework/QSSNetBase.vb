@@ -1,5 +1,5 @@
 ' Stands in for the vendor framework's older names (QSSSystem.QSSNetBase): each is the TELTANORSystem class under
-' its old name, plus the old form printer and date helper.
+' its old name, plus the old date helper (the form printer is in stubs/Controls).
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Windows.Forms
@@ -18,8 +18,13 @@ Namespace QSSSystem.QSSNetBase
         End Function
     End Class
 
-    Public Class CoreRoutines
-        Inherits TELTANORSystem.TELTANORNetBase.CoreRoutines
+    Public NotInheritable Class CoreRoutines
+        Public Shared Sub SetupFormCaption(ByVal frm As Form, ByVal title As String, ByVal information As String, Optional ByVal systemName As String = "")
+            TELTANORSystem.TELTANORNetBase.CoreRoutines.SetupFormCaption(frm, title, information, systemName)
+        End Sub
+        Public Shared Function BlankStringValue(ByVal value As String) As Boolean
+            Return TELTANORSystem.TELTANORNetBase.CoreRoutines.BlankStringValue(value)
+        End Function
     End Class
 
     Public Class SaveCustomSettings
@@ -39,35 +44,5 @@ Namespace QSSSystem.QSSNetBase
         End Function
 
     End Module
-
-    ''' <summary>Prints a picture of a form.</summary>
-    Public Class QSSFormPrinter
-
-        ''' <summary>Prints the form as it looks; showDialog lets the user pick the printer first, fitToPage scales
-        ''' the picture to the printable area.</summary>
-        Public Shared Sub PrintForm(ByVal frm As Form, ByVal showDialog As Boolean, ByVal fitToPage As Boolean)
-            Using picture As New Bitmap(frm.Width, frm.Height), doc As New PrintDocument()
-                frm.DrawToBitmap(picture, New Rectangle(0, 0, frm.Width, frm.Height))
-                doc.DocumentName = frm.Text
-                doc.DefaultPageSettings.Landscape = frm.Width > frm.Height
-                AddHandler doc.PrintPage,
-                    Sub(sender As Object, e As PrintPageEventArgs)
-                        Dim area As Rectangle = e.MarginBounds
-                        Dim scale As Single = 1.0F
-                        If fitToPage OrElse picture.Width > area.Width OrElse picture.Height > area.Height Then
-                            scale = Math.Min(CSng(area.Width / picture.Width), CSng(area.Height / picture.Height))
-                        End If
-                        e.Graphics.DrawImage(picture, area.Left, area.Top, picture.Width * scale, picture.Height * scale)
-                    End Sub
-                If showDialog Then
-                    Using dlg As New PrintDialog With {.Document = doc, .UseEXDialog = True}
-                        If dlg.ShowDialog(frm) <> DialogResult.OK Then Return
-                    End Using
-                End If
-                doc.Print()
-            End Using
-        End Sub
-
-    End Class
 
 End Namespace

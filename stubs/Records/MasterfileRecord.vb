@@ -268,10 +268,6 @@ Namespace TELTANORSystem.Databases
             Return Layout.Write(Me)
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return Layout.Write(Me)
-        End Function
-
         Public Function RetrieveFromString(recordString As String, serverDataType As String) As IMasterfileRetriever Implements IMasterfileRetriever.RetrieveFromString
             Dim r As MasterfileRecord = CType(Activator.CreateInstance(Me.GetType()), MasterfileRecord)
             Layout.Load(r, recordString)

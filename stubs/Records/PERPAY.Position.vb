@@ -76,7 +76,7 @@ Namespace TELTANORSystem.Databases.PERPAY
             "AuditId:4 AuditTime:8")
 
         Public Dist As Integer
-        Public Year As Integer
+        Public Year As String
         Public Calendar As String
         Public DiNo As String
         Public YrNo As String
@@ -125,10 +125,6 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 
@@ -259,8 +255,17 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_PC_CELL_VALUE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_CELL_VALUE), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_CELL_VALUE),
+            "PcvDiNo:2 PcvYrNo:2 PcvSsNo:2 PcvModelNo:2 PcvIteration:2 PcvRange:4 PcvStep:2 PcvAmount:11.2")
 
+        Public PcvDiNo As String
+        Public PcvYrNo As String
+        Public PcvSsNo As String
+        Public PcvModelNo As String
+        Public PcvIteration As String
+        Public PcvRange As String
+        Public PcvStep As String
+        Public PcvAmount As Double
 
         Public Sub New()
         End Sub
@@ -428,11 +433,12 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_RANGE_DEF),
-            "PraDiNo:2 PraYrNo:2 PraSsNo:2 PraModelNo:2 PraRange:4 PraName:30 PraRankOrder:5.2 " &
+            "PraDiNo:2 PraYrNo:2 PraSsNo:2 PraModelNo:2 PraRange:4 PraName:30 PraAbbrev:8 PraRankOrder:5.2 " &
             "PraDeletedFlag:1")
 
-        Private PraDiNo As String
-        Private PraYrNo As String
+        Public PraDiNo As String
+        Public PraYrNo As String
+        Public PraAbbrev As String
         Public PraSsNo As String
         Public PraModelNo As String
         Public PraRange As String
@@ -456,12 +462,15 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_SCHEDULE),
-            "DiNo:2 YrNo:2 No:2 Kind:1 AdvanceType:1 AdvanceVector:1 BegStep:2 MaxStep:2 " &
-            "DefaultCalendar:4 DegreeBonusCode:6 LongBonusCode:6")
+            "DiNo:2 YrNo:2 No:2 ModelNo:2 Kind:1 AdvanceType:1 AdvanceVector:1 BegStep:2 MaxStep:2 " &
+            "DefaultCalendar:4 DegreeBonusCode:6 LongBonusCode:6 Name:30 PayCycle:6")
 
-        Private DiNo As String
-        Private YrNo As String
+        Public DiNo As String
+        Public YrNo As String
         Public No As String
+        Public ModelNo As String
+        Public Name As String
+        Public PayCycle As String
         Public Kind As String
         Public AdvanceType As String
         Public AdvanceVector As String
@@ -503,10 +512,6 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 
@@ -561,10 +566,20 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class D_SCHEDULE
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
-        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_SCHEDULE), "")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_SCHEDULE),
+            "SsDiNo:2 SsYrNo:2 SsNo:2 SsModelNo:2 SsName:30 SsSteps:2 SsBenefitAmount:12.2*24")
 
+        Public SsDiNo As String
+        Public SsYrNo As String
+        Public SsNo As String
+        Public SsModelNo As String
+        Public SsName As String
+        Public SsSteps As Integer
+        Public SsBenefitAmount() As Double
 
+        ''' <summary>A record with every text field "" and every array allocated.</summary>
         Public Sub New()
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_SCHEDULE
@@ -580,16 +595,19 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_SCHED_MATRIX),
-            "SmDiNo:2 SmYrNo:2 SsNo:2 SsModelNo:2 SsRange:4 RangeNo:4")
+            "DiNo:2 YrNo:2 SsNo:2 SsModelNo:2 SsRange:4 RangeNo:4 SsStepAmount:12.2*60")
 
-        Private SmDiNo As String
-        Private SmYrNo As String
+        Public DiNo As String
+        Public YrNo As String
         Public SsNo As String
         Public SsModelNo As String
         Public SsRange As String
         Public RangeNo As String
+        Public SsStepAmount() As Double
 
+        ''' <summary>A record with every text field "" and every array allocated.</summary>
         Public Sub New()
+            Layout.Clear(Me)
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_SCHED_MATRIX
@@ -628,10 +646,6 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 
@@ -703,6 +717,11 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
+        Public Sub New(initialValue As String)
+            Layout.Clear(Me)
+        End Sub
+
         Public Shared Function FromString(recordString As String, serverDataType As String) As PC_POS_ALLOCATION
             Return Read(Of PC_POS_ALLOCATION)(recordString)
         End Function
@@ -730,22 +749,14 @@ Namespace TELTANORSystem.Databases.PERPAY
         ''' <summary>The request: district, fiscalYear, schedule, mode, the rest blank.</summary>
         Public Sub New(district As String, fiscalYear As String, schedule As String, mode As String)
             Layout.Clear(Me)
-            District = district
-            FiscalYear = fiscalYear
-            Schedule = schedule
-            Mode = mode
+            Me.District = district
+            Me.FiscalYear = fiscalYear
+            Me.Schedule = schedule
+            Me.Mode = mode
         End Sub
 
         Public Overrides Function ToString() As String
             Return AsString("")
-        End Function
-
-        Public Shared Function FromString(recordString As String, serverDataType As String) As SALARY_SCHEDULE_RANGES_REQUEST_BUFFER
-            Return Read(Of SALARY_SCHEDULE_RANGES_REQUEST_BUFFER)(recordString)
-        End Function
-
-        Public Shared Function GetSize(serverDataType As String) As Integer
-            Return _layout.Size
         End Function
     End Class
 
@@ -769,24 +780,16 @@ Namespace TELTANORSystem.Databases.PERPAY
         ''' <summary>The request: district, fiscalYear, schedule, range, stepNo, mode, the rest blank.</summary>
         Public Sub New(district As String, fiscalYear As String, schedule As String, range As String, stepNo As String, mode As String)
             Layout.Clear(Me)
-            District = district
-            FiscalYear = fiscalYear
-            Schedule = schedule
-            Range = range
-            StepNo = stepNo
-            Mode = mode
+            Me.District = district
+            Me.FiscalYear = fiscalYear
+            Me.Schedule = schedule
+            Me.Range = range
+            Me.StepNo = stepNo
+            Me.Mode = mode
         End Sub
 
         Public Overrides Function ToString() As String
             Return AsString("")
-        End Function
-
-        Public Shared Function FromString(recordString As String, serverDataType As String) As SALARY_SCHEDULE_STEPS_REQUEST_BUFFER
-            Return Read(Of SALARY_SCHEDULE_STEPS_REQUEST_BUFFER)(recordString)
-        End Function
-
-        Public Shared Function GetSize(serverDataType As String) As Integer
-            Return _layout.Size
         End Function
     End Class
 

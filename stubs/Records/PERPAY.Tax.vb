@@ -123,8 +123,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxcastrhEffDate As Date
         Public TxcastrhDesc As String
         Public TxcastrhRfu As String
-        Public TxcastrhServBeg() As String
-        Public TxcastrhServEnd() As String
+        Public TxcastrhServBeg() As Integer
+        Public TxcastrhServEnd() As Integer
         Public TxcastrhEeRate() As Object
         Public TxcastrhErRate() As Object
         Public TxcastrhRwErRate() As Object
@@ -330,10 +330,6 @@ Namespace TELTANORSystem.Databases.PERPAY
             Return _layout.Write(Me)
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
@@ -410,8 +406,8 @@ Namespace TELTANORSystem.Databases.PERPAY
             "Txsit05EffDate:8 Txsit05Comment:30 Txsit05LowIncS:12.2 Txsit05LowIncM1:12.2 " &
             "Txsit05LowIncM2:12.2 Txsit05LowIncH:12.2 Txsit05StdDedS:12.2 Txsit05StdDedM1:12.2 " &
             "Txsit05StdDedM2:12.2 Txsit05StdDedH:12.2 Txsit05EstDed:12.2 Txsit05TaxCredit:12.2 " &
-            "Txsit05SupRate:10.6 Txsit05MStat:1*31 Txsit05NotOver:12.2*31 Txsit05Over:12.2*31 " &
-            "Txsit05TaxBase:12.2*31 Txsit05TaxPct:10.6*31 Txsit05AuditDate:8 Txsit05AuditId:4")
+            "Txsit05SupRate:10.6 Txsit05MStat:1*30 Txsit05NotOver:12.2*30 Txsit05Over:12.2*30 " &
+            "Txsit05TaxBase:12.2*30 Txsit05TaxPct:10.6*30 Txsit05AuditDate:8 Txsit05AuditId:4")
 
         Public Txsit05EffDate As Date
         Public Txsit05Comment As String
@@ -451,8 +447,8 @@ Namespace TELTANORSystem.Databases.PERPAY
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXSIT45),
             "Txsit45EffDate:8 Txsit45Comment:30 Txsit45WhSingle:12.2 Txsit45WhMarried:12.2 " &
-            "Txsit45SupRate:10.6 Txsit45MStat:1*31 Txsit45NotOver:12.2*31 Txsit45Over:12.2*31 " &
-            "Txsit45TaxBase:12.2*31 Txsit45TaxPct:10.6*31 Txsit4505SegValid:2 Txsit4505SWh:12.2 " &
+            "Txsit45SupRate:10.6 Txsit45MStat:1*30 Txsit45NotOver:12.2*30 Txsit45Over:12.2*30 " &
+            "Txsit45TaxBase:12.2*30 Txsit45TaxPct:10.6*30 Txsit4505SegValid:2 Txsit4505SWh:12.2 " &
             "Txsit4505SWhBase:12.2 Txsit4505SBaseTax:12.4 Txsit4505SCrWageBase:12.2 " &
             "Txsit4505SCrFactor:10.6 Txsit4505MWh:12.2 Txsit4505MWhBase:12.2 Txsit4505MBaseTax:12.4 " &
             "Txsit4505MCrWageBase:12.2 Txsit4505MCrFactor:10.6 Txsit45AuditDate:8 Txsit45AuditId:4")

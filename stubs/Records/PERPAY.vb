@@ -25,10 +25,6 @@ Namespace TELTANORSystem.Databases.PERPAY
             Return _layout.Write(Me)
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
@@ -169,9 +165,10 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_AC_SCHED),
-            "AcsCode:2 AcsName:30 AcsAbbrName:8 AcsRollCode:2 AcsLvgrp:4*21 AcsMonthInd:1*13 " &
-            "AcsAuditDate:8 AcsAuditId:4 AcsAuditTime:8")
+            "AcsDiNo:2 AcsCode:2 AcsName:30 AcsAbbrName:8 AcsRollCode:2 AcsLvgrp:4*21 " &
+            "AcsMonthInd:1*13 AcsAuditDate:8 AcsAuditId:4 AcsAuditTime:8")
 
+        Public AcsDiNo As String
         Public AcsCode As String
         Public AcsName As String
         Public AcsAbbrName As String
@@ -257,10 +254,6 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 
@@ -465,10 +458,6 @@ Namespace TELTANORSystem.Databases.PERPAY
             Return _layout.Write(Me)
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
@@ -570,14 +559,14 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_FTE_TABLE),
-            "FteDiNo:2 FteCode:2 FteFromPer:6*21 FteToPer:6*21 FteAllowed:6*21 FteAuditDate:8 " &
+            "FteDiNo:2 FteCode:2 FteFromPer:9.4*21 FteToPer:9.4*21 FteAllowed:9.4*21 FteAuditDate:8 " &
             "FteAuditId:4 FteAuditTime:8")
 
         Public FteDiNo As String
         Public FteCode As String
-        Public FteFromPer() As String
-        Public FteToPer() As String
-        Public FteAllowed() As String
+        Public FteFromPer() As Double
+        Public FteToPer() As Double
+        Public FteAllowed() As Double
         Public FteAuditDate As Date
         Public FteAuditId As String
         Public FteAuditTime As Integer
@@ -641,7 +630,7 @@ Namespace TELTANORSystem.Databases.PERPAY
             "Dist:2 Code:4 Name:30")
 
         Private Dist As String
-        Public Code As Integer
+        Public Code As String
         Public Name As String
 
         Public Sub New()
@@ -732,11 +721,11 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ORG_LEVEL),
-            "MolDiNo:2 MolOrgLevels:6*5 MolName:30 MolAbbr:8 MolAuditDate:8 MolAuditId:4 " &
+            "MolDiNo:2 MolOrgLevels:20 MolName:30 MolAbbr:8 MolAuditDate:8 MolAuditId:4 " &
             "MolAuditTime:8")
 
         Public MolDiNo As String
-        Public MolOrgLevels() As String
+        Public MolOrgLevels As String
         Public MolName As String
         Public MolAbbr As String
         Public MolAuditDate As Date
@@ -865,10 +854,6 @@ Namespace TELTANORSystem.Databases.PERPAY
             Return _layout.Write(Me)
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
@@ -890,12 +875,13 @@ Namespace TELTANORSystem.Databases.PERPAY
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_SCHEDULE),
-            "MpsYrNo:2 MpsPaySched:6 MpsSeqNo:2 MpsPaySchedDesc:30 MpsClass:1 MpsPayCycle:2 " &
+            "MpsDiNo:2 MpsYrNo:2 MpsPaySched:6 MpsSeqNo:2 MpsPaySchedDesc:30 MpsClass:1 MpsPayCycle:2 " &
             "MpsUseCycleForTax:1 MpsSTRSPayPeriod:4 MpsVdNo1:4 MpsVdNo2:4 MpsPayroll:2*14 " &
             "MpsDateStart:8*14 MpsDateEnd:8*14 MpsDatePaid:8*14 MpsPayDays:6.2*14 MpsPayHours:7.2*14 " &
             "MpsPayWeeks:6.2*14 MpsPayDefer:1*14 MpsUserField:1*14 MpsAuditDate:8 MpsAuditId:4 " &
             "MpsAuditTime:8")
 
+        Public MpsDiNo As String
         Public MpsYrNo As String
         Public MpsPaySched As String
         Public MpsSeqNo As String
@@ -919,15 +905,39 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public MpsAuditId As String
         Public MpsAuditTime As Integer
 
+        ' A record with every text field "" and every array allocated (New() leaves them Nothing).
+        Public Sub New(initialValue As String)
+            MpsDiNo = ""
+            MpsYrNo = ""
+            MpsPaySched = ""
+            MpsSeqNo = ""
+            MpsPaySchedDesc = ""
+            MpsClass = ""
+            MpsPayCycle = ""
+            MpsUseCycleForTax = ""
+            MpsSTRSPayPeriod = ""
+            MpsVdNo1 = ""
+            MpsVdNo2 = ""
+            MpsPayroll = New String(13) {}
+            For i As Integer = 0 To 13 : MpsPayroll(i) = "" : Next
+            MpsDateStart = New Date(13) {}
+            MpsDateEnd = New Date(13) {}
+            MpsDatePaid = New Date(13) {}
+            MpsPayDays = New Double(13) {}
+            MpsPayHours = New Double(13) {}
+            MpsPayWeeks = New Double(13) {}
+            MpsPayDefer = New String(13) {}
+            For i As Integer = 0 To 13 : MpsPayDefer(i) = "" : Next
+            MpsUserField = New String(13) {}
+            For i As Integer = 0 To 13 : MpsUserField(i) = "" : Next
+            MpsAuditId = ""
+        End Sub
+
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PAY_SCHEDULE
             Return CType(_layout.Read(recordString), M_PAY_SCHEDULE)
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 
@@ -1008,6 +1018,11 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Sub New()
         End Sub
 
+        ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
+        Public Sub New(initialValue As String)
+            Layout.Clear(Me)
+        End Sub
+
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PC_BONUS_CODE
             Return Read(Of M_PC_BONUS_CODE)(recordString)
         End Function
@@ -1035,10 +1050,6 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 
@@ -1148,10 +1159,6 @@ Namespace TELTANORSystem.Databases.PERPAY
             Return _layout.Write(Me)
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
@@ -1174,7 +1181,7 @@ Namespace TELTANORSystem.Databases.PERPAY
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_STA_DED_PROFLE),
             "MspDiNo:2 MspProfile:6 MspSeqNo:2 MspName:30 MspProfileUse:1 MspStaDedCode:4*11 " &
-            "MspOption:1*11 MspCycle:1*11 MspRate:8*11 MspAuditDate:8 MspAuditId:4 MspAuditTime:8")
+            "MspOption:1*11 MspCycle:1*11 MspRate:10.4*11 MspAuditDate:8 MspAuditId:4 MspAuditTime:8")
 
         Public MspDiNo As String
         Public MspProfile As String
@@ -1184,7 +1191,7 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public MspStaDedCode() As String
         Public MspOption() As String
         Public MspCycle() As String
-        Public MspRate() As String
+        Public MspRate() As Double
         Public MspAuditDate As Date
         Public MspAuditId As String
         Public MspAuditTime As Integer
@@ -1194,10 +1201,6 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 

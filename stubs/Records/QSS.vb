@@ -124,10 +124,6 @@ Namespace QSSSystem.Databases.PERPAY
             Return _layout.Write(Me)
         End Function
 
-        Public Overloads Function ToString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
@@ -226,12 +222,13 @@ Namespace QSSSystem.Databases.PERPAY
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_SCHEDULE),
-            "MpsYrNo:2 MpsPaySched:6 MpsSeqNo:2 MpsPaySchedDesc:30 MpsClass:1 MpsPayCycle:2 " &
+            "MpsDiNo:2 MpsYrNo:2 MpsPaySched:6 MpsSeqNo:2 MpsPaySchedDesc:30 MpsClass:1 MpsPayCycle:2 " &
             "MpsUseCycleForTax:1 MpsSTRSPayPeriod:4 MpsVdNo1:4 MpsVdNo2:4 MpsPayroll:2*14 " &
             "MpsDateStart:8*14 MpsDateEnd:8*14 MpsDatePaid:8*14 MpsPayDays:6.2*14 MpsPayHours:7.2*14 " &
             "MpsPayWeeks:6.2*14 MpsPayDefer:1*14 MpsUserField:1*14 MpsAuditDate:8 MpsAuditId:4 " &
             "MpsAuditTime:8")
 
+        Public MpsDiNo As String
         Public MpsYrNo As String
         Public MpsPaySched As String
         Public MpsSeqNo As String
@@ -255,15 +252,39 @@ Namespace QSSSystem.Databases.PERPAY
         Public MpsAuditId As String
         Public MpsAuditTime As Integer
 
+        ' A record with every text field "" and every array allocated (New() leaves them Nothing).
+        Public Sub New(initialValue As String)
+            MpsDiNo = ""
+            MpsYrNo = ""
+            MpsPaySched = ""
+            MpsSeqNo = ""
+            MpsPaySchedDesc = ""
+            MpsClass = ""
+            MpsPayCycle = ""
+            MpsUseCycleForTax = ""
+            MpsSTRSPayPeriod = ""
+            MpsVdNo1 = ""
+            MpsVdNo2 = ""
+            MpsPayroll = New String(13) {}
+            For i As Integer = 0 To 13 : MpsPayroll(i) = "" : Next
+            MpsDateStart = New Date(13) {}
+            MpsDateEnd = New Date(13) {}
+            MpsDatePaid = New Date(13) {}
+            MpsPayDays = New Double(13) {}
+            MpsPayHours = New Double(13) {}
+            MpsPayWeeks = New Double(13) {}
+            MpsPayDefer = New String(13) {}
+            For i As Integer = 0 To 13 : MpsPayDefer(i) = "" : Next
+            MpsUserField = New String(13) {}
+            For i As Integer = 0 To 13 : MpsUserField(i) = "" : Next
+            MpsAuditId = ""
+        End Sub
+
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PAY_SCHEDULE
             Return CType(_layout.Read(recordString), M_PAY_SCHEDULE)
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
-        End Function
-
-        Public Overloads Function ToString(serverDataType As String) As String
             Return _layout.Write(Me)
         End Function
 

@@ -1,0 +1,172 @@
+' Test harness: starts the program once for all tests as the user does (EntryPoint.main on an STA thread of its
+' own, which runs Application.Run(_mainForm)) on a store and a print folder of its own, and lets a test act on the
+' program's UI thread, wait for it, find its windows and answer its message boxes (under Mono a message box is a
+' Form in Application.OpenForms). Also the child mode (ChildRun.Main) for jobs that need a program run of their
+' own: the start warning and the exit, which ends the process.
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramHarness)
+End Class
+
+Public Class ProgramHarness
+
+    Public ReadOnly Store As String
+    Public ReadOnly PrintDir As String
+    Public Main As frmMain
+
+    ''' <summary>The shared program of the tests, on a new store with their changes (ChangeStore).</summary>
+    Public Sub New()
+        Me.New(NewStore(AddressOf ChangeStore))
+    End Sub
+
+    Public Sub New(storeFolder As String)
+        Store = storeFolder
+        PrintDir = NewFolder()
+        Environment.SetEnvironmentVariable("VELRILIA_STORE", Store)
+        Environment.SetEnvironmentVariable("VELRILIA_PRINT_DIR", PrintDir)
+        Dim ui As New Thread(Sub() EntryPoint.main(New String() {})) With {.IsBackground = True}
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        ' The program makes frmMain on its own thread; it is touched only once it is open.
+        Dim deadline As Date = Now.AddSeconds(120)
+        Do While Main Is Nothing AndAlso Now < deadline
+            Thread.Sleep(100)
+            Try
+                Main = Application.OpenForms.OfType(Of frmMain)().FirstOrDefault()
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
+        If Main Is Nothing OrElse Not WaitFor(Function() Main.Visible AndAlso Main.tvMasterfiles.Nodes.Count > 0 AndAlso EntryPoint.BackgroundMFReceived, 120) Then
+            Throw New TimeoutException("The program did not show its tree")
+        End If
+    End Sub
+
+    Public Function Ui(Of T)(f As Func(Of T)) As T
+        Return CType(Main.Invoke(f), T)
+    End Function
+
+    Public Sub Ui(a As Action)
+        Main.Invoke(a)
+    End Sub
+
+    ''' <summary>Starts an action that opens a modal window, without waiting for it.</summary>
+    Public Sub Post(a As Action)
+        Main.BeginInvoke(a)
+    End Sub
+
+    ''' <summary>Checks the condition on the UI thread until it holds or the time is up.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 30) As Boolean
+        Dim deadline As Date = Now.AddSeconds(seconds)
+        Do
+            If Ui(condition) Then Return True
+            If Now > deadline Then Return False
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    Public Function OpenForm(Of T As Form)(Optional seconds As Double = 10) As T
+        Dim found As T = Nothing
+        WaitFor(Function()
+                    found = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                    Return found IsNot Nothing
+                End Function, seconds)
+        Return found
+    End Function
+
+    ''' <summary>Waits for a message box of the program, closes it and gives its text (Nothing when none came).</summary>
+    Public Function TakeMessage(Optional seconds As Double = 10) As String
+        Dim box As Form = Nothing
+        WaitFor(Function()
+                    box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                    Return box IsNot Nothing
+                End Function, seconds)
+        If box Is Nothing Then Return Nothing
+        Return Ui(Function()
+                      Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                      box.Close()
+                      Return text
+                  End Function)
+    End Function
+
+    ''' <summary>Raises a control's protected event method (a mouse click on a node, a key, a header click).</summary>
+    Public Shared Sub Raise(control As Control, onEvent As String, e As EventArgs)
+        Dim t As Type = control.GetType()
+        Do While t.GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly) Is Nothing
+            t = t.BaseType
+        Loop
+        t.GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Invoke(control, New Object() {e})
+    End Sub
+
+    Public Shared Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "velrilia-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>A new store made from the seed by the stand-in server, then changed.</summary>
+    Public Shared Function NewStore(change As Action(Of String)) As String
+        Dim folder As String = NewFolder()
+        Dim seeded As New TELTANORSystem.StandIn.StandInServer(folder)
+        If change IsNot Nothing Then change(folder)
+        Return folder
+    End Function
+
+    ''' <summary>The tests' data: security flags (MFID|position|value) for the tree (J2) and the refusals (J12), and
+    ''' saved settings (J6, J7).</summary>
+    Private Shared Sub ChangeStore(folder As String)
+        Dim flags() As String = {"SK  |63|O", "TT01|63|O", "TT03|63|O", "TM  |63|R", "EX  |63|X", "CT  |99|N"}
+        Dim file As String = Path.Combine(folder, "security.txt")
+        Dim rows As List(Of String) = IO.File.ReadAllLines(file).ToList()
+        For Each flag As String In flags
+            Dim p() As String = flag.Split("|"c)
+            Dim i As Integer = rows.FindIndex(Function(r) Mid(r, 18, 4) = p(0))
+            rows(i) = Left(rows(i), CInt(p(1)) - 1) & p(2) & rows(i).Substring(CInt(p(1)))
+        Next
+        IO.File.WriteAllLines(file, rows)
+        IO.File.WriteAllLines(Path.Combine(folder, "settings.txt"), {
+            "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|ExpandTree" & vbTab & "True",
+            "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|MainTreeBackColor" & vbTab & Color.Honeydew.ToArgb().ToString()})
+    End Sub
+
+    ''' <summary>Runs the program in a process of its own (ChildRun) on the store; gives the exit code and what it printed.</summary>
+    Public Shared Function RunAlone(storeFolder As String, Optional workFolder As String = Nothing, Optional clearSettings As Boolean = False) As Tuple(Of Integer, String)
+        Dim exe As String = GetType(ProgramHarness).Assembly.Location
+        Dim args As String = """" & storeFolder & """" & If(clearSettings, " clear", "")
+        Dim start As New ProcessStartInfo With {.UseShellExecute = False, .RedirectStandardOutput = True,
+            .WorkingDirectory = If(workFolder, Path.GetDirectoryName(exe))}
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            start.FileName = "mono" : start.Arguments = """" & exe & """ " & args
+        Else
+            start.FileName = exe : start.Arguments = args
+        End If
+        Using child As Process = Process.Start(start)
+            Dim output = child.StandardOutput.ReadToEndAsync()
+            If Not child.WaitForExit(180000) Then child.Kill()
+            Return Tuple.Create(child.ExitCode, output.Result)
+        End Using
+    End Function
+
+End Class
+
+''' <summary>Child mode (VelriLia.Tests.exe STORE [clear]): one program run on the store. Prints each message box it
+''' shows at the start ("MSG:"), whether the hidden buttons show ("HIDDEN:"), sets Clear Settings on Exit when asked
+''' and leaves through File, Exit; the program ends the process itself.</summary>
+Public Module ChildRun
+
+    Public Function Main(args As String()) As Integer
+        Dim h As New ProgramHarness(args(0))
+        Dim text As String = h.TakeMessage(3)
+        Do While text IsNot Nothing
+            Console.WriteLine("MSG:" & text)
+            text = h.TakeMessage(1)
+        Loop
+        Console.WriteLine("HIDDEN:" & h.Ui(Function() h.Main.pnlHidden.Visible).ToString())
+        Console.Out.Flush()
+        If args.Length > 1 Then h.Ui(Sub() h.Main.tsmClearSettingsOnExit.PerformClick())
+        h.Post(Sub() h.Main.tsmExit.PerformClick())
+        Thread.Sleep(60000)
+        Return 99
+    End Function
+
+End Module
