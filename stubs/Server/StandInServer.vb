@@ -4,7 +4,7 @@
 
 Namespace TELTANORSystem.StandIn
 
-    Public Class StandInServer
+    Partial Public Class StandInServer
         Implements IServerEngine
 
         Private Const SIMPLE_RECORD_SIZE As Integer = 584

@@ -63,7 +63,7 @@ Namespace TELTANORSystem.StandIn
         End Property
     End Class
 
-    Friend Class StandInStore
+    Partial Friend Class StandInStore
         Private ReadOnly _folder As String
         Private ReadOnly _seed As String
         Private ReadOnly _records As New Dictionary(Of String, Dictionary(Of String, MasterfileRecord))(StringComparer.OrdinalIgnoreCase)
