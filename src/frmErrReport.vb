@@ -79,8 +79,8 @@ Partial Public Class frmErrReport
             colArray = _CallingProgram.ImportSpecs
             iNumCol = UBound(colArray)
             ' UBound returns the last index, so the grid gets UBound + 1 rows. Only errCount sets
-            ' the row count, so msg and the first dimension of values need at least that many
-            ' entries.
+            ' the row count, so msg needs at least that many entries; each entry of errCount is the
+            ' 1-based record number of the imported row (first dimension of values) it is about.
             nNumRows = UBound(errCount)
             With grdMain
                 ' The column count adds the record-number and comment columns to the import
@@ -103,7 +103,7 @@ Partial Public Class frmErrReport
                     For j = 0 To UBound(colArray)
                         ' Import column j goes to grid column j + 1, after the record-number
                         ' column. The second dimension of values must cover every import spec.
-                        .SetCellValue(j + 1, i, values(i, j))
+                        .SetCellValue(j + 1, i, values(CInt(errCount(i)) - 1, j))
                     Next
                 Next
             End With

@@ -396,7 +396,7 @@ Partial Public Class frmMain
     Public Function IsThereData() As Boolean
 
         With qgrdMasterFileData
-            If DoesRowHaveData(1) Then
+            If DoesRowHaveData(0) Then
                 IsThereData = True
             Else
                 IsThereData = False

@@ -503,7 +503,7 @@ Partial Public Class frmSimpleQuery
                                             iErrArrayIndx += 1
                                             ReDim Preserve ErrArray(iErrArrayIndx)
                                             ReDim Preserve MsgArray(iErrArrayIndx)
-                                            ErrArray(iErrArrayIndx) = CStr(iRow)
+                                            ErrArray(iErrArrayIndx) = CStr(iRow + 1)
                                             MsgArray(iErrArrayIndx) = "Non-numeric entry for " & ImportSpecs(0).ColumnHeader
                                             ' Continue For only leaves this column. The remaining
                                             ' columns are still read and the row still goes to
@@ -514,7 +514,7 @@ Partial Public Class frmSimpleQuery
                                                 iErrArrayIndx += 1
                                                 ReDim Preserve ErrArray(iErrArrayIndx)
                                                 ReDim Preserve MsgArray(iErrArrayIndx)
-                                                ErrArray(iErrArrayIndx) = CStr(iRow)
+                                                ErrArray(iErrArrayIndx) = CStr(iRow + 1)
                                                 MsgArray(iErrArrayIndx) = ImportSpecs(0).ColumnHeader & " length exceeds the valid limit"
 
                                                 Continue For
@@ -526,7 +526,7 @@ Partial Public Class frmSimpleQuery
                                         iErrArrayIndx += 1
                                         ReDim Preserve ErrArray(iErrArrayIndx)
                                         ReDim Preserve MsgArray(iErrArrayIndx)
-                                        ErrArray(iErrArrayIndx) = CStr(iRow)
+                                        ErrArray(iErrArrayIndx) = CStr(iRow + 1)
                                         MsgArray(iErrArrayIndx) = ImportSpecs(icol).ColumnHeader & " length exceeds the valid limit"
 
                                         Continue For

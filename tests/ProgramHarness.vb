@@ -20,7 +20,7 @@ Public Class ProgramHarness
         Me.New(NewStore(AddressOf ChangeStore))
     End Sub
 
-    Public Sub New(storeFolder As String)
+    Friend Sub New(storeFolder As String)
         Store = storeFolder
         PrintDir = NewFolder()
         Environment.SetEnvironmentVariable("VELRILIA_STORE", Store)

@@ -154,11 +154,11 @@ Namespace TELTANORSystem.GUI.Controls
         End Sub
 
         ''' <summary>
-        ''' A Value set in code or picked from the calendar becomes the date on screen. The value the
-        ''' designer sets before the control is created is not a date on screen.
+        ''' A Value set in code (also on a picker not shown yet, e.g. in a hidden group) or picked from
+        ''' the calendar becomes the date on screen. The value the designer sets is not a date on screen.
         ''' </summary>
         Protected Overrides Sub OnValueChanged(eventargs As EventArgs)
-            If _setting OrElse Not IsHandleCreated Then Exit Sub
+            If _setting OrElse (Not IsHandleCreated AndAlso New Diagnostics.StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name.StartsWith("InitializeComponent"))) Then Exit Sub
             ShowDate(Value)
         End Sub
 

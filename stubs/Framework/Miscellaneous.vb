@@ -102,13 +102,15 @@ Namespace TELTANORSystem.TELTANORNetBase.WorkCalendarSettings
     <Serializable()>
     Public Class MassChangeSettingsLayout
 
+        ''' <summary>In the order of the program's own SaveMassSettings.CodeType (0-6): its old saved settings are
+        ''' copied over by number.</summary>
         Public Enum CodeType
             RegularWorkDay
             HalfDay
-            QuarterDay
             NonWorkDay
-            SpecialNonWorkDay
             PaidHoliday
+            SpecialNonWorkDay
+            QuarterDay
             VacationDay
         End Enum
 

@@ -73,14 +73,20 @@ Namespace QSSSystem.QSSNetBase
             ShowStrip()
         End Sub
 
-        ''' <summary>Shows the strip for a data form: the user panel and the data access mode.</summary>
-        Public Sub SetUpStatusStrips(ByVal CanOpenClose As Boolean, ByVal CanSave As Boolean, ByVal CanDelete As Boolean, ByVal CanUndelete As Boolean,
+        ''' <summary>Shows the strip with all its panels.</summary>
+        Public Sub SetUpStatusStrips()
+            ShowStrip()
+        End Sub
+
+        ''' <summary>Shows the strip for a data form: the user panel and the data access mode; True once shown.</summary>
+        Public Function SetUpStatusStrips(ByVal CanOpenClose As Boolean, ByVal CanSave As Boolean, ByVal CanDelete As Boolean, ByVal CanUndelete As Boolean,
                                      ByVal CanAdd As Boolean, ByVal CanChange As Boolean, ByVal CanLookup As Boolean, ByVal CanClear As Boolean,
                                      ByVal OnFirstRecord As Boolean, Optional ByVal DatabaseType As TELTANORStatusStripMode = TELTANORStatusStripMode.Normal,
                                      Optional ByVal DMode As DATA_FORM_MODE = DATA_FORM_MODE.NONE)
             setDataAccessMode(DMode)
             ShowStrip()
-        End Sub
+            Return True
+        End Function
 
         Private Sub ShowStrip()
             Dim ti As String = TELTANORSystem.TELTANORNetBase.TELTANORClass.UserName

@@ -97,6 +97,8 @@ Namespace TELTANORSystem.StandIn
 
         Private Function Dispatch(request As ServerRequest, command As String) As List(Of ServerReply)
             Dim data As String = If(request.Data, "")
+            If command Like "HRE.HRMFMN2.GENERAL 05.0[1-46]" AndAlso IsPositionRequest(data) Then Return PositionCommand(request, command)
+            If IsScheduleRequest(command, data) Then Return ScheduleCommand(request, command)
             Select Case command
                 Case "HRE.HRMFMN2.GENERAL 02.00" : Return Rows(_store.TreeRows, 100)
                 Case "HRE.HRMFMN2.GENERAL 03.01" : Return Rows(_store.SecurityRows, 100)
@@ -111,6 +113,27 @@ Namespace TELTANORSystem.StandIn
                 Case "HRE.HRMFMN2.GENERAL 06.01", "HRE.HRXSUB.GENERAL 04.01" : Return Report(command, data)
                 Case "QHRE.PROSET.GENERAL 08.01" : Return RetrieveBlob(data)
                 Case "QHRE.PROSET.GENERAL 08.02" : Return SaveBlob(request)
+                Case "HRE.HRMFMN2.GENERAL 12.10" : Return PositionRequirements(data)
+                Case "HRE.HRMFMN2.GENERAL 12.11" : Return PositionAccounts(data)
+                Case "HRE.HRMFMN2.GENERAL 12.15" : Return PositionList("DAPN", data)
+                Case "HRE.HRMFMN2.GENERAL 12.22" : Return PositionList("DAP", data)
+                Case "HRE.HRMFMN2.GENERAL 12.29" : Return PositionNumbering(data)
+                Case "HRE.HRMFMN2.GENERAL 13.05" : Return DuplicatePosition(data)
+                Case "HRE.HRMFMN2.GENERAL 13.07" : Return ValidateAccountLines(data)
+                Case "GLD.GLD.GENERAL 18.02" : Return CheckAccountClass(request)
+                Case "GLD.GLD.GENERAL 18.03" : Return ResolvePseudoCode(data)
+                Case "HRE.HRMFMN2.GENERAL 12.09" : Return ExperienceTypes(data)
+                Case "HRE.HRPXMN.GENERAL 04.03" : Return TestCodes(data)
+                Case "HRE.HRMFMN2.GENERAL 05.06" : Return CopySchedules(data)
+                Case "HRE.HRMFMN2.GENERAL 12.07" : Return RangeDefinitions(data)
+                Case "HRE.HRMFMN2.GENERAL 12.21" : Return PayCycles(data)
+                Case "HRE.HRMFMN2.GENERAL 12.24" : Return ScheduleMatrices(data)
+                Case "HRE.HRMFMN2.GENERAL 12.30" : Return CellValues(data)
+                Case "HRE.HRMFMN2.GENERAL 13.03", "HRE.HRMFMN2.GENERAL 13.08" : Return CalculateSteps(data)
+                Case "HRE.HRMFMNT.GENERAL 12.31" : Return DeleteAllScheduleRanges(data)
+                Case "HRE.HRPPMN.GENERAL 08.03" : Return PlacementRanges(data)
+                Case "HRE.HRPPMN.GENERAL 08.04" : Return PlacementSteps(data)
+                Case "HRE.HRPPMN.GENERAL 12.17" : Return CalendarHeaders(data)
             End Select
             Dim lookupMfid As String = Nothing
             If _store.Lookups.TryGetValue(request.App.Trim & "." & request.ModuleName.Trim & "." & request.Cmd & "." & request.Opt, lookupMfid) Then

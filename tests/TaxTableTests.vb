@@ -1,0 +1,140 @@
+' Payroll tax tables, part 1 (issue 10): TT01-TT06 and what every tax table shares (jobs J26, J36, J38-J45, J54, J55),
+' driven through frmMain as the user drives it: the file's node, then Add New / Inspect / Change / Delete / Create
+' Report from the main window, then the tax-table form's own toolbar and its Add and Delete dialogs.
+
+<Collection("Program")>
+Public Class TaxTableTests
+
+    Private ReadOnly h As ProgramHarness
+    Private ReadOnly m As frmMain
+
+    Public Sub New(harness As ProgramHarness)
+        h = harness
+        m = harness.Main
+    End Sub
+
+#Region "Helpers"
+    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    ''' <summary>A mouse click on the file's node: with Auto Select on, it lists the file's tables.</summary>
+    Private Sub Click(mfid As String)
+        h.Ui(Sub()
+                 Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
+                 m.tvMasterfiles.SelectedNode = node
+                 ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
+             End Sub)
+    End Sub
+
+    ''' <summary>The list's rows as "effective date|description".</summary>
+    Private Function Rows() As String()
+        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) <> "") _
+                                .Select(Function(r) CStr(r.Cells(0).Value).Trim() & "|" & CStr(r.Cells(1).Value).Trim()).ToArray())
+    End Function
+
+    ''' <summary>Waits for the list to show these rows (the main window refreshes it after a save), then checks it.</summary>
+    Private Sub AssertRows(ParamArray expected() As String)
+        h.WaitFor(Function() Rows().SequenceEqual(expected), 10)
+        Assert.Equal(expected, Rows())
+    End Sub
+
+    ''' <summary>Makes the list row of the date current (as a click on it does).</summary>
+    Private Sub SelectRow(effDate As String)
+        h.Ui(Sub()
+                 Dim row As DataGridViewRow = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value).Trim() = effDate)
+                 m.qgrdMasterFileData.CurrentCell = row.Cells(0)
+             End Sub)
+    End Sub
+
+    ''' <summary>Starts a main-window command that opens a window, and gives the window of that type.</summary>
+    Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
+        h.Post(Sub() command.PerformClick())
+        Dim f As T = h.OpenForm(Of T)(30)
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    ''' <summary>Fills the Add dialog (effective date, description, copy from) and saves it.</summary>
+    Private Sub FillAddDialog(dialog As Form, effDate As Date, description As String, Optional copyFrom As String = Nothing)
+        h.Ui(Sub()
+                 Dim picker = CType(Field(dialog, "qdpEffDate"), TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2)
+                 picker.Value = effDate
+                 CType(Field(dialog, "qtbName"), Control).Text = description
+                 Dim list = CType(Field(dialog, "qddSiblings"), ComboBox)
+                 Dim check = CType(Field(dialog, "qckAddFrom"), CheckBox)
+                 If copyFrom Is Nothing Then
+                     list.SelectedIndex = 0
+                     check.Checked = False
+                 Else
+                     list.SelectedIndex = list.FindString(copyFrom)
+                     check.Checked = True
+                 End If
+                 CType(Field(dialog, "tsbSaveandReturn"), ToolStripItem).PerformClick()
+             End Sub)
+    End Sub
+
+    Private Shared Function Field(f As Object, name As String) As Object
+        Dim t As Type = f.GetType()
+        Do
+            Dim fi As FieldInfo = t.GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If fi Is Nothing Then fi = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+            If fi IsNot Nothing Then Return fi.GetValue(f)
+            t = t.BaseType
+        Loop
+    End Function
+
+    Private Sub Press(f As Form, button As String)
+        h.Post(Sub() CType(Field(f, button), ToolStripItem).PerformClick())
+    End Sub
+
+    Private Function StoreText(mfid As String) As String
+        Dim file As String = Path.Combine(h.Store, "mf", mfid & ".txt")
+        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
+    End Function
+#End Region
+
+#Region "TT01 federal income tax (J38, J39)"
+    <Fact>
+    Public Sub J38_FederalTableAddCopyInspectChangeDelete()
+        Click("TT01")
+        ' The first table: Add New on the empty list, a blank table.
+        Dim form As frmTT01MF = Open(Of frmTT01MF)(m.tsmAddNewDownloadDefinition)
+        FillAddDialog(h.OpenForm(Of frmAddTT01)(), #1/1/2031#, "FEDERAL 2031")
+        h.Ui(Sub() form.qmbTxfit00SupRate.Text = "22")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        AssertRows("01/01/2031|FEDERAL 2031")
+        h.Ui(Sub() form.Close())
+        ' The second: Add New on its row, copied from it.
+        SelectRow("01/01/2031")
+        form = Open(Of frmTT01MF)(m.tsmAddNewDownloadDefinition)
+        FillAddDialog(h.OpenForm(Of frmAddTT01)(), #1/1/2032#, "FEDERAL 2032", "01/01/2031")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        h.Ui(Sub() form.Close())
+        AssertRows("01/01/2031|FEDERAL 2031", "01/01/2032|FEDERAL 2032")
+        ' Inspect shows the copied rate; Change saves a new one.
+        SelectRow("01/01/2032")
+        form = Open(Of frmTT01MF)(m.tsmInspect)
+        Assert.Equal("22.000000", h.Ui(Function() form.qmbTxfit00SupRate.Text.Trim))
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT01MF)(m.tsmChange)
+        h.Ui(Sub() form.qmbTxfit00SupRate.Text = "24")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        ' Delete from the form: its own Delete dialog.
+        Press(form, "tsbDelete")
+        Dim del As frmDeleteTT01 = h.OpenForm(Of frmDeleteTT01)()
+        h.Ui(Sub() del.qddSiblings.SelectedIndex = del.qddSiblings.FindString("01/01/2032"))
+        Press(del, "tsbDelete")
+        Assert.StartsWith("Delete 01/01/2032", h.TakeMessage())
+        Assert.Equal("Record Deleted", h.TakeMessage())
+        h.Ui(Sub() del.Close())
+        h.Ui(Sub() form.Close())
+        AssertRows("01/01/2031|FEDERAL 2031")
+        Assert.DoesNotContain("FEDERAL 2032", StoreText("TT01"))
+    End Sub
+#End Region
+
+End Class
