@@ -213,11 +213,12 @@ Partial Public Class frmMain
     Public ReadOnly Property FiscalYears() As String()
         Get
             Dim lcount As Integer
-            ' With no items this is ReDim(-1), which gives an empty array.
-            ReDim FiscalYears(qcboFilter.Items.Count - 1)
+            ' With no items this is years(-1), an empty array.
+            Dim years(qcboFilter.Items.Count - 1) As String
             For lcount = 0 To qcboFilter.Items.Count - 1
-                FiscalYears(lcount) = qcboFilter.Items(lcount).ToString
+                years(lcount) = qcboFilter.Items(lcount).ToString
             Next lcount
+            Return years
         End Get
     End Property
 

@@ -32,6 +32,21 @@ Public Class MainWindowTests
         h.Ui(Sub() ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node(mfid), MouseButtons.Left, 1, 0, 0)))
     End Sub
 
+    ''' <summary>A click on a toolbar button: the toolbar raises ItemClicked, which frmMain handles.</summary>
+    Private Sub Press(button As ToolStripItem)
+        h.Ui(Sub() ProgramHarness.Raise(button.Owner, "OnItemClicked", New ToolStripItemClickedEventArgs(button)))
+    End Sub
+
+    ''' <summary>A mouse click on a column header of the list.</summary>
+    Private Sub ClickHeader(col As Integer)
+        h.Ui(Sub()
+                 Dim r As Rectangle = m.qgrdMasterFileData.GetCellDisplayRectangle(col, -1, False)
+                 For Each onEvent As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                     ProgramHarness.Raise(m.qgrdMasterFileData, onEvent, New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0))
+                 Next
+             End Sub)
+    End Sub
+
     ''' <summary>Options, Retrieve Data (F2).</summary>
     Private Sub Retrieve()
         h.Ui(Sub() m.tsmProcess.PerformClick())
@@ -80,9 +95,11 @@ Public Class MainWindowTests
         Assert.Contains("Personnel\Personnel Code Files\Experience Levels (EX)|DOCNOACCESS", nodes)
         Assert.Contains("Credentials\Credential Types (CT/C)|DOCLOCKED", nodes)
         Assert.DoesNotContain(nodes, Function(n) n.Contains("(SK)"))
-        ' Both federal tables are hidden, so their folder is left out; the state folder stays.
-        Assert.DoesNotContain(nodes, Function(n) n.StartsWith("Payroll Tax Tables\Federal"))
-        Assert.Contains("Payroll Tax Tables\State|FOLDERCLOSED", nodes)
+        ' Every file of District Setup is hidden, so the folder is left out.
+        Assert.DoesNotContain(nodes, Function(n) n.StartsWith("District Setup"))
+        ' A subfolder whose files are all hidden (Payroll Tax Tables\Federal) must not stop the start.
+        Dim store As String = ProgramHarness.NewStore(Sub(f) ProgramHarness.SetFlags(f, "TT01|63|O", "TT03|63|O"))
+        Assert.Contains("HIDDEN:", ProgramHarness.RunAlone(store).Item2)
     End Sub
 
     <Fact>
@@ -102,7 +119,7 @@ Public Class MainWindowTests
 #Region "Tree (J4-J7)"
     <Fact>
     Public Sub J04_CollapseExpandAndEnterOnAFolder()
-        h.Ui(Sub() m.tsbCollapseAllBranches.PerformClick())
+        Press(m.tsbCollapseAllBranches)
         Assert.True(h.Ui(Function() m.tvMasterfiles.Nodes.Cast(Of TreeNode)().All(Function(n) Not n.IsExpanded)))
         Dim expanded As Boolean = h.Ui(Function()
                                            m.tvMasterfiles.SelectedNode = m.tvMasterfiles.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Benefits")
@@ -272,7 +289,7 @@ Public Class MainWindowTests
             Retrieve()
             Assert.StartsWith("Roll Codes ", h.Ui(Function() m.qlMasterFileInfo.Text))
         Finally
-            h.Ui(Sub() m.tsbAutoSelect.PerformClick())
+            Press(m.tsbAutoSelect)
         End Try
         Assert.True(h.Ui(Function() m.tsmAutoSelect.Checked))
     End Sub
@@ -284,9 +301,9 @@ Public Class MainWindowTests
         AddSimple("PG", "0200", "MUSIC")
         Click("PG")
         Assert.Equal({"0003", "0010", "0200"}, Column(0))
-        h.Ui(Sub() ProgramHarness.Raise(m.qgrdMasterFileData, "OnCellClick", New DataGridViewCellEventArgs(1, -1)))
+        ClickHeader(1)
         Assert.Equal({"ART", "MUSIC", "ZOOLOGY"}, Column(1))
-        h.Ui(Sub() ProgramHarness.Raise(m.qgrdMasterFileData, "OnCellClick", New DataGridViewCellEventArgs(1, -1)))
+        ClickHeader(1)
         Assert.Equal({"ZOOLOGY", "MUSIC", "ART"}, Column(1))
     End Sub
 
@@ -314,7 +331,7 @@ Public Class MainWindowTests
         AddSimple("RO", "R9", "ROLL NINE")
         Click("RO")
         Dim before As String() = Directory.GetFiles(h.PrintDir, "*.csv")
-        h.Ui(Sub() m.tsbGridOutput.PerformClick())
+        Press(m.tsbGridOutput)
         Dim written As String() = NewFiles("*.csv", before)
         Assert.Single(written)
         Assert.Contains("ROLL NINE", File.ReadAllText(written(0)))
@@ -323,7 +340,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub J20_PrintScreenWritesAnImageOfTheWindow()
         Dim before As String() = Directory.GetFiles(h.PrintDir, "*.png")
-        h.Ui(Sub() m.tsbPrintScreen.PerformClick())
+        Press(m.tsbPrintScreen)
         Dim written As String() = NewFiles("*.png", before)
         Assert.Single(written)
         Using picture As Image = Image.FromFile(written(0))
@@ -335,8 +352,9 @@ Public Class MainWindowTests
     <Fact>
     Public Sub J22_HiddenButtonsShowOnlyWithTheMarkerFile()
         Assert.False(h.Ui(Function() m.pnlHidden.Visible))
-        ' The program looks for C:\TELTANORInternal.int; on this system that name is a file in the working folder.
+        ' The program looks for C:\TELTANORInternal.int: here a path in the working folder (folder "C:" under MONO_IOMAP=all).
         Dim work As String = ProgramHarness.NewFolder()
+        Directory.CreateDirectory(Path.Combine(work, "C:"))
         File.WriteAllText(Path.Combine(work, "C:\TELTANORInternal.int"), "TELTANOR_INTERNAL_BUTTONS_INITIALIZE" & vbCrLf)
         Assert.Contains("HIDDEN:True", ProgramHarness.RunAlone(ProgramHarness.NewStore(Nothing), work).Item2)
     End Sub

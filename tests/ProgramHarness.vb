@@ -37,17 +37,26 @@ Public Class ProgramHarness
             Catch ex As InvalidOperationException
             End Try
         Loop
-        If Main Is Nothing OrElse Not WaitFor(Function() Main.Visible AndAlso Main.tvMasterfiles.Nodes.Count > 0 AndAlso EntryPoint.BackgroundMFReceived, 120) Then
+        ' Loaded: the tree is built and the fiscal years are listed (the end of frmMain_Load), and the background
+        ' masterfiles are in.
+        If Main Is Nothing OrElse Not WaitFor(Function() Main.tvMasterfiles.Nodes.Count > 0 AndAlso Main.qcboFilter.Items.Count > 0 AndAlso EntryPoint.BackgroundMFReceived, 90) Then
             Throw New TimeoutException("The program did not show its tree")
         End If
     End Sub
 
+    ''' <summary>Runs f on the program's UI thread (queued: Mono's Invoke runs it on the caller's thread while the
+    ''' form loads); fails when the UI thread does not take it within a minute.</summary>
     Public Function Ui(Of T)(f As Func(Of T)) As T
-        Return CType(Main.Invoke(f), T)
+        Dim queued As IAsyncResult = Main.BeginInvoke(f)
+        If Not queued.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("The program's UI thread is busy")
+        Return CType(Main.EndInvoke(queued), T)
     End Function
 
     Public Sub Ui(a As Action)
-        Main.Invoke(a)
+        Ui(Function()
+               a()
+               Return True
+           End Function)
     End Sub
 
     ''' <summary>Starts an action that opens a modal window, without waiting for it.</summary>
@@ -115,7 +124,14 @@ Public Class ProgramHarness
     ''' <summary>The tests' data: security flags (MFID|position|value) for the tree (J2) and the refusals (J12), and
     ''' saved settings (J6, J7).</summary>
     Private Shared Sub ChangeStore(folder As String)
-        Dim flags() As String = {"SK  |63|O", "TT01|63|O", "TT03|63|O", "TM  |63|R", "EX  |63|X", "CT  |99|N"}
+        SetFlags(folder, "SK  |63|O", "DP  |63|O", "LO  |63|O", "LOC |63|O", "HO  |63|O", "TM  |63|R", "EX  |63|X", "CT  |99|N")
+        IO.File.WriteAllLines(Path.Combine(folder, "settings.txt"), {
+            "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|ExpandTree" & vbTab & "True",
+            "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|MainTreeBackColor" & vbTab & Color.Honeydew.ToArgb().ToString()})
+    End Sub
+
+    ''' <summary>Sets security flags of the store's masterfiles: "MFID|position|value".</summary>
+    Public Shared Sub SetFlags(folder As String, ParamArray flags() As String)
         Dim file As String = Path.Combine(folder, "security.txt")
         Dim rows As List(Of String) = IO.File.ReadAllLines(file).ToList()
         For Each flag As String In flags
@@ -124,16 +140,13 @@ Public Class ProgramHarness
             rows(i) = Left(rows(i), CInt(p(1)) - 1) & p(2) & rows(i).Substring(CInt(p(1)))
         Next
         IO.File.WriteAllLines(file, rows)
-        IO.File.WriteAllLines(Path.Combine(folder, "settings.txt"), {
-            "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|ExpandTree" & vbTab & "True",
-            "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|MainTreeBackColor" & vbTab & Color.Honeydew.ToArgb().ToString()})
     End Sub
 
     ''' <summary>Runs the program in a process of its own (ChildRun) on the store; gives the exit code and what it printed.</summary>
     Public Shared Function RunAlone(storeFolder As String, Optional workFolder As String = Nothing, Optional clearSettings As Boolean = False) As Tuple(Of Integer, String)
-        Dim exe As String = GetType(ProgramHarness).Assembly.Location
+        Dim exe As String = New Uri(GetType(ProgramHarness).Assembly.CodeBase).LocalPath  ' not the shadow copy
         Dim args As String = """" & storeFolder & """" & If(clearSettings, " clear", "")
-        Dim start As New ProcessStartInfo With {.UseShellExecute = False, .RedirectStandardOutput = True,
+        Dim start As New ProcessStartInfo With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
             .WorkingDirectory = If(workFolder, Path.GetDirectoryName(exe))}
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
             start.FileName = "mono" : start.Arguments = """" & exe & """ " & args
@@ -142,8 +155,9 @@ Public Class ProgramHarness
         End If
         Using child As Process = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
-            If Not child.WaitForExit(180000) Then child.Kill()
-            Return Tuple.Create(child.ExitCode, output.Result)
+            Dim errors = child.StandardError.ReadToEndAsync()
+            If Not child.WaitForExit(150000) Then child.Kill()
+            Return Tuple.Create(child.ExitCode, output.Result & errors.Result)
         End Using
     End Function
 

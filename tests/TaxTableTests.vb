@@ -52,6 +52,8 @@ Public Class TaxTableTests
         h.Post(Sub() command.PerformClick())
         Dim f As T = h.OpenForm(Of T)(30)
         Assert.NotNull(f)
+        ' Done when the main window's wait cursor goes, or when the form opens its Add dialog.
+        h.WaitFor(Function() m.Cursor <> Cursors.WaitCursor OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Modal), 30)
         Return f
     End Function
 
@@ -112,8 +114,8 @@ Public Class TaxTableTests
         FillAddDialog(h.OpenForm(Of frmAddTT01)(), #1/1/2032#, "FEDERAL 2032", "01/01/2031")
         Press(form, "tsbSaveandStay")
         Assert.Equal("Add Succeeded!", h.TakeMessage(30))
-        h.Ui(Sub() form.Close())
         AssertRows("01/01/2031|FEDERAL 2031", "01/01/2032|FEDERAL 2032")
+        h.Ui(Sub() form.Close())
         ' Inspect shows the copied rate; Change saves a new one.
         SelectRow("01/01/2032")
         form = Open(Of frmTT01MF)(m.tsmInspect)

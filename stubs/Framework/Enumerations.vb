@@ -168,7 +168,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             ModeUndefined = 0
             ModeUpdate = 3
             ModeView = 1
-            MODIFY_CALLER = 31
+            MODIFY_CALLER = 3
             MODIFY_MODE = 3
             ModifyMode = 3
             Navigating = 32
@@ -219,7 +219,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             vbModeEdit = 3
             vbModeView = 1
             VIEW = 1
-            VIEW_CALLER = 41
+            VIEW_CALLER = 1
             VIEW_MODE = 1
             View_Only = 1
             ViewMode = 1

@@ -3,8 +3,8 @@
 
 Namespace TELTANORSystem.Databases.PERPAY
 
-    Public Class TXAZRET
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure TXAZRET
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXAZRET),
             "TxazretEffDate:8 TxazretComment:30 TxazretCeRate:10.6 TxazretCrRate:10.6 " &
@@ -21,20 +21,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxazretAuditDate As Date
         Public TxazretAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXAZRET
-            Return Read(Of TXAZRET)(recordString)
+            Return CType(_layout.Read(recordString), TXAZRET)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXCAPERS
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXCAPERS
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXCAPERS),
             "TxcapersEffDate:8 TxcapersComment:30 TxcapersVersionFlag:4 TxcapersEeRate:10.6 " &
@@ -68,20 +81,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxcapersAuditDate As Date
         Public TxcapersAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXCAPERS
-            Return Read(Of TXCAPERS)(recordString)
+            Return CType(_layout.Read(recordString), TXCAPERS)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXCARS
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXCARS
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXCARS),
             "TxcarsEffDate:8 TxcarsComment:30 TxcarsPersPayroll:8 TxcarsPersReporting:8 " &
@@ -96,20 +122,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxcarsAuditDate As Date
         Public TxcarsAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXCARS
-            Return Read(Of TXCARS)(recordString)
+            Return CType(_layout.Read(recordString), TXCARS)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXCASTRH
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXCASTRH
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXCASTRH),
             "TxcastrhEffDate:8 TxcastrhDesc:30 TxcastrhRfu:10 TxcastrhServBeg:8*12 " &
@@ -144,20 +183,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxcastrhAuditDate As Date
         Public TxcastrhAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXCASTRH
-            Return Read(Of TXCASTRH)(recordString)
+            Return CType(_layout.Read(recordString), TXCASTRH)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXCASTRS
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXCASTRS
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXCASTRS),
             "TxcastrsEffDate:8 TxcastrsComment:30 TxcastrsVersionFlag:4 TxcastrsEeRate:10.6 " &
@@ -187,20 +239,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxcastrsAuditDate As Date
         Public TxcastrsAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXCASTRS
-            Return Read(Of TXCASTRS)(recordString)
+            Return CType(_layout.Read(recordString), TXCASTRS)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXFICA
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXFICA
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXFICA),
             "TxficaEffDate:8 TxficaComment:30 TxficaOasdiGrossMax:12.2 TxficaOasdiRateEe:10.6 " &
@@ -226,17 +291,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxficaAuditDate As Date
         Public TxficaAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXFICA
-            Return Read(Of TXFICA)(recordString)
+            Return CType(_layout.Read(recordString), TXFICA)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure TXFIT00
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
@@ -347,8 +425,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Structure
 
-    Public Class TXSDI05
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure TXSDI05
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXSDI05),
             "Txsdi05EffDate:8 Txsdi05Comment:30 Txsdi05GrossMax:12.2 Txsdi05Rate:10.6 " &
@@ -361,20 +439,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Txsdi05AuditDate As Date
         Public Txsdi05AuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXSDI05
-            Return Read(Of TXSDI05)(recordString)
+            Return CType(_layout.Read(recordString), TXSDI05)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXSIT03
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXSIT03
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXSIT03),
             "Txsit03EffDate:8 Txsit03Comment:30 Txsit03RtSize:2 Txsit03Rate:10.6*11 " &
@@ -387,17 +478,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Txsit03AuditDate As Date
         Public Txsit03AuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXSIT03
-            Return Read(Of TXSIT03)(recordString)
+            Return CType(_layout.Read(recordString), TXSIT03)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class TXSIT05
         Inherits TELTANORSystem.Databases.MasterfileRecord
@@ -442,8 +546,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class TXSIT45
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure TXSIT45
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXSIT45),
             "Txsit45EffDate:8 Txsit45Comment:30 Txsit45WhSingle:12.2 Txsit45WhMarried:12.2 " &
@@ -477,20 +581,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Txsit45AuditDate As Date
         Public Txsit45AuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXSIT45
-            Return Read(Of TXSIT45)(recordString)
+            Return CType(_layout.Read(recordString), TXSIT45)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXSUI05
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXSUI05
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXSUI05),
             "Txsui05EffDate:8 Txsui05Comment:30 Txsui05GrossMax:12.2 Txsui05Rate:10.6 " &
@@ -503,20 +620,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Txsui05AuditDate As Date
         Public Txsui05AuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXSUI05
-            Return Read(Of TXSUI05)(recordString)
+            Return CType(_layout.Read(recordString), TXSUI05)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXUTRET
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXUTRET
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXUTRET),
             "TxutretEffDate:8 TxutretComment:30 TxutretRateTableValid:2 TxutretCeRate:10.6 " &
@@ -548,20 +678,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxutretAuditDate As Date
         Public TxutretAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXUTRET
-            Return Read(Of TXUTRET)(recordString)
+            Return CType(_layout.Read(recordString), TXUTRET)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class TXWCMP
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure TXWCMP
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(TXWCMP),
             "TxwcmpEffDate:8 TxwcmpComment:30 TxwcmpRate:10.6*6 TxwcmpMaxAmt:12.2*6 TxwcmpCapFlag:1*6 " &
@@ -575,16 +718,29 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public TxwcmpAuditDate As Date
         Public TxwcmpAuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As TXWCMP
-            Return Read(Of TXWCMP)(recordString)
+            Return CType(_layout.Read(recordString), TXWCMP)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
 End Namespace

@@ -1,0 +1,95 @@
+' District authorized positions DAP and position-control positions DAPN (issue 13, jobs J28, J30-J34, J58-J64),
+' driven from frmMain as the user drives them (node, then Inspect/Change/Add), through the stand-in server.
+' The reference lists a position needs (job codes and categories, locations, work calendars, experience
+' levels, tests) are added once through the program's own masterfile call, under codes of their own (9xxx).
+
+<Collection("Program")>
+Public Class PositionTests
+
+    Private ReadOnly h As ProgramHarness
+    Private ReadOnly m As frmMain
+    Private Shared _referenceData As Boolean
+
+    Public Sub New(harness As ProgramHarness)
+        h = harness
+        m = harness.Main
+        If Not _referenceData Then
+            _referenceData = True
+            AddReferenceData()
+        End If
+    End Sub
+
+#Region "Helpers"
+    Private ReadOnly Property FY As String
+        Get
+            Return TELTANORClass.UserYear
+        End Get
+    End Property
+
+    Private Sub Add(mfid As String, key As String, body As String, Optional yr As String = "")
+        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
+            .MFID = mfid, .District = "01", .FY = yr, .MFKey = key, .RC_AdditionalData = body},
+            GlobalServerCalls.MFOption.MF_OPTION_ADD))
+    End Sub
+
+    Private Sub AddReferenceData()
+        Add("JC", "900001", "01900001" & "SCIENCE TEACHER".PadRight(30) & "SCITCH  " & "9001")
+        Add("JC", "900002", "01900002" & "LIBRARIAN".PadRight(30) & "LIBR    " & "9001")
+        Add("JB", "9001", Space(30) & "TEACHING STAFF".PadRight(30) & "TEACH   ")
+        Add("LOC", "9010", "019010" & "NORTH CAMPUS".PadRight(30) & "NORTH   ")
+        Add("LOC", "9020", "019020" & "SOUTH CAMPUS".PadRight(30) & "SOUTH   ")
+        For Each yr In {FY, (CInt(FY) + 1).ToString("00")}
+            Add("WC", "9001", "001" & "20" & yr & "9001" & "01" & yr & "TEACHER CALENDAR".PadRight(30), yr)
+        Next
+        Add("EX", "9T", Space(30) & "TEACHING YEARS".PadRight(30) & "TEACH   ")
+        Add("TM", "9CBS", Space(30) & "BASIC SKILLS".PadRight(30) & "CBEST   ")
+    End Sub
+
+    Private Function Node(mfid As String) As TreeNode
+        Return AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
+    End Function
+
+    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    ''' <summary>Clicks the file's node (Auto Select lists it).</summary>
+    Private Sub Click(mfid As String)
+        h.Ui(Sub() ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node(mfid), MouseButtons.Left, 1, 0, 0)))
+    End Sub
+
+    ''' <summary>Picks the first item of a combo whose text holds the given text, as the user picks it.</summary>
+    Private Shared Sub Pick(cbo As ComboBox, text As String)
+        For i As Integer = 0 To cbo.Items.Count - 1
+            If cbo.GetItemText(cbo.Items(i)).Contains(text) Then
+                cbo.SelectedIndex = i
+                Return
+            End If
+        Next
+        Throw New ArgumentException(text & " not in " & cbo.Name)
+    End Sub
+#End Region
+
+#Region "J58 DAP"
+    <Fact>
+    Public Sub J58_AddInspectChangeAndDeleteADistrictPosition()
+        Click("DAP")
+        h.Ui(Sub() m.tsbAddNew.PerformClick())
+        Dim f As frmDAPMF = h.OpenForm(Of frmDAPMF)(30)
+        Assert.NotNull(f)
+        Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
+        h.Ui(Sub()
+                 f.txtName.Text = "SCIENCE TEACHER NORTH"
+                 f.txtAbbr.Text = "SCINORTH"
+                 Pick(f.cboJobCode, "SCIENCE TEACHER")
+                 Pick(f.cboLocation, "NORTH CAMPUS")
+                 Pick(f.cboWorkCalendar, "TEACHER CALENDAR")
+                 f.dtpPosStart.DateOnScreen = New Date(2000 + CInt(FY) - 1, 8, 15)
+             End Sub)
+        h.Post(Sub() f.tsbSaveandStay.PerformClick())
+        Dim msg As String = h.TakeMessage(20)
+        Assert.Null(msg)
+    End Sub
+#End Region
+
+End Class
