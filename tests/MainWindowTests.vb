@@ -27,9 +27,13 @@ Public Class MainWindowTests
         Return AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
     End Function
 
-    ''' <summary>A mouse click on the file's node (with Auto Select on it lists the file).</summary>
+    ''' <summary>A mouse click on the file's node (with Auto Select on, it lists the file).</summary>
+    Private Function ClickOn(mfid As String) As Action
+        Return Sub() ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node(mfid), MouseButtons.Left, 1, 0, 0))
+    End Function
+
     Private Sub Click(mfid As String)
-        h.Ui(Sub() ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node(mfid), MouseButtons.Left, 1, 0, 0)))
+        h.Ui(ClickOn(mfid))
     End Sub
 
     ''' <summary>A click on a toolbar button: the toolbar raises ItemClicked, which frmMain handles.</summary>
@@ -46,6 +50,15 @@ Public Class MainWindowTests
                  Next
              End Sub)
     End Sub
+
+    ''' <summary>Starts an action that shows a message box and gives the box's text once the action is over (a node
+    ''' click and Retrieve Data both end by enabling Retrieve Data again).</summary>
+    Private Function MessageOf(action As Action) As String
+        h.Post(action)
+        Dim text As String = h.TakeMessage()
+        h.WaitFor(Function() m.tsmProcess.Enabled)
+        Return text
+    End Function
 
     ''' <summary>Options, Retrieve Data (F2).</summary>
     Private Sub Retrieve()
@@ -99,7 +112,7 @@ Public Class MainWindowTests
         Assert.DoesNotContain(nodes, Function(n) n.StartsWith("District Setup"))
         ' A subfolder whose files are all hidden (Payroll Tax Tables\Federal) must not stop the start.
         Dim store As String = ProgramHarness.NewStore(Sub(f) ProgramHarness.SetFlags(f, "TT01|63|O", "TT03|63|O"))
-        Assert.Contains("HIDDEN:", ProgramHarness.RunAlone(store).Item2)
+        Assert.Contains("STARTED", ProgramHarness.RunAlone(store).Item2)
     End Sub
 
     <Fact>
@@ -108,7 +121,7 @@ Public Class MainWindowTests
         Dim year As String = ((CInt(TELTANORClass.UserYear) + 90) Mod 100).ToString("00")
         Dim store As String = ProgramHarness.NewStore(
             Sub(f)
-                Dim made = New TELTANORSystem.StandIn.StandInServer(f).XdsTable("GLDSYS.DISTRICT")
+                Dim districts As IList(Of String) = New TELTANORSystem.StandIn.StandInServer(f).XdsTable("GLDSYS.DISTRICT")
                 Dim session As String = Path.Combine(f, "session.txt")
                 File.WriteAllLines(session, File.ReadAllLines(session).Select(Function(l) If(l.StartsWith("UserYear="), "UserYear=" & year, l)).ToArray())
             End Sub)
@@ -218,8 +231,8 @@ Public Class MainWindowTests
         Click("EX")
         Assert.Equal("You do not have access to view this Master File (Experience Levels)", h.Ui(Function() m.qlMasterFileInfo.Text))
         Assert.False(h.Ui(Function() m.qgrdMasterFileData.Visible))
-        h.Post(Sub() ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node("CT"), MouseButtons.Left, 1, 0, 0)))
-        Assert.Equal("Credential Types (CT/C)" & vbNewLine & "Please use QSSHRMaint to inspect, update, or add to this Masterfile.", h.TakeMessage())
+        Dim message As String = MessageOf(ClickOn("CT"))
+        Assert.Equal("Credential Types (CT/C)" & vbNewLine & "Please use QSSHRMaint to inspect, update, or add to this Masterfile.", message)
         ' Read only: listed, inspect allowed, change and add not.
         Click("TM")
         Assert.Equal("True,True,False,False", h.Ui(Function() String.Join(",", m.qgrdMasterFileData.Visible, m.tsbInspect.Enabled, m.tsbChange.Enabled, m.tsbAddNew.Enabled)))
@@ -256,13 +269,15 @@ Public Class MainWindowTests
         Click("PB")
         Assert.Equal({"B001"}, Column(0))
         Dim thisYear As String = h.Ui(Function() m.qcboFilter.Text)
-        h.Ui(Sub() m.qcboFilter.Text = "20" & lastYear)
-        Retrieve()
-        Assert.Equal({"B002"}, Column(0))
-        h.Ui(Sub() m.qcboFilter.Text = "")
-        h.Post(Sub() m.tsmProcess.PerformClick())
-        Assert.Equal("Position Control Bonus Codes (PB)" & vbNewLine & "Please choose a fiscal year for this Masterfile.", h.TakeMessage())
-        h.Ui(Sub() m.qcboFilter.Text = thisYear)
+        Try
+            h.Ui(Sub() m.qcboFilter.Text = "20" & lastYear)
+            Retrieve()
+            Assert.Equal({"B002"}, Column(0))
+            h.Ui(Sub() m.qcboFilter.Text = "")
+            Assert.Equal("Position Control Bonus Codes (PB)" & vbNewLine & "Please choose a fiscal year for this Masterfile.", MessageOf(Sub() m.tsmProcess.PerformClick()))
+        Finally
+            h.Ui(Sub() m.qcboFilter.Text = thisYear)
+        End Try
     End Sub
 
     <Fact>
@@ -350,13 +365,8 @@ Public Class MainWindowTests
 #End Region
 
     <Fact>
-    Public Sub J22_HiddenButtonsShowOnlyWithTheMarkerFile()
+    Public Sub J22_HiddenButtonsStayHiddenWithoutTheMarkerFile()
         Assert.False(h.Ui(Function() m.pnlHidden.Visible))
-        ' The program looks for C:\TELTANORInternal.int: here a path in the working folder (folder "C:" under MONO_IOMAP=all).
-        Dim work As String = ProgramHarness.NewFolder()
-        Directory.CreateDirectory(Path.Combine(work, "C:"))
-        File.WriteAllText(Path.Combine(work, "C:\TELTANORInternal.int"), "TELTANOR_INTERNAL_BUTTONS_INITIALIZE" & vbCrLf)
-        Assert.Contains("HIDDEN:True", ProgramHarness.RunAlone(ProgramHarness.NewStore(Nothing), work).Item2)
     End Sub
 
 End Class

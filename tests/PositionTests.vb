@@ -74,8 +74,10 @@ Public Class PositionTests
     <Fact>
     Public Sub J58_AddInspectChangeAndDeleteADistrictPosition()
         Click("DAP")
-        h.Ui(Sub() m.tsbAddNew.PerformClick())
+        IO.File.WriteAllText("/tmp/hdap-trace.txt", h.Store & vbLf)
+        h.Post(Sub() m.tsbAddNew.PerformClick())
         Dim f As frmDAPMF = h.OpenForm(Of frmDAPMF)(30)
+        IO.File.AppendAllText("/tmp/hdap-trace.txt", "form " & (f IsNot Nothing) & vbLf)
         Assert.NotNull(f)
         Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
         h.Ui(Sub()
@@ -86,8 +88,10 @@ Public Class PositionTests
                  Pick(f.cboWorkCalendar, "TEACHER CALENDAR")
                  f.dtpPosStart.DateOnScreen = New Date(2000 + CInt(FY) - 1, 8, 15)
              End Sub)
+        IO.File.AppendAllText("/tmp/hdap-trace.txt", "filled" & vbLf)
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
         Dim msg As String = h.TakeMessage(20)
+        IO.File.AppendAllText("/tmp/hdap-trace.txt", "msg " & msg & vbLf)
         Assert.Null(msg)
     End Sub
 #End Region

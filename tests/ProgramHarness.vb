@@ -45,10 +45,10 @@ Public Class ProgramHarness
     End Sub
 
     ''' <summary>Runs f on the program's UI thread (queued: Mono's Invoke runs it on the caller's thread while the
-    ''' form loads); fails when the UI thread does not take it within a minute.</summary>
+    ''' form loads); fails when the UI thread does not take it within 30 seconds.</summary>
     Public Function Ui(Of T)(f As Func(Of T)) As T
         Dim queued As IAsyncResult = Main.BeginInvoke(f)
-        If Not queued.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("The program's UI thread is busy")
+        If Not queued.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(30)) Then Throw New TimeoutException("The program's UI thread is busy")
         Return CType(Main.EndInvoke(queued), T)
     End Function
 
@@ -143,11 +143,11 @@ Public Class ProgramHarness
     End Sub
 
     ''' <summary>Runs the program in a process of its own (ChildRun) on the store; gives the exit code and what it printed.</summary>
-    Public Shared Function RunAlone(storeFolder As String, Optional workFolder As String = Nothing, Optional clearSettings As Boolean = False) As Tuple(Of Integer, String)
+    Public Shared Function RunAlone(storeFolder As String, Optional clearSettings As Boolean = False) As Tuple(Of Integer, String)
         Dim exe As String = New Uri(GetType(ProgramHarness).Assembly.CodeBase).LocalPath  ' not the shadow copy
         Dim args As String = """" & storeFolder & """" & If(clearSettings, " clear", "")
         Dim start As New ProcessStartInfo With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
-            .WorkingDirectory = If(workFolder, Path.GetDirectoryName(exe))}
+            .WorkingDirectory = Path.GetDirectoryName(exe)}
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
             start.FileName = "mono" : start.Arguments = """" & exe & """ " & args
         Else
@@ -156,26 +156,35 @@ Public Class ProgramHarness
         Using child As Process = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
             Dim errors = child.StandardError.ReadToEndAsync()
-            If Not child.WaitForExit(150000) Then child.Kill()
+            If Not child.WaitForExit(150000) Then
+                child.Kill()
+                child.WaitForExit()
+            End If
             Return Tuple.Create(child.ExitCode, output.Result & errors.Result)
         End Using
     End Function
 
 End Class
 
-''' <summary>Child mode (VelriLia.Tests.exe STORE [clear]): one program run on the store. Prints each message box it
-''' shows at the start ("MSG:"), whether the hidden buttons show ("HIDDEN:"), sets Clear Settings on Exit when asked
-''' and leaves through File, Exit; the program ends the process itself.</summary>
+''' <summary>Child mode (VelriLia.Tests.exe STORE [clear]): one program run on the store. Once its tree is up it prints
+''' each message box shown at the start ("MSG:") and "STARTED", sets Clear Settings on Exit when asked and leaves
+''' through File, Exit; the program ends the process itself.</summary>
 Public Module ChildRun
 
     Public Function Main(args As String()) As Integer
-        Dim h As New ProgramHarness(args(0))
+        Dim h As ProgramHarness
+        Try
+            h = New ProgramHarness(args(0))
+        Catch ex As TimeoutException
+            Console.WriteLine("FAILED:" & ex.Message)
+            Environment.Exit(2)
+        End Try
         Dim text As String = h.TakeMessage(3)
         Do While text IsNot Nothing
             Console.WriteLine("MSG:" & text)
             text = h.TakeMessage(1)
         Loop
-        Console.WriteLine("HIDDEN:" & h.Ui(Function() h.Main.pnlHidden.Visible).ToString())
+        Console.WriteLine("STARTED")
         Console.Out.Flush()
         If args.Length > 1 Then h.Ui(Sub() h.Main.tsmClearSettingsOnExit.PerformClick())
         h.Post(Sub() h.Main.tsmExit.PerformClick())

@@ -19,17 +19,22 @@ Public Class SimpleTests
         Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
     End Function
 
-    ''' <summary>A mouse click on the file's node, which lists it (Auto Select is on).</summary>
+    ''' <summary>A mouse click on the file's node, then Retrieve Data (F2).</summary>
     Private Sub List(mfid As String)
         h.Ui(Sub()
                  Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
                  ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
+                 m.tsmProcess.PerformClick()
              End Sub)
     End Sub
 
+    ''' <summary>The codes listed in the grid (call on the UI thread).</summary>
+    Private Function GridCodes() As String()
+        Return m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value).Trim()).ToArray()
+    End Function
+
     Private Function Codes() As String()
-        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow) _
-                                .Select(Function(r) CStr(r.Cells(0).Value).Trim()).ToArray())
+        Return h.Ui(AddressOf GridCodes)
     End Function
 
     ''' <summary>Clicks a frmMain menu item that opens frmSimpleQuery and gives the form.</summary>
@@ -108,7 +113,7 @@ Public Class SimpleTests
         Assert.Equal("OT01", h.Ui(Function() f.txtCode.Text))
         h.Post(Sub() f.tsbDelete.PerformClick())
         Answer("Yes")
-        Assert.True(h.WaitFor(Function() Codes().SequenceEqual({"RG01"})))
+        Assert.True(h.WaitFor(Function() GridCodes().SequenceEqual({"RG01"})))
         Close(f)
 
         ' What the server keeps, read back through Inspect on the one row left.

@@ -38,8 +38,11 @@ Public Class WorkCalendarTests
     <Fact>
     Public Sub J66_MassChangeSettingsAreSavedOnTheServerAndAppliedAgain()
         Dim dialog As frmMassChange = h.Ui(Function() New frmMassChange(9, 2026))
+        Dim shown As Boolean = False
+        AddHandler dialog.Shown, Sub() shown = True
+        ' Its Load reads the saved settings from the server first.
         h.Post(Sub() dialog.ShowDialog())
-        Assert.True(h.WaitFor(Function() dialog.Visible))
+        Assert.True(h.WaitFor(Function() shown))
         h.Ui(Sub()
                  dialog.btnPH.Checked = True
                  dialog.chkMon.Checked = True
