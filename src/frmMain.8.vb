@@ -230,7 +230,7 @@ Partial Public Class frmMain
             Next currentNode
             ' if a node found without children remove it
             If Not currentNode Is Nothing And boolUnusedNodes = True Then _
-                tvMasterfiles.Nodes.Remove(currentNode)
+                currentNode.Remove()
         End While
 
     End Sub

@@ -22,7 +22,10 @@ Partial Public Class frmTT15MF
 
         ' Single
         With qgrdSingle
-            ' The columns are cleared first, so rebuilding the grid does not add duplicates.
+            ' The columns are cleared first, so rebuilding the grid does not add duplicates. The data
+            ' source is let go first: its rows were just rebuilt, and clearing columns over a stale
+            ' current row fails (Mono).
+            .DataSource = Nothing
             .Columns.Clear()
             ' With automatic columns off, setting DataSource adds no columns beyond the five
             ' defined here.
@@ -91,6 +94,7 @@ Partial Public Class frmTT15MF
 
         ' Married
         With qgrdMarried
+            .DataSource = Nothing
             .Columns.Clear()
             .AutoGenerateColumns = False
             With .GlobalMoneyTextBox

@@ -58,6 +58,15 @@ Public Class PositionTests
         h.Ui(Sub() ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node(mfid), MouseButtons.Left, 1, 0, 0)))
     End Sub
 
+    ''' <summary>Starts a main-window command that opens a window, and gives the window of that type once loaded.</summary>
+    Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
+        h.Post(Sub() command.PerformClick())
+        Dim f As T = h.OpenForm(Of T)(30)
+        Assert.NotNull(f)
+        h.WaitFor(Function() m.Cursor <> Cursors.WaitCursor, 60)
+        Return f
+    End Function
+
     ''' <summary>Picks the first item of a combo whose text holds the given text, as the user picks it.</summary>
     Private Shared Sub Pick(cbo As ComboBox, text As String)
         For i As Integer = 0 To cbo.Items.Count - 1
@@ -75,8 +84,7 @@ Public Class PositionTests
     Public Sub J58_AddInspectChangeAndDeleteADistrictPosition()
         Click("DAP")
         IO.File.WriteAllText("/tmp/hdap-trace.txt", h.Store & vbLf)
-        h.Post(Sub() m.tsbAddNew.PerformClick())
-        Dim f As frmDAPMF = h.OpenForm(Of frmDAPMF)(30)
+        Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
         IO.File.AppendAllText("/tmp/hdap-trace.txt", "form " & (f IsNot Nothing) & vbLf)
         Assert.NotNull(f)
         Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))

@@ -146,6 +146,7 @@ Public Class TaxTable2Tests
         h.Ui(Sub() change(form))
         Assert.Equal("Save Succeeded!", Save(form))
         Assert.Contains(changed, StoreText(mfid))
+        Press(form, "tsbInspect")
         Press(form, "tsbDelete")
         DeleteIn(Of TDelete)("01/01/2032")
         CloseForm(form)
@@ -171,6 +172,48 @@ Public Class TaxTable2Tests
                 Assert.Equal("7,000.00", f.qmbTxsui05GrossMax.Text.Trim)
             End Sub,
             Sub(f) f.qmbTxsui05Rate.Text = "6.2", "TT07 2032".PadRight(30) & "000000700000" & "0000062000")
+    End Sub
+
+    <Fact>
+    Public Sub J47_CaliforniaPersAddCopyInspectChangeDelete()
+        DatedTableCycle(Of frmTT08MF, frmAddTT08, frmDeleteTT08)("TT08",
+            Sub(f)
+                f.qmbTxcapersEeRate.Text = "7"
+                f.qmbTxcapersErRate.Text = "7.5"
+            End Sub,
+            Sub(f)
+                Assert.Equal("7.0000", f.qmbTxcapersEeRate.Text.Trim)
+                Assert.Equal("7.5000", f.qmbTxcapersErRate.Text.Trim)
+            End Sub,
+            Sub(f) f.qmbTxcapersEeRate.Text = "8", "00000800000000075000")
+    End Sub
+
+    <Fact>
+    Public Sub J48_CaliforniaStrsAddCopyInspectChangeDelete()
+        DatedTableCycle(Of frmTT09MF, frmAddTT09, frmDeleteTT09)("TT09",
+            Sub(f)
+                f.qmbTxcastrsEeRate.Text = "8"
+                f.qmbTxcastrsErRate.Text = "8.25"
+            End Sub,
+            Sub(f)
+                Assert.Equal("8.0000", f.qmbTxcastrsEeRate.Text.Trim)
+                Assert.Equal("8.2500", f.qmbTxcastrsErRate.Text.Trim)
+            End Sub,
+            Sub(f) f.qmbTxcastrsEeRate.Text = "10.25", "00001025000000082500")
+    End Sub
+
+    <Fact>
+    Public Sub J50_CaliforniaSdiAddCopyInspectChangeDelete()
+        DatedTableCycle(Of frmTT11MF, frmAddTT11, frmDeleteTT11)("TT11",
+            Sub(f)
+                f.qmbTxsdi05Rate.Text = "1.1"
+                f.qmbTxsdi05GrossMax.Text = "153164"
+            End Sub,
+            Sub(f)
+                Assert.Equal("1.1000", f.qmbTxsdi05Rate.Text.Trim)
+                Assert.Equal("153,164.00", f.qmbTxsdi05GrossMax.Text.Trim)
+            End Sub,
+            Sub(f) f.qmbTxsdi05Rate.Text = "1.2", "TT11 2032".PadRight(30) & "000015316400" & "0000012000")
     End Sub
 
 End Class

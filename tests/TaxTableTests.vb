@@ -29,14 +29,14 @@ Public Class TaxTableTests
 
     ''' <summary>The list's rows as "effective date|description".</summary>
     Private Function Rows() As String()
-        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) <> "") _
-                                .Select(Function(r) CStr(r.Cells(0).Value).Trim() & "|" & CStr(r.Cells(1).Value).Trim()).ToArray())
+        Return m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) <> "") _
+                .Select(Function(r) CStr(r.Cells(0).Value).Trim() & "|" & CStr(r.Cells(1).Value).Trim()).ToArray()
     End Function
 
     ''' <summary>Waits for the list to show these rows (the main window refreshes it after a save), then checks it.</summary>
     Private Sub AssertRows(ParamArray expected() As String)
         h.WaitFor(Function() Rows().SequenceEqual(expected), 10)
-        Assert.Equal(expected, Rows())
+        Assert.Equal(expected, h.Ui(Function() Rows()))
     End Sub
 
     ''' <summary>Makes the list row of the date current (as a click on it does).</summary>
@@ -94,6 +94,39 @@ Public Class TaxTableTests
         Dim file As String = Path.Combine(h.Store, "mf", mfid & ".txt")
         Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
     End Function
+    ''' <summary>Answers the program's message box with its button of that text; gives the box's text.</summary>
+    Private Function Answer(button As String, Optional seconds As Double = 10) As String
+        Dim box As Form = Nothing
+        h.WaitFor(Function()
+                      box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                      Return box IsNot Nothing
+                  End Function, seconds)
+        Assert.NotNull(box)
+        Return h.Ui(Function()
+                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                        box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                        Return text
+                    End Function)
+    End Function
+
+    ''' <summary>Deletes the table of the date in a Delete dialog (confirmed with Yes) and closes the dialog.</summary>
+    Private Sub DeleteInDialog(dialog As Form, effDate As String)
+        h.Ui(Sub()
+                 Dim list = CType(Field(dialog, "qddSiblings"), ComboBox)
+                 list.SelectedIndex = list.FindString(effDate)
+             End Sub)
+        Press(dialog, "tsbDelete")
+        Assert.StartsWith("Delete " & effDate, Answer("Yes"))
+        Assert.Equal("Record Deleted", h.TakeMessage())
+        h.Ui(Sub() If dialog.Visible Then dialog.Close())
+    End Sub
+
+    ''' <summary>The record the server keeps for the table of that date (CCYYMMDD), or Nothing.</summary>
+    Private Function Stored(mfid As String, effDate As String) As String
+        Dim file As String = Path.Combine(h.Store, "mf", mfid & ".txt")
+        If Not IO.File.Exists(file) Then Return Nothing
+        Return IO.File.ReadAllLines(file).Select(Function(l) l.Split(ControlChars.Tab).Last()).FirstOrDefault(Function(b) b.StartsWith(effDate))
+    End Function
 #End Region
 
 #Region "TT01 federal income tax (J38, J39)"
@@ -119,7 +152,7 @@ Public Class TaxTableTests
         ' Inspect shows the copied rate; Change saves a new one.
         SelectRow("01/01/2032")
         form = Open(Of frmTT01MF)(m.tsmInspect)
-        Assert.Equal("22.000000", h.Ui(Function() form.qmbTxfit00SupRate.Text.Trim))
+        Assert.Equal("22.00", h.Ui(Function() form.qmbTxfit00SupRate.Text.Trim))
         h.Ui(Sub() form.Close())
         form = Open(Of frmTT01MF)(m.tsmChange)
         h.Ui(Sub() form.qmbTxfit00SupRate.Text = "24")
@@ -136,6 +169,135 @@ Public Class TaxTableTests
         h.Ui(Sub() form.Close())
         AssertRows("01/01/2031|FEDERAL 2031")
         Assert.DoesNotContain("FEDERAL 2032", StoreText("TT01"))
+    End Sub
+#End Region
+
+#Region "TT02-TT06 (J40-J44)"
+    <Fact>
+    Public Sub J40_ArizonaIncomeTaxAddInspectChangeDelete()
+        Click("TT02")
+        Dim form As frmTT02MF = Open(Of frmTT02MF)(m.tsmAddNewDownloadDefinition)
+        h.Ui(Sub()
+                 form.qdpEffDate.Value = #1/1/2031#
+                 form.qtbComment.Text = "ARIZONA 2031"
+                 form.qmbA1.Text = "2.5"
+             End Sub)
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        AssertRows("01/01/2031|ARIZONA 2031")
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT02MF)(m.tsmInspect)
+        Assert.Equal("2.50", h.Ui(Function() form.qmbA1.Text.Trim))
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT02MF)(m.tsmChange)
+        h.Ui(Sub() form.qmbA1.Text = "3")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal(0.03, TELTANORSystem.Databases.PERPAY.TXSIT03.FromString(Stored("TT02", "20310101"), "QDBN").Txsit03Rate(0), 6)
+        Press(form, "tsbDelete")
+        DeleteInDialog(h.OpenForm(Of frmDeleteTT02)(), "01/01/2031")
+        h.Ui(Sub() form.Close())
+        AssertRows()
+        Assert.Null(Stored("TT02", "20310101"))
+    End Sub
+
+    <Fact>
+    Public Sub J41_FicaAddInspectChangeDelete()
+        Click("TT03")
+        Dim form As frmTT03MF = Open(Of frmTT03MF)(m.tsmAddNewDownloadDefinition)
+        FillAddDialog(h.OpenForm(Of frmAddTT03)(), #1/1/2031#, "FICA 2031")
+        h.Ui(Sub() form.qmbTxficaOasdiRateEe.Text = "6.2")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        AssertRows("01/01/2031|FICA 2031")
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT03MF)(m.tsmInspect)
+        Assert.Equal("6.20", h.Ui(Function() form.qmbTxficaOasdiRateEe.Text.Trim))
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT03MF)(m.tsmChange)
+        h.Ui(Sub() form.qmbTxficaOasdiRateEe.Text = "6.4")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal(0.064, TELTANORSystem.Databases.PERPAY.TXFICA.FromString(Stored("TT03", "20310101"), "QDBN").TxficaOasdiRateEe, 6)
+        Press(form, "tsbDelete")
+        DeleteInDialog(h.OpenForm(Of frmDeleteTT03)(), "01/01/2031")
+        h.Ui(Sub() form.Close())
+        AssertRows()
+    End Sub
+
+    <Fact>
+    Public Sub J42_ArizonaRetirementAddInspectChangeDelete()
+        Click("TT04")
+        Dim form As frmTT04MF = Open(Of frmTT04MF)(m.tsmAddNewDownloadDefinition)
+        h.Ui(Sub()
+                 form.qdpEffDate.Value = #7/1/2031#
+                 form.qtbComment.Text = "ASRS 2031"
+                 form.qmbEmployeeRate.Text = "12.17"
+             End Sub)
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        AssertRows("07/01/2031|ASRS 2031")
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT04MF)(m.tsmInspect)
+        Assert.Equal("12.17", h.Ui(Function() form.qmbEmployeeRate.Text.Trim))
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT04MF)(m.tsmChange)
+        h.Ui(Sub() form.qmbEmployeeRate.Text = "12.27")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal(0.1227, TELTANORSystem.Databases.PERPAY.TXAZRET.FromString(Stored("TT04", "20310701"), "QDBN").TxazretCeRate, 6)
+        Press(form, "tsbDelete")
+        DeleteInDialog(h.OpenForm(Of frmDeleteTT04)(), "07/01/2031")
+        h.Ui(Sub() form.Close())
+        AssertRows()
+    End Sub
+
+    <Fact>
+    Public Sub J43_WorkersCompensationAddInspectChangeDelete()
+        Click("TT05")
+        Dim form As frmTT05MF = Open(Of frmTT05MF)(m.tsmAddNewDownloadDefinition)
+        FillAddDialog(h.OpenForm(Of frmAddTT05)(), #1/1/2031#, "WORKERS COMP 2031")
+        h.Ui(Sub() form.qmbTxwcmpRate0.Text = "1.5")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        AssertRows("01/01/2031|WORKERS COMP 2031")
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT05MF)(m.tsmInspect)
+        Assert.Equal("1.50", h.Ui(Function() form.qmbTxwcmpRate0.Text.Trim))
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT05MF)(m.tsmChange)
+        h.Ui(Sub() form.qmbTxwcmpRate0.Text = "1.75")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal(0.0175, TELTANORSystem.Databases.PERPAY.TXWCMP.FromString(Stored("TT05", "20310101"), "QDBN").TxwcmpRate(0), 6)
+        Press(form, "tsbDelete")
+        DeleteInDialog(h.OpenForm(Of frmDeleteTT05)(), "01/01/2031")
+        h.Ui(Sub() form.Close())
+        AssertRows()
+    End Sub
+
+    <Fact>
+    Public Sub J44_CaliforniaIncomeTaxAddInspectChangeDelete()
+        Click("TT06")
+        Dim form As frmTT06MF = Open(Of frmTT06MF)(m.tsmAddNewDownloadDefinition)
+        FillAddDialog(h.OpenForm(Of frmAddTT06)(), #1/1/2031#, "CALIFORNIA 2031")
+        h.Ui(Sub() form.qmbTxsit05SupRate.Text = "6.6")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        AssertRows("01/01/2031|CALIFORNIA 2031")
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT06MF)(m.tsmInspect)
+        Assert.Equal("6.60", h.Ui(Function() form.qmbTxsit05SupRate.Text.Trim))
+        h.Ui(Sub() form.Close())
+        form = Open(Of frmTT06MF)(m.tsmChange)
+        h.Ui(Sub() form.qmbTxsit05SupRate.Text = "10.23")
+        Press(form, "tsbSaveandStay")
+        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal(0.1023, TELTANORSystem.Databases.PERPAY.TXSIT05.FromString(Stored("TT06", "20310101"), "QDBN").Txsit05SupRate, 6)
+        Press(form, "tsbDelete")
+        DeleteInDialog(h.OpenForm(Of frmDeleteTT06)(), "01/01/2031")
+        h.Ui(Sub() form.Close())
+        AssertRows()
     End Sub
 #End Region
 

@@ -346,11 +346,23 @@ Namespace QSSSystem.GUI.Controls
             End Try
         End Sub
 
+        ''' <summary>A cell click, header cells included (RowIndex -1), as the forms' CellClick handlers expect.</summary>
+        Public Shadows Event CellClick As DataGridViewCellEventHandler
+
+        Protected Overrides Sub OnCellClick(e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 OrElse Not IsMono Then MyBase.OnCellClick(e)
+            RaiseEvent CellClick(Me, e)
+        End Sub
+
+        Private Shared ReadOnly IsMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
         Protected Overrides Sub OnColumnHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
             If e.ColumnIndex >= 0 AndAlso e.Button = MouseButtons.Left AndAlso Columns(e.ColumnIndex).SortMode = DataGridViewColumnSortMode.Automatic Then
                 RaiseEvent BeforeColumSort(e.ColumnIndex, False)
             End If
             MyBase.OnColumnHeaderMouseClick(e)
+            ' Mono raises no cell click for a header cell; the forms sort in their CellClick handler.
+            If IsMono AndAlso e.Button = MouseButtons.Left Then RaiseEvent CellClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, -1))
         End Sub
 
         Protected Overrides Sub OnSorted(e As EventArgs)
