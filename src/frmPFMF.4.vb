@@ -65,6 +65,7 @@ Partial Public Class frmPFMF
             ' In edit mode this is the record last fetched; if none was fetched the Catch returns
             ' False.
             With _PAFAction
+                .DiNo = UserDiNo
                 .Code = txtCode.Text
                 .Name = txtName.Text
                 .NameAbbr = qtxtAbbr.Text

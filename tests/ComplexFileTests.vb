@@ -8,6 +8,7 @@ Public Class ComplexFileTests
 
     Private ReadOnly h As ProgramHarness
     Private ReadOnly m As frmMain
+    Private ReadOnly Messages As New List(Of String)
 
     Public Sub New(harness As ProgramHarness)
         h = harness
@@ -31,12 +32,12 @@ Public Class ComplexFileTests
 
     ''' <summary>The list's rows as "code|name".</summary>
     Private Function Rows() As String()
-        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(1).Value) <> "") _
-                                .Select(Function(r) CStr(r.Cells(1).Value).Trim() & "|" & CStr(r.Cells(2).Value).Trim()).ToArray())
+        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) <> "") _
+                                .Select(Function(r) CStr(r.Cells(0).Value).Trim() & "|" & CStr(r.Cells(1).Value).Trim()).ToArray())
     End Function
 
     Private Sub SelectRow(code As String)
-        h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value).Trim() = code).Cells(1))
+        h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value).Trim() = code).Cells(0))
     End Sub
 
     ''' <summary>Starts a main-window command that opens the file's form, and gives the form once loaded.</summary>
@@ -46,7 +47,13 @@ Public Class ComplexFileTests
                    command.PerformClick()
                    done = True
                End Sub)
-        If Not h.WaitFor(Function() done, 30) Then Assert.True(False, "Open: " & h.TakeMessage(1))
+        ' A message on the way (e.g. no record to preload on an empty list) is answered as the user does.
+        Dim deadline As Date = Now.AddSeconds(60)
+        Do Until h.Ui(Function() done) OrElse Now > deadline
+            Dim msg As String = h.TakeMessage(0.5)
+            If msg IsNot Nothing Then Messages.Add(msg)
+        Loop
+        Assert.True(done, "Open: " & String.Join("; ", Messages))
         Dim f As T = h.OpenForm(Of T)(5)
         Assert.NotNull(f)
         Return f
@@ -83,6 +90,11 @@ Public Class ComplexFileTests
     Private Sub Close(f As Form)
         h.Ui(Sub() f.Close())
         Assert.True(h.WaitFor(Function() Not f.Visible))
+    End Sub
+
+    Private Sub AddComplex(mfid As String, key As String, body As String)
+        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
+            .MFID = mfid, .District = "01", .FY = "", .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
     End Sub
 
     Private Sub AddSimple(mfid As String, key As String, body As String)
@@ -160,6 +172,35 @@ Public Class ComplexFileTests
             Sub(f, code, name)
                 f.txtCode.Text = code : f.txtName.Text = name : f.qtxtAbbr.Text = "J82"
                 Pick(f.cmbJobCat, "J82 CATEGORY")
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J83_Locations()
+        Job(Of frmLOCMF)("LOC", "8301", "8302",
+            Sub(f, code, name)
+                f.txtCode.Text = code : f.txtName.Text = name : f.qtxtAbbr.Text = "J83"
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J86_PafCategories()
+        Job(Of frmPAMF)("PA", "86", "87",
+            Sub(f, code, name)
+                f.txtCode.Text = code : f.txtName.Text = name : f.qtxtAbbr.Text = "J86"
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J85_PafActionCodes()
+        AddComplex("PA", "0185", "0185" & "J85 CATEGORY".PadRight(30) & "J85CAT  ")
+        Job(Of frmPFMF)("PF", "8501", "8502",
+            Sub(f, code, name)
+                f.txtCode.Text = code : f.txtName.Text = name : f.qtxtAbbr.Text = "J85"
+                Pick(f.qcmbPAFCategory, "J85 CATEGORY")
             End Sub,
             Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
     End Sub

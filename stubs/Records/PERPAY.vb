@@ -777,9 +777,10 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAF_CODES),
-            "Code:4 Name:30 NameAbbr:8 PafCategory:2 BoardAgenda:1 PafTitle:24*6 FieldName:16*6 " &
+            "DiNo:2 Code:4 Name:30 NameAbbr:8 PafCategory:2 BoardAgenda:2 PafTitle:24*6 FieldName:16*6 " &
             "AddDesc:50*3 AuditDate:8 AuditId:4 AuditTime:8")
 
+        Public DiNo As String
         Public Code As String
         Public Name As String
         Public NameAbbr As String

@@ -1,0 +1,183 @@
+' Complex masterfiles part 2 (issue 15, jobs J88-J109): credential, absence, benefit and other code files, driven from
+' frmMain as the user drives them (the file's node, then Add New / Change / Inspect), then the form's own buttons: add two
+' records, list them, change one, move First/Previous/Next/Last through frmMain, delete one, and the form's own check.
+' Each test works on codes of its own.
+
+<Collection("Program")>
+Public Class ComplexFile2Tests
+
+    Private ReadOnly h As ProgramHarness
+    Private ReadOnly m As frmMain
+
+    Public Sub New(harness As ProgramHarness)
+        h = harness
+        m = harness.Main
+    End Sub
+
+#Region "Helpers"
+    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    ''' <summary>A mouse click on the file's node: with Auto Select on, it lists the file.</summary>
+    Private Sub Click(mfid As String)
+        h.Ui(Sub()
+                 Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
+                 m.tvMasterfiles.SelectedNode = node
+                 ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
+             End Sub)
+    End Sub
+
+    ''' <summary>The list's rows as "code|name".</summary>
+    Private Function Rows() As String()
+        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(1).Value) <> "") _
+                                .Select(Function(r) CStr(r.Cells(1).Value).Trim() & "|" & CStr(r.Cells(2).Value).Trim()).ToArray())
+    End Function
+
+    Private Sub SelectRow(code As String)
+        h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value).Trim() = code).Cells(1))
+    End Sub
+
+    ''' <summary>Starts a main-window command that opens the file's form, and gives the form once loaded.</summary>
+    Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
+        Dim done As Boolean
+        h.Post(Sub()
+                   command.PerformClick()
+                   done = True
+               End Sub)
+        If Not h.WaitFor(Function() done, 30) Then Assert.True(False, "Open: " & h.TakeMessage(1))
+        Dim f As T = h.OpenForm(Of T)(5)
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    Private Function Status(f As Form) As String
+        Return h.Ui(Function() AllItems(f).First(Function(i) i.Name = "tslStatus" OrElse i.Name = "MessagePanel").Text)
+    End Function
+
+    Private Shared Function AllItems(c As Control) As IEnumerable(Of ToolStripItem)
+        Return c.Controls.OfType(Of StatusStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).Concat(
+               c.Controls.Cast(Of Control)().Where(Function(x) Not TypeOf x Is StatusStrip).SelectMany(Function(x) AllItems(x)))
+    End Function
+
+    ''' <summary>Clicks one of the form's toolbar buttons by name and gives the status line after it.</summary>
+    Private Function Press(f As Form, button As String) As String
+        h.Ui(Sub() FindItem(f, button).PerformClick())
+        Return Status(f)
+    End Function
+
+    Private Shared Function FindItem(c As Control, name As String) As ToolStripItem
+        For Each s In c.Controls.OfType(Of ToolStrip)()
+            For Each i As ToolStripItem In s.Items
+                If i.Name = name Then Return i
+            Next
+        Next
+        For Each x As Control In c.Controls
+            Dim found = FindItem(x, name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Sub Close(f As Form)
+        h.Ui(Sub() f.Close())
+        Assert.True(h.WaitFor(Function() Not f.Visible))
+    End Sub
+
+    Private Sub AddSimple(mfid As String, key As String, body As String)
+        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
+            .MFID = mfid, .District = "01", .FY = "", .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
+    End Sub
+
+    ''' <summary>The common job: two adds (fill sets the fields of a code and name), the list, a change of the first
+    ''' record's name, First/Next/Last/Previous, a delete of the second, and the form's own check of an empty code.</summary>
+    Private Sub Job(Of T As Form)(mfid As String, code1 As String, code2 As String, fill As Action(Of T, String, String),
+                                  codeOf As Func(Of T, String), nameIn As Func(Of T, String), emptyCodeMessage As String,
+                                  Optional saveButton As String = "tsbSave")
+        Click(mfid)
+        Dim f As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub() fill(f, code1, "FIRST " & code1))
+        Assert.Equal("Add complete.", Press(f, saveButton))
+        Close(f)
+        f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub() fill(f, code2, "SECOND " & code2))
+        Assert.Equal("Add complete.", Press(f, saveButton))
+        Close(f)
+        Click(mfid)
+        Assert.Contains(code1 & "|FIRST " & code1, Rows())
+        Assert.Contains(code2 & "|SECOND " & code2, Rows())
+        ' Change the first record.
+        SelectRow(code1)
+        f = Open(Of T)(m.tsmChange)
+        Assert.Equal(code1, h.Ui(Function() codeOf(f)))
+        Assert.Equal("FIRST " & code1, h.Ui(Function() nameIn(f)))
+        h.Ui(Sub() fill(f, code1, "CHANGED " & code1))
+        Assert.Equal("Update complete.", Press(f, saveButton))
+        Dim all As String() = Rows()
+        Assert.Contains(code1 & "|CHANGED " & code1, all)
+        ' Move through frmMain's list.
+        Press(f, "tsbFirst")
+        Assert.Equal(all.First().Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        Press(f, "tsbNext")
+        Assert.Equal(all(1).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        Press(f, "tsbLast")
+        Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        Press(f, "tsbPrevious")
+        Assert.Equal(all(all.Length - 2).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        Close(f)
+        ' Delete the second.
+        Click(mfid)
+        SelectRow(code2)
+        f = Open(Of T)(m.tsmChange)
+        Assert.Equal(code2, h.Ui(Function() codeOf(f)))
+        Assert.Equal("Delete complete.", Press(f, "tsbDelete"))
+        Close(f)
+        Click(mfid)
+        Assert.DoesNotContain(code2 & "|SECOND " & code2, Rows())
+        ' The form's own check.
+        f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub() fill(f, "", "NO CODE"))
+        Assert.Equal(emptyCodeMessage, Press(f, saveButton))
+        Close(f)
+    End Sub
+
+    Private Shared Sub Pick(cbo As ComboBox, text As String)
+        For i As Integer = 0 To cbo.Items.Count - 1
+            If cbo.GetItemText(cbo.Items(i)).Contains(text) Then
+                cbo.SelectedIndex = i
+                Return
+            End If
+        Next
+        Throw New ArgumentException(text & " not in " & cbo.Name & ": " & String.Join(";", cbo.Items.Cast(Of Object).Select(Function(o) cbo.GetItemText(o))))
+    End Sub
+    Private Shared Sub CodeAndName(code As Control, name As Control, c As String, n As String)
+        code.Text = c
+        name.Text = n
+    End Sub
+#End Region
+
+    <Fact>
+    Public Sub J92_CredentialAuthorizations()
+        Job(Of frmCAMF)("CA", "9201", "9202", Sub(f, code, name) CodeAndName(f.txtCode, f.txtName, code, name),
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J93_CredentialBasicSkills()
+        Job(Of frmCBMF)("CB", "9301", "9302", Sub(f, code, name) CodeAndName(f.txtCode, f.txtName, code, name),
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J94_CredentialVerifications()
+        Job(Of frmCVMF)("CV", "9401", "9402", Sub(f, code, name) CodeAndName(f.txtCode, f.txtName, code, name),
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J95_CredentialWaivers()
+        Job(Of frmCWMF)("CW", "9501", "9502", Sub(f, code, name) CodeAndName(f.txtCode, f.txtName, code, name),
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+End Class
