@@ -258,8 +258,8 @@ Partial Public Class frmJCMF
 
                 qtxtEEO1.Text = .EEO1
                 qtxtEEO2.Text = .EEO2
-                ' The category is matched by value against the combo's bound list.
-                cmbJobCat.SelectedValue = .Category
+                ' The category is matched by value against the combo's bound list (values are text).
+                cmbJobCat.SelectedValue = .Category.ToString
 
                 ' A slot is marked required only when its flag is exactly "R". Any other value,
                 ' including blank, unchecks the box. Slots 0-2 map to controls 1-3.

@@ -163,7 +163,7 @@ Partial Public Class frmTT08MF
          ' Sets the field directly to skip the setter's reload. LoadRecord below refreshes the
          ' screen once the sibling list points at the new entry.
          Me._txcapers = CAPERSTable
-         Mode = DATA_FORM_MODE.BROWSE_MODE
+         Mode = DATA_FORM_MODE.SELECT_MODE
          Dim continuing_data As String
          ' Sibling entries use the form "date : comment". SetFormMode matches on the "date : "
          ' prefix, so both places must keep this format.
@@ -298,9 +298,9 @@ Partial Public Class frmTT08MF
       ' change.
       _SSManager.DataAccessModePanel.Text = ModeString(datamode)
       ' Entering browse mode always drops the unsaved-changes marker.
-      If datamode = DATA_FORM_MODE.BROWSE_MODE Then Dirty = False
+      If datamode = DATA_FORM_MODE.SELECT_MODE Then Dirty = False
       EnableControls(datamode)
-      If datamode = DATA_FORM_MODE.BROWSE_MODE Then
+      If datamode = DATA_FORM_MODE.SELECT_MODE Then
          If IsDate(txcapers.TxcapersEffDate) Then
             If Not isZeroDate(txcapers.TxcapersEffDate) Then
                ' If the sibling list is not already on the current record, select it by its "date
@@ -344,7 +344,7 @@ Partial Public Class frmTT08MF
                tsbSaveandReturn.Enabled = True
                tsbSaveandStay.Enabled = True
                qddSiblings.Editable = False
-            Case DATA_FORM_MODE.BROWSE_MODE
+            Case DATA_FORM_MODE.SELECT_MODE
                tsbAdd.Enabled = _CanAdd
                tsbChange.Enabled = _CanChange
                tsbClearForm.Enabled = False
@@ -364,7 +364,7 @@ Partial Public Class frmTT08MF
          mnuOptions_SaveAndReturn.Enabled = tsbSaveandReturn.Enabled
          mnuOptions_SaveAndStay.Enabled = tsbSaveandStay.Enabled
          ' Data fields can be edited in every mode except browse.
-         blnEnabled = (datamode <> DATA_FORM_MODE.BROWSE_MODE)
+         blnEnabled = (datamode <> DATA_FORM_MODE.SELECT_MODE)
          qtbTxcapersComment.Enabled = blnEnabled
          qmbTxcapersEeRate.Enabled = blnEnabled
          qmbTxcapersErRate.Enabled = blnEnabled

@@ -377,7 +377,7 @@ Partial Public Class frmTT09MF
         If _FormIsClosing Then Exit Sub
         Try
             Select Case datamode
-                Case DATA_FORM_MODE.DELETE_MODE
+                Case DATA_FORM_MODE.ChangeRecMode
                     tsbAdd.Enabled = False
                     tsbChange.Enabled = False
                     tsbClearForm.Enabled = True

@@ -40,7 +40,7 @@ Partial Public Class frmTT23MF
         Dim arr() As String
         arr = EntryPoint._mainForm.GetAllSiblings(1, 2, -1)
         LoadSiblings(arr, False)
-        _Mode = TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.OPEN_MODE
+        _Mode = TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.MODE_NONE
     End Sub
 
     Public Sub New(ByVal datamode As TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE)
@@ -189,7 +189,7 @@ Partial Public Class frmTT23MF
             Me._AddedOnLoad = False
             ' The prompt appears only when leaving a non-open mode for OPEN_MODE. The form is
             ' still constructed in OPEN_MODE, so the Mode set by New(datamode) never prompts.
-            If (_Mode <> TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.OPEN_MODE) AndAlso (value = TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.OPEN_MODE) Then
+            If (_Mode <> TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.MODE_NONE) AndAlso (value = TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.MODE_NONE) Then
                 CheckDirties()
                 If Me.Dirty AndAlso Not _SaveSuceeded AndAlso System.Windows.Forms.MessageBox.Show("The data on this form has been changed." & ChrW(13) & ChrW(10) & "Do you wish to return and save your changes?", "Confirm Cancel Changes", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                     ' Answering Yes leaves _Mode unchanged, so the user stays in the current mode

@@ -442,8 +442,8 @@ Partial Public Class frmVFMF
                     Return False
                 End If
             End If
-            ' fill a structure with the screen data
-
+            ' fill a structure with the screen data (a blank record when none was read: an add on an empty form)
+            If _VolDedFreq Is Nothing Then _VolDedFreq = VOLDED_FREQ.FromString(Space(VOLDED_FREQ.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
             With _VolDedFreq
 
                 .Freq = txtCode.Text

@@ -482,7 +482,8 @@ Partial Public Class frmVRCMF
                 End If
             End If
             ' Fields not set here keep the values of the last record fetched into _Relationship,
-            ' and AsString serialises them all.
+            ' and AsString serialises them all (a new record when none was read: an add on an empty form).
+            If _Relationship Is Nothing Then _Relationship = New TELTANORSystem.Databases.GLDSYS.VENDOR_RELATIONSHIP
             With _Relationship
                 .Dist = TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo
                 .Name = txtName.Text

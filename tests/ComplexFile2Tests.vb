@@ -8,6 +8,7 @@ Public Class ComplexFile2Tests
 
     Private ReadOnly h As ProgramHarness
     Private ReadOnly m As frmMain
+    Private nameColumn As Integer = 1
 
     Public Sub New(harness As ProgramHarness)
         h = harness
@@ -30,12 +31,12 @@ Public Class ComplexFile2Tests
 
     ''' <summary>The list's rows as "code|name".</summary>
     Private Function Rows() As String()
-        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(1).Value) <> "") _
-                                .Select(Function(r) CStr(r.Cells(1).Value).Trim() & "|" & CStr(r.Cells(2).Value).Trim()).ToArray())
+        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) <> "") _
+                                .Select(Function(r) CStr(r.Cells(0).Value).Trim() & "|" & CStr(r.Cells(nameColumn).Value).Trim()).ToArray())
     End Function
 
     Private Sub SelectRow(code As String)
-        h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value).Trim() = code).Cells(1))
+        h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value).Trim() = code).Cells(0))
     End Sub
 
     ''' <summary>Starts a main-window command that opens the file's form, and gives the form once loaded.</summary>
@@ -79,8 +80,10 @@ Public Class ComplexFile2Tests
         Return Nothing
     End Function
 
+    ''' <summary>Closes the form; a question about unsaved changes is closed unanswered.</summary>
     Private Sub Close(f As Form)
-        h.Ui(Sub() f.Close())
+        h.Post(Sub() f.Close())
+        If Not h.WaitFor(Function() Not f.Visible, 3) Then h.TakeMessage(2)
         Assert.True(h.WaitFor(Function() Not f.Visible))
     End Sub
 
@@ -178,6 +181,43 @@ Public Class ComplexFile2Tests
     Public Sub J95_CredentialWaivers()
         Job(Of frmCWMF)("CW", "9501", "9502", Sub(f, code, name) CodeAndName(f.txtCode, f.txtName, code, name),
             Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J91_Credentials()
+        AddSimple("CT", "91", Space(30) & "J91 TYPE".PadRight(30) & "J91TYPE ")
+        Job(Of frmCRMF)("CR", "J91CRED1", "J91CRED2",
+            Sub(f, code, name)
+                CodeAndName(f.txtCode, f.txtName, code, name)
+                f.qtxtAbbr.Text = "J91"
+                If code <> "" Then Pick(f.qcmbCertType, "J91 TYPE")
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J97_AccrualSchedules()
+        AddSimple("RO", "97", Space(30) & "J97 ROLL".PadRight(30) & "J97ROLL ")
+        AddSimple("LG", "97", Space(30) & "J97 GROUP".PadRight(30) & "J97GRP  ")
+        Job(Of frmASMF)("AS", "71", "72",
+            Sub(f, code, name)
+                CodeAndName(f.txtCode, f.txtName, code, name)
+                f.qtxtAbbr.Text = "J97"
+                Pick(f.cboRollCode, "J97 ROLL")
+                Pick(f.cboLeaveGroup1, "J97 GROUP")
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Schedule Code is required.")
+    End Sub
+
+    <Fact>
+    Public Sub J104_BenefitLevelCodes()
+        nameColumn = 2
+        Job(Of frmBMLCMF)("BMLC", "J104A", "J104B",
+            Sub(f, code, name)
+                CodeAndName(f.txtCode, f.txtName, code, name)
+                f.txtAbbrev.Text = "J104"
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Level Code is required.")
     End Sub
 
 End Class

@@ -48,16 +48,31 @@ Public Class ComplexFileTests
                    done = True
                End Sub)
         ' A message on the way (e.g. no record to preload on an empty list) is answered as the user does.
-        Dim deadline As Date = Now.AddSeconds(60)
-        Do Until h.Ui(Function() done) OrElse Now > deadline
-            Dim msg As String = h.TakeMessage(0.5)
-            If msg IsNot Nothing Then Messages.Add(msg)
-        Loop
-        Assert.True(done, "Open: " & String.Join("; ", Messages))
+        Answered(Function() done)
+        Messages.Clear()
         Dim f As T = h.OpenForm(Of T)(5)
         Assert.NotNull(f)
         Return f
     End Function
+
+    ''' <summary>Waits for the action to end, closing the program's messages on the way (kept in Messages).</summary>
+    Private Sub Answered(isDone As Func(Of Boolean))
+        Messages.Clear()
+        Dim deadline As Date = Now.AddSeconds(60)
+        Do Until h.Ui(isDone) OrElse Now > deadline
+            ' A question (delete this record?) is answered Yes or OK.
+            Dim msg As String = h.Ui(Function()
+                                         Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                                         If box Is Nothing Then Return Nothing
+                                         Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                                         Dim yes As Button = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text.Replace("&", "") = "OK")
+                                         If yes IsNot Nothing Then yes.PerformClick() Else box.Close()
+                                         Return text
+                                     End Function)
+            If msg IsNot Nothing Then Messages.Add(msg) Else Thread.Sleep(100)
+        Loop
+        Assert.True(h.Ui(isDone), "No end: " & String.Join("; ", Messages))
+    End Sub
 
     Private Function Status(f As Form) As String
         Return h.Ui(Function() AllItems(f).First(Function(i) i.Name = "tslStatus" OrElse i.Name = "MessagePanel").Text)
@@ -70,8 +85,14 @@ Public Class ComplexFileTests
 
     ''' <summary>Clicks one of the form's toolbar buttons by name and gives the status line after it.</summary>
     Private Function Press(f As Form, button As String) As String
-        h.Ui(Sub() FindItem(f, button).PerformClick())
-        Return Status(f)
+        Assert.True(h.Ui(Function() FindItem(f, button).Enabled), button & " is disabled")
+        Dim done As Boolean
+        h.Post(Sub()
+                   FindItem(f, button).PerformClick()
+                   done = True
+               End Sub)
+        Answered(Function() done)
+        Return Status(f) & String.Concat(Messages.Where(Function(x) Not x.StartsWith("Are you sure")).Select(Function(x) " [" & x & "]"))
     End Function
 
     Private Shared Function FindItem(c As Control, name As String) As ToolStripItem
@@ -87,9 +108,18 @@ Public Class ComplexFileTests
         Return Nothing
     End Function
 
+    ''' <summary>Closes the form; a question about unsaved changes is answered Yes (abandon them).</summary>
     Private Sub Close(f As Form)
-        h.Ui(Sub() f.Close())
-        Assert.True(h.WaitFor(Function() Not f.Visible))
+        h.Post(Sub() f.Close())
+        Dim deadline As Date = Now.AddSeconds(30)
+        Do While h.Ui(Function() f.Visible) AndAlso Now < deadline
+            h.Ui(Sub()
+                     Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                     If box IsNot Nothing Then box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                 End Sub)
+            Thread.Sleep(100)
+        Loop
+        Assert.False(h.Ui(Function() f.Visible))
     End Sub
 
     Private Sub AddComplex(mfid As String, key As String, body As String)
@@ -107,6 +137,10 @@ Public Class ComplexFileTests
     Private Sub Job(Of T As Form)(mfid As String, code1 As String, code2 As String, fill As Action(Of T, String, String),
                                   codeOf As Func(Of T, String), nameIn As Func(Of T, String), emptyCodeMessage As String,
                                   Optional saveButton As String = "tsbSave")
+        ' A form a failed test left open is closed first.
+        For Each left As Form In h.Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is frmMain AndAlso x.Visible).ToList())
+            Close(left)
+        Next
         Click(mfid)
         Dim f As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
         h.Ui(Sub() fill(f, code1, "FIRST " & code1))
@@ -129,20 +163,21 @@ Public Class ComplexFileTests
         Dim all As String() = Rows()
         Assert.Contains(code1 & "|CHANGED " & code1, all)
         ' Move through frmMain's list.
+        Press(f, "tsbLast")
+        Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
         Press(f, "tsbFirst")
         Assert.Equal(all.First().Split("|"c)(0), h.Ui(Function() codeOf(f)))
         Press(f, "tsbNext")
         Assert.Equal(all(1).Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbLast")
-        Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
         Press(f, "tsbPrevious")
-        Assert.Equal(all(all.Length - 2).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        Assert.Equal(all(0).Split("|"c)(0), h.Ui(Function() codeOf(f)))
         Close(f)
         ' Delete the second.
         Click(mfid)
         SelectRow(code2)
         f = Open(Of T)(m.tsmChange)
         Assert.Equal(code2, h.Ui(Function() codeOf(f)))
+        If TypeOf f Is frmJCMF Then Assert.Equal("8201", h.Ui(Function() CStr(CType(CObj(f), frmJCMF).cmbJobCat.SelectedValue)))
         Assert.Equal("Delete complete.", Press(f, "tsbDelete"))
         Close(f)
         Click(mfid)
@@ -176,11 +211,29 @@ Public Class ComplexFileTests
             Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
     End Sub
 
-    <Fact>
+    <Fact(Skip:="The shared test program hides the District Setup files (ProgramHarness.ChangeStore flags LO, LOC 'O')")>
     Public Sub J83_Locations()
         Job(Of frmLOCMF)("LOC", "8301", "8302",
             Sub(f, code, name)
                 f.txtCode.Text = code : f.txtName.Text = name : f.qtxtAbbr.Text = "J83"
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J78_VoluntaryDeductionFrequencies()
+        Job(Of frmVFMF)("VF", "78", "79",
+            Sub(f, code, name)
+                f.txtCode.Text = code : f.qtxtName.Text = name : f.qtxtAbbr.Text = "J78"
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.qtxtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J79_VendorRelationships()
+        Job(Of frmVRCMF)("VRC", "7901", "7902",
+            Sub(f, code, name)
+                f.txtCode.Text = code : f.txtName.Text = name : f.txtAbbrev.Text = "J79"
             End Sub,
             Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
     End Sub

@@ -67,6 +67,20 @@ Public Class PositionTests
         Return f
     End Function
 
+    ''' <summary>Answers the program's message box with the button of that text; gives the box's text.</summary>
+    Private Function Answer(button As String) As String
+        Dim box As Form = Nothing
+        Assert.True(h.WaitFor(Function()
+                                  box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                  Return box IsNot Nothing
+                              End Function, 20))
+        Return h.Ui(Function()
+                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                        box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                        Return text
+                    End Function)
+    End Function
+
     ''' <summary>Picks the first item of a combo whose text holds the given text, as the user picks it.</summary>
     Private Shared Sub Pick(cbo As ComboBox, text As String)
         For i As Integer = 0 To cbo.Items.Count - 1
@@ -83,10 +97,8 @@ Public Class PositionTests
     <Fact>
     Public Sub J58_AddInspectChangeAndDeleteADistrictPosition()
         Click("DAP")
-        IO.File.WriteAllText("/tmp/hdap-trace.txt", h.Store & vbLf)
+        Dim trace As New Text.StringBuilder(h.Store & vbLf)
         Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
-        IO.File.AppendAllText("/tmp/hdap-trace.txt", "form " & (f IsNot Nothing) & vbLf)
-        Assert.NotNull(f)
         Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
         h.Ui(Sub()
                  f.txtName.Text = "SCIENCE TEACHER NORTH"
@@ -96,11 +108,27 @@ Public Class PositionTests
                  Pick(f.cboWorkCalendar, "TEACHER CALENDAR")
                  f.dtpPosStart.DateOnScreen = New Date(2000 + CInt(FY) - 1, 8, 15)
              End Sub)
-        IO.File.AppendAllText("/tmp/hdap-trace.txt", "filled" & vbLf)
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
-        Dim msg As String = h.TakeMessage(20)
-        IO.File.AppendAllText("/tmp/hdap-trace.txt", "msg " & msg & vbLf)
-        Assert.Null(msg)
+        Dim added As String = Answer("OK")
+        trace.AppendLine("added " & added)
+        Dim code As String = Mid(added, 10, 6)
+        h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+        trace.AppendLine("sel " & h.Ui(Function() f.cboSelectPosition.Text & "|" & f.txtPosition.Text & "|" & f.txtName.Text))
+
+        ' Change: two account lines.
+        h.Ui(Sub()
+                 f.tsbChange.PerformClick()
+                 f.TabAddresses.SelectedTab = f.tabAccounts
+                 f.grdMain.SetCellValue(1, 0, "60.00")
+                 f.grdMain.SetCellValue(4, 0, "01-0000-1100")
+                 f.grdMain.SetCellValue(1, 1, "40.00")
+                 f.grdMain.SetCellValue(4, 1, "01-0000-1200")
+                 f.Dirty = True
+             End Sub)
+        h.Post(Sub() f.tsbSaveandStay.PerformClick())
+        Dim saved As String = Answer("OK")
+        trace.AppendLine("saved " & saved)
+        Assert.True(False, trace.ToString)
     End Sub
 #End Region
 

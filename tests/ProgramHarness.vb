@@ -4,6 +4,8 @@
 ' Form in Application.OpenForms). Also the child mode (ChildRun.Main) for jobs that need a program run of their
 ' own: the start warning and the exit, which ends the process.
 
+<Assembly: TidyBetweenTests>
+
 <CollectionDefinition("Program")>
 Public Class ProgramCollection
     Implements ICollectionFixture(Of ProgramHarness)
@@ -14,6 +16,8 @@ Public Class ProgramHarness
     Public ReadOnly Store As String
     Public ReadOnly PrintDir As String
     Public Main As frmMain
+    ''' <summary>The running harness, for the tidying before each test.</summary>
+    Friend Shared Current As ProgramHarness
 
     ''' <summary>The shared program of the tests, on a new store with their changes (ChangeStore).</summary>
     Public Sub New()
@@ -23,6 +27,7 @@ Public Class ProgramHarness
     Friend Sub New(storeFolder As String)
         Store = storeFolder
         PrintDir = NewFolder()
+        Current = Me
         Environment.SetEnvironmentVariable("VELRILIA_STORE", Store)
         Environment.SetEnvironmentVariable("VELRILIA_PRINT_DIR", PrintDir)
         Dim ui As New Thread(Sub() EntryPoint.main(New String() {})) With {.IsBackground = True}
@@ -57,6 +62,18 @@ Public Class ProgramHarness
                a()
                Return True
            End Function)
+    End Sub
+
+    ''' <summary>Closes what an earlier test left open (every window but the main one, message boxes included).</summary>
+    Public Sub Tidy()
+        For round As Integer = 1 To 8
+            Dim open As Form() = Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Main).ToArray())
+            If open.Length = 0 Then Return
+            For Each f As Form In open.Reverse()
+                If round < 6 Then Post(Sub() f.Close()) Else Post(Sub() f.Dispose())
+            Next
+            Thread.Sleep(300)
+        Next
     End Sub
 
     ''' <summary>Starts an action that opens a modal window, without waiting for it.</summary>
@@ -193,3 +210,13 @@ Public Module ChildRun
     End Function
 
 End Module
+
+''' <summary>Before each test, closes what an earlier test of the shared program left open.</summary>
+<AttributeUsage(AttributeTargets.Assembly Or AttributeTargets.Class Or AttributeTargets.Method)>
+Public NotInheritable Class TidyBetweenTestsAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub Before(methodUnderTest As Reflection.MethodInfo)
+        If ProgramHarness.Current IsNot Nothing AndAlso ProgramHarness.Current.Main IsNot Nothing Then ProgramHarness.Current.Tidy()
+    End Sub
+End Class

@@ -7,10 +7,19 @@ Public Class TaxTable2Tests
 
     Private ReadOnly h As ProgramHarness
     Private ReadOnly m As frmMain
+    ''' <summary>Stack depth of code the harness runs on the UI thread from its main message loop (not from a message
+    ''' box's or a server wait's nested loop).</summary>
+    Private Shared _idleDepth As Integer = Integer.MaxValue
 
     Public Sub New(harness As ProgramHarness)
         h = harness
         m = harness.Main
+        _idleDepth = Math.Min(_idleDepth, h.Ui(Function() New StackTrace().FrameCount))
+    End Sub
+
+    ''' <summary>Waits until the program is back in its main message loop: the code after a message box has run.</summary>
+    Private Sub Settle()
+        Assert.True(h.WaitFor(Function() New StackTrace().FrameCount <= _idleDepth, 30))
     End Sub
 
 #Region "Helpers"
@@ -91,7 +100,9 @@ Public Class TaxTable2Tests
     ''' <summary>The form's Save and Stay; gives the message it shows.</summary>
     Private Function Save(f As Form) As String
         Press(f, "tsbSaveandStay")
-        Return h.TakeMessage(30)
+        Dim text As String = h.TakeMessage(30)
+        Settle()
+        Return text
     End Function
 
     Private Sub CloseForm(f As Form)
@@ -102,7 +113,7 @@ Public Class TaxTable2Tests
     ''' <summary>Deletes the table of that date in the Delete dialog (confirms, takes "Record Deleted").</summary>
     Private Sub DeleteIn(Of T As Form)(effDate As String)
         Dim del As T = h.OpenForm(Of T)()
-        Assert.NotNull(del)
+        If del Is Nothing Then Assert.Fail(h.TakeMessage(1) & "|" & h.TakeMessage(1) & "|" & h.TakeMessage(1) & "|" & h.TakeMessage(1))
         h.Ui(Sub()
                  Dim list = CType(Field(del, "qddSiblings"), ComboBox)
                  list.SelectedIndex = list.FindString(effDate)
@@ -110,6 +121,7 @@ Public Class TaxTable2Tests
         Press(del, "tsbDelete")
         Assert.StartsWith("Delete " & effDate, h.TakeMessage())
         Assert.Equal("Record Deleted", h.TakeMessage())
+        Settle()
         h.Ui(Sub() del.Close())
     End Sub
 
@@ -147,6 +159,7 @@ Public Class TaxTable2Tests
         Assert.Equal("Save Succeeded!", Save(form))
         Assert.Contains(changed, StoreText(mfid))
         Press(form, "tsbInspect")
+        Assert.True(h.WaitFor(Function() CType(Field(form, "tsbDelete"), ToolStripItem).Enabled, 10))
         Press(form, "tsbDelete")
         DeleteIn(Of TDelete)("01/01/2032")
         CloseForm(form)

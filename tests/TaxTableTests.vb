@@ -90,10 +90,14 @@ Public Class TaxTableTests
         h.Post(Sub() CType(Field(f, button), ToolStripItem).PerformClick())
     End Sub
 
-    Private Function StoreText(mfid As String) As String
-        Dim file As String = Path.Combine(h.Store, "mf", mfid & ".txt")
-        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
+    ''' <summary>Takes the program's message box (closes it, gives its text); then lets the program go on past it (the
+    ''' box's ended loop runs one more message before it returns).</summary>
+    Private Function Message(Optional seconds As Double = 10) As String
+        Dim text As String = h.TakeMessage(seconds)
+        h.Ui(Function() True)
+        Return text
     End Function
+
     ''' <summary>Answers the program's message box with its button of that text; gives the box's text.</summary>
     Private Function Answer(button As String, Optional seconds As Double = 10) As String
         Dim box As Form = Nothing
@@ -102,11 +106,12 @@ Public Class TaxTableTests
                       Return box IsNot Nothing
                   End Function, seconds)
         Assert.NotNull(box)
-        Return h.Ui(Function()
-                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                        box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-                        Return text
-                    End Function)
+        Dim text As String = h.Ui(Function()
+                                      box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                                      Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                                  End Function)
+        h.Ui(Function() True)
+        Return text
     End Function
 
     ''' <summary>Deletes the table of the date in a Delete dialog (confirmed with Yes) and closes the dialog.</summary>
@@ -117,8 +122,10 @@ Public Class TaxTableTests
              End Sub)
         Press(dialog, "tsbDelete")
         Assert.StartsWith("Delete " & effDate, Answer("Yes"))
-        Assert.Equal("Record Deleted", h.TakeMessage())
-        h.Ui(Sub() If dialog.Visible Then dialog.Close())
+        Assert.Equal("Record Deleted", Message())
+        ' The dialog takes the table off its list once the main window and the form have been told.
+        h.WaitFor(Function() Not dialog.Visible OrElse CType(Field(dialog, "qddSiblings"), ComboBox).FindString(effDate) < 0)
+        If h.Ui(Function() dialog.Visible) Then CloseForm(dialog)
     End Sub
 
     ''' <summary>The record the server keeps for the table of that date (CCYYMMDD), or Nothing.</summary>
@@ -127,6 +134,13 @@ Public Class TaxTableTests
         If Not IO.File.Exists(file) Then Return Nothing
         Return IO.File.ReadAllLines(file).Select(Function(l) l.Split(ControlChars.Tab).Last()).FirstOrDefault(Function(b) b.StartsWith(effDate))
     End Function
+    ''' <summary>Closes a form as its close box does; fails when the form asks about unsaved changes.</summary>
+    Private Sub CloseForm(f As Form)
+        Dim dbg As String = h.Ui(Function() CStr(CallByName(f, "Dirty", CallType.Get)) & " focus=" & If(f.ActiveControl IsNot Nothing, f.ActiveControl.Name, "-"))
+        h.Post(Sub() f.Close())
+        h.WaitFor(Function() Not f.Visible OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm"), 10)
+        If h.Ui(Function() f.Visible) Then Assert.Fail("Closing " & f.Name & " (" & dbg & ") asked: " & Answer("No"))
+    End Sub
 #End Region
 
 #Region "TT01 federal income tax (J38, J39)"
@@ -138,37 +152,33 @@ Public Class TaxTableTests
         FillAddDialog(h.OpenForm(Of frmAddTT01)(), #1/1/2031#, "FEDERAL 2031")
         h.Ui(Sub() form.qmbTxfit00SupRate.Text = "22")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Add Succeeded!", Message(30))
         AssertRows("01/01/2031|FEDERAL 2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         ' The second: Add New on its row, copied from it.
         SelectRow("01/01/2031")
         form = Open(Of frmTT01MF)(m.tsmAddNewDownloadDefinition)
         FillAddDialog(h.OpenForm(Of frmAddTT01)(), #1/1/2032#, "FEDERAL 2032", "01/01/2031")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Add Succeeded!", Message(30))
         AssertRows("01/01/2031|FEDERAL 2031", "01/01/2032|FEDERAL 2032")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         ' Inspect shows the copied rate; Change saves a new one.
         SelectRow("01/01/2032")
         form = Open(Of frmTT01MF)(m.tsmInspect)
         Assert.Equal("22.00", h.Ui(Function() form.qmbTxfit00SupRate.Text.Trim))
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT01MF)(m.tsmChange)
         h.Ui(Sub() form.qmbTxfit00SupRate.Text = "24")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Save Succeeded!", Message(30))
+        Assert.Equal(0.24, TELTANORSystem.Databases.PERPAY.TXFIT00.FromString(Stored("TT01", "20320101"), "QDBN").Txfit00SupRate, 6)
         ' Delete from the form: its own Delete dialog.
         Press(form, "tsbDelete")
-        Dim del As frmDeleteTT01 = h.OpenForm(Of frmDeleteTT01)()
-        h.Ui(Sub() del.qddSiblings.SelectedIndex = del.qddSiblings.FindString("01/01/2032"))
-        Press(del, "tsbDelete")
-        Assert.StartsWith("Delete 01/01/2032", h.TakeMessage())
-        Assert.Equal("Record Deleted", h.TakeMessage())
-        h.Ui(Sub() del.Close())
-        h.Ui(Sub() form.Close())
+        DeleteInDialog(h.OpenForm(Of frmDeleteTT01)(), "01/01/2032")
+        CloseForm(form)
         AssertRows("01/01/2031|FEDERAL 2031")
-        Assert.DoesNotContain("FEDERAL 2032", StoreText("TT01"))
+        Assert.Null(Stored("TT01", "20320101"))
     End Sub
 #End Region
 
@@ -183,20 +193,20 @@ Public Class TaxTableTests
                  form.qmbA1.Text = "2.5"
              End Sub)
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Add Succeeded!", Message(30))
         AssertRows("01/01/2031|ARIZONA 2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT02MF)(m.tsmInspect)
         Assert.Equal("2.50", h.Ui(Function() form.qmbA1.Text.Trim))
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT02MF)(m.tsmChange)
         h.Ui(Sub() form.qmbA1.Text = "3")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Save Succeeded!", Message(30))
         Assert.Equal(0.03, TELTANORSystem.Databases.PERPAY.TXSIT03.FromString(Stored("TT02", "20310101"), "QDBN").Txsit03Rate(0), 6)
         Press(form, "tsbDelete")
         DeleteInDialog(h.OpenForm(Of frmDeleteTT02)(), "01/01/2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         AssertRows()
         Assert.Null(Stored("TT02", "20310101"))
     End Sub
@@ -208,20 +218,20 @@ Public Class TaxTableTests
         FillAddDialog(h.OpenForm(Of frmAddTT03)(), #1/1/2031#, "FICA 2031")
         h.Ui(Sub() form.qmbTxficaOasdiRateEe.Text = "6.2")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Add Succeeded!", Message(30))
         AssertRows("01/01/2031|FICA 2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT03MF)(m.tsmInspect)
         Assert.Equal("6.20", h.Ui(Function() form.qmbTxficaOasdiRateEe.Text.Trim))
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT03MF)(m.tsmChange)
         h.Ui(Sub() form.qmbTxficaOasdiRateEe.Text = "6.4")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Save Succeeded!", Message(30))
         Assert.Equal(0.064, TELTANORSystem.Databases.PERPAY.TXFICA.FromString(Stored("TT03", "20310101"), "QDBN").TxficaOasdiRateEe, 6)
         Press(form, "tsbDelete")
         DeleteInDialog(h.OpenForm(Of frmDeleteTT03)(), "01/01/2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         AssertRows()
     End Sub
 
@@ -235,20 +245,20 @@ Public Class TaxTableTests
                  form.qmbEmployeeRate.Text = "12.17"
              End Sub)
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Add Succeeded!", Message(30))
         AssertRows("07/01/2031|ASRS 2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT04MF)(m.tsmInspect)
         Assert.Equal("12.17", h.Ui(Function() form.qmbEmployeeRate.Text.Trim))
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT04MF)(m.tsmChange)
         h.Ui(Sub() form.qmbEmployeeRate.Text = "12.27")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Save Succeeded!", Message(30))
         Assert.Equal(0.1227, TELTANORSystem.Databases.PERPAY.TXAZRET.FromString(Stored("TT04", "20310701"), "QDBN").TxazretCeRate, 6)
         Press(form, "tsbDelete")
         DeleteInDialog(h.OpenForm(Of frmDeleteTT04)(), "07/01/2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         AssertRows()
     End Sub
 
@@ -259,20 +269,20 @@ Public Class TaxTableTests
         FillAddDialog(h.OpenForm(Of frmAddTT05)(), #1/1/2031#, "WORKERS COMP 2031")
         h.Ui(Sub() form.qmbTxwcmpRate0.Text = "1.5")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Add Succeeded!", Message(30))
         AssertRows("01/01/2031|WORKERS COMP 2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT05MF)(m.tsmInspect)
         Assert.Equal("1.50", h.Ui(Function() form.qmbTxwcmpRate0.Text.Trim))
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT05MF)(m.tsmChange)
         h.Ui(Sub() form.qmbTxwcmpRate0.Text = "1.75")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Save Succeeded!", Message(30))
         Assert.Equal(0.0175, TELTANORSystem.Databases.PERPAY.TXWCMP.FromString(Stored("TT05", "20310101"), "QDBN").TxwcmpRate(0), 6)
         Press(form, "tsbDelete")
         DeleteInDialog(h.OpenForm(Of frmDeleteTT05)(), "01/01/2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         AssertRows()
     End Sub
 
@@ -283,20 +293,20 @@ Public Class TaxTableTests
         FillAddDialog(h.OpenForm(Of frmAddTT06)(), #1/1/2031#, "CALIFORNIA 2031")
         h.Ui(Sub() form.qmbTxsit05SupRate.Text = "6.6")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Add Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Add Succeeded!", Message(30))
         AssertRows("01/01/2031|CALIFORNIA 2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT06MF)(m.tsmInspect)
         Assert.Equal("6.60", h.Ui(Function() form.qmbTxsit05SupRate.Text.Trim))
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         form = Open(Of frmTT06MF)(m.tsmChange)
         h.Ui(Sub() form.qmbTxsit05SupRate.Text = "10.23")
         Press(form, "tsbSaveandStay")
-        Assert.Equal("Save Succeeded!", h.TakeMessage(30))
+        Assert.Equal("Save Succeeded!", Message(30))
         Assert.Equal(0.1023, TELTANORSystem.Databases.PERPAY.TXSIT05.FromString(Stored("TT06", "20310101"), "QDBN").Txsit05SupRate, 6)
         Press(form, "tsbDelete")
         DeleteInDialog(h.OpenForm(Of frmDeleteTT06)(), "01/01/2031")
-        h.Ui(Sub() form.Close())
+        CloseForm(form)
         AssertRows()
     End Sub
 #End Region

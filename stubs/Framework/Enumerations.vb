@@ -31,7 +31,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             AM_EDIT = 3
             AM_NONE = 0
             BLANK_MODE = 0
-            BLANK_SCREEN = 0
+            BLANK_SCREEN = 1
             BREAK_MODE = 11
             BROWSE_MODE = 12
             ByValInsertMode = 2
@@ -77,7 +77,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             DeleteMode = 4
             DF_ADD = 2
             dfAdd = 2
-            dfAmbiguous = 16
+            dfAmbiguous = 1
             dfDelete = 4
             dfEdit = 3
             DFM_MODE_ADD = 2
@@ -134,7 +134,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             InquiryMode = 1
             INSERT_MODE = 2
             InsertMode = 2
-            INSP_MODE = 1
+            INSP_MODE = 2
             Inspect = 1
             INSPECT_DATA_MODE = 1
             INSPECT_MODE = 1
@@ -154,7 +154,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             MODE_ERROR_CORRECTION = 29
             MODE_INITIAL_STATE = 0
             MODE_INQUIRE = 1
-            MODE_NONE = 0
+            MODE_NONE = 1
             MODE_READONLY = 1
             MODE_UNDEFINED = 0
             MODE_UPDATE = 3
@@ -193,7 +193,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             ReadOnlyMode = 1
             ScreenIsVirgin = 0
             SearchMode = 34
-            SELECT_MODE = 35
+            SELECT_MODE = 1
             SelectMode = 36
             ShowOnly = 1
             StructGridDisplayForEdit = 37

@@ -366,8 +366,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_CRED_MASTERS
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_CRED_MASTERS
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_CRED_MASTERS),
             "CrmType:2 CrmCode:4 CrmName:30 CrmNameAbbr:8 CrmLockNameFlag:1 CrmAutoLoadFlag:1 " &
@@ -384,17 +384,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public CrmAuditId As String
         Public CrmAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_CRED_MASTERS
-            Return Read(Of M_CRED_MASTERS)(recordString)
+            Return CType(_layout.Read(recordString), M_CRED_MASTERS)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure M_DED_SCHEDULE
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever

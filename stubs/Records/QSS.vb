@@ -207,16 +207,48 @@ Namespace QSSSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_CRED_MASTERS
-        Inherits TELTANORSystem.Databases.PERPAY.M_CRED_MASTERS
+    Public Structure M_CRED_MASTERS
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
-        Public Sub New()
-        End Sub
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_CRED_MASTERS),
+            "CrmType:2 CrmCode:4 CrmName:30 CrmNameAbbr:8 CrmLockNameFlag:1 CrmAutoLoadFlag:1 " &
+            "CrmRfuFlag:1 CrmAuditDate:8 CrmAuditId:4 CrmAuditTime:8")
 
-        Public Shared Shadows Function FromString(recordString As String, serverDataType As String) As M_CRED_MASTERS
-            Return Read(Of M_CRED_MASTERS)(recordString)
+        Public CrmType As String
+        Public CrmCode As String
+        Public CrmName As String
+        Public CrmNameAbbr As String
+        Public CrmLockNameFlag As String
+        Public CrmAutoLoadFlag As String
+        Public CrmRfuFlag As String
+        Public CrmAuditDate As Date
+        Public CrmAuditId As String
+        Public CrmAuditTime As Integer
+
+        Public Shared Function FromString(recordString As String, serverDataType As String) As M_CRED_MASTERS
+            Return CType(_layout.Read(recordString), M_CRED_MASTERS)
         End Function
-    End Class
+
+        Public Shared Function GetSize(serverDataType As String) As Integer
+            Return _layout.Size
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure M_PAY_SCHEDULE
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
@@ -309,7 +341,7 @@ Namespace QSSSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(VOLDED_FREQ),
-            "Freq:2 Name:30 Abbr:8 PeriodFlags:1*13 AuditDate:8 AuditId:4 AuditTime:8")
+            "Freq:2 Name:30 Abbr:8 PeriodFlags:1*52 AuditDate:8 AuditId:4 AuditTime:8")
 
         Public Freq As String
         Public Name As String

@@ -363,6 +363,25 @@ Namespace TELTANORSystem.StandIn
         End Function
 #End Region
 
+#Region "Organisation levels"
+        ''' <summary>12.16: Dist3 + location4; the organisation level (LO, M_ORG_LEVEL: Di2 + five 4-character level
+        ''' codes + name) whose lowest level is the location: 02 with district, location, the level name at p8-20 and
+        ''' the level codes at p21-40. No 02 when the location is under no level.</summary>
+        Private Function LocationOrgLevel(data As String) As List(Of ServerReply)
+            Dim dist As String = Right(Part(data, 1, 3), 2)
+            Dim location As String = Part(data, 4, 4)
+            For Each r In _store.Records("LO").Values.OrderBy(Function(x) x.Key, StringComparer.Ordinal)
+                Dim levels As String = Mid(r.Body, 3, 20).PadRight(20)
+                Dim lowest As String = Enumerable.Range(0, 5).Select(Function(i) levels.Substring(i * 4, 4)).LastOrDefault(Function(c) c.Trim <> "")
+                If Left(r.Body, 2) = dist AndAlso lowest = location Then
+                    Dim info As String = Part(data, 1, 7) & Left(Mid(r.Body, 23, 30), 13) & levels
+                    Return New List(Of ServerReply) From {Message("01", "", info.Length, 1), Message("02", info, info.Length, 1), Message("03", "", info.Length, 1)}
+                End If
+            Next
+            Return Done()
+        End Function
+#End Region
+
     End Class
 
 End Namespace

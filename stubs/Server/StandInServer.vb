@@ -124,6 +124,7 @@ Namespace TELTANORSystem.StandIn
                 Case "GLD.GLD.GENERAL 18.03" : Return ResolvePseudoCode(data)
                 Case "HRE.HRMFMN2.GENERAL 12.09" : Return ExperienceTypes(data)
                 Case "HRE.HRPXMN.GENERAL 04.03" : Return TestCodes(data)
+                Case "HRE.HRMFMN2.GENERAL 12.16" : Return LocationOrgLevel(data)
                 Case "HRE.HRMFMN2.GENERAL 05.06" : Return CopySchedules(data)
                 Case "HRE.HRMFMN2.GENERAL 12.07" : Return RangeDefinitions(data)
                 Case "HRE.HRMFMN2.GENERAL 12.21" : Return PayCycles(data)
