@@ -168,11 +168,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         Dim STR_I_TABLELENGTH As String = Space(15)
 
         ' The body has the same layout as the federal delete with TT06 in front. The function
-        ' returns Nothing on an error "04", on an empty completed reply or when parsing fails.
+        ' returns an empty record (zero date) on an error "04" or an empty completed reply, as the
+        ' TT06 form tests the date without a Nothing check; Nothing only when parsing fails.
         Dim STR_BODY As String = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
         '--------------------------------------------------------
         ' Build the Command object
-        _TXSIT05Rec = Nothing   ' Set to nothing since the return is called from database in a call back. 
+        _TXSIT05Rec = New TXSIT05   ' Empty until the call back sets it. 
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         ' Option "01" gives the same reply key as the FICA Get. Only one of the two Get calls may
         ' be waiting at a time, or either handler could take the other's reply.
@@ -241,7 +242,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
                 Case "04" ' Error message returned
                     _LastErrorInfo = strInfo ' Information about error
-                    _TXSIT05Rec = Nothing
+                    _TXSIT05Rec = New TXSIT05
 
                 Case STR_05 ' InProcess
                     ' We can handle messages here as they come from the server

@@ -22,7 +22,7 @@ Partial Public Class frmDeleteTT08
         ' Description:    Loads the siblings combo box with the given entries
         ' Parameter(s):   The objectCollection Siblings
         '                 SelectedItem - the item to set the combo's selected index to
-        Dim item As New QSSSystem.GUI.Controls.SharedClasses.QSSListItem("")
+        Dim item As TELTANORSystem.GUI.Controls.SharedClasses.TELTANORListItem = New QSSSystem.GUI.Controls.SharedClasses.QSSListItem("")
 
         ' This overload does not clear existing items. Blank siblings are skipped after the
         ' leading blank entry.

@@ -8,7 +8,7 @@ Partial Public Class frmTT06MF
     ''' <summary>
     ''' Both methods read this field without checking it for Nothing.
     ''' </summary>
-    Private _txsit05 As TXSIT05
+    Private _txsit05 As New TXSIT05
 
 #Region "Load California State Tax Tables"
 

@@ -308,7 +308,7 @@ Partial Public Class frmTT06MF
             Me.Dirty = True
         Else
             ' clear record
-            txsit05 = Nothing
+            txsit05 = New TXSIT05
             ' init dates to nulldate, arrays to zeros, etc.
             InitTT06Structure(_txsit05)
 
@@ -355,7 +355,7 @@ Partial Public Class frmTT06MF
         ' suppressed.
         If DeletedItem = TempDate Then
             Mode = TELTANOREnumerations.DATA_FORM_MODE.Inspect
-            txsit05 = Nothing
+            txsit05 = New TXSIT05
             ClearForm()
             RemoveListitem(qddSiblings, DeletedItem, "")
         Else

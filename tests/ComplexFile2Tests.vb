@@ -9,6 +9,7 @@ Public Class ComplexFile2Tests
     Private ReadOnly h As ProgramHarness
     Private ReadOnly m As frmMain
     Private nameColumn As Integer = 1
+    Private ReadOnly Messages As New List(Of String)
 
     Public Sub New(harness As ProgramHarness)
         h = harness
@@ -46,11 +47,36 @@ Public Class ComplexFile2Tests
                    command.PerformClick()
                    done = True
                End Sub)
-        If Not h.WaitFor(Function() done, 30) Then Assert.True(False, "Open: " & h.TakeMessage(1))
-        Dim f As T = h.OpenForm(Of T)(5)
+        ' A message on the way (e.g. no record to preload on an empty list) is answered as the user does.
+        Answered(Function() done)
+        Messages.Clear()
+        Dim f As T = Nothing
+        h.WaitFor(Function()
+                      f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                      Return f IsNot Nothing
+                  End Function, 5)
         Assert.NotNull(f)
         Return f
     End Function
+
+    ''' <summary>Waits for the action to end, closing the program's messages on the way (kept in Messages).</summary>
+    Private Sub Answered(isDone As Func(Of Boolean))
+        Messages.Clear()
+        Dim deadline As Date = Now.AddSeconds(60)
+        Do Until h.Ui(isDone) OrElse Now > deadline
+            ' A question (delete this record?) is answered Yes or OK.
+            Dim msg As String = h.Ui(Function()
+                                         Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                                         If box Is Nothing Then Return Nothing
+                                         Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                                         Dim yes As Button = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text.Replace("&", "") = "OK")
+                                         If yes IsNot Nothing Then yes.PerformClick() Else box.Close()
+                                         Return text
+                                     End Function)
+            If msg IsNot Nothing Then Messages.Add(msg) Else Thread.Sleep(100)
+        Loop
+        Assert.True(h.Ui(isDone), "No end: " & String.Join("; ", Messages))
+    End Sub
 
     Private Function Status(f As Form) As String
         Return h.Ui(Function() AllItems(f).First(Function(i) i.Name = "tslStatus" OrElse i.Name = "MessagePanel").Text)
@@ -63,8 +89,14 @@ Public Class ComplexFile2Tests
 
     ''' <summary>Clicks one of the form's toolbar buttons by name and gives the status line after it.</summary>
     Private Function Press(f As Form, button As String) As String
-        h.Ui(Sub() FindItem(f, button).PerformClick())
-        Return Status(f)
+        Assert.True(h.Ui(Function() FindItem(f, button).Enabled), button & " is disabled")
+        Dim done As Boolean
+        h.Post(Sub()
+                   FindItem(f, button).PerformClick()
+                   done = True
+               End Sub)
+        Answered(Function() done)
+        Return Status(f) & String.Concat(Messages.Where(Function(x) Not x.StartsWith("Are you sure")).Select(Function(x) " [" & x & "]"))
     End Function
 
     Private Shared Function FindItem(c As Control, name As String) As ToolStripItem
@@ -80,11 +112,23 @@ Public Class ComplexFile2Tests
         Return Nothing
     End Function
 
-    ''' <summary>Closes the form; a question about unsaved changes is closed unanswered.</summary>
+    ''' <summary>Closes the form; a question about unsaved changes is answered Yes (abandon them).</summary>
     Private Sub Close(f As Form)
         h.Post(Sub() f.Close())
-        If Not h.WaitFor(Function() Not f.Visible, 3) Then h.TakeMessage(2)
-        Assert.True(h.WaitFor(Function() Not f.Visible))
+        Dim deadline As Date = Now.AddSeconds(30)
+        Do While h.Ui(Function() f.Visible) AndAlso Now < deadline
+            h.Ui(Sub()
+                     Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                     If box IsNot Nothing Then box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                 End Sub)
+            Thread.Sleep(100)
+        Loop
+        Assert.False(h.Ui(Function() f.Visible))
+    End Sub
+
+    Private Sub AddComplex(mfid As String, key As String, body As String)
+        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
+            .MFID = mfid, .District = "01", .FY = "", .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
     End Sub
 
     Private Sub AddSimple(mfid As String, key As String, body As String)
@@ -96,37 +140,44 @@ Public Class ComplexFile2Tests
     ''' record's name, First/Next/Last/Previous, a delete of the second, and the form's own check of an empty code.</summary>
     Private Sub Job(Of T As Form)(mfid As String, code1 As String, code2 As String, fill As Action(Of T, String, String),
                                   codeOf As Func(Of T, String), nameIn As Func(Of T, String), emptyCodeMessage As String,
-                                  Optional saveButton As String = "tsbSave")
+                                  Optional saveButton As String = "tsbSave", Optional names As String() = Nothing, Optional navigate As Boolean = True)
+        names = If(names, {"FIRST ", "SECOND ", "CHANGED "})
+        ' A form a failed test left open is closed first.
+        For Each left As Form In h.Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is frmMain AndAlso x.Visible).ToList())
+            Close(left)
+        Next
         Click(mfid)
         Dim f As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, code1, "FIRST " & code1))
+        h.Ui(Sub() fill(f, code1, names(0) & code1))
         Assert.Equal("Add complete.", Press(f, saveButton))
         Close(f)
         f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, code2, "SECOND " & code2))
+        h.Ui(Sub() fill(f, code2, names(1) & code2))
         Assert.Equal("Add complete.", Press(f, saveButton))
         Close(f)
         Click(mfid)
-        Assert.Contains(code1 & "|FIRST " & code1, Rows())
-        Assert.Contains(code2 & "|SECOND " & code2, Rows())
+        Assert.Contains(code1 & "|" & names(0) & code1, Rows())
+        Assert.Contains(code2 & "|" & names(1) & code2, Rows())
         ' Change the first record.
         SelectRow(code1)
         f = Open(Of T)(m.tsmChange)
         Assert.Equal(code1, h.Ui(Function() codeOf(f)))
-        Assert.Equal("FIRST " & code1, h.Ui(Function() nameIn(f)))
-        h.Ui(Sub() fill(f, code1, "CHANGED " & code1))
+        Assert.Equal(names(0) & code1, h.Ui(Function() nameIn(f)))
+        h.Ui(Sub() fill(f, code1, names(2) & code1))
         Assert.Equal("Update complete.", Press(f, saveButton))
         Dim all As String() = Rows()
-        Assert.Contains(code1 & "|CHANGED " & code1, all)
+        Assert.Contains(code1 & "|" & names(2) & code1, all)
         ' Move through frmMain's list.
-        Press(f, "tsbFirst")
-        Assert.Equal(all.First().Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbNext")
-        Assert.Equal(all(1).Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbLast")
-        Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbPrevious")
-        Assert.Equal(all(all.Length - 2).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        If navigate Then
+            Press(f, "tsbLast")
+            Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
+            Press(f, "tsbFirst")
+            Assert.Equal(all.First().Split("|"c)(0), h.Ui(Function() codeOf(f)))
+            Press(f, "tsbNext")
+            Assert.Equal(all(1).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+            Press(f, "tsbPrevious")
+            Assert.Equal(all(0).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        End If
         Close(f)
         ' Delete the second.
         Click(mfid)
@@ -136,7 +187,7 @@ Public Class ComplexFile2Tests
         Assert.Equal("Delete complete.", Press(f, "tsbDelete"))
         Close(f)
         Click(mfid)
-        Assert.DoesNotContain(code2 & "|SECOND " & code2, Rows())
+        Assert.DoesNotContain(code2 & "|" & names(1) & code2, Rows())
         ' The form's own check.
         f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
         h.Ui(Sub() fill(f, "", "NO CODE"))
@@ -218,6 +269,41 @@ Public Class ComplexFile2Tests
                 f.txtAbbrev.Text = "J104"
             End Sub,
             Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Level Code is required.")
+    End Sub
+
+    <Fact>
+    Public Sub J99_FTETables()
+        nameColumn = 0
+        Job(Of frmAFMF)("AF", "91", "92",
+            Sub(f, code, name)
+                f.txtCode.Text = code
+                If code <> "" Then f.qgFTE.Rows(0).SetValues("0.5000", "1.0000", "0.7500")
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtCode.Text, "Code is required", names:={"", "", ""})
+    End Sub
+
+    <Fact>
+    Public Sub J88_BoardDates()
+        ' The form leaves its First/Previous/Next/Last handlers empty.
+        nameColumn = 0
+        Job(Of frmBDMF)("BD", "81", "82",
+            Sub(f, code, name)
+                f.txtCode.Text = code
+                If code <> "" Then f.qgDates(0, 0).Value = "09/15/20" & (CInt(code) - 1).ToString()
+            End Sub,
+            Function(f) f.txtCode.Text, Function(f) f.txtCode.Text, "Code is required", names:={"", "", ""}, navigate:=False)
+    End Sub
+
+    <Fact>
+    Public Sub J109_STRSCodeTables()
+        For Each mfid As String In {"SCST", "SCTB", "SCEP", "SCET"}
+            Job(Of frmSTRSCodes)(mfid, "J109", "J19" & mfid.Last(),
+                Sub(f, code, name)
+                    CodeAndName(f.txtCode, f.txtName, code, name)
+                    f.txtAbbrev.Text = "J109"
+                End Sub,
+                Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+        Next
     End Sub
 
 End Class

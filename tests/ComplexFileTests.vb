@@ -13,7 +13,6 @@ Public Class ComplexFileTests
     Public Sub New(harness As ProgramHarness)
         h = harness
         m = harness.Main
-        IO.File.WriteAllText("/tmp/hcpx1/store.txt", h.Store)
     End Sub
 
 #Region "Helpers"
@@ -177,7 +176,7 @@ Public Class ComplexFileTests
         SelectRow(code2)
         f = Open(Of T)(m.tsmChange)
         Assert.Equal(code2, h.Ui(Function() codeOf(f)))
-        If TypeOf f Is frmJCMF Then Assert.Equal("8201", h.Ui(Function() CStr(CType(CObj(f), frmJCMF).cmbJobCat.SelectedValue)))
+        If TypeOf f Is frmJCMF Then Assert.Equal("8201", h.Ui(Function() CStr(CType(CObj(f), frmJCMF).cmbJobCat.SelectedValue)))  ' the category is shown again
         Assert.Equal("Delete complete.", Press(f, "tsbDelete"))
         Close(f)
         Click(mfid)
@@ -236,6 +235,24 @@ Public Class ComplexFileTests
                 f.txtCode.Text = code : f.txtName.Text = name : f.txtAbbrev.Text = "J79"
             End Sub,
             Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J73_DeductionSchedules()
+        Job(Of frmDSMF)("DS", "73", "74",
+            Sub(f, code, name)
+                f.txtFiscalYear.Text = TELTANORClass.UserYear : f.txtDeductionSchedule.Text = code : f.txtName.Text = name
+            End Sub,
+            Function(f) f.txtDeductionSchedule.Text.Trim, Function(f) f.txtName.Text.Trim, "Deduction Schedule Code is required")
+    End Sub
+
+    <Fact>
+    Public Sub J75_StatutoryDeductionProfiles()
+        Job(Of frmSPMF)("SP", "P7501", "P7502",
+            Sub(f, code, name)
+                f.txtName.Text = code : f.qtxtDesc.Text = name
+            End Sub,
+            Function(f) f.txtName.Text.Trim, Function(f) f.qtxtDesc.Text.Trim, "Profile Name is required")
     End Sub
 
     <Fact>

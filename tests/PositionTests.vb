@@ -81,6 +81,23 @@ Public Class PositionTests
                     End Function)
     End Function
 
+    ''' <summary>Fills what a position needs: name, abbreviation, job code, work location, calendar, start date.</summary>
+    Private Sub FillPosition(f As frmDAPMF, name As String, abbr As String)
+        h.Ui(Sub()
+                 f.txtName.Text = name
+                 f.txtAbbr.Text = abbr
+                 Pick(f.cboJobCode, "SCIENCE TEACHER")
+                 Pick(f.cboLocation, "NORTH CAMPUS")
+                 Pick(f.cboWorkCalendar, "TEACHER CALENDAR")
+                 f.dtpPosStart.DateOnScreen = New Date(2000 + CInt(FY) - 1, 8, 15)
+             End Sub)
+    End Sub
+
+    Private Function StoreText(mfid As String) As String
+        Dim file As String = Path.Combine(h.Store, "mf", mfid & ".txt")
+        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
+    End Function
+
     ''' <summary>Picks the first item of a combo whose text holds the given text, as the user picks it.</summary>
     Private Shared Sub Pick(cbo As ComboBox, text As String)
         For i As Integer = 0 To cbo.Items.Count - 1
@@ -95,19 +112,14 @@ Public Class PositionTests
 
 #Region "J58 DAP"
     <Fact>
-    Public Sub J58_AddInspectChangeAndDeleteADistrictPosition()
-        Click("DAP")
+    Public Sub J58_AddChangeInspectAndDeleteADistrictPosition()
         Dim trace As New Text.StringBuilder(h.Store & vbLf)
+        Try
+        ' Auto-numbering on (this year): the server numbers the position.
+        Click("DAP")
         Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
         Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
-        h.Ui(Sub()
-                 f.txtName.Text = "SCIENCE TEACHER NORTH"
-                 f.txtAbbr.Text = "SCINORTH"
-                 Pick(f.cboJobCode, "SCIENCE TEACHER")
-                 Pick(f.cboLocation, "NORTH CAMPUS")
-                 Pick(f.cboWorkCalendar, "TEACHER CALENDAR")
-                 f.dtpPosStart.DateOnScreen = New Date(2000 + CInt(FY) - 1, 8, 15)
-             End Sub)
+        FillPosition(f, "SCIENCE TEACHER NORTH", "SCINORTH")
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
         Dim added As String = Answer("OK")
         trace.AppendLine("added " & added)
@@ -126,8 +138,18 @@ Public Class PositionTests
                  f.Dirty = True
              End Sub)
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
-        Dim saved As String = Answer("OK")
-        trace.AppendLine("saved " & saved)
+        trace.AppendLine("saved " & Answer("OK"))
+        h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+        h.Ui(Sub() f.tsbInspect.PerformClick())
+        trace.AppendLine("inspect " & h.Ui(Function() f.txtName.Text & "|" & CStr(f.grdMain.GetCellValue(1, 0)) & "|" & CStr(f.grdMain.GetCellValue(4, 0)) & "|" & CStr(f.grdMain.GetCellValue(1, 1)) & "|" & CStr(f.grdMain.GetCellValue(4, 1))))
+        h.Post(Sub() f.tsbDelete.PerformClick())
+        trace.AppendLine("delete? " & Answer("OK"))
+        trace.AppendLine("deleted " & Answer("OK"))
+        trace.AppendLine(StoreText("DAP") & "|" & StoreText("DAP-ACCT"))
+        h.Ui(Sub() f.Close())
+        Catch ex As Exception
+            Throw New Exception(trace.ToString, ex)
+        End Try
         Assert.True(False, trace.ToString)
     End Sub
 #End Region

@@ -64,7 +64,7 @@ Public Class ServerPathTests
 
     Private Function CallForRecord(key As String, body As String, mfOption As GlobalServerCalls.MFOption) As String
         Return h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
-            .MFID = "PG", .District = "01", .FY = TELTANORClass.UserYear, .MFKey = key, .RC_AdditionalData = body}, mfOption))
+            .MFID = "JB", .District = "01", .FY = "", .MFKey = key, .RC_AdditionalData = body}, mfOption))
     End Function
 #End Region
 
@@ -96,15 +96,15 @@ Public Class ServerPathTests
     <Fact>
     Public Sub ARecordAddedComesBackFromItsGetAndFromTheList()
         Dim body As String = Space(30) & "SERVER PATH".PadRight(30) & "SRVPATH "
-        Assert.Equal("03", CallForRecord("0917", body, GlobalServerCalls.MFOption.MF_OPTION_ADD))
-        Assert.Equal("03", CallForRecord("0917", "", GlobalServerCalls.MFOption.MF_OPTION_GET))
+        Assert.Equal("03", CallForRecord("8291", body, GlobalServerCalls.MFOption.MF_OPTION_ADD))
+        Assert.Equal("03", CallForRecord("8291", "", GlobalServerCalls.MFOption.MF_OPTION_GET))
         ' The record comes back with its district and code in the key area, then the fields as added.
         Dim got As String = h.Ui(Function() GlobalServerCalls._LastMFRecord)
-        Assert.StartsWith("010917", got)
+        Assert.StartsWith("018291", got)
         Assert.Equal(body.Substring(30), got.Substring(30, body.Length - 30))
         ' The list (04.01) of the code: its data row holds the code and the name where its column rows say.
-        Dim list As String() = h.Ui(Function() GlobalServerCalls.CallForMasterFileData("PG", "01", Right(TELTANORClass.UserYear, 2), "", "0917", "", ""))
-        Assert.Contains(list, Function(r) r.StartsWith("D") AndAlso Mid(r, 4, 4) = "0917" AndAlso Mid(r, 8, 30) = "SERVER PATH".PadRight(30))
+        Dim list As String() = h.Ui(Function() GlobalServerCalls.CallForMasterFileData("JB", "01", "", "", "8291", "", ""))
+        Assert.Contains(list, Function(r) r.StartsWith("D") AndAlso Mid(r, 4, 4) = "8291" AndAlso Mid(r, 8, 30) = "SERVER PATH".PadRight(30))
     End Sub
 
 End Class

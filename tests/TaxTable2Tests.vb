@@ -56,7 +56,7 @@ Public Class TaxTable2Tests
 
     ''' <summary>Starts a main-window command that opens a window, and gives the window of that type.</summary>
     Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
-        h.Post(Sub() command.PerformClick())
+        Me.Command(command)
         Dim f As T = h.OpenForm(Of T)(30)
         Assert.NotNull(f)
         h.WaitFor(Function() m.Cursor <> Cursors.WaitCursor OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Modal), 30)
@@ -93,8 +93,19 @@ Public Class TaxTable2Tests
         Return h.Ui(Function() CType(Field(f, control), Control).Text.Trim)
     End Function
 
+    ''' <summary>A click on a menu item or tool button; what it throws goes to the program's handler, as a click's does.</summary>
+    Private Sub Command(item As ToolStripItem)
+        h.Post(Sub()
+                   Try
+                       item.PerformClick()
+                   Catch ex As Exception
+                       Application.OnThreadException(ex)
+                   End Try
+               End Sub)
+    End Sub
+
     Private Sub Press(f As Form, button As String)
-        h.Post(Sub() CType(Field(f, button), ToolStripItem).PerformClick())
+        Command(CType(Field(f, button), ToolStripItem))
     End Sub
 
     ''' <summary>The form's Save and Stay; gives the message it shows.</summary>
@@ -121,7 +132,8 @@ Public Class TaxTable2Tests
         Press(del, "tsbDelete")
         Assert.StartsWith("Delete " & effDate, h.TakeMessage())
         Assert.Equal("Record Deleted", h.TakeMessage())
-        Settle()
+        ' The dialog tells its owner, then takes the table off its list.
+        h.WaitFor(Function() CType(Field(del, "qddSiblings"), ComboBox).FindString(effDate) < 0)
         h.Ui(Sub() del.Close())
     End Sub
 
@@ -135,41 +147,73 @@ Public Class TaxTable2Tests
     ''' form's Delete dialog and the first table from the main window's Delete.</summary>
     Private Sub DatedTableCycle(Of TForm As Form, TAdd As Form, TDelete As Form)(mfid As String, setRates As Action(Of TForm), check As Action(Of TForm), change As Action(Of TForm), changed As String)
         Click(mfid)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L1 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Dim form As TForm = Open(Of TForm)(m.tsmAddNewDownloadDefinition)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L2 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         FillAddDialog(h.OpenForm(Of TAdd)(), #1/1/2031#, mfid & " 2031")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L3 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         h.Ui(Sub() setRates(form))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L4 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Equal("Add Succeeded!", Save(form))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L5 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows("01/01/2031|" & mfid & " 2031")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L6 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L7 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
         SelectRow("01/01/2031")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L9 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         form = Open(Of TForm)(m.tsmAddNewDownloadDefinition)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L10 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         FillAddDialog(h.OpenForm(Of TAdd)(), #1/1/2032#, mfid & " 2032", "01/01/2031")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L11 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Equal("Add Succeeded!", Save(form))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L12 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L13 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows("01/01/2031|" & mfid & " 2031", "01/01/2032|" & mfid & " 2032")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L14 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
         SelectRow("01/01/2032")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L16 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         form = Open(Of TForm)(m.tsmInspect)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L17 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         h.Ui(Sub() check(form))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L18 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L19 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
         form = Open(Of TForm)(m.tsmChange)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L21 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         h.Ui(Sub() change(form))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L22 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Equal("Save Succeeded!", Save(form))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L23 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Contains(changed, StoreText(mfid))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L24 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Press(form, "tsbInspect")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L25 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.True(h.WaitFor(Function() CType(Field(form, "tsbDelete"), ToolStripItem).Enabled, 10))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L26 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Press(form, "tsbDelete")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L27 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         DeleteIn(Of TDelete)("01/01/2032")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L28 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L29 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows("01/01/2031|" & mfid & " 2031")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L30 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
         SelectRow("01/01/2031")
-        h.Post(Sub() m.tsmDelete.PerformClick())
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L32 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
+        Command(m.tsmDelete)
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L33 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         DeleteIn(Of TDelete)("01/01/2031")
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L34 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows()
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L35 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.DoesNotContain(mfid & " 20", StoreText(mfid))
+        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L36 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
     End Sub
 #End Region
 

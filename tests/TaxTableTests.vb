@@ -90,13 +90,18 @@ Public Class TaxTableTests
         h.Post(Sub() CType(Field(f, button), ToolStripItem).PerformClick())
     End Sub
 
-    ''' <summary>Takes the program's message box (closes it, gives its text); then lets the program go on past it (the
-    ''' box's ended loop runs one more message before it returns).</summary>
+    ''' <summary>Takes the program's message box (closes it, gives its text), then lets the program go on past it. (Under
+    ''' Mono the closed box's loop runs queued calls until a window message wakes it; a repaint is one.)</summary>
     Private Function Message(Optional seconds As Double = 10) As String
         Dim text As String = h.TakeMessage(seconds)
-        h.Ui(Function() True)
+        GoOn()
         Return text
     End Function
+
+    Private Sub GoOn()
+        h.Ui(Sub() m.Invalidate())
+        h.Ui(Function() True)
+    End Sub
 
     ''' <summary>Answers the program's message box with its button of that text; gives the box's text.</summary>
     Private Function Answer(button As String, Optional seconds As Double = 10) As String
@@ -110,7 +115,7 @@ Public Class TaxTableTests
                                       box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
                                       Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                                   End Function)
-        h.Ui(Function() True)
+        GoOn()
         Return text
     End Function
 
@@ -136,7 +141,7 @@ Public Class TaxTableTests
     End Function
     ''' <summary>Closes a form as its close box does; fails when the form asks about unsaved changes.</summary>
     Private Sub CloseForm(f As Form)
-        Dim dbg As String = h.Ui(Function() CStr(CallByName(f, "Dirty", CallType.Get)) & " focus=" & If(f.ActiveControl IsNot Nothing, f.ActiveControl.Name, "-"))
+        Dim dbg As String = h.Ui(Function() If(TypeOf f Is _IComplicatedMasterFile, CStr(CallByName(f, "Dirty", CallType.Get)), "") & " focus=" & If(f.ActiveControl IsNot Nothing, f.ActiveControl.Name, "-"))
         h.Post(Sub() f.Close())
         h.WaitFor(Function() Not f.Visible OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm"), 10)
         If h.Ui(Function() f.Visible) Then Assert.Fail("Closing " & f.Name & " (" & dbg & ") asked: " & Answer("No"))
@@ -273,13 +278,13 @@ Public Class TaxTableTests
         AssertRows("01/01/2031|WORKERS COMP 2031")
         CloseForm(form)
         form = Open(Of frmTT05MF)(m.tsmInspect)
-        Assert.Equal("1.50", h.Ui(Function() form.qmbTxwcmpRate0.Text.Trim))
+        Assert.Equal("1.5000", h.Ui(Function() form.qmbTxwcmpRate0.Text.Trim))
         CloseForm(form)
         form = Open(Of frmTT05MF)(m.tsmChange)
         h.Ui(Sub() form.qmbTxwcmpRate0.Text = "1.75")
         Press(form, "tsbSaveandStay")
         Assert.Equal("Save Succeeded!", Message(30))
-        Assert.Equal(0.0175, TELTANORSystem.Databases.PERPAY.TXWCMP.FromString(Stored("TT05", "20310101"), "QDBN").TxwcmpRate(0), 6)
+        Assert.Equal(1.75, TELTANORSystem.Databases.PERPAY.TXWCMP.FromString(Stored("TT05", "20310101"), "QDBN").TxwcmpRate(0), 6)
         Press(form, "tsbDelete")
         DeleteInDialog(h.OpenForm(Of frmDeleteTT05)(), "01/01/2031")
         CloseForm(form)

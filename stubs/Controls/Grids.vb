@@ -371,6 +371,23 @@ Namespace QSSSystem.GUI.Controls
         End Sub
 
         ''' <summary>A column added to a grid that has rows asks for its values.</summary>
+        ' A column named to a data field after the data source is set is bound at once (Mono binds columns
+        ' only when the data source is set).
+        Protected Overrides Sub OnColumnDataPropertyNameChanged(e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnDataPropertyNameChanged(e)
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso Not _rebinding Then
+                Dim source As Object = DataSource
+                _rebinding = True
+                Try
+                    DataSource = Nothing
+                    DataSource = source
+                Finally
+                    _rebinding = False
+                End Try
+            End If
+        End Sub
+        Private _rebinding As Boolean
+
         Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
             MyBase.OnColumnAdded(e)
             If GetTotalRows() > 0 AndAlso e.Column.Visible Then RaiseEvent FetchCellValue(e.Column.Index)
@@ -419,12 +436,20 @@ Namespace QSSSystem.GUI.Controls
             RaiseEvent Dirty("Row deleted")
         End Sub
 
+        ' A validating handler that ends the edit (EndEdit) does not validate the cell again (Mono would).
         Protected Overrides Sub OnCellValidating(e As DataGridViewCellValidatingEventArgs)
-            MyBase.OnCellValidating(e)
+            If _validating Then Return
+            _validating = True
+            Try
+                MyBase.OnCellValidating(e)
+            Finally
+                _validating = False
+            End Try
             If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 RaiseEvent ValidateCell(e.RowIndex, e.ColumnIndex, If(e.FormattedValue Is Nothing, "", e.FormattedValue.ToString), e.Cancel)
             End If
         End Sub
+        Private _validating As Boolean
 
         Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
             MyBase.OnRowValidating(e)

@@ -172,7 +172,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             MODIFY_MODE = 3
             ModifyMode = 3
             Navigating = 32
-            NEWRECORD = 2
+            NEWRECORD = 0 ' frmTT01MF enters it when its shown table is deleted and tests for it as NO_RECORD_MODE
             NO_DATA_MODE = 0
             NO_MODE = 0
             NO_RECORD_MODE = 0

@@ -64,8 +64,8 @@ Namespace TELTANORSystem.Databases.BENMGT
         End Function
     End Class
 
-    Public Class M_PKG_ASSIGN
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_PKG_ASSIGN
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PKG_ASSIGN),
             "BpaDiNo:2 BpaSsNo:2 BpaPackage:2 BpaAuditDate:8 BpaAuditId:4 BpaAuditTime:8")
@@ -77,16 +77,29 @@ Namespace TELTANORSystem.Databases.BENMGT
         Public BpaAuditId As String
         Public BpaAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PKG_ASSIGN
-            Return Read(Of M_PKG_ASSIGN)(recordString)
+            Return CType(_layout.Read(recordString), M_PKG_ASSIGN)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
 End Namespace

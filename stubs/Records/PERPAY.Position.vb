@@ -3,8 +3,8 @@
 
 Namespace TELTANORSystem.Databases.PERPAY
 
-    Public Class D_ABT_INT_RULES
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure D_ABT_INT_RULES
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_ABT_INT_RULES),
             "DaiDiNo:2 DaiDistNo:2 DaiDistNo2:2 DaiSite:4 DaiSiteNo:4 DaiSiteNoExt:4 DaiSiteNoSrs:4 " &
@@ -55,17 +55,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public DaiAuditId As String
         Public DaiAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_ABT_INT_RULES
-            Return Read(Of D_ABT_INT_RULES)(recordString)
+            Return CType(_layout.Read(recordString), D_ABT_INT_RULES)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class D_CALENDAR
         Inherits TELTANORSystem.Databases.MasterfileRecord

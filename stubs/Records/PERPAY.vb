@@ -120,8 +120,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_ABT_AC_RULES
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_ABT_AC_RULES
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_AC_RULES),
             "AcrDiNo:2 AcrLvg:4 AcrSy:4 AcrCalcFte:1*11 AcrFteCode:2*11 AcrRate:10.4*11 " &
@@ -149,20 +149,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AcrAuditId As String
         Public AcrAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_ABT_AC_RULES
-            Return Read(Of M_ABT_AC_RULES)(recordString)
+            Return CType(_layout.Read(recordString), M_ABT_AC_RULES)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class M_ABT_AC_SCHED
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure M_ABT_AC_SCHED
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_AC_SCHED),
             "AcsDiNo:2 AcsCode:2 AcsName:30 AcsAbbrName:8 AcsRollCode:2 AcsLvgrp:4*21 " &
@@ -179,17 +192,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AcsAuditId As String
         Public AcsAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_ABT_AC_SCHED
-            Return Read(Of M_ABT_AC_SCHED)(recordString)
+            Return CType(_layout.Read(recordString), M_ABT_AC_SCHED)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_ABT_LV_GROUP
         Inherits TELTANORSystem.Databases.MasterfileRecord
@@ -413,7 +439,7 @@ Namespace TELTANORSystem.Databases.PERPAY
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_DED_SCHEDULE),
-            "MdsDiNo:2 MdsYrNo:4 MdsDedSched:4 MdsSeqNo:2 MdsDedSchedDesc:30 MdsClass:1 " &
+            "MdsDiNo:2 MdsYrNo:2 MdsDedSched:2 MdsSeqNo:2 MdsDedSchedDesc:30 MdsClass:1 " &
             "MdsPayroll:2*14 MdsPayrollFlag:1*14 MdsEmpeFactor:9.4*14 MdsEmprFactor:9.4*14 " &
             "MdsUserField:1*14 MdsEmpeFlag1:1 MdsEmpeFlag2:1 MdsEmpeFlag3:1 MdsEmpeFlag4:1 " &
             "MdsEmpeFlag5:1 MdsEmpeFlag6:1 MdsEmpeFlag7:1 MdsEmpeFlag8:1 MdsEmpeFlag9:1 " &
@@ -568,8 +594,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_FTE_TABLE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_FTE_TABLE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_FTE_TABLE),
             "FteDiNo:2 FteCode:2 FteFromPer:9.4*21 FteToPer:9.4*21 FteAllowed:9.4*21 FteAuditDate:8 " &
@@ -584,20 +610,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public FteAuditId As String
         Public FteAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_FTE_TABLE
-            Return Read(Of M_FTE_TABLE)(recordString)
+            Return CType(_layout.Read(recordString), M_FTE_TABLE)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class M_HOSPITAL
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure M_HOSPITAL
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_HOSPITAL),
             "Code:4 Name:30 NameAbbr:8 Kind:2 Street:30 City:18 State:2 ZipCode:10 ContactPerson:20 " &
@@ -624,17 +663,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AuditId As String
         Public AuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_HOSPITAL
-            Return Read(Of M_HOSPITAL)(recordString)
+            Return CType(_layout.Read(recordString), M_HOSPITAL)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_JOB_CAT
         Inherits TELTANORSystem.Databases.MasterfileRecord

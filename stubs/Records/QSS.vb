@@ -141,8 +141,8 @@ Namespace QSSSystem.Databases.PERPAY
         End Function
     End Structure
 
-    Public Class M_ABT_INDICES
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_ABT_INDICES
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_INDICES),
             "AbiDiNo:2 AbiArNo:4 AbiLeaveGroup:4 AbiDockRateSource:1 AbiIndices:2*11 " &
@@ -159,17 +159,30 @@ Namespace QSSSystem.Databases.PERPAY
         Public AbiAuditId As String
         Public AbiAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_ABT_INDICES
-            Return Read(Of M_ABT_INDICES)(recordString)
+            Return CType(_layout.Read(recordString), M_ABT_INDICES)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_ABT_LV_GROUP
         Inherits TELTANORSystem.Databases.PERPAY.M_ABT_LV_GROUP
@@ -182,8 +195,8 @@ Namespace QSSSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_BOARD_DATES
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_BOARD_DATES
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_BOARD_DATES),
             "MbdDiNo:2 MbdYrNo:2 MbdBoardDate:8*51 MbdAuditDate:8 MbdAuditId:4 MbdAuditTime:8")
@@ -195,17 +208,30 @@ Namespace QSSSystem.Databases.PERPAY
         Public MbdAuditId As String
         Public MbdAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_BOARD_DATES
-            Return Read(Of M_BOARD_DATES)(recordString)
+            Return CType(_layout.Read(recordString), M_BOARD_DATES)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure M_CRED_MASTERS
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever

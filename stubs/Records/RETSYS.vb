@@ -25,8 +25,8 @@ Namespace TELTANORSystem.Databases.RETSYS
         End Function
     End Class
 
-    Public Class M_RCA_STRS_CODES
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_RCA_STRS_CODES
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_RCA_STRS_CODES),
             "CodeType:2 Code:4 Name:30 NameAbbr:8 UseCode:1 PPPFlag:1 AuditDate:8 AuditId:4 " &
@@ -42,16 +42,29 @@ Namespace TELTANORSystem.Databases.RETSYS
         Public AuditId As String
         Public AuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_RCA_STRS_CODES
-            Return Read(Of M_RCA_STRS_CODES)(recordString)
+            Return CType(_layout.Read(recordString), M_RCA_STRS_CODES)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
 End Namespace
