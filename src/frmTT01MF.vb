@@ -99,5 +99,5 @@ Partial Public Class frmTT01MF
     Private _GettingTT01Tables As Boolean
     Private _PopulateCfromA As Boolean
     Private dblamt As Double
-    Private dblamtedit As Double
+    Private dblamtedit As Double = 999999 ' the last bracket of a table ends here ("must be: 999,999")
 End Class

@@ -442,7 +442,8 @@ Partial Public Class frmTT06MF
             DisplayMessage("Add Succeeded!")
             MessageBox.Show("Add Succeeded!")
             _SaveSuceeded = True
-            ' After a successful add, the form stays in add mode.
+            Dirty = False
+            ' After a successful add, the form stays in add mode, with nothing left unsaved.
             _Mode = DATA_FORM_MODE.MODE_ADD
             Mode = DATA_FORM_MODE.MODE_ADD
             ' The list entry is the formatted date, " : " and the trimmed comment. It must be

@@ -55,7 +55,7 @@ Public Class ComplexFile2Tests
                       f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
                       Return f IsNot Nothing
                   End Function, 5)
-        Assert.NotNull(f)
+        Assert.True(f IsNot Nothing, "No form: " & String.Join("; ", Messages))
         Return f
     End Function
 

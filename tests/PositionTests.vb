@@ -33,11 +33,11 @@ Public Class PositionTests
     End Sub
 
     Private Sub AddReferenceData()
-        Add("JC", "900001", "01900001" & "SCIENCE TEACHER".PadRight(30) & "SCITCH  " & "9001")
-        Add("JC", "900002", "01900002" & "LIBRARIAN".PadRight(30) & "LIBR    " & "9001")
+        Add("JC", "01900001", ("01900001" & "SCIENCE TEACHER".PadRight(30) & "SCITCH  " & "9001").PadRight(TELTANORSystem.Databases.PERPAY.M_JOB_CODE.GetSize("")))
+        Add("JC", "01900002", ("01900002" & "LIBRARIAN".PadRight(30) & "LIBR    " & "9001").PadRight(TELTANORSystem.Databases.PERPAY.M_JOB_CODE.GetSize("")))
         Add("JB", "9001", Space(30) & "TEACHING STAFF".PadRight(30) & "TEACH   ")
-        Add("LOC", "9010", "019010" & "NORTH CAMPUS".PadRight(30) & "NORTH   ")
-        Add("LOC", "9020", "019020" & "SOUTH CAMPUS".PadRight(30) & "SOUTH   ")
+        Add("LOC", "019010", "019010" & "NORTH CAMPUS".PadRight(30) & "NORTH   ")
+        Add("LOC", "019020", "019020" & "SOUTH CAMPUS".PadRight(30) & "SOUTH   ")
         For Each yr In {FY, (CInt(FY) + 1).ToString("00")}
             Add("WC", "9001", "001" & "20" & yr & "9001" & "01" & yr & "TEACHER CALENDAR".PadRight(30), yr)
         Next
@@ -81,16 +81,32 @@ Public Class PositionTests
                     End Function)
     End Function
 
-    ''' <summary>Fills what a position needs: name, abbreviation, job code, work location, calendar, start date.</summary>
-    Private Sub FillPosition(f As frmDAPMF, name As String, abbr As String)
+    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
+        Return CType(f.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Fills what a position needs (name, abbreviation, job code, work location, calendar, start date) and
+    ''' two requirements (a test with its score, experience with its years).</summary>
+    Private Sub FillPosition(f As Form, name As String, abbr As String)
         h.Ui(Sub()
-                 f.txtName.Text = name
-                 f.txtAbbr.Text = abbr
-                 Pick(f.cboJobCode, "SCIENCE TEACHER")
-                 Pick(f.cboLocation, "NORTH CAMPUS")
-                 Pick(f.cboWorkCalendar, "TEACHER CALENDAR")
-                 f.dtpPosStart.DateOnScreen = New Date(2000 + CInt(FY) - 1, 8, 15)
+                 Ctl(Of TextBox)(f, "txtName").Text = name
+                 Ctl(Of TextBox)(f, "txtAbbr").Text = abbr
+                 Pick(Ctl(Of ComboBox)(f, "cboJobCode"), "SCIENCE TEACHER")
+                 Pick(Ctl(Of ComboBox)(f, "cboLocation"), "NORTH CAMPUS")
+                 Pick(Ctl(Of ComboBox)(f, "cboWorkCalendar"), "TEACHER CALENDAR")
+                 Ctl(Of TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2)(f, "dtpPosStart").DateOnScreen = New Date(2000 + CInt(FY) - 1, 8, 15)
+                 Pick(Ctl(Of ComboBox)(f, "cboTest1"), "BASIC SKILLS")
+                 Ctl(Of TextBox)(f, "txtTest1").Text = "41"
+                 Pick(Ctl(Of ComboBox)(f, "cboExperience1"), "TEACHING YEARS")
+                 Ctl(Of TextBox)(f, "txtYears1").Text = "3"
              End Sub)
+    End Sub
+
+    Private Sub CloseForm(f As Form)
+        h.Post(Sub() f.Close())
+        h.WaitFor(Function() Not f.Visible OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm"), 20)
+        If h.Ui(Function() f.Visible) Then Answer("No")
+        Assert.True(h.WaitFor(Function() Not f.Visible, 20))
     End Sub
 
     Private Function StoreText(mfid As String) As String
@@ -110,43 +126,71 @@ Public Class PositionTests
     End Sub
 #End Region
 
-#Region "J58 DAP"
+#Region "J58 DAP, J59 DAPN"
     <Fact>
     Public Sub J58_AddChangeInspectAndDeleteADistrictPosition()
         Dim trace As New Text.StringBuilder(h.Store & vbLf)
         Try
-        ' Auto-numbering on (this year): the server numbers the position.
-        Click("DAP")
-        Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
-        Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
-        FillPosition(f, "SCIENCE TEACHER NORTH", "SCINORTH")
-        h.Post(Sub() f.tsbSaveandStay.PerformClick())
-        Dim added As String = Answer("OK")
-        trace.AppendLine("added " & added)
-        Dim code As String = Mid(added, 10, 6)
-        h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
-        trace.AppendLine("sel " & h.Ui(Function() f.cboSelectPosition.Text & "|" & f.txtPosition.Text & "|" & f.txtName.Text))
+            ' Auto-numbering on (this year): the server numbers the position.
+            Click("DAP")
+            Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
+            Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
+            FillPosition(f, "SCIENCE TEACHER NORTH", "SCINORTH")
+            h.Post(Sub() f.tsbSaveandStay.PerformClick())
+            Dim added As String = Answer("OK")
+            trace.AppendLine("added " & added)
+            Dim code As String = Mid(added, 10, 6)
+            h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+            trace.AppendLine("sel " & h.Ui(Function() f.cboSelectPosition.Text & "|" & f.txtPosition.Text & "|" & f.txtName.Text & "|" & f.cboTest1.Text & "|" & f.txtTest1.Text))
 
-        ' Change: two account lines.
-        h.Ui(Sub()
-                 f.tsbChange.PerformClick()
-                 f.TabAddresses.SelectedTab = f.tabAccounts
-                 f.grdMain.SetCellValue(1, 0, "60.00")
-                 f.grdMain.SetCellValue(4, 0, "01-0000-1100")
-                 f.grdMain.SetCellValue(1, 1, "40.00")
-                 f.grdMain.SetCellValue(4, 1, "01-0000-1200")
-                 f.Dirty = True
-             End Sub)
-        h.Post(Sub() f.tsbSaveandStay.PerformClick())
-        trace.AppendLine("saved " & Answer("OK"))
-        h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
-        h.Ui(Sub() f.tsbInspect.PerformClick())
-        trace.AppendLine("inspect " & h.Ui(Function() f.txtName.Text & "|" & CStr(f.grdMain.GetCellValue(1, 0)) & "|" & CStr(f.grdMain.GetCellValue(4, 0)) & "|" & CStr(f.grdMain.GetCellValue(1, 1)) & "|" & CStr(f.grdMain.GetCellValue(4, 1))))
-        h.Post(Sub() f.tsbDelete.PerformClick())
-        trace.AppendLine("delete? " & Answer("OK"))
-        trace.AppendLine("deleted " & Answer("OK"))
-        trace.AppendLine(StoreText("DAP") & "|" & StoreText("DAP-ACCT"))
-        h.Ui(Sub() f.Close())
+            ' Change: two account lines.
+            h.Ui(Sub()
+                     f.tsbChange.PerformClick()
+                     f.TabAddresses.SelectedTab = f.tabAccounts
+                     f.grdMain.SetCellValue(1, 0, "60.00")
+                     f.grdMain.SetCellValue(4, 0, "01-0000-1100")
+                     f.grdMain.SetCellValue(1, 1, "40.00")
+                     f.grdMain.SetCellValue(4, 1, "01-0000-1200")
+                     f.Dirty = True
+                 End Sub)
+            h.Post(Sub() f.tsbSaveandStay.PerformClick())
+            trace.AppendLine("saved " & Answer("OK"))
+            h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+            h.Ui(Sub() f.tsbInspect.PerformClick())
+            trace.AppendLine("inspect " & h.Ui(Function() f.txtName.Text & "|" & CStr(f.grdMain.GetCellValue(1, 0)) & "|" & CStr(f.grdMain.GetCellValue(4, 0)) & "|" & CStr(f.grdMain.GetCellValue(1, 1)) & "|" & CStr(f.grdMain.GetCellValue(4, 1))))
+            h.Post(Sub() f.tsbDelete.PerformClick())
+            trace.AppendLine("delete? " & Answer("OK"))
+            trace.AppendLine("deleted " & Answer("OK"))
+            trace.AppendLine(StoreText("DAP") & "|" & StoreText("DAP-ACCT"))
+            CloseForm(f)
+        Catch ex As Exception
+            Throw New Exception(trace.ToString, ex)
+        End Try
+        Assert.True(False, trace.ToString)
+    End Sub
+
+    <Fact>
+    Public Sub J59_AddAPositionControlPositionWithAccountsAndRequirements()
+        Dim trace As New Text.StringBuilder(h.Store & vbLf)
+        Try
+            Click("DAPN")
+            Dim f As frmDAPNMF = Open(Of frmDAPNMF)(m.tsmAddNewDownloadDefinition)
+            Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
+            FillPosition(f, "LIBRARIAN SOUTH", "LIBSOUTH")
+            h.Ui(Sub()
+                     f.TabAddresses.SelectedTab = f.tabAccounts
+                     f.grdMain.SetCellValue(1, 0, "50.00")
+                     f.grdMain.SetCellValue(4, 0, "01-0000-1100")
+                     f.grdMain.SetCellValue(1, 1, "50.00")
+                     f.grdMain.SetCellValue(4, 1, "01-0000-1300")
+                 End Sub)
+            h.Post(Sub() f.tsbSaveandStay.PerformClick())
+            Dim added As String = Answer("OK")
+            trace.AppendLine("added " & added)
+            h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+            trace.AppendLine("sel " & h.Ui(Function() f.cboSelectPosition.Text & "|" & f.txtPosition.Text & "|" & f.txtName.Text & "|" & f.cboTest1.Text & "|" & f.txtTest1.Text & "|" & CStr(f.grdMain.GetCellValue(4, 1))))
+            trace.AppendLine(StoreText("DAPN") & "|" & StoreText("DAP-ACCT") & "|" & StoreText("DAPN-REQ"))
+            CloseForm(f)
         Catch ex As Exception
             Throw New Exception(trace.ToString, ex)
         End Try

@@ -45,11 +45,17 @@ Public Class SalaryScheduleTests
         h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value).Trim() = code).Cells(1))
     End Sub
 
-    ''' <summary>Starts a main-window command that opens a window, and gives the window of that type.</summary>
+    ''' <summary>Starts a main-window command that opens a window, and gives the window of that type once the command
+    ''' is done with it (a modal window: once it shows).</summary>
     Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
-        h.Post(Sub() command.PerformClick())
+        Dim done As Boolean
+        h.Post(Sub()
+                   command.PerformClick()
+                   done = True
+               End Sub)
         Dim f As T = h.OpenForm(Of T)(30)
         Assert.NotNull(f)
+        Assert.True(h.WaitFor(Function() done OrElse f.Modal))
         Return f
     End Function
 
@@ -191,7 +197,7 @@ Public Class SalaryScheduleTests
         Assert.Equal("25-01: J25 SCHEDULE", h.Ui(Function() d.qddScheduleModel.Text))
         Assert.Equal("Delete Salary Schedule|Delete All Ranges|1|2|3", ranges())
 
-        h.Ui(Sub() d.qddRange.SelectedIndex = 3)
+        h.Ui(Sub() d.qddRange.SelectedIndex = 2)
         h.Post(Sub() d.tsbDelete.PerformClick())
         Assert.StartsWith("Delete Range 1" & vbCrLf & "from", Answer("OK"))
         Assert.Equal("Record Deleted", Answer("OK"))
@@ -235,8 +241,8 @@ Public Class SalaryScheduleTests
                  Pick(f.qddToYear, "20" & y2)
              End Sub)
         h.Post(Sub() f.tsbVerify.PerformClick())
-        Assert.Equal("COPY 27-01 (20" & y1 & ") TO 27-01 (20" & y2 & "), 1 RANGES, +3.0000 %" & vbNewLine &
-                     "COPY 28-01 (20" & y1 & ") TO 28-01 (20" & y2 & "), 1 RANGES, +3.0000 %" & vbNewLine & vbNewLine & vbNewLine &
+        Assert.Equal("COPY 27-01 (20" & y1 & ") TO 27-01 (20" & y2 & "), 1 RANGES, +3.0000 %" & Environment.NewLine &
+                     "COPY 28-01 (20" & y1 & ") TO 28-01 (20" & y2 & "), 1 RANGES, +3.0000 %" & Environment.NewLine & vbNewLine & vbNewLine &
                      "Press OK to copy or Cancel to return", Answer("OK"))
         Assert.Equal("Save Succeeded", Answer("OK"))
         Assert.Equal("1030.00 1133.00", Steps(y2, "27", "1"))
@@ -260,7 +266,7 @@ Public Class SalaryScheduleTests
                  row.Cells(0).Value = y1 : row.Cells(1).Value = "27" : row.Cells(2).Value = "01" : row.Cells(3).Value = y2 : row.Cells(4).Value = "27" : row.Cells(5).Value = "01"
              End Sub)
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
-        Assert.EndsWith("27-01 (20" & y2 & ") IS ON FILE AND WILL BE REPLACED" & vbNewLine & vbNewLine & vbNewLine & "Press OK to copy or Cancel to return", Answer("OK"))
+        Assert.EndsWith("27-01 (20" & y2 & ") IS ON FILE AND WILL BE REPLACED" & Environment.NewLine & vbNewLine & vbNewLine & "Press OK to copy or Cancel to return", Answer("OK"))
         Assert.True(h.WaitFor(Function() Status(f) = "1 SALARY SCHEDULE(S) COPIED"))
         Assert.Equal("1000.00 1100.00", Steps(y2, "27", "1"))
         Close(f)
@@ -312,7 +318,7 @@ Public Class SalaryScheduleTests
                  f.qddSiblings.SelectedIndex = f.qddSiblings.FindString("35-01")
                  ProgramHarness.Raise(f.qddSiblings, "OnSelectionChangeCommitted", EventArgs.Empty)
                  f.qtbReportTitle.Text = "J35 SCHEDULES"
-                 f.Toolbar1.Items("process").PerformClick()
+                 f.mnuOptionsSendReport.PerformClick()
              End Sub)
         Assert.StartsWith("Report created: RPT", h.TakeMessage())
         Close(f)

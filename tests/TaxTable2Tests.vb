@@ -57,7 +57,11 @@ Public Class TaxTable2Tests
     ''' <summary>Starts a main-window command that opens a window, and gives the window of that type.</summary>
     Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
         Me.Command(command)
-        Dim f As T = h.OpenForm(Of T)(30)
+        Dim f As T = Nothing
+        h.WaitFor(Function()
+                      f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso Not x.IsDisposed)
+                      Return f IsNot Nothing
+                  End Function, 30)
         Assert.NotNull(f)
         h.WaitFor(Function() m.Cursor <> Cursors.WaitCursor OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Modal), 30)
         Return f
@@ -118,7 +122,7 @@ Public Class TaxTable2Tests
 
     Private Sub CloseForm(f As Form)
         h.Ui(Sub() f.Close())
-        h.WaitFor(Function() Not f.Visible)
+        Assert.True(h.WaitFor(Function() Not Application.OpenForms.Cast(Of Form)().Contains(f)))
     End Sub
 
     ''' <summary>Deletes the table of that date in the Delete dialog (confirms, takes "Record Deleted").</summary>
@@ -147,73 +151,44 @@ Public Class TaxTable2Tests
     ''' form's Delete dialog and the first table from the main window's Delete.</summary>
     Private Sub DatedTableCycle(Of TForm As Form, TAdd As Form, TDelete As Form)(mfid As String, setRates As Action(Of TForm), check As Action(Of TForm), change As Action(Of TForm), changed As String)
         Click(mfid)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L1 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Dim form As TForm = Open(Of TForm)(m.tsmAddNewDownloadDefinition)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L2 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         FillAddDialog(h.OpenForm(Of TAdd)(), #1/1/2031#, mfid & " 2031")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L3 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         h.Ui(Sub() setRates(form))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L4 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Equal("Add Succeeded!", Save(form))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L5 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows("01/01/2031|" & mfid & " 2031")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L6 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L7 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
         SelectRow("01/01/2031")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L9 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         form = Open(Of TForm)(m.tsmAddNewDownloadDefinition)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L10 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         FillAddDialog(h.OpenForm(Of TAdd)(), #1/1/2032#, mfid & " 2032", "01/01/2031")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L11 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Equal("Add Succeeded!", Save(form))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L12 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L13 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows("01/01/2031|" & mfid & " 2031", "01/01/2032|" & mfid & " 2032")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L14 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
         SelectRow("01/01/2032")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L16 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         form = Open(Of TForm)(m.tsmInspect)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L17 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         h.Ui(Sub() check(form))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L18 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L19 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
         form = Open(Of TForm)(m.tsmChange)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L21 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         h.Ui(Sub() change(form))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L22 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Equal("Save Succeeded!", Save(form))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L23 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.Contains(changed, StoreText(mfid))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L24 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Press(form, "tsbInspect")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L25 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.True(h.WaitFor(Function() CType(Field(form, "tsbDelete"), ToolStripItem).Enabled, 10))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L26 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Press(form, "tsbDelete")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L27 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         DeleteIn(Of TDelete)("01/01/2032")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L28 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         CloseForm(form)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L29 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows("01/01/2031|" & mfid & " 2031")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L30 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
 
+        ' The node again: under Mono a modal dialog disables the main window, so the refresh that the delete made
+        ' there copied a disabled Delete to its menu.
+        Click(mfid)
         SelectRow("01/01/2031")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L32 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Command(m.tsmDelete)
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L33 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         DeleteIn(Of TDelete)("01/01/2031")
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L34 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         AssertRows()
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L35 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
         Assert.DoesNotContain(mfid & " 20", StoreText(mfid))
-        IO.File.AppendAllText("/tmp/htt2-dbg.txt", Now.ToString("HH:mm:ss.fff") & " L36 " & h.Ui(Function() m.tsmDelete.Enabled.ToString & " node=" & If(m.tvMasterfiles.SelectedNode Is Nothing, "-", m.tvMasterfiles.SelectedNode.Text)) & vbLf)
     End Sub
 #End Region
 
@@ -271,6 +246,89 @@ Public Class TaxTable2Tests
                 Assert.Equal("153,164.00", f.qmbTxsdi05GrossMax.Text.Trim)
             End Sub,
             Sub(f) f.qmbTxsdi05Rate.Text = "1.2", "TT11 2032".PadRight(30) & "000015316400" & "0000012000")
+    End Sub
+
+    <Fact>
+    Public Sub J53_StrsReducedHoursAddCopyInspectChangeDelete()
+        DatedTableCycle(Of frmTT23MF, frmAddTT23, frmDeleteTT23)("TT23",
+            Sub(f)
+                With f.qgDetails.Rows(0)
+                    .Cells("TxcastrhServBeg").Value = #7/1/2030#
+                    .Cells("TxcastrhServEnd").Value = #6/30/2031#
+                    .Cells("TxcastrhEeRate").Value = "10.25"
+                    .Cells("TxcastrhErRate").Value = "19.1"
+                End With
+            End Sub,
+            Sub(f)
+                With f.qgDetails.Rows(0)
+                    Assert.Equal(#7/1/2030#, CDate(.Cells("TxcastrhServBeg").Value))
+                    Assert.Equal(10.25, CDbl(.Cells("TxcastrhEeRate").Value), 6)
+                    Assert.Equal(19.1, CDbl(.Cells("TxcastrhErRate").Value), 6)
+                End With
+            End Sub,
+            Sub(f) f.qgDetails.Rows(0).Cells("TxcastrhEeRate").Value = "10.5", "0000105000")
+    End Sub
+
+    ''' <summary>Stores a PERS (TT08) or STRS (TT09) table as their forms do, for the retirement setup to pick.</summary>
+    Private Sub StoreRetirementTable(mfid As String, effDate As Date, description As String)
+        h.Ui(Sub()
+                 Dim cd As String = effDate.ToString("yyyyMMdd")
+                 Dim rc As String
+                 If mfid = "TT08" Then
+                     Dim t As New TELTANORSystem.Databases.PERPAY.TXCAPERS With {.TxcapersEffDate = effDate, .TxcapersComment = description}
+                     rc = GlobalServerCalls.CallForTXCAPERSTable_UpdateAdd(TELTANORClass.UserDiNo, TELTANORClass.UserYear, cd, t, True, False)
+                 Else
+                     Dim t As New TELTANORSystem.Databases.PERPAY.TXCASTRS With {.TxcastrsEffDate = effDate, .TxcastrsComment = description}
+                     rc = GlobalServerCalls.CallForTXCASTRSTable_UpdateAdd(TELTANORClass.UserDiNo, TELTANORClass.UserYear, cd, t, True, False)
+                 End If
+                 Assert.Equal("03", rc)
+             End Sub)
+    End Sub
+
+    ''' <summary>Picks an entry of the PERS or STRS list and copies its date with the "&lt;&lt;" button.</summary>
+    Private Sub Pick(f As frmTT10MF, list As ListBox, entry As String, button As Button)
+        h.Ui(Sub()
+                 list.SelectedIndex = list.FindString(entry)
+                 Assert.True(list.SelectedIndex >= 0, entry)
+                 button.PerformClick()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J49_CaliforniaRetirementSetupPicksStoredPersAndStrsDates()
+        StoreRetirementTable("TT08", #7/1/2030#, "PERS 2030")
+        StoreRetirementTable("TT08", #7/1/2031#, "PERS 2031")
+        StoreRetirementTable("TT09", #7/1/2031#, "STRS 2031")
+        Click("TT10")
+        ' Add New: the setup's Add dialog asks only for its description; the lists offer the stored tables.
+        Dim form As frmTT10MF = Open(Of frmTT10MF)(m.tsmAddNewDownloadDefinition)
+        Dim add As frmAddTT10 = h.OpenForm(Of frmAddTT10)()
+        h.Ui(Sub()
+                 add.qtbName.Text = "CA RETIREMENT"
+                 add.tsbSaveandReturn.PerformClick()
+             End Sub)
+        Assert.Equal({"07/01/2031 : PERS 2031", "07/01/2030 : PERS 2030"}, h.Ui(Function() form.lstPERS.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray()))
+        Pick(form, form.lstPERS, "07/01/2031", form.btnPERSPayroll)
+        Pick(form, form.lstPERS, "07/01/2030", form.btnPERSReporting)
+        Pick(form, form.lstSTRS, "07/01/2031", form.btnSTRSPayroll)
+        Pick(form, form.lstSTRS, "07/01/2031", form.btnSTRSReporting)
+        Assert.Equal("Add Succeeded!", Save(form))
+        Assert.Contains("CA RETIREMENT".PadRight(30) & "20310701" & "20300701" & "20310701" & "20310701", StoreText("TT10"))
+        CloseForm(form)
+
+        ' Inspect opens the one table (in Change, as the form does when it is on file); a new reporting date is saved.
+        form = Open(Of frmTT10MF)(m.tsmInspect)
+        Assert.Equal(#7/1/2030#, h.Ui(Function() form.qdpTxcarsPersReporting.DateOnScreen))
+        Pick(form, form.lstPERS, "07/01/2031", form.btnPERSReporting)
+        Assert.Equal("Save Succeeded!", Save(form))
+        Assert.Contains("CA RETIREMENT".PadRight(30) & "20310701" & "20310701", StoreText("TT10"))
+
+        ' Delete from the form (in inspect), then add it again and delete it from the main window.
+        Press(form, "tsbInspect")
+        Press(form, "tsbDelete")
+        DeleteIn(Of frmDeleteTT10)("CA RETIREMENT")
+        CloseForm(form)
+        Assert.DoesNotContain("CA RETIREMENT", StoreText("TT10"))
     End Sub
 
 End Class

@@ -106,6 +106,8 @@ Namespace TELTANORSystem.GUI.Controls
                 If value = Date.MinValue OrElse value.Date = ZERO_DATE Then
                     _date = ZERO_DATE
                     _maskedTB.Text = ""
+                    ' So that a Value set later, even the date shown before, raises ValueChanged and is shown.
+                    Me.Value = MinDate
                 Else
                     _date = value
                     _maskedTB.Text = value.ToString(DisplayFormat, CultureInfo.InvariantCulture)

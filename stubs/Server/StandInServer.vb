@@ -390,7 +390,7 @@ Namespace TELTANORSystem.StandIn
                 Dim row As String = "D" & If(def.IsSimple, NativeRecord(def, r), r.Body)
                 If def.IsSimple Then
                     If Not r.Key.StartsWith(prefix) Then Continue For
-                ElseIf r.Dist <> dist OrElse r.FY <> fy Then
+                ElseIf r.Dist <> dist OrElse r.FY <> fy OrElse Not InTaxTableDistrict(mfid, Part(data, 5, 2), r.Key) Then
                     Continue For
                 End If
                 Dim code As String = Part(row, def.CodeBegin + 1, def.CodeLength).Trim
