@@ -80,6 +80,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 #Region "Call For Bonus Codes"
 
     Public Shared Function CallForBonusCodes(ByVal Di As String, ByVal FY As String) As M_PC_BONUS_CODE()
+        SetupPayTypeDT()
         _SCB.Caching = MySocketCallBack.CACHING_MODE.CACHE_RECORDS
         _SCB.ResetRecords()
         RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForBonusCodes

@@ -51,6 +51,6 @@ Partial Class frmDAPNMF
     Friend WithEvents TeltanorLabel61 As TELTANORSystem.GUI.Controls.TELTANORLabel
     Public WithEvents txtMPayRate As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxControl
     Private WithEvents _frmDAPNAddAllocation As frmDAPNAddAllocation
-    Private WithEvents _XDSCB As MyXDSCallBack
+    Private WithEvents _XDSCB As New MyXDSCallBack
 
 End Class

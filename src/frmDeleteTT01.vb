@@ -80,7 +80,7 @@ Partial Public Class frmDeleteTT01
 
             If SelectedItem.Trim <> "" Then
                 ' then select the selected Item
-                SelectItemByString(qddSiblings, SelectedItem.Trim)
+                SelectItemByString(qddSiblings, SelectedItem.Trim, True, True, -1)
             End If
         End With
 

@@ -43,6 +43,7 @@ Public Class PositionTests
         Next
         Add("EX", "9T", Space(30) & "TEACHING YEARS".PadRight(30) & "TEACH   ")
         Add("TM", "9CBS", Space(30) & "BASIC SKILLS".PadRight(30) & "CBEST   ")
+        Add("PB", "9B01", "01" & NextFY & "9B01  " & "LONGEVITY".PadRight(30) & "LONG    ", NextFY)
     End Sub
 
     Private Function Node(mfid As String) As TreeNode
@@ -127,11 +128,18 @@ Public Class PositionTests
 #End Region
 
 #Region "J58 DAP, J59 DAPN"
+    ''' <summary>The year after this one: the district does not number its positions (12.29), the user does.</summary>
+    Private ReadOnly Property NextFY As String
+        Get
+            Return ((CInt(FY) + 1) Mod 100).ToString("00")
+        End Get
+    End Property
+
     <Fact>
     Public Sub J58_AddChangeInspectAndDeleteADistrictPosition()
         Dim trace As New Text.StringBuilder(h.Store & vbLf)
         Try
-            ' Auto-numbering on (this year): the server numbers the position.
+            ' This year the server numbers the position (auto-numbering on).
             Click("DAP")
             Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
             Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
@@ -140,8 +148,9 @@ Public Class PositionTests
             Dim added As String = Answer("OK")
             trace.AppendLine("added " & added)
             Dim code As String = Mid(added, 10, 6)
+            Assert.Matches("^Position \d{6} Added$", added)
             h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
-            trace.AppendLine("sel " & h.Ui(Function() f.cboSelectPosition.Text & "|" & f.txtPosition.Text & "|" & f.txtName.Text & "|" & f.cboTest1.Text & "|" & f.txtTest1.Text))
+            Assert.Equal(code & "|SCIENCE TEACHER NORTH|41|3", h.Ui(Function() f.txtPosition.Text & "|" & f.txtName.Text & "|" & f.txtTest1.Text & "|" & f.txtYears1.Text))
 
             ' Change: two account lines.
             h.Ui(Sub()
@@ -154,30 +163,37 @@ Public Class PositionTests
                      f.Dirty = True
                  End Sub)
             h.Post(Sub() f.tsbSaveandStay.PerformClick())
-            trace.AppendLine("saved " & Answer("OK"))
+            Assert.Equal("Position " & code & " Saved", Answer("OK"))
             h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
             h.Ui(Sub() f.tsbInspect.PerformClick())
-            trace.AppendLine("inspect " & h.Ui(Function() f.txtName.Text & "|" & CStr(f.grdMain.GetCellValue(1, 0)) & "|" & CStr(f.grdMain.GetCellValue(4, 0)) & "|" & CStr(f.grdMain.GetCellValue(1, 1)) & "|" & CStr(f.grdMain.GetCellValue(4, 1))))
+            Assert.Equal("60.00|01-0000-1100|40.00|01-0000-1200", h.Ui(Function() CStr(f.grdMain.GetCellValue(1, 0)) & "|" & CStr(f.grdMain.GetCellValue(4, 0)) & "|" & CStr(f.grdMain.GetCellValue(1, 1)) & "|" & CStr(f.grdMain.GetCellValue(4, 1))))
+
             h.Post(Sub() f.tsbDelete.PerformClick())
-            trace.AppendLine("delete? " & Answer("OK"))
-            trace.AppendLine("deleted " & Answer("OK"))
-            trace.AppendLine(StoreText("DAP") & "|" & StoreText("DAP-ACCT"))
+            Assert.Equal("Are you sure you want to delete this Position?", Answer("OK"))
+            Assert.Equal("Position " & code & " was deleted.", Answer("OK"))
+            Assert.DoesNotContain("01" & FY & code, StoreText("DAP"))
+            Assert.DoesNotContain("01" & FY & code, StoreText("DAP-ACCT"))
             CloseForm(f)
         Catch ex As Exception
             Throw New Exception(trace.ToString, ex)
         End Try
-        Assert.True(False, trace.ToString)
     End Sub
 
     <Fact>
-    Public Sub J59_AddAPositionControlPositionWithAccountsAndRequirements()
+    Public Sub J59_AddAPositionControlPositionWithAccountsRequirementsAndOwnNumber()
         Dim trace As New Text.StringBuilder(h.Store & vbLf)
+        Dim thisYear As String = h.Ui(Function() m.qcboFilter.Text)
         Try
+            ' Next year the district does not number its positions: the user types the number.
+            h.Ui(Sub() m.qcboFilter.Text = "20" & NextFY)
             Click("DAPN")
+            h.Ui(Sub() m.tsmProcess.PerformClick())
             Dim f As frmDAPNMF = Open(Of frmDAPNMF)(m.tsmAddNewDownloadDefinition)
-            Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
+            Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Enabled, 30))
+            trace.AppendLine("pos " & h.Ui(Function() f.txtPosition.Text))
             FillPosition(f, "LIBRARIAN SOUTH", "LIBSOUTH")
             h.Ui(Sub()
+                     f.txtPosition.Text = "000700"
                      f.TabAddresses.SelectedTab = f.tabAccounts
                      f.grdMain.SetCellValue(1, 0, "50.00")
                      f.grdMain.SetCellValue(4, 0, "01-0000-1100")
@@ -193,6 +209,8 @@ Public Class PositionTests
             CloseForm(f)
         Catch ex As Exception
             Throw New Exception(trace.ToString, ex)
+        Finally
+            h.Ui(Sub() m.qcboFilter.Text = thisYear)
         End Try
         Assert.True(False, trace.ToString)
     End Sub

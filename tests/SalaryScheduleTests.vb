@@ -35,10 +35,10 @@ Public Class SalaryScheduleTests
              End Sub)
     End Sub
 
-    ''' <summary>The list's rows as "code|name".</summary>
+    ''' <summary>The list's rows as "code|name" (run on the UI thread, as in WaitFor).</summary>
     Private Function Rows() As String()
-        Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(1).Value) <> "") _
-                                .Select(Function(r) CStr(r.Cells(1).Value).Trim() & "|" & CStr(r.Cells(2).Value).Trim()).ToArray())
+        Return m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(1).Value) <> "") _
+                .Select(Function(r) CStr(r.Cells(1).Value).Trim() & "|" & CStr(r.Cells(2).Value).Trim()).ToArray()
     End Function
 
     Private Sub SelectRow(code As String)
@@ -73,8 +73,9 @@ Public Class SalaryScheduleTests
                     End Function)
     End Function
 
-    Private Function Status(f As Form) As String
-        Return h.Ui(Function() f.Controls.OfType(Of StatusStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Name = "MessagePanel").Text)
+    ''' <summary>The message on a form's status strip (run on the UI thread).</summary>
+    Private Shared Function Status(f As Form) As String
+        Return f.Controls.OfType(Of StatusStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Name = "MessagePanel").Text
     End Function
 
     Private Sub Close(f As Form)
@@ -193,9 +194,9 @@ Public Class SalaryScheduleTests
         Click("SS")
         SelectRow("25-01")
         Dim d As frmDeleteSS = Open(Of frmDeleteSS)(m.tsmDelete)
-        Dim ranges As Func(Of String) = Function() h.Ui(Function() String.Join("|", d.qddRange.Items.Cast(Of Object)().Select(Function(i) i.ToString)))
+        Dim ranges As Func(Of String) = Function() String.Join("|", d.qddRange.Items.Cast(Of Object)().Select(Function(i) i.ToString))
         Assert.Equal("25-01: J25 SCHEDULE", h.Ui(Function() d.qddScheduleModel.Text))
-        Assert.Equal("Delete Salary Schedule|Delete All Ranges|1|2|3", ranges())
+        Assert.Equal("Delete Salary Schedule|Delete All Ranges|1|2|3", h.Ui(ranges))
 
         h.Ui(Sub() d.qddRange.SelectedIndex = 2)
         h.Post(Sub() d.tsbDelete.PerformClick())
@@ -250,24 +251,26 @@ Public Class SalaryScheduleTests
         ' By bargaining unit: unit 28's schedules to unit 29 in the same year, with the projection of the row.
         h.Ui(Sub()
                  f.optCopyBargUnits.Checked = True
+                 f.qgCopyBU.CurrentCell = Nothing
                  Dim row As DataGridViewRow = f.qgCopyBU.Rows(0)
                  row.Cells(0).Value = y1 : row.Cells(1).Value = "28" : row.Cells(2).Value = y2 : row.Cells(3).Value = "29"
                  row.Cells(4).Value = "100" : row.Cells(5).Value = "D"
              End Sub)
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
         Assert.StartsWith("COPY 28-01 (20" & y1 & ") TO 29-01 (20" & y2 & "), 1 RANGES, +$100.00", Answer("OK"))
-        Assert.True(h.WaitFor(Function() Status(f) = "1 SALARY SCHEDULE(S) COPIED"))
+        Assert.True(h.WaitFor(Function() Status(f).Trim = "1 SALARY SCHEDULE(S) COPIED"))
         Assert.Equal("1100.00 1200.00", Steps(y2, "29", "1"))
 
         ' By schedule: a schedule onto a copy of itself is replaced.
         h.Ui(Sub()
                  f.optCopySchedules.Checked = True
+                 f.qgSelect.CurrentCell = Nothing
                  Dim row As DataGridViewRow = f.qgSelect.Rows(0)
                  row.Cells(0).Value = y1 : row.Cells(1).Value = "27" : row.Cells(2).Value = "01" : row.Cells(3).Value = y2 : row.Cells(4).Value = "27" : row.Cells(5).Value = "01"
              End Sub)
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
         Assert.EndsWith("27-01 (20" & y2 & ") IS ON FILE AND WILL BE REPLACED" & Environment.NewLine & vbNewLine & vbNewLine & "Press OK to copy or Cancel to return", Answer("OK"))
-        Assert.True(h.WaitFor(Function() Status(f) = "1 SALARY SCHEDULE(S) COPIED"))
+        Assert.True(h.WaitFor(Function() Status(f).Trim = "1 SALARY SCHEDULE(S) COPIED"))
         Assert.Equal("1000.00 1100.00", Steps(y2, "27", "1"))
         Close(f)
 
@@ -276,7 +279,7 @@ Public Class SalaryScheduleTests
         Try
             h.Ui(Sub() m.qcboFilter.Text = "20" & y2)
             Click("SS")
-            Assert.Equal({"27-01|J27 ALL", "28-01|J27 UNIT", "29-01|J27 UNIT"}, Rows())
+            Assert.Equal({"27-01|J27 ALL", "28-01|J27 UNIT", "29-01|J27 UNIT"}, h.Ui(Function() Rows()))
         Finally
             h.Ui(Sub() m.qcboFilter.Text = thisYear)
             Click("SS")
@@ -289,6 +292,7 @@ Public Class SalaryScheduleTests
         Dim f As frmCopySalarySchedule = Open(Of frmCopySalarySchedule)(m.tsmCopySalarySchedules)
         h.Ui(Sub()
                  f.optCopySchedules.Checked = True
+                 f.qgSelect.CurrentCell = Nothing
                  Dim row As DataGridViewRow = f.qgSelect.Rows(1)
                  row.Cells(0).Value = FY : row.Cells(1).Value = "99" : row.Cells(2).Value = "01" : row.Cells(3).Value = FY : row.Cells(4).Value = "98" : row.Cells(5).Value = "01"
              End Sub)
@@ -303,7 +307,7 @@ Public Class SalaryScheduleTests
         Dim f As frmCopySalarySchedule = Open(Of frmCopySalarySchedule)(m.tsmCopySalarySchedules)
         h.Ui(Sub() f.optCopyBargUnits.Checked = True)
         h.Ui(Sub() f.tsbVerify.PerformClick())
-        Assert.Equal("No valid rows.  You must select at least one Bargaining Unit to copy.  ", Status(f))
+        Assert.Equal("No valid rows.  You must select at least one Bargaining Unit to copy.  ", h.Ui(Function() Status(f)))
         Close(f)
     End Sub
 #End Region

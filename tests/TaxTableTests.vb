@@ -20,6 +20,9 @@ Public Class TaxTableTests
 
     ''' <summary>A mouse click on the file's node: with Auto Select on, it lists the file's tables.</summary>
     Private Sub Click(mfid As String)
+        ' A click while the main window still handles one (e.g. its refresh after a save) is ignored by it.
+        Dim busy As FieldInfo = GetType(frmMain).GetField("_ClickDisabled", BindingFlags.NonPublic Or BindingFlags.Instance)
+        h.WaitFor(Function() Not CBool(busy.GetValue(m)))
         h.Ui(Sub()
                  Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
                  m.tvMasterfiles.SelectedNode = node
@@ -232,6 +235,7 @@ Public Class TaxTableTests
         Dim file As String = Path.Combine(h.PrintDir, "federal.xml")
         Press(form, "tsbExport")
         AnswerFileDialog(form.fsdSave, file)
+        Assert.True(h.WaitFor(Function() IO.File.Exists(file)), "nothing exported")
         Assert.Contains("<FieldValue>15.00</FieldValue>", IO.File.ReadAllText(file))
         CloseForm(form)
         ' A new table, filled from the file.
@@ -239,10 +243,12 @@ Public Class TaxTableTests
         FillAddDialog(h.OpenForm(Of frmAddTT01)(), #1/1/2034#, "IMPORTED FEDERAL")
         Press(form, "tsbImport")
         AnswerFileDialog(form.fsdLoad, file)
+        h.WaitFor(Function() form.qmbTxfit00SupRate.Text.Trim = "15.00")
         Assert.Equal("15.00", h.Ui(Function() form.qmbTxfit00SupRate.Text.Trim))
         Press(form, "tsbSaveandStay")
         Assert.Equal("Add Succeeded!", Message(30))
         Assert.Equal(0.15, TELTANORSystem.Databases.PERPAY.TXFIT00.FromString(Stored("TT01", "20340101"), "QDBN").Txfit00SupRate, 6)
+        AssertHasRow("01/01/2034|EXPORTED FEDERAL")
         CloseForm(form)
     End Sub
 
@@ -436,12 +442,14 @@ Public Class TaxTableTests
         Dim file As String = Path.Combine(h.PrintDir, "california.xml")
         Press(form, "tsbExport")
         AnswerFileDialog(form.fsdSave, file)
+        Assert.True(h.WaitFor(Function() IO.File.Exists(file)), "nothing exported")
         Assert.Contains("<FieldValue>6.63</FieldValue>", IO.File.ReadAllText(file))
         CloseForm(form)
         form = Open(Of frmTT06MF)(m.tsmAddNewDownloadDefinitionNoPreload)
         FillAddDialog(h.OpenForm(Of frmAddTT06)(), #1/1/2034#, "IMPORTED CALIFORNIA")
         Press(form, "tsbImport")
         AnswerFileDialog(form.fsdLoad, file)
+        h.WaitFor(Function() form.qmbTxsit05SupRate.Text.Trim = "6.63")
         Assert.Equal("6.63", h.Ui(Function() form.qmbTxsit05SupRate.Text.Trim))
         Press(form, "tsbSaveandStay")
         Assert.Equal("Add Succeeded!", Message(30))
@@ -472,6 +480,8 @@ Public Class TaxTableTests
                           Return dialog IsNot Nothing
                       End Function)
             Assert.NotNull(dialog)
+            ' The dialog comes up on the table of the selected row.
+            Assert.StartsWith("01/01/2030 : MAIN DELETE", h.Ui(Function() CType(Field(dialog, "qddSiblings"), ComboBox).Text))
             DeleteInDialog(dialog, "01/01/2030")
             AssertNoRow("01/01/2030|MAIN DELETE")
             Assert.Null(Stored(added.Key, d))

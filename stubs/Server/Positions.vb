@@ -382,6 +382,33 @@ Namespace TELTANORSystem.StandIn
         End Function
 #End Region
 
+#Region "Function allocations (DAPN)"
+        ''' <summary>Position key of an allocation request: Dist3 (as "001" or "01 ") yr4 pos6.</summary>
+        Private Shared Function AllocationIdentity(data As String) As String
+            Dim dist As String = CInt(Part(data, 1, 3).Trim).ToString("00")
+            Dim fy As String = Right(Part(data, 4, 4), 2)
+            Return ChildIdentity(dist, fy, Part(data, 8, 6))
+        End Function
+
+        ''' <summary>HRPXMN 04.18: Dist3 yr4 pos6; the position's function allocations (PC_POS_ALLOCATION).</summary>
+        Private Function PositionAllocations(data As String) As List(Of ServerReply)
+            Dim size As Integer = Databases.PERPAY.PC_POS_ALLOCATION.GetSize(DataType)
+            Dim records As String = Child(POSITION_ALLOCATIONS, AllocationIdentity(data))
+            Return Rows(Enumerable.Range(0, records.Length \ size).Select(Function(i) records.Substring(i * size, size)).ToList(), size)
+        End Function
+
+        ''' <summary>HRPXMN 05.18: Dist3 yr4 pos6 count3 + 20 spaces + count PC_POS_ALLOCATION records; they replace the
+        ''' position's allocations. 04 when the DAPN position is not on file.</summary>
+        Private Function SavePositionAllocations(data As String) As List(Of ServerReply)
+            Dim identity As String = AllocationIdentity(data)
+            If Not _store.Records("DAPN").ContainsKey(identity) Then Return Failure("POSITION " & Part(data, 8, 6) & " NOT ON FILE")
+            Dim size As Integer = Databases.PERPAY.PC_POS_ALLOCATION.GetSize(DataType)
+            Dim count As Integer = CInt(Val(Part(data, 14, 3)))
+            SaveChild(POSITION_ALLOCATIONS, identity, Part(data, 37, count * size))
+            Return Messages(count & " PC-POS-ALLOCATION RECORDS SAVED FOR POSITION " & Part(data, 8, 6))
+        End Function
+#End Region
+
     End Class
 
 End Namespace

@@ -126,6 +126,8 @@ Namespace TELTANORSystem.StandIn
                 Case "HRE.HRMFMN2.GENERAL 12.09" : Return ExperienceTypes(data)
                 Case "HRE.HRPXMN.GENERAL 04.03" : Return TestCodes(data)
                 Case "HRE.HRMFMN2.GENERAL 12.16" : Return LocationOrgLevel(data)
+                Case "HRE.HRPXMN.GENERAL 04.18" : Return PositionAllocations(data)
+                Case "HRE.HRPXMN.GENERAL 05.18" : Return SavePositionAllocations(data)
                 Case "HRE.HRMFMN2.GENERAL 05.06" : Return CopySchedules(data)
                 Case "HRE.HRMFMN2.GENERAL 12.07" : Return RangeDefinitions(data)
                 Case "HRE.HRMFMN2.GENERAL 12.21" : Return PayCycles(data)
