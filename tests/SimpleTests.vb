@@ -56,7 +56,7 @@ Public Class SimpleTests
     End Function
 
     Private Sub Close(f As Form)
-        h.Ui(Sub() f.Close())
+        h.Post(Sub() f.Close())
         Assert.True(h.WaitFor(Function() Not f.Visible))
     End Sub
 
