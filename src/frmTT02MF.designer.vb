@@ -945,7 +945,7 @@ Partial Class frmTT02MF
         Me.qdpEffDate.TabIndex = 37
         Me.qdpEffDate.TabStop = False
         Me.qdpEffDate.Value = New Date(2008, 9, 17, 0, 0, 0, 0)
-        Me.qdpEffDate.Visible = False
+        Me.qdpEffDate.Visible = True
         '
         'TeltanorLabel15
         '

@@ -353,7 +353,7 @@ Partial Class frmTT04MF
         Me.qdpEffDate.TabIndex = 66
         Me.qdpEffDate.TabStop = False
         Me.qdpEffDate.Value = New Date(2008, 9, 17, 0, 0, 0, 0)
-        Me.qdpEffDate.Visible = False
+        Me.qdpEffDate.Visible = True
         '
         'qlSiblings
         '

@@ -96,7 +96,8 @@ Public Class TaxTableTests
     End Sub
 
     ''' <summary>Takes the program's message box (closes it, gives its text), then lets the program go on past it. (Under
-    ''' Mono the closed box's loop runs queued calls until a window message wakes it; a repaint is one.)</summary>
+    ''' Mono the closed box's loop runs queued calls until a window message wakes it; GoOn asks for a repaint and gives the
+    ''' loop time to end before the next action.)</summary>
     Private Function Message(Optional seconds As Double = 10) As String
         Dim text As String = h.TakeMessage(seconds)
         GoOn()
@@ -105,6 +106,7 @@ Public Class TaxTableTests
 
     Private Sub GoOn()
         h.Ui(Sub() m.Invalidate())
+        Thread.Sleep(250)
         h.Ui(Function() True)
     End Sub
 
@@ -276,7 +278,7 @@ Public Class TaxTableTests
 #End Region
 
 #Region "TT02-TT06 (J40-J45)"
-    <Fact(Skip:="Job not finished yet: this test fails on the stand-in (open issue)")>
+    <Fact>
     Public Sub J40_ArizonaIncomeTaxAddInspectChangeDelete()
         Click("TT02")
         Dim form As frmTT02MF = Open(Of frmTT02MF)(m.tsmAddNewDownloadDefinition)
@@ -412,7 +414,7 @@ Public Class TaxTableTests
         CloseForm(form)
         AssertNoRow("01/01/2031|CALIFORNIA 2031")
     End Sub
-    <Fact(Skip:="Job not finished yet: this test fails on the stand-in (open issue)")>
+    <Fact>
     Public Sub J43_WorkersCompensationTablesAreKeptPerDistrict()
         Click("TT05")
         Dim form As frmTT05MF = Open(Of frmTT05MF)(m.tsmAddNewDownloadDefinitionNoPreload)
