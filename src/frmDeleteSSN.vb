@@ -187,7 +187,7 @@ Partial Public Class frmDeleteSSN
     Private Sub GetRangeDefs()
         Dim rds() As PERPAY.D_PC_RANGE_DEF
         Dim i As Integer
-        Dim qpcrc As GlobalServerCalls.PCRangeCall
+        Dim qpcrc As New GlobalServerCalls.PCRangeCall
         Dim width As Integer
         Dim rangecount As Integer
         Dim rcountstr As String = ""

@@ -188,7 +188,7 @@ Public Class SalaryScheduleTests
 #End Region
 
 #Region "J25 delete"
-    <Fact(Skip:="Job not finished yet: this test fails on the stand-in (open issue)")>
+    <Fact>
     Public Sub J25_DeleteARangeAllRangesAndTheScheduleFromTheMainWindow()
         AddSchedule(FY, "25", "J25 SCHEDULE", 1, 2, 3)
         Click("SS")
@@ -202,13 +202,13 @@ Public Class SalaryScheduleTests
         h.Post(Sub() d.tsbDelete.PerformClick())
         Assert.StartsWith("Delete Range 1" & vbCrLf & "from", Answer("OK"))
         Assert.Equal("Record Deleted", Answer("OK"))
-        Assert.True(h.WaitFor(Function() ranges() = "Delete Salary Schedule|Delete All Ranges|2|3"))
+        Assert.True(h.WaitFor(Function() ranges() = "Delete Salary Schedule|Delete All Ranges|2|3" AndAlso d.qlRangeCount.Text = "2 Ranges for 25-01"))
 
         h.Ui(Sub() d.qddRange.SelectedIndex = 1)
         h.Post(Sub() d.tsbDelete.PerformClick())
         Assert.Equal("Delete ALL ranges from Salary Schedule 25-01?", Answer("OK"))
         Assert.Equal("All Ranges Deleted", Answer("OK"))
-        Assert.True(h.WaitFor(Function() ranges() = "Delete Salary Schedule|Delete All Ranges"))
+        Assert.True(h.WaitFor(Function() ranges() = "Delete Salary Schedule|Delete All Ranges" AndAlso d.qlRangeCount.Text = "0 Ranges for 25-01"))
         ' Nothing left: the dialog's own check.
         h.Ui(Sub() d.qddRange.SelectedIndex = 1)
         h.Post(Sub() d.tsbDelete.PerformClick())
@@ -221,6 +221,27 @@ Public Class SalaryScheduleTests
         Close(d)
         Assert.True(h.WaitFor(Function() Not Rows().Any(Function(r) r.StartsWith("25-01"))))
         Assert.DoesNotContain(vbTab & "01" & FY & "2501", File.ReadAllText(Path.Combine(h.Store, "mf", "SS.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub J25_DeleteARangeOfAPositionControlScheduleTakesItsCells()
+        Save("SSN", FY, "01" & FY & "2501", New D_PC_SCHEDULE With {.DiNo = "01", .YrNo = FY, .No = "25", .ModelNo = "01", .Name = "J25 POSITIONS", .MaxStep = "01"}.AsString("QDBN"))
+        For Each r In {"A", "B"}
+            Save("SSN", FY, "01" & FY & "2501  " & r, New D_PC_RANGE_DEF With {.PraDiNo = "01", .PraYrNo = FY, .PraSsNo = "25", .PraModelNo = "01", .PraRange = r, .PraName = "RANGE " & r, .PraRankOrder = 1, .PraDeletedFlag = "N"}.AsString("QDBN"))
+            Save("SSN", FY, "01" & FY & "2501CV" & r & "   0101", New D_PC_CELL_VALUE With {.PcvDiNo = "01", .PcvYrNo = FY, .PcvSsNo = "25", .PcvModelNo = "01", .PcvIteration = "01", .PcvRange = r, .PcvStep = "01", .PcvAmount = 100}.AsString("QDBN"))
+        Next
+        Click("SSN")
+        SelectRow("25-01")
+        Dim d As frmDeleteSSN = Open(Of frmDeleteSSN)(m.tsmDelete)
+        Assert.Equal("Delete Salary Schedule|A    - RANGE A|B    - RANGE B", h.Ui(Function() String.Join("|", d.qddRange.Items.Cast(Of Object)().Select(Function(i) i.ToString))))
+        h.Ui(Sub() d.qddRange.SelectedIndex = 1)
+        h.Post(Sub() d.tsbDelete.PerformClick())
+        Assert.Equal("Delete 25-01 Range A   ?", Answer("OK"))
+        Assert.Equal("Record Deleted", Answer("OK"))
+        Close(d)
+        Dim cells As String = h.Ui(Function() String.Join("|", GlobalServerCalls.CallForCellValues(New GlobalServerCalls.PCCellCall With {
+            .Di = "01", .FY = FY, .SchedNo = "25", .Model = "01", .Iteration = "01", .Range = "", .CellStep = ""}).Select(Function(c) c.PcvRange)))
+        Assert.Equal("B", cells)
     End Sub
 #End Region
 
@@ -313,7 +334,7 @@ Public Class SalaryScheduleTests
 #End Region
 
 #Region "J35 report"
-    <Fact(Skip:="Job not finished yet: this test fails on the stand-in (open issue)")>
+    <Fact>
     Public Sub J35_ReportOfOneSchedule()
         AddSchedule(FY, "35", "J35 REPORTED", 1)
         Click("SS")
@@ -322,8 +343,8 @@ Public Class SalaryScheduleTests
                  f.qddSiblings.SelectedIndex = f.qddSiblings.FindString("35-01")
                  ProgramHarness.Raise(f.qddSiblings, "OnSelectionChangeCommitted", EventArgs.Empty)
                  f.qtbReportTitle.Text = "J35 SCHEDULES"
-                 f.mnuOptionsSendReport.PerformClick()
              End Sub)
+        h.Post(Sub() f.mnuOptionsSendReport.PerformClick())
         Assert.StartsWith("Report created: RPT", h.TakeMessage())
         Close(f)
         Dim report As String = File.ReadAllLines(Path.Combine(h.Store, "reports.txt")).Last()
