@@ -213,6 +213,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                         ' the blank row comes first.
                         Dim dv As DataView = New DataView(_PERulesFields, Nothing, "Code ASC", DataViewRowState.CurrentRows)
                         _PERulesFields = dv.ToTable()
+                        _PERulesFields.PrimaryKey = New DataColumn() {_PERulesFields.Columns("Code")}
 
                     Case "04"
                         'Invalid key

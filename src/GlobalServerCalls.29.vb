@@ -153,12 +153,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         End Sub
 
         ''' <summary>
-        ''' Builds a result that carries only an error message. IsError is not set by this
-        ''' constructor.
+        ''' Builds a result that carries only an error message.
         ''' </summary>
         Public Sub New(ByVal ErrorMessage As String)
 
             _ErrorMsg = ErrorMessage
+            IsError = True
         End Sub
 
 #End Region

@@ -129,8 +129,8 @@ Partial Public Class frmBCTMF
     ''' </summary>
     Private _Siblings As DataTable
 
-    Private _Mask As DataTable
-    Private _Districts As DataTable
+    Private _Mask As New DataTable
+    Private _Districts As New DataTable
 
     Private _CurrentFormat As String
 

@@ -93,6 +93,8 @@ Partial Public Class frmBMCLMF
         SaveSettings()
     End Sub
     Private Sub frmDSMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' frmMain hands an add without preload on as ModeAddNoPreload; this form knows it as AddNoInit.
+        If ModeAddNoPreload AndAlso Mode = DATA_FORM_MODE.AddWithInit Then Mode = DATA_FORM_MODE.AddNoInit
         ' BuildDT must run before BuildGrid, because the grid column binds to the VolDed column.
         ' LoadMasterFiles must run first so the combo column's list is already filled.
         BuildDT()

@@ -166,6 +166,9 @@ Partial Public Class frmBMPKMF
         If _Mode <> DATA_FORM_MODE.ADD_RECORD_MODE OrElse Not ModeAddNoPreload Then 'don't preload form with data if in add record mode
             Dim strOrgCode As String = CType(EntryPoint._MainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._MainForm.qgrdMasterFileData.GetCurrentRow), String)
             Call SetDropDowns(strOrgCode)
+        Else
+            ' Without a preload Setdata builds no plan rows; SaveData reads 10.
+            For lintRow As Integer = 1 To 10 : _PlanTypeGrid.Rows.Add(_PlanTypeGrid.NewRow) : Next
         End If
 
         Call EnableDisableFields()

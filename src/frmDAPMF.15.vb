@@ -34,9 +34,9 @@ Partial Public Class frmDAPMF
         ' an earlier call set them.
         Try
 
-            ' In ADD_MODE the overlap field is always read-only. In any other mode it follows the
+            ' In VIEW (inspect) mode the overlap field is always read-only. In any other mode it follows the
             ' overlap security setting.
-            If Mode = DATA_FORM_MODE.ADD_MODE Then
+            If Mode = DATA_FORM_MODE.VIEW Then
                 txtMaxOverlap.Editable = False
             Else
                 If _USERSEC_POSOLAP.OverlapEnabled = True Then
@@ -46,17 +46,17 @@ Partial Public Class frmDAPMF
                 End If
             End If
 
-            ' Sorting the position list is only offered in ADD_MODE.
-            mnuSortPositionList.Enabled = (_Mode = DATA_FORM_MODE.ADD_MODE)
+            ' Sorting the position list is only offered in VIEW mode.
+            mnuSortPositionList.Enabled = (_Mode = DATA_FORM_MODE.VIEW)
 
             'clear form option
             tsbClearForm.Enabled = False
-            ' Clear Tab and Default Requirements start disabled here. Only the non-ADD_MODE branch
+            ' Clear Tab and Default Requirements start disabled here. Only the non-VIEW branch
             ' below turns them back on.
             mnuClearForm.Enabled = False
             mnuDefaultRequirements.Enabled = False
 
-            If Mode = DATA_FORM_MODE.ADD_MODE Then
+            If Mode = DATA_FORM_MODE.VIEW Then
                 ' no enabling of clear form
             Else
 
@@ -81,13 +81,13 @@ Partial Public Class frmDAPMF
 
             End If
 
-            ' The save buttons are enabled only outside ADD_MODE and only while Dirty is True.
+            ' The save buttons are enabled only outside VIEW mode and only while Dirty is True.
             mnuSaveAndReturn.Enabled = False
             tsbSaveandReturn.Enabled = False
             mnuSaveAndStay.Enabled = False
             tsbSaveandStay.Enabled = False
 
-            If Not Mode = DATA_FORM_MODE.ADD_MODE Then
+            If Not Mode = DATA_FORM_MODE.VIEW Then
                 If Dirty = True Then
                     mnuSaveAndReturn.Enabled = True
                     tsbSaveandReturn.Enabled = True
@@ -108,13 +108,13 @@ Partial Public Class frmDAPMF
             tsbDelete.Enabled = False
 
             ' Delete needs every condition in this chain: DeleteOK, a loaded MasterFile, neither
-            ' the global nor the record security flag equal to "R", ADD_MODE, and a non-blank
+            ' the global nor the record security flag equal to "R", VIEW mode, and a non-blank
             ' position in the picker. A Nothing MasterFile keeps it disabled.
             If _USERSEC_PP0020.DeleteOK Then
                 If MasterFile IsNot Nothing Then
                     If Not (MasterFile.GlobalSecurityFlag = "R") Then
                         If Not (MasterFile.SecurityFlag = "R") Then
-                            If Mode = DATA_FORM_MODE.ADD_MODE Then
+                            If Mode = DATA_FORM_MODE.VIEW Then
                                 If strPositionTemp.Trim <> "" Then
                                     mnuDelete.Enabled = True
                                     tsbDelete.Enabled = True
@@ -135,7 +135,7 @@ Partial Public Class frmDAPMF
                 If MasterFile IsNot Nothing Then
                     If Not (MasterFile.GlobalSecurityFlag = "R") Then
                         If Not (MasterFile.SecurityFlag = "R") Then
-                            If Mode = DATA_FORM_MODE.ADD_MODE Then
+                            If Mode = DATA_FORM_MODE.VIEW Then
                                 mnuAdd.Enabled = True
                                 tsbAdd.Enabled = True
                                 mnuAddNoPreload.Enabled = True
@@ -152,10 +152,10 @@ Partial Public Class frmDAPMF
             tsmOverrideOdometer.Enabled = False
             tsbOverrideOdometer.Enabled = False
 
-            ' Overriding the auto-number is offered only in CHANGE_MODE. Without
+            ' Overriding the auto-number is offered only in add mode. Without
             ' AllowAutoNumOverride both items keep the disabled state set just above.
             If _USERSEC_PP0020.AllowAutoNumOverride Then
-                If Mode = DATA_FORM_MODE.CHANGE_MODE Then
+                If Mode = DATA_FORM_MODE.eAdd Then
                     tsmOverrideOdometer.Enabled = True
                     tsbOverrideOdometer.Enabled = True
                 Else
@@ -168,12 +168,12 @@ Partial Public Class frmDAPMF
             tsbChange.Enabled = False
 
             ' Change uses the same security chain as Add. It is enabled only when the mode is
-            ' ADD_MODE.
+            ' VIEW mode.
             If _USERSEC_PP0020.ChangeOK Then
                 If MasterFile IsNot Nothing Then
                     If Not (MasterFile.GlobalSecurityFlag = "R") Then
                         If Not (MasterFile.SecurityFlag = "R") Then
-                            If Mode = DATA_FORM_MODE.ADD_MODE Then
+                            If Mode = DATA_FORM_MODE.VIEW Then
                                 mnuChange.Enabled = True
                                 tsbChange.Enabled = True
                             End If
@@ -185,9 +185,9 @@ Partial Public Class frmDAPMF
             mnuInspect.Enabled = False
             tsbInspect.Enabled = False
 
-            ' Inspect is enabled in every mode except ADD_MODE, and only with InspectOK.
+            ' Inspect is enabled in every mode except VIEW, and only with InspectOK.
             If _USERSEC_PP0020.InspectOK Then
-                If Mode = DATA_FORM_MODE.ADD_MODE Then
+                If Mode = DATA_FORM_MODE.VIEW Then
                     'no enable
                 Else
                     mnuInspect.Enabled = True
@@ -205,7 +205,7 @@ Partial Public Class frmDAPMF
             cboSelectPosition.Editable = True
 
             ' Baseline: every field below starts read-only. A field added to the form must go in
-            ' this list and in the CHANGE_MODE and DELETE_MODE blocks, or it keeps its previous
+            ' this list and in the add (eAdd) and change (eEdit) blocks, or it keeps its previous
             ' state.
             txtPosition.Editable = False
             txtName.Editable = False
@@ -311,11 +311,11 @@ Partial Public Class frmDAPMF
             txtYears2.Editable = False
             txtYears3.Editable = False
 
-            ' How editable the position number is in CHANGE_MODE: with the override right and
+            ' How editable the position number is in add mode: with the override right and
             ' auto-numbering on, it follows _OverrideOdometer. With the override right and
             ' auto-numbering off, it is editable. Without the right, it is editable only when
             ' auto-numbering is off.
-            If Mode = DATA_FORM_MODE.CHANGE_MODE Then
+            If Mode = DATA_FORM_MODE.eAdd Then
 
                 cboSelectPosition.Editable = False
                 If _USERSEC_PP0020.AllowAutoNumOverride Then
@@ -453,9 +453,9 @@ Partial Public Class frmDAPMF
 
             End If
 
-            ' DELETE_MODE opens the same fields as CHANGE_MODE, except txtPosition. It is never
+            ' Change mode opens the same fields as add mode, except txtPosition. It is never
             ' set here, so it stays read-only from the baseline.
-            If Mode = DATA_FORM_MODE.DELETE_MODE Then
+            If Mode = DATA_FORM_MODE.eEdit Then
 
                 cboSelectPosition.Editable = False
                 If _USERSEC_PP0020.PositionNameMode = "2" Then

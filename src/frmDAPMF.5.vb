@@ -22,7 +22,7 @@ Partial Public Class frmDAPMF
         Dim Pseudo As Boolean
 
         If _MySetup Then GoTo ExitSub
-        If Mode = DATA_FORM_MODE.None Then GoTo ExitSub
+        If Mode = DATA_FORM_MODE.VIEW Then GoTo ExitSub
 
         If _TabKeyIsDown Then GoTo ExitSub
         ' Once a grid error has been shown, every later CellValidated returns here at once.
@@ -370,7 +370,7 @@ ExitSub:
 
 
     Private Sub grdMain_KeyDown(sender As Object, e As KeyEventArgs) Handles grdMain.KeyDown
-        If Mode = DATA_FORM_MODE.None Then Exit Sub
+        If Mode = DATA_FORM_MODE.VIEW Then Exit Sub
 
         ' Enter or Space on column 3 opens the account lookup. The key is suppressed so the grid
         ' neither moves to the next row nor receives the keystroke.
@@ -389,7 +389,7 @@ ExitSub:
     End Sub
 
     Private Sub grdMain_MouseClick(sender As Object, e As MouseEventArgs) Handles grdMain.MouseClick
-        If Mode = DATA_FORM_MODE.None Then Exit Sub
+        If Mode = DATA_FORM_MODE.VIEW Then Exit Sub
         Try
             ' The lookup opens only when the click lands on column 3 and column 3 is also the
             ' current cell.
@@ -419,7 +419,7 @@ ExitSub:
             ' The form closes only when Save reports that the record was updated; otherwise it
             ' stays open in its current mode.
             If _booRecordUpdated Then
-                Mode = DATA_FORM_MODE.None
+                Mode = DATA_FORM_MODE.VIEW
                 Close()
             End If
 
@@ -445,14 +445,15 @@ ExitSub:
             If _booRecordUpdated Then
 
                 If Mode = DATA_FORM_MODE.eAdd Then
+                    ' After an add, the new position is taken from column 1 of the current row in
+                    ' the main master-file grid (Save moved it there), before reloading the
+                    ' position list moves that grid to the entry the list showed. " : " is
+                    ' appended and that string is used to select it in the position list.
+                    Dim newPosition As String = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow).ToString.Trim & " : "
                     GetMySiblings()
                     LoadPositionData()
-                    ' After an add, the new position is taken from column 1 of the current row in
-                    ' the main master-file grid. " : " is appended and that string is used to
-                    ' select it in the position list.
-                    Dim newPosition As String = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow).ToString.Trim & " : "
                     SelectItemByString(cboSelectPosition, newPosition, True, True, 0)
-                    Mode = DATA_FORM_MODE.None
+                    Mode = DATA_FORM_MODE.VIEW
                     EnableDisableFields()
 
                     Dim tmpMsg As String = ""
@@ -468,7 +469,7 @@ ExitSub:
                     DisplayMessage("Add Successful.  " & tmpMsg)
                 Else
                     LoadPositionData()
-                    Mode = DATA_FORM_MODE.None
+                    Mode = DATA_FORM_MODE.VIEW
                     EnableDisableFields()
 
                     ' If the last employee search returned rows, it is run again so the list
@@ -605,16 +606,16 @@ ExitSub:
             If Answer = Windows.Forms.DialogResult.Yes Then
                 Save()
                 If Not _booRecordUpdated Then Exit Sub
-                Mode = DATA_FORM_MODE.None
+                Mode = DATA_FORM_MODE.VIEW
                 LoadPositionData()
             End If
             ' Reloading the position data discards the unsaved edits.
             If Answer = Windows.Forms.DialogResult.No Then
-                Mode = DATA_FORM_MODE.None
+                Mode = DATA_FORM_MODE.VIEW
                 LoadPositionData()
             End If
         Else
-            Mode = DATA_FORM_MODE.None
+            Mode = DATA_FORM_MODE.VIEW
             LoadPositionData()
         End If
         EnableDisableFields()               'Set up the visibility of the controls for the

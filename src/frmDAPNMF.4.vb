@@ -617,12 +617,12 @@ Cleanup:
 
                 ' After an add, sibling positions are reloaded. The new position is reselected by
                 ' the main grid's current-row column 1 value plus " : ", the prefix the combo
-                ' items start with.
+                ' items start with; it is read before the reload moves that grid.
                 If Mode = DATA_FORM_MODE.ADD_MODE Then
-                    GetMySiblings()
-                    LoadPositionData()
                     Dim tmp As String
                     tmp = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow).ToString.Trim & " : "
+                    GetMySiblings()
+                    LoadPositionData()
                     SelectItemByString(Me.cboSelectPosition, tmp, True, True, 0)
                     Mode = DATA_FORM_MODE.BREAK_MODE
                     DisplayMessage("Add Successful")

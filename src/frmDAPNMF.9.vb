@@ -498,6 +498,9 @@ Partial Public Class frmDAPNMF
     End Sub
     Private Sub SetupAdd()
         txtPosition.Clear()
+        ' ValidSaveData keys the account lines it checks by _PositionRecord, which is Nothing until a
+        ' position has been read; an add starts from a blank record.
+        _PositionRecord = New TELTANORSystem.Databases.PERPAY.D_PC_POSITION("Initialize")
         GetAutoPositionNumber()
         If _UseOdometer Then
             ' The override controls are enabled only when the user's security allows it.

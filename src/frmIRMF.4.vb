@@ -266,7 +266,7 @@ Partial Public Class frmIRMF
             ' Modes other than these three change nothing, so controls keep whatever state the
             ' previous mode left.
             Select Case FormMode
-                Case DATA_FORM_MODE.eMenuDrivenMode
+                Case DATA_FORM_MODE.AC_ADD
                     tslAudit.Visible = False
                     mnuDelete.Enabled = False
                     tsbDelete.Enabled = False
@@ -286,7 +286,7 @@ Partial Public Class frmIRMF
                     cboLeaveGroups.Enabled = True
                     cboSites.Enabled = True
                     grpDefault.Enabled = True
-                Case DATA_FORM_MODE.eAddMode
+                Case DATA_FORM_MODE.AC_CHG
                     mnuClear.Enabled = False
                     tsbClear.Enabled = False
 
@@ -301,13 +301,13 @@ Partial Public Class frmIRMF
                     mnuLast.Enabled = Not (_mainForm.OnLastRow)
                     tsbLast.Enabled = Not (_mainForm.OnLastRow)
 
-                    ' The selection combos and the default group are locked while adding, so the
-                    ' key fields cannot change under the record being built.
+                    ' The selection combos and the default group are locked while changing, so the
+                    ' key fields cannot change under the record being edited.
                     cboLeaveGroups.Enabled = False
                     cboSites.Enabled = False
                     grpDefault.Enabled = False
 
-                Case DATA_FORM_MODE.eDeleteMode
+                Case DATA_FORM_MODE.eDataInquiry
                     mnuSave.Enabled = False
                     tsbSave.Enabled = False
                     mnuDelete.Enabled = False
@@ -327,8 +327,8 @@ Partial Public Class frmIRMF
                     Dim ctl As Control
 
                     For Each ctl In Me.Controls
-                        ' In delete mode every control except the tool and menu strips is
-                        ' disabled, grids included, so the record can only be deleted or left.
+                        ' In inquiry mode every control except the tool and menu strips is
+                        ' disabled, grids included, so the record can only be viewed or left.
                         If Not (TypeOf ctl Is ToolStrip OrElse TypeOf ctl Is MenuStrip) Then
                             ctl.Enabled = False
                         End If

@@ -909,7 +909,8 @@ Partial Public Class frmLOCMF
                 End If
                 txtContactPerson.Text = .Contact
                 cmbType.SelectedValue = .UseFlag
-                cmbSelection.SelectedValue = .Filler
+                ' Full Use is the list value " "; the record reads it back without its trailing space.
+                cmbSelection.SelectedValue = (.Filler & " ").Substring(0, 1)
                 Try
                     ' A date the picker rejects clears it instead.
                     dtpLastAllowableUseDate.Value = .LastAllowableUseDate

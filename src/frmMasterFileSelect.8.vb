@@ -279,8 +279,7 @@ NextField:
                                ByVal casesensitivity As CaseSensitivityEnum, ByVal textposition As TextPostionEnum)
         Dim bMatch As Boolean
 
-        ' This filter runs only for "d_dist_position" and reads _PositionsOriginal. It has no
-        ' "000000" shortcut, so a code filter with zero bounds goes through the range test.
+        ' This filter runs only for "d_dist_position" and reads _PositionsOriginal.
         If strMFType = "d_dist_position" Then
             Select Case filterType
                 Case FilterTypeEnum.ByCode
@@ -324,7 +323,8 @@ NextField:
                     sName = CoreRoutines.GetFixedLengthString(_PositionsOriginal(iIndex).Name, 30, " "c, True)
                     sNameAbbr = CoreRoutines.GetFixedLengthString(_PositionsOriginal(iIndex).NameAbbr, 8, " "c, True)
 
-                    If CoreRoutines.BlankStringValue(sFrom) AndAlso CoreRoutines.BlankStringValue(sTo) Then
+                    If CoreRoutines.BlankStringValue(sFrom) AndAlso CoreRoutines.BlankStringValue(sTo) OrElse
+                        filterType = FilterTypeEnum.ByCode AndAlso sFrom = "000000" AndAlso sTo = "000000" Then
                         bMatch = True
                         GoTo NextField
                     End If

@@ -67,7 +67,7 @@ Partial Public Class frmPBMF
     ''' was chosen.
     ''' </summary>
     Private _InitialRow As Integer
-    Private _BonusCode As M_PC_BONUS_CODE
+    Private _BonusCode As New M_PC_BONUS_CODE
     ''' <summary>
     ''' Declared without bounds, so it stays Nothing until it is sized with ReDim or assigned.
     ''' Indexing it before that throws a NullReferenceException.

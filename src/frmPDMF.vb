@@ -499,7 +499,8 @@ Partial Public Class frmPDMF
                 Else
                     .MdcItemLen = CInt(Me.qtxtLength.Text)
                 End If
-                .MdcItemName = Me.qcmbItem.SelectedValue.ToString
+                ' A '*SC' item typed in (checked by Verify) has no list entry: its text is the item.
+                .MdcItemName = If(Me.qcmbItem.SelectedValue Is Nothing, Me.qcmbItem.Text, Me.qcmbItem.SelectedValue.ToString)
                 .MdcItemType = Me.qtxtType2.Text
                 .MdcName = Me.txtName.Text
                 ' Empty numeric boxes are stored as 0.

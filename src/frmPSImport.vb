@@ -899,7 +899,7 @@ Partial Public Class frmPSImport
         Dim dtRow As DataRow
         With _Siblings
             Try
-                ' _Siblings is the table passed to the constructor, so the caller's table is
+                ' _Siblings is the table passed to the constructor (the caller passes a copy); it is
                 ' cleared and refilled here.
                 .Rows.Clear()
             Catch ex As Exception

@@ -283,7 +283,7 @@ Partial Public Class frmPSMF
     Private Sub tsbImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbImport.Click, mnuImport.Click
         ' The fiscal year and the sibling schedules are passed so the import form can offer lines
         ' from the other schedules. Results come back through ReturnData.
-        _importform = New frmPSImport(txtFY.Text, _Siblings)
+        _importform = New frmPSImport(txtFY.Text, _Siblings.Copy)
         _importform.ShowDialog()
 
     End Sub

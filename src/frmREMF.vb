@@ -26,7 +26,7 @@ Partial Public Class frmREMF
     Private _ModeAddNoPreload As Boolean = False        ' Add a record no pre-load
     Private _InitialRow As Integer                      ' Used to store the form's initial starting row
 
-    Private _RetirementEdits As TELTANORSystem.Databases.PERPAY.RET_EDITS
+    Private _RetirementEdits As New TELTANORSystem.Databases.PERPAY.RET_EDITS
 
     Private _LastVerifyError As String = ""
 

@@ -1377,7 +1377,7 @@ Partial Public Class frmTT10MF
         While l.MoveNext
             Entries(lp) = l.Current.Value
             ' The date key is compared with the formatted screen date string.
-            If l.Current.Key = SelectedItem Then
+            If FormatTELTANORDate(l.Current.Key) = SelectedItem Then
                 ec = lp 'save current entry to highlight
             End If
             lp -= 1

@@ -395,7 +395,9 @@ Partial Public Class frmTT15MF
         Me.qtxtMarriedAmountPerAllowance.ClipText = "0"
 
         ' Each rate table is rebuilt with exactly ten blank rows. AcceptChanges marks them
-        ' unchanged, so the empty rows do not count as edits.
+        ' unchanged, so the empty rows do not count as edits. Each grid leaves its current cell
+        ' before its rows go (Mono keeps a cell being edited on a removed row).
+        qgrdSingle.CurrentCell = Nothing
         With _UtahSingleRates
             .Rows.Clear()
             For intCtr As Integer = 0 To 9 Step 1
@@ -406,6 +408,7 @@ Partial Public Class frmTT15MF
             BuildGrid()
         End With
 
+        qgrdMarried.CurrentCell = Nothing
         With _UtahMarriedRates
             .Rows.Clear()
             For intCtr As Integer = 0 To 9 Step 1

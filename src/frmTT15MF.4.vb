@@ -41,6 +41,9 @@ Partial Public Class frmTT15MF
                 qtxtMarriedAmountPerAllowance.ClipText = txsit45.Txsit45WhMarried.ToString("N2")
                 With _UtahSingleRates
 
+                    ' As in ClearForm: the grids leave their current cells before their rows go.
+                    qgrdSingle.CurrentCell = Nothing
+                    qgrdMarried.CurrentCell = Nothing
                     .Rows.Clear()
                     Dim dr As DataRow
                     dr = _UtahSingleRates.NewRow()

@@ -193,6 +193,8 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
     ''' </summary>
     Private Function BuildGrid() As String
         With qgFTE
+            ' A cell being edited is left first: Mono cannot leave it once its columns are gone.
+            .CurrentCell = Nothing
             .Columns.Clear()
             .AutoGenerateColumns = False
 
@@ -1109,6 +1111,8 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
                     ' unchanged.
                     .SelectedValue = FormatTELTANORDate(EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow).ToString.Trim)
                     dtpEffDate.Value = cboSiblings.SelectedValue
+                    ' Under Mono, Shown has already run inside Show, before this date was set.
+                    GetUtahTaxTables()
                 Catch
                 End Try
 
@@ -1316,6 +1320,9 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
             With _TXUTRET
                 txtDescription.Text = .TxutretComment
 
+                ' The grid leaves its current cell before its rows go (Mono keeps a cell being
+                ' edited on a removed row).
+                qgFTE.CurrentCell = Nothing
                 _UtahRates.Rows.Clear()
                 Dim dr As DataRow
                 Dim x As Integer = 0
@@ -1507,6 +1514,7 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
 
             ' Eight blank rows, 0 to 7, the same count LoadUtahTables produces. AcceptChanges
             ' keeps them from counting as pending additions.
+            qgFTE.CurrentCell = Nothing
             .Rows.Clear()
             Dim x As Integer = 0
             Do

@@ -110,7 +110,7 @@ Partial Public Class frmVDMF
     Private _InitialRow As Integer
 
     '-- Global Structures
-    Private _VolDed As VOL_DEDS
+    Private _VolDed As New VOL_DEDS
 
     Private _GlobalSubj As String
     ''' <summary>

@@ -4,10 +4,11 @@
 ' Each test works on codes of its own.
 
 <Collection("Program")>
-Public Class ComplexFileTests
+Partial Public Class ComplexFileTests
 
     Private ReadOnly h As ProgramHarness
     Private ReadOnly m As frmMain
+    Private nameColumn As Integer = 1
     Private ReadOnly Messages As New List(Of String)
 
     Public Sub New(harness As ProgramHarness)
@@ -32,7 +33,7 @@ Public Class ComplexFileTests
     ''' <summary>The list's rows as "code|name".</summary>
     Private Function Rows() As String()
         Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso CStr(r.Cells(0).Value) <> "") _
-                                .Select(Function(r) CStr(r.Cells(0).Value).Trim() & "|" & CStr(r.Cells(1).Value).Trim()).ToArray())
+                                .Select(Function(r) CStr(r.Cells(0).Value).Trim() & "|" & CStr(r.Cells(nameColumn).Value).Trim()).ToArray())
     End Function
 
     Private Sub SelectRow(code As String)
@@ -49,8 +50,12 @@ Public Class ComplexFileTests
         ' A message on the way (e.g. no record to preload on an empty list) is answered as the user does.
         Answered(Function() done)
         Messages.Clear()
-        Dim f As T = h.OpenForm(Of T)(5)
-        Assert.NotNull(f)
+        Dim f As T = Nothing
+        h.WaitFor(Function()
+                      f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                      Return f IsNot Nothing
+                  End Function, 5)
+        Assert.True(f IsNot Nothing, "No form: " & String.Join("; ", Messages))
         Return f
     End Function
 
@@ -135,41 +140,44 @@ Public Class ComplexFileTests
     ''' record's name, First/Next/Last/Previous, a delete of the second, and the form's own check of an empty code.</summary>
     Private Sub Job(Of T As Form)(mfid As String, code1 As String, code2 As String, fill As Action(Of T, String, String),
                                   codeOf As Func(Of T, String), nameIn As Func(Of T, String), emptyCodeMessage As String,
-                                  Optional saveButton As String = "tsbSave")
+                                  Optional saveButton As String = "tsbSave", Optional names As String() = Nothing, Optional navigate As Boolean = True)
+        names = If(names, {"FIRST ", "SECOND ", "CHANGED "})
         ' A form a failed test left open is closed first.
         For Each left As Form In h.Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is frmMain AndAlso x.Visible).ToList())
             Close(left)
         Next
         Click(mfid)
         Dim f As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, code1, "FIRST " & code1))
+        h.Ui(Sub() fill(f, code1, names(0) & code1))
         Assert.Equal("Add complete.", Press(f, saveButton))
         Close(f)
         f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, code2, "SECOND " & code2))
+        h.Ui(Sub() fill(f, code2, names(1) & code2))
         Assert.Equal("Add complete.", Press(f, saveButton))
         Close(f)
         Click(mfid)
-        Assert.Contains(code1 & "|FIRST " & code1, Rows())
-        Assert.Contains(code2 & "|SECOND " & code2, Rows())
+        Assert.Contains(code1 & "|" & names(0) & code1, Rows())
+        Assert.Contains(code2 & "|" & names(1) & code2, Rows())
         ' Change the first record.
         SelectRow(code1)
         f = Open(Of T)(m.tsmChange)
         Assert.Equal(code1, h.Ui(Function() codeOf(f)))
-        Assert.Equal("FIRST " & code1, h.Ui(Function() nameIn(f)))
-        h.Ui(Sub() fill(f, code1, "CHANGED " & code1))
+        Assert.Equal(names(0) & code1, h.Ui(Function() nameIn(f)))
+        h.Ui(Sub() fill(f, code1, names(2) & code1))
         Assert.Equal("Update complete.", Press(f, saveButton))
         Dim all As String() = Rows()
-        Assert.Contains(code1 & "|CHANGED " & code1, all)
+        Assert.Contains(code1 & "|" & names(2) & code1, all)
         ' Move through frmMain's list.
-        Press(f, "tsbLast")
-        Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbFirst")
-        Assert.Equal(all.First().Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbNext")
-        Assert.Equal(all(1).Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbPrevious")
-        Assert.Equal(all(0).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        If navigate Then
+            Press(f, "tsbLast")
+            Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
+            Press(f, "tsbFirst")
+            Assert.Equal(all.First().Split("|"c)(0), h.Ui(Function() codeOf(f)))
+            Press(f, "tsbNext")
+            Assert.Equal(all(1).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+            Press(f, "tsbPrevious")
+            Assert.Equal(all(0).Split("|"c)(0), h.Ui(Function() codeOf(f)))
+        End If
         Close(f)
         ' Delete the second.
         Click(mfid)
@@ -180,7 +188,7 @@ Public Class ComplexFileTests
         Assert.Equal("Delete complete.", Press(f, "tsbDelete"))
         Close(f)
         Click(mfid)
-        Assert.DoesNotContain(code2 & "|SECOND " & code2, Rows())
+        Assert.DoesNotContain(code2 & "|" & names(1) & code2, Rows())
         ' The form's own check.
         f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
         h.Ui(Sub() fill(f, "", "NO CODE"))
@@ -197,6 +205,10 @@ Public Class ComplexFileTests
         Next
         Throw New ArgumentException(text & " not in " & cbo.Name & ": " & String.Join(";", cbo.Items.Cast(Of Object).Select(Function(o) cbo.GetItemText(o))))
     End Sub
+    Private Shared Sub CodeAndName(code As Control, name As Control, c As String, n As String)
+        code.Text = c
+        name.Text = n
+    End Sub
 #End Region
 
     <Fact>
@@ -210,7 +222,7 @@ Public Class ComplexFileTests
             Function(f) f.txtCode.Text, Function(f) f.txtName.Text, "Code is required")
     End Sub
 
-    <Fact(Skip:="The shared test program hides the District Setup files (ProgramHarness.ChangeStore flags LO, LOC 'O')")>
+    <Fact>
     Public Sub J83_Locations()
         Job(Of frmLOCMF)("LOC", "8301", "8302",
             Sub(f, code, name)

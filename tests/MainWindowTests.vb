@@ -108,11 +108,14 @@ Public Class MainWindowTests
         Assert.Contains("Personnel\Personnel Code Files\Experience Levels (EX)|DOCNOACCESS", nodes)
         Assert.Contains("Credentials\Credential Types (CT/C)|DOCLOCKED", nodes)
         Assert.DoesNotContain(nodes, Function(n) n.Contains("(SK)"))
-        ' Every file of District Setup is hidden, so the folder is left out.
-        Assert.DoesNotContain(nodes, Function(n) n.StartsWith("District Setup"))
-        ' A subfolder whose files are all hidden (Payroll Tax Tables\Federal) must not stop the start.
-        Dim store As String = ProgramHarness.NewStore(Sub(f) ProgramHarness.SetFlags(f, "TT01|63|O", "TT03|63|O"))
-        Assert.Contains("STARTED", ProgramHarness.RunAlone(store).Item2)
+        ' A subfolder whose files are all hidden (Payroll Tax Tables\Federal) must not stop the start; a folder whose
+        ' files are all hidden (District Setup) is left out.
+        Dim store As String = ProgramHarness.NewStore(Sub(f) ProgramHarness.SetFlags(f, "TT01|63|O", "TT03|63|O",
+                                                          "DP  |63|O", "LO  |63|O", "LOC |63|O", "HO  |63|O"))
+        Dim printed As String = ProgramHarness.RunAlone(store).Item2
+        Assert.Contains("STARTED", printed)
+        Assert.Contains("FOLDER:Payroll", printed)
+        Assert.DoesNotContain("FOLDER:District Setup", printed)
     End Sub
 
     <Fact>
@@ -264,15 +267,15 @@ Public Class MainWindowTests
     <Fact>
     Public Sub J13_FiscalYearFilterListsTheChosenYear()
         Dim lastYear As String = ((CInt(TELTANORClass.UserYear) + 99) Mod 100).ToString("00")
-        Add("PB", "01" & TELTANORClass.UserYear & "B001", "01" & TELTANORClass.UserYear & "B001CURRENT BONUS")
-        Add("PB", "01" & lastYear & "B002", "01" & lastYear & "B002LAST YEAR BONUS", lastYear)
+        Add("PB", "01" & TELTANORClass.UserYear & "B001", "01" & TELTANORClass.UserYear & "B001  CURRENT BONUS")
+        Add("PB", "01" & lastYear & "B002", "01" & lastYear & "B002  LAST YEAR BONUS", lastYear)
         Click("PB")
-        Assert.Equal({"B001"}, Column(0))
+        Assert.Equal({"B001"}, Column(1))  ' PB lists name, then code
         Dim thisYear As String = h.Ui(Function() m.qcboFilter.Text)
         Try
             h.Ui(Sub() m.qcboFilter.Text = "20" & lastYear)
             Retrieve()
-            Assert.Equal({"B002"}, Column(0))
+            Assert.Equal({"B002"}, Column(1))
             h.Ui(Sub() m.qcboFilter.Text = "")
             Assert.Equal("Position Control Bonus Codes (PB)" & vbNewLine & "Please choose a fiscal year for this Masterfile.", MessageOf(Sub() m.tsmProcess.PerformClick()))
         Finally

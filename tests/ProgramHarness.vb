@@ -141,7 +141,7 @@ Public Class ProgramHarness
     ''' <summary>The tests' data: security flags (MFID|position|value) for the tree (J2) and the refusals (J12), and
     ''' saved settings (J6, J7).</summary>
     Private Shared Sub ChangeStore(folder As String)
-        SetFlags(folder, "SK  |63|O", "DP  |63|O", "LO  |63|O", "LOC |63|O", "HO  |63|O", "TM  |63|R", "EX  |63|X", "CT  |99|N")
+        SetFlags(folder, "SK  |63|O", "TM  |63|R", "EX  |63|X", "CT  |99|N")
         IO.File.WriteAllLines(Path.Combine(folder, "settings.txt"), {
             "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|ExpandTree" & vbTab & "True",
             "JDOE" & vbTab & "HRE" & vbTab & "VELRILIA" & vbTab & "GENERAL|MainTreeBackColor" & vbTab & Color.Honeydew.ToArgb().ToString()})
@@ -184,7 +184,7 @@ Public Class ProgramHarness
 End Class
 
 ''' <summary>Child mode (VelriLia.Tests.exe STORE [clear]): one program run on the store. Once its tree is up it prints
-''' each message box shown at the start ("MSG:") and "STARTED", sets Clear Settings on Exit when asked and leaves
+''' each message box shown at the start ("MSG:"), its first-level folders ("FOLDER:") and "STARTED", sets Clear Settings on Exit when asked and leaves
 ''' through File, Exit; the program ends the process itself.</summary>
 Public Module ChildRun
 
@@ -201,6 +201,9 @@ Public Module ChildRun
             Console.WriteLine("MSG:" & text)
             text = h.TakeMessage(1)
         Loop
+        For Each folder As String In h.Ui(Function() h.Main.tvMasterfiles.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToList())
+            Console.WriteLine("FOLDER:" & folder)
+        Next
         Console.WriteLine("STARTED")
         Console.Out.Flush()
         If args.Length > 1 Then h.Ui(Sub() h.Main.tsmClearSettingsOnExit.PerformClick())

@@ -19,7 +19,8 @@ Public Class TaxTable2Tests
 
     ''' <summary>Waits until the program is back in its main message loop: the code after a message box has run.</summary>
     Private Sub Settle()
-        Assert.True(h.WaitFor(Function() New StackTrace().FrameCount <= _idleDepth, 30))
+        Assert.True(h.WaitFor(Function() New StackTrace().FrameCount <= _idleDepth, 30),
+                    "still open: " & String.Join(", ", h.Ui(Function() Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & " """ & f.Text & """").ToArray())))
     End Sub
 
 #Region "Helpers"
@@ -62,20 +63,20 @@ Public Class TaxTable2Tests
                       f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso Not x.IsDisposed)
                       Return f IsNot Nothing
                   End Function, 30)
-        Assert.NotNull(f)
+        Assert.True(f IsNot Nothing, _lastError)
         h.WaitFor(Function() m.Cursor <> Cursors.WaitCursor OrElse Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Modal), 30)
         Return f
     End Function
 
     ''' <summary>Fills the Add dialog (effective date, description, copy from) and saves it.</summary>
-    Private Sub FillAddDialog(dialog As Form, effDate As Date, description As String, Optional copyFrom As String = Nothing)
+    Private Sub FillAddDialog(dialog As Form, effDate As Date, description As String, Optional copyFrom As String = Nothing, Optional save As Boolean = True)
         h.Ui(Sub()
                  CType(Field(dialog, "qdpEffDate"), TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2).Value = effDate
                  CType(Field(dialog, "qtbName"), Control).Text = description
                  Dim list = CType(Field(dialog, "qddSiblings"), ComboBox)
-                 list.SelectedIndex = If(copyFrom Is Nothing, 0, list.FindString(copyFrom))
+                 If copyFrom IsNot Nothing Then list.SelectedIndex = list.FindString(copyFrom)
                  CType(Field(dialog, "qckAddFrom"), CheckBox).Checked = copyFrom IsNot Nothing
-                 CType(Field(dialog, "tsbSaveandReturn"), ToolStripItem).PerformClick()
+                 If save Then CType(Field(dialog, "tsbSaveandReturn"), ToolStripItem).PerformClick()
              End Sub)
     End Sub
 
@@ -97,12 +98,16 @@ Public Class TaxTable2Tests
         Return h.Ui(Function() CType(Field(f, control), Control).Text.Trim)
     End Function
 
+    ''' <summary>What the last click threw (shown when the window it should open is missing).</summary>
+    Private Shared _lastError As String
+
     ''' <summary>A click on a menu item or tool button; what it throws goes to the program's handler, as a click's does.</summary>
     Private Sub Command(item As ToolStripItem)
         h.Post(Sub()
                    Try
                        item.PerformClick()
                    Catch ex As Exception
+                       _lastError = ex.ToString
                        Application.OnThreadException(ex)
                    End Try
                End Sub)
@@ -117,7 +122,12 @@ Public Class TaxTable2Tests
         Press(f, "tsbSaveandStay")
         Dim text As String = h.TakeMessage(30)
         Settle()
-        Return text
+        Return If(text, "(status) " & Status(f))
+    End Function
+
+    ''' <summary>The message on the form's status strip.</summary>
+    Private Function Status(f As Form) As String
+        Return h.Ui(Function() CStr(CallByName(Field(f, "SSManager"), "getStatusMessage", CallType.Get)))
     End Function
 
     Private Sub CloseForm(f As Form)
@@ -128,7 +138,7 @@ Public Class TaxTable2Tests
     ''' <summary>Deletes the table of that date in the Delete dialog (confirms, takes "Record Deleted").</summary>
     Private Sub DeleteIn(Of T As Form)(effDate As String)
         Dim del As T = h.OpenForm(Of T)()
-        If del Is Nothing Then Assert.Fail(h.TakeMessage(1) & "|" & h.TakeMessage(1) & "|" & h.TakeMessage(1) & "|" & h.TakeMessage(1))
+        Assert.True(del IsNot Nothing, _lastError)
         h.Ui(Sub()
                  Dim list = CType(Field(del, "qddSiblings"), ComboBox)
                  list.SelectedIndex = list.FindString(effDate)
@@ -149,7 +159,7 @@ Public Class TaxTable2Tests
     ''' <summary>The cycle every dated tax table goes through: Add New on the empty list (a blank table, rates set by
     ''' setRates), Add New copied from it, Inspect the copy (check), Change it (change) and save, delete the copy from the
     ''' form's Delete dialog and the first table from the main window's Delete.</summary>
-    Private Sub DatedTableCycle(Of TForm As Form, TAdd As Form, TDelete As Form)(mfid As String, setRates As Action(Of TForm), check As Action(Of TForm), change As Action(Of TForm), changed As String)
+    Private Sub DatedTableCycle(Of TForm As Form, TAdd As Form, TDelete As Form)(mfid As String, setRates As Action(Of TForm), check As Action(Of TForm), change As Action(Of TForm), changed As String, Optional dialogDeletes As Boolean = True)
         Click(mfid)
         Dim form As TForm = Open(Of TForm)(m.tsmAddNewDownloadDefinition)
         FillAddDialog(h.OpenForm(Of TAdd)(), #1/1/2031#, mfid & " 2031")
@@ -160,7 +170,12 @@ Public Class TaxTable2Tests
 
         SelectRow("01/01/2031")
         form = Open(Of TForm)(m.tsmAddNewDownloadDefinition)
-        FillAddDialog(h.OpenForm(Of TAdd)(), #1/1/2032#, mfid & " 2032", "01/01/2031")
+        ' The form's own check: a table of that date is on file already; the dialog stays for another date.
+        Dim add As TAdd = h.OpenForm(Of TAdd)()
+        FillAddDialog(add, #1/1/2031#, mfid & " 2031", "01/01/2031", save:=False)
+        Press(add, "tsbSaveandReturn")
+        Assert.Equal("A Tax Table with this Effective Date already exists", h.TakeMessage())
+        FillAddDialog(add, #1/1/2032#, mfid & " 2032", "01/01/2031")
         Assert.Equal("Add Succeeded!", Save(form))
         CloseForm(form)
         AssertRows("01/01/2031|" & mfid & " 2031", "01/01/2032|" & mfid & " 2032")
@@ -177,7 +192,12 @@ Public Class TaxTable2Tests
         Press(form, "tsbInspect")
         Assert.True(h.WaitFor(Function() CType(Field(form, "tsbDelete"), ToolStripItem).Enabled, 10))
         Press(form, "tsbDelete")
-        DeleteIn(Of TDelete)("01/01/2032")
+        If dialogDeletes Then
+            DeleteIn(Of TDelete)("01/01/2032")
+        Else
+            Assert.Equal("Delete Succeeded!", h.TakeMessage())
+            Settle()
+        End If
         CloseForm(form)
         AssertRows("01/01/2031|" & mfid & " 2031")
 
@@ -186,7 +206,11 @@ Public Class TaxTable2Tests
         Click(mfid)
         SelectRow("01/01/2031")
         Command(m.tsmDelete)
-        DeleteIn(Of TDelete)("01/01/2031")
+        If dialogDeletes Then
+            DeleteIn(Of TDelete)("01/01/2031")
+        Else
+            Assert.StartsWith("Delete 01/01/2031?", h.TakeMessage())
+        End If
         AssertRows()
         Assert.DoesNotContain(mfid & " 20", StoreText(mfid))
     End Sub
@@ -206,7 +230,7 @@ Public Class TaxTable2Tests
             Sub(f) f.qmbTxsui05Rate.Text = "6.2", "TT07 2032".PadRight(30) & "000000700000" & "0000062000")
     End Sub
 
-    <Fact(Skip:="Job not finished yet: this test fails on the stand-in (open issue)")>
+    <Fact>
     Public Sub J47_CaliforniaPersAddCopyInspectChangeDelete()
         DatedTableCycle(Of frmTT08MF, frmAddTT08, frmDeleteTT08)("TT08",
             Sub(f)
@@ -220,7 +244,7 @@ Public Class TaxTable2Tests
             Sub(f) f.qmbTxcapersEeRate.Text = "8", "00000800000000075000")
     End Sub
 
-    <Fact(Skip:="Job not finished yet: this test fails on the stand-in (open issue)")>
+    <Fact>
     Public Sub J48_CaliforniaStrsAddCopyInspectChangeDelete()
         DatedTableCycle(Of frmTT09MF, frmAddTT09, frmDeleteTT09)("TT09",
             Sub(f)
@@ -286,7 +310,7 @@ Public Class TaxTable2Tests
     End Sub
 
     ''' <summary>Picks an entry of the PERS or STRS list and copies its date with the "&lt;&lt;" button.</summary>
-    Private Sub Pick(f As frmTT10MF, list As ListBox, entry As String, button As Button)
+    Private Sub Pick(list As ListBox, entry As String, button As Button)
         h.Ui(Sub()
                  list.SelectedIndex = list.FindString(entry)
                  Assert.True(list.SelectedIndex >= 0, entry)
@@ -294,41 +318,160 @@ Public Class TaxTable2Tests
              End Sub)
     End Sub
 
-    <Fact(Skip:="Job not finished yet: this test fails on the stand-in (open issue)")>
+    <Fact>
     Public Sub J49_CaliforniaRetirementSetupPicksStoredPersAndStrsDates()
         StoreRetirementTable("TT08", #7/1/2030#, "PERS 2030")
         StoreRetirementTable("TT08", #7/1/2031#, "PERS 2031")
         StoreRetirementTable("TT09", #7/1/2031#, "STRS 2031")
+        Try
+            RetirementSetup()
+        Finally
+            ' The PERS and STRS lists of J47/J48 start empty.
+            h.Ui(Sub()
+                     GlobalServerCalls.CallForTXCAPERSTable_Delete(TELTANORClass.UserDiNo, TELTANORClass.UserYear, "20300701")
+                     GlobalServerCalls.CallForTXCAPERSTable_Delete(TELTANORClass.UserDiNo, TELTANORClass.UserYear, "20310701")
+                     GlobalServerCalls.CallForTXCASTRSTable_Delete(TELTANORClass.UserDiNo, TELTANORClass.UserYear, "20310701")
+                 End Sub)
+        End Try
+    End Sub
+
+    Private Sub RetirementSetup()
         Click("TT10")
-        ' Add New: the setup's Add dialog asks only for its description; the lists offer the stored tables.
+        ' Add New: a blank setup; its lists offer the stored PERS and STRS tables, newest first.
         Dim form As frmTT10MF = Open(Of frmTT10MF)(m.tsmAddNewDownloadDefinition)
-        Dim add As frmAddTT10 = h.OpenForm(Of frmAddTT10)()
-        h.Ui(Sub()
-                 add.qtbName.Text = "CA RETIREMENT"
-                 add.tsbSaveandReturn.PerformClick()
-             End Sub)
         Assert.Equal({"07/01/2031 : PERS 2031", "07/01/2030 : PERS 2030"}, h.Ui(Function() form.lstPERS.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray()))
-        Pick(form, form.lstPERS, "07/01/2031", form.btnPERSPayroll)
-        Pick(form, form.lstPERS, "07/01/2030", form.btnPERSReporting)
-        Pick(form, form.lstSTRS, "07/01/2031", form.btnSTRSPayroll)
-        Pick(form, form.lstSTRS, "07/01/2031", form.btnSTRSReporting)
+        h.Ui(Sub() form.qtbTxcarsComment.Text = "CA RETIREMENT")
+        Pick(form.lstPERS, "07/01/2031", form.btnPERSPayroll)
+        Pick(form.lstPERS, "07/01/2030", form.btnPERSReporting)
+        ' The form's own check: every date must be picked.
+        Assert.Equal("STRS Rate Setup: Effective date of rates for payroll/benefits: date must be entered" & vbNewLine &
+                     "STRS Rate Setup: Effective date of rates for final STRS report: date must be entered" & vbNewLine, Save(form))
+        Pick(form.lstSTRS, "07/01/2031", form.btnSTRSPayroll)
+        Pick(form.lstSTRS, "07/01/2031", form.btnSTRSReporting)
         Assert.Equal("Add Succeeded!", Save(form))
         Assert.Contains("CA RETIREMENT".PadRight(30) & "20310701" & "20300701" & "20310701" & "20310701", StoreText("TT10"))
         CloseForm(form)
 
-        ' Inspect opens the one table (in Change, as the form does when it is on file); a new reporting date is saved.
+        ' Inspect opens the one setup (for change, as the form does when it is on file); a new reporting date is saved.
         form = Open(Of frmTT10MF)(m.tsmInspect)
         Assert.Equal(#7/1/2030#, h.Ui(Function() form.qdpTxcarsPersReporting.DateOnScreen))
-        Pick(form, form.lstPERS, "07/01/2031", form.btnPERSReporting)
+        Pick(form.lstPERS, "07/01/2031", form.btnPERSReporting)
         Assert.Equal("Save Succeeded!", Save(form))
         Assert.Contains("CA RETIREMENT".PadRight(30) & "20310701" & "20310701", StoreText("TT10"))
 
-        ' Delete from the form (in inspect), then add it again and delete it from the main window.
+        ' Delete from the form, then the form's Add: its dialog takes the description of the new setup.
         Press(form, "tsbInspect")
         Press(form, "tsbDelete")
         DeleteIn(Of frmDeleteTT10)("CA RETIREMENT")
+        Press(form, "tsbAdd")
+        Dim add As frmAddTT10 = h.OpenForm(Of frmAddTT10)()
+        Assert.NotNull(add)
+        h.Ui(Sub()
+                 add.qtbName.Text = "CA RETIREMENT 2"
+                 add.tsbSaveandReturn.PerformClick()
+             End Sub)
+        Pick(form.lstPERS, "07/01/2030", form.btnPERSPayroll)
+        Pick(form.lstPERS, "07/01/2030", form.btnPERSReporting)
+        Pick(form.lstSTRS, "07/01/2031", form.btnSTRSPayroll)
+        Pick(form.lstSTRS, "07/01/2031", form.btnSTRSReporting)
+        Assert.Equal("Add Succeeded!", Save(form))
         CloseForm(form)
+
+        ' Delete from the main window.
+        Click("TT10")
+        h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows(0).Cells(1))
+        Command(m.tsmDelete)
+        DeleteIn(Of frmDeleteTT10)("07/01/2030")
         Assert.DoesNotContain("CA RETIREMENT", StoreText("TT10"))
+    End Sub
+
+    <Fact>
+    Public Sub J51_UtahIncomeTaxAddCopyInspectChangeDelete()
+        DatedTableCycle(Of frmTT15MF, frmAddTT06, frmDeleteTT06)("TT15",
+            Sub(f)
+                f.qtxtSupRate.Text = "4.95"
+                ' One bracket in each table, as the grid commits it to its bound row when it is typed in.
+                For Each grid As DataGridView In {f.qgrdSingle, f.qgrdMarried}
+                    Dim bracket As DataRowView = CType(grid.Rows(0).DataBoundItem, DataRowView)
+                    bracket("Txsit45Over") = "0"
+                    bracket("Txsit45NotOver") = "999999"
+                    bracket("Txsit45TaxPct") = "2.5"
+                Next
+                For Each box As String In {"Withholding", "BaseAllowance", "BaseTax", "CreditWage", "CreditFactor"}
+                    CType(Field(f, "qtxtPage4Single" & box), Control).Text = "1"
+                    CType(Field(f, "qtxtPage4Married" & box), Control).Text = "1"
+                Next
+            End Sub,
+            Sub(f)
+                Assert.Equal("4.95", f.qtxtSupRate.Text.Trim)
+                Assert.Equal(999999, CDbl(f.qgrdSingle.Item("Txsit45NotOver", 0).Value))
+                Assert.Equal(2.5, CDbl(f.qgrdSingle.Item("Txsit45TaxPct", 0).Value), 6)
+            End Sub,
+            Sub(f) f.qtxtSupRate.Text = "4.85", "TT15 2032".PadRight(30) & "000000000000" & "000000000000" & "0000048500",
+            dialogDeletes:=False)
+    End Sub
+
+    ''' <summary>TT16's Save button; gives the message it shows.</summary>
+    Private Function SaveTT16(f As frmTT16MF) As String
+        Press(f, "tsbSave")
+        Dim text As String = h.TakeMessage(30)
+        Settle()
+        Return text
+    End Function
+
+    <Fact>
+    Public Sub J52_UtahRetirementAddCopyInspectChangeDelete()
+        Click("TT16")
+        ' Add New on the empty list: a blank table; its date, description and an "01" rate row are entered.
+        Dim form As frmTT16MF = Open(Of frmTT16MF)(m.tsmAddNewDownloadDefinition)
+        h.Ui(Sub()
+                 form.dtpEffDate.Value = #1/1/2031#
+                 form.txtDescription.Text = "UTAH 2031"
+                 Dim rates As DataRowView = CType(form.qgFTE.Rows(0).DataBoundItem, DataRowView)
+                 rates("TxutretXRs") = "01"
+                 rates("TxutretXEeRate") = "6.5"
+                 rates("TxutretXErRate") = "10"
+             End Sub)
+        Assert.Equal("Save Succeeded!", SaveTT16(form))
+        AssertRows("01/01/2031|UTAH 2031")
+        CloseForm(form)
+
+        ' Add New on that table brings its rates; under the same date the form's own check refuses it.
+        SelectRow("01/01/2031")
+        form = Open(Of frmTT16MF)(m.tsmAddNewDownloadDefinition)
+        Assert.Equal("6.5000", h.Ui(Function() CStr(form.qgFTE.Item("TxutretXEeRate", 0).Value)))
+        Assert.Equal("A Retirement Table with this Effective Date already exists", SaveTT16(form))
+        h.Ui(Sub()
+                 form.dtpEffDate.Value = #1/1/2032#
+                 form.txtDescription.Text = "UTAH 2032"
+             End Sub)
+        Assert.Equal("Save Succeeded!", SaveTT16(form))
+        CloseForm(form)
+        AssertRows("01/01/2031|UTAH 2031", "01/01/2032|UTAH 2032")
+
+        SelectRow("01/01/2032")
+        form = Open(Of frmTT16MF)(m.tsmInspect)
+        Assert.Equal("UTAH 2032", GetText(form, "txtDescription"))
+        Assert.Equal("10.0000", h.Ui(Function() CStr(form.qgFTE.Item("TxutretXErRate", 0).Value)))
+        CloseForm(form)
+
+        form = Open(Of frmTT16MF)(m.tsmChange)
+        h.Ui(Sub() CType(form.qgFTE.Rows(0).DataBoundItem, DataRowView)("TxutretXEeRate") = "7")
+        Assert.Equal("Save Succeeded!", SaveTT16(form))
+        ' Description, "**", then the rates the form sums from the "01" row: employee 7 %, employer 10 %.
+        Assert.Contains("UTAH 2032".PadRight(30) & "**" & "0000000000" & "0000000000" & "0000070000" & "0000100000", StoreText("TT16"))
+        Press(form, "tsbDelete")
+        Assert.Equal("Delete Succeeded!", h.TakeMessage())
+        Settle()
+        CloseForm(form)
+        AssertRows("01/01/2031|UTAH 2031")
+
+        Click("TT16")
+        SelectRow("01/01/2031")
+        Command(m.tsmDelete)
+        Assert.StartsWith("Delete 01/01/2031?", h.TakeMessage())
+        AssertRows()
+        Assert.DoesNotContain("UTAH 20", StoreText("TT16"))
     End Sub
 
 End Class

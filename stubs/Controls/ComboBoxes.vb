@@ -113,6 +113,26 @@ Namespace QSSSystem.GUI.Controls
 
         Public Property IsMasterFile As Boolean
 
+        ''' <summary>Selects the entry whose value (ValueMember) is the given one. As on .NET, where a box bound to a data
+        ''' table finds the value through the table's own comparison, trailing blanks do not count ("F" finds "F   ",
+        ''' "" finds " "); Mono's box compares exactly, so an entry is looked for again that way.</summary>
+        Public Shadows Property SelectedValue As Object
+            Get
+                Return MyBase.SelectedValue
+            End Get
+            Set(value As Object)
+                MyBase.SelectedValue = value
+                If SelectedIndex <> -1 OrElse Not TypeOf value Is String OrElse String.IsNullOrEmpty(ValueMember) OrElse
+                   Not (TypeOf DataSource Is System.Data.DataTable OrElse TypeOf DataSource Is System.Data.DataView) Then Return
+                For i As Integer = 0 To Items.Count - 1
+                    If Convert.ToString(FilterItemOnProperty(Items(i), ValueMember)).TrimEnd() = CStr(value).TrimEnd() Then
+                        SelectedIndex = i
+                        Return
+                    End If
+                Next
+            End Set
+        End Property
+
         ''' <summary>Adds an entry; a string becomes a TELTANORListItem that shows it.</summary>
         Public Sub AddItem(ByVal item As Object)
             If TypeOf item Is TELTANORListItem Then

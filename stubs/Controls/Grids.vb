@@ -356,6 +356,29 @@ Namespace QSSSystem.GUI.Controls
 
         Private Shared ReadOnly IsMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
 
+        ''' <summary>Remaking the binding (DataMember) under Mono moves the current cell off first and raises CellLeave for
+        ''' a cell of the grid's own columns before the bound ones exist, which .NET does not; the forms' CellLeave
+        ''' handlers read bound columns by name. Mono only: no CellLeave while the binding is remade.</summary>
+        Public Shadows Property DataMember As String
+            Get
+                Return MyBase.DataMember
+            End Get
+            Set(value As String)
+                _remakingBinding = True
+                Try
+                    MyBase.DataMember = value
+                Finally
+                    _remakingBinding = False
+                End Try
+            End Set
+        End Property
+
+        Private _remakingBinding As Boolean
+
+        Protected Overrides Sub OnCellLeave(e As DataGridViewCellEventArgs)
+            If Not (IsMono AndAlso _remakingBinding) Then MyBase.OnCellLeave(e)
+        End Sub
+
         Protected Overrides Sub OnColumnHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
             If e.ColumnIndex >= 0 AndAlso e.Button = MouseButtons.Left AndAlso Columns(e.ColumnIndex).SortMode = DataGridViewColumnSortMode.Automatic Then
                 RaiseEvent BeforeColumSort(e.ColumnIndex, False)

@@ -32,7 +32,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             AM_NONE = 0
             BLANK_MODE = 0
             BLANK_SCREEN = 1
-            BREAK_MODE = 11
+            BREAK_MODE = 1 ' frmDAPNMF's state after a save, as its Inspect (ViewMode) leaves it
             BROWSE_MODE = 12
             ByValInsertMode = 2
             ByValUpdateMode = 3
@@ -141,7 +141,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             INSPECT_RECORD_MODE = 1
             INSPECTION = 1
             InspectMode = 1
-            LoadMode = 24
+            LoadMode = 1 ' frmDAPNMF tests it for the state its Inspect (ViewMode) leaves it in
             LOOKUP_MODE = 25
             MAINT_MODE = 26
             Maintenance = 27

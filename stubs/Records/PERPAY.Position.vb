@@ -545,17 +545,17 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Structure
 
-    Public Class D_RULE_HEADER
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure D_RULE_HEADER
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_RULE_HEADER),
-            "RhdDiNo:2 RhdRuleId:8 RhdName:30 RhdRuleType:2 RhdErrType:1 RhdErrClass:2 RhdUseFlag:1 " &
+            "RhdDiNo:2 RhdRuleType:4 RhdRuleId:8 RhdName:30 RhdErrType:1 RhdErrClass:2 RhdUseFlag:1 " &
             "RhdDefaultMsg:60 RhdAuditDate:8 RhdAuditId:4 RhdAuditTime:8")
 
         Public RhdDiNo As String
+        Public RhdRuleType As String
         Public RhdRuleId As String
         Public RhdName As String
-        Public RhdRuleType As String
         Public RhdErrType As String
         Public RhdErrClass As String
         Public RhdUseFlag As String
@@ -564,17 +564,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public RhdAuditId As String
         Public RhdAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_RULE_HEADER
-            Return Read(Of D_RULE_HEADER)(recordString)
+            Return CType(_layout.Read(recordString), D_RULE_HEADER)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class D_SCHEDULE
         Inherits TELTANORSystem.Databases.MasterfileRecord

@@ -124,8 +124,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_AC_RULES),
-            "AcrDiNo:2 AcrLvg:4 AcrSy:4 AcrCalcFte:1*11 AcrFteCode:2*11 AcrRate:10.4*11 " &
-            "AcrMax:10.4*11 AcrCarryover:10.4*11 AcrProbVal:10.4*11 AcrResVal:10.4*11 AcrResRule:1*11 " &
+            "AcrDiNo:2 AcrLvg:4 AcrSy:4 AcrCalcFte:2*11 AcrFteCode:2*11 AcrRate:10.4*11 " &
+            "AcrMax:10.4*11 AcrCarryover:10.4*11 AcrProbVal:10.4*11 AcrResVal:10.4*11 AcrResRule:2*11 " &
             "AcrOverflow:2*11 AcrRollCode:2*11 AcrWorkCal:4*11 AcrWorkDay:2*21 AcrMoInd:1*121 " &
             "AcrAuditDate:8 AcrAuditId:4 AcrAuditTime:8")
 
@@ -220,10 +220,17 @@ Namespace TELTANORSystem.Databases.PERPAY
     Public Class M_ABT_LV_GROUP
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
+        ' Read from the leave-group (LG, a simple file) record the server gives: its key, name, abbreviation and audit
+        ' block first, then the leave-group fields in its additional data.
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ABT_LV_GROUP),
+            "LvgKey:30 LvgName:30 LvgNameAbbr:8 LvgAudit:16 " &
             "LvgHrsDysFlag:1 LvgHrsPerDay:5.2 LvgBucketName:20*11 LvgSyCode:4*12 LvgSyFrom:2*12 " &
             "LvgSyTo:2*12")
 
+        Private LvgKey As String
+        Private LvgName As String
+        Private LvgNameAbbr As String
+        Private LvgAudit As String
         Public LvgHrsDysFlag As String
         Public LvgHrsPerDay As Double
         Public LvgBucketName() As String
@@ -782,8 +789,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_ORG_LEVEL
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_ORG_LEVEL
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_ORG_LEVEL),
             "MolDiNo:2 MolOrgLevels:20 MolName:30 MolAbbr:8 MolAuditDate:8 MolAuditId:4 " &
@@ -797,17 +804,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public MolAuditId As String
         Public MolAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_ORG_LEVEL
-            Return Read(Of M_ORG_LEVEL)(recordString)
+            Return CType(_layout.Read(recordString), M_ORG_LEVEL)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_PAF_CATEGORIES
         Inherits TELTANORSystem.Databases.MasterfileRecord
@@ -1438,7 +1458,7 @@ Namespace TELTANORSystem.Databases.PERPAY
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(VOL_DEDS),
-            "No:4 Name:30 NameAbbr:8 Kind:2 Group:2 Ident:2 PaymentCycle:1 PaymentVdNo:4 PayName:30 " &
+            "No:4 Name:30 NameAbbr:8 Kind:2 Group:4 Ident:2 PaymentCycle:1 PaymentVdNo:4 PayName:30 " &
             "PayAddr1:30 PayAddr2:30 PayAddr3:30 PayCity:18 PayState:2 PayZip:10 AuditDate:8 " &
             "AuditId:4 AuditTime:8")
 

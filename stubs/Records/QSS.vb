@@ -62,8 +62,8 @@ Namespace QSSSystem.Databases.BENMGT
         End Function
     End Class
 
-    Public Class M_PACKAGE_CODE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_PACKAGE_CODE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PACKAGE_CODE),
             "BpkDist:2 BpkPackage:2 BpkName:30 BpkNameAbbr:8 BpkPlan:4*21 BpkDftLevel:4 BpkDftCobra:1 " &
@@ -91,17 +91,30 @@ Namespace QSSSystem.Databases.BENMGT
         Public BpkAuditId As String
         Public BpkAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PACKAGE_CODE
-            Return Read(Of M_PACKAGE_CODE)(recordString)
+            Return CType(_layout.Read(recordString), M_PACKAGE_CODE)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
 End Namespace
 

@@ -12,6 +12,19 @@ Namespace TELTANORSystem.StandIn
         ''' account lines (82-character lines as the forms send them; one table for DAP and DAPN, as 12.11 is one
         ''' lookup), DAPN requirements and DAPN function allocations.</summary>
         Private Const POSITION_ACCOUNTS As String = "DAP-ACCT"
+#Region "Job functions (DAPN allocations)"
+        ''' <summary>HRPXMN 04.19: Dist3 func4 (blank = all); the district's job functions (JOB_FUNCTION), held by the
+        ''' site under JOB-FUNCTIONS (body = the record), by function code.</summary>
+        Private Function JobFunctions(data As String) As List(Of ServerReply)
+            Dim dist As Integer = CInt(Val(Part(data, 1, 3)))
+            Dim func As String = Part(data, 4, 4).Trim
+            Return Rows(_store.Records(JOB_FUNCTIONS).Values.Select(Function(r) r.Body) _
+                .Where(Function(b) CInt(Val(Left(b, 3))) = dist AndAlso (func = "" OrElse Mid(b, 4, 4).Trim = func)) _
+                .OrderBy(Function(b) Mid(b, 4, 4), StringComparer.Ordinal).ToList())
+        End Function
+#End Region
+
+        Private Const JOB_FUNCTIONS As String = "JOB-FUNCTIONS"
         Private Const POSITION_REQUIREMENTS As String = "DAPN-REQ"
         Private Const POSITION_ALLOCATIONS As String = "DAPN-ALLOC"
         Private Const ACCOUNT_LINE As Integer = 82
@@ -296,15 +309,15 @@ Namespace TELTANORSystem.StandIn
             Return Done()
         End Function
 
-        ''' <summary>GLD 18.02 (GL socket): Di2 yr2 + unformatted account class (option 01) or pseudo-code (option
-        ''' 02). 02 info: field error number 9, account status 11 (0 valid, -1 not on file, -3 pseudo-code not
+        ''' <summary>GLD 18.02 (GL socket): Di2 yr2 + unformatted account class (status 01) or pseudo-code (status
+        ''' 02). 03 info: field error number 9, account status 11 (0 valid, -1 not on file, -3 pseudo-code not
         ''' defined, -4 no such field value), account class 46.</summary>
         Private Function CheckAccountClass(request As ServerRequest) As List(Of ServerReply)
             Dim data As String = request.Data
             Dim account As String = Mid(data, 5).Trim
             Dim field As Integer = 0
             Dim status As Integer = 0
-            If request.Opt = "02" Then
+            If request.Status = "02" Then
                 account = PseudoCodeAccount(Left(data, 4), account)
                 If account = "" Then status = -3
             Else
@@ -317,8 +330,9 @@ Namespace TELTANORSystem.StandIn
                     If field > 0 Then status = -4
                 End If
             End If
+            ' One message: the program reads every 18.02 message it gets as this answer.
             Dim info As String = field.ToString("000000000") & status.ToString("0000000000;-000000000") & account.PadRight(46)
-            Return New List(Of ServerReply) From {Message("01", ""), Message("02", info, info.Length, 1), Message("03", "")}
+            Return New List(Of ServerReply) From {Message("03", info, info.Length, 1)}
         End Function
 
         ''' <summary>The account class a GL pseudo-code stands for (stored under GL-PSEUDO: Di2 yy code12 → body =
@@ -406,6 +420,40 @@ Namespace TELTANORSystem.StandIn
             Dim count As Integer = CInt(Val(Part(data, 14, 3)))
             SaveChild(POSITION_ALLOCATIONS, identity, Part(data, 37, count * size))
             Return Messages(count & " PC-POS-ALLOCATION RECORDS SAVED FOR POSITION " & Part(data, 8, 6))
+        End Function
+#End Region
+
+#Region "Salary placement (PCTSUB 12.01, HRPPMN 04.15)"
+        ''' <summary>PCTSUB 12.01: Di2 FY2 mode1 (1 = salary schedules SS, 2 = position-control schedules SSN); one
+        ''' 89-character row per schedule-model header: Di2 yr2 sched2 model2 name30 type1.</summary>
+        Private Function SalarySchedules(data As String) As List(Of ServerReply)
+            Dim mfid As String = If(Part(data, 5, 1) = "2", "SSN", "SS")
+            Dim found As New List(Of String)
+            For Each r In ScheduleRecords(mfid, "H", Part(data, 1, 4), {2, 2})
+                If mfid = "SS" Then
+                    found.Add(Left(r.Body.PadRight(38), 38) & " ")
+                Else
+                    Dim s As Databases.PERPAY.D_PC_SCHEDULE = Databases.PERPAY.D_PC_SCHEDULE.FromString(r.Body, DataType)
+                    found.Add(Left(r.Body, 8) & Left(s.Name & Space(30), 30) & Left(s.Kind & " ", 1))
+                End If
+            Next
+            Return Rows(found, 89)
+        End Function
+
+        ''' <summary>HRPPMN 04.15: Di2 yr2 sched2 model2 (p51 E/P); the schedule-model header as D_PC_SCHEDULE: the
+        ''' SSN header, else the SS header made one (steps 1 to its number of steps).</summary>
+        Private Function SingleSalarySchedule(data As String) As List(Of ServerReply)
+            Dim size As Integer = Databases.PERPAY.D_PC_SCHEDULE.GetSize(DataType)
+            Dim r As MasterfileRecord = ScheduleRecords("SSN", "H", Part(data, 1, 8), {2, 2, 2, 2}).FirstOrDefault()
+            If r IsNot Nothing Then Return Rows(New List(Of String) From {Left(r.Body.PadRight(size), size)}, size)
+            r = ScheduleRecords("SS", "H", Part(data, 1, 8), {2, 2, 2, 2}).FirstOrDefault()
+            If r Is Nothing Then Return Rows(New List(Of String), size)
+            Dim ss As Databases.PERPAY.D_SCHEDULE = Databases.PERPAY.D_SCHEDULE.FromString(r.Body, DataType)
+            Dim result As Databases.PERPAY.D_PC_SCHEDULE = Databases.PERPAY.D_PC_SCHEDULE.FromString(Part(data, 1, 8), DataType)
+            result.BegStep = "01"
+            result.MaxStep = ss.SsSteps.ToString("00")
+            result.Name = ss.SsName
+            Return Rows(New List(Of String) From {result.AsString(DataType)}, size)
         End Function
 #End Region
 

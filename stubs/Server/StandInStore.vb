@@ -118,7 +118,8 @@ Namespace TELTANORSystem.StandIn
         End Function
 
         Private Function Fill(text As String) As String
-            Return text.Replace("{FY}", If(Session.ContainsKey("UserYear"), Session("UserYear"), CurrentFiscalYear()))
+            Dim fy As String = If(Session.ContainsKey("UserYear"), Session("UserYear"), CurrentFiscalYear())
+            Return text.Replace("{FY}", fy).Replace("{FY+1}", ((CInt(fy) + 1) Mod 100).ToString("00"))
         End Function
 
         Private Function SeedLines(name As String) As List(Of String)
@@ -168,6 +169,13 @@ Namespace TELTANORSystem.StandIn
             Next
             File.WriteAllLines(StorePath("tree.txt"), tree)
             File.WriteAllLines(StorePath("security.txt"), security)
+
+            ' Records the site holds from the start (seed/mf/<MFID>.txt, in the store's own format).
+            If Directory.Exists(Path.Combine(_seed, "mf")) Then
+                For Each seeded In Directory.GetFiles(Path.Combine(_seed, "mf"), "*.txt")
+                    File.WriteAllLines(StorePath(Path.Combine("mf", Path.GetFileName(seeded))), SeedLines(Path.Combine("mf", Path.GetFileName(seeded))))
+                Next
+            End If
 
             ' Session last: its presence marks a finished store.
             File.WriteAllLines(StorePath("session.txt"), SeedLines("session.txt"))

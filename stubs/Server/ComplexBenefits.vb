@@ -1,0 +1,59 @@
+' Stands in for the vendor's application server: what the benefit masterfile forms (benefit control, rates, caps,
+' classes, FTE tables, package assignments, packages) ask of it beyond the stored records, computed from those records
+' and the site's session. Not the vendor's code.
+
+Namespace TELTANORSystem.StandIn
+
+    Partial Public Class StandInServer
+
+        ''' <summary>HRMFMNT 12.05: 03 with one record "Y" when the site runs benefit management (session
+        ''' BenefitManagement=Y), else "N".</summary>
+        Private Function BenefitManagementExists(data As String) As List(Of ServerReply)
+            Return Rows(New List(Of String) From {If(StandInStore.Value(_store.Session, "BenefitManagement").Trim.ToUpper = "Y", "Y", "N")}, 1)
+        End Function
+
+        ''' <summary>The command itself when it is a 05.01 get of a benefit class (BMCL), else "" (no match).</summary>
+        Private Shared Function BenefitClassGet(command As String, data As String) As String
+            If command = "HRE.HRMFMN2.GENERAL 05.01" AndAlso Part(data, 1, 4).Trim = "BMCL" Then Return command
+            Return ""
+        End Function
+
+        ''' <summary>05.01 of BMCL: the class is the district and class code that start the key (Di2 Class2; what
+        ''' follows, e.g. the codes of the list row, is not part of it). The stored class record (Di2 Class2 then
+        ''' 4-character vol-ded codes) is returned as one 34-character line per code: the code and the name of
+        ''' that voluntary deduction (VD).</summary>
+        Private Function BenefitClassLines(data As String) As List(Of ServerReply)
+            Dim identity As String = Nothing
+            Dim r As MasterfileRecord = FindRecord(Left(data, 8) & Left(Part(data, 9, 30), 4).PadRight(30), False, identity)
+            If r Is Nothing Then Return NotFound("BMCL", Part(data, 9, 4))
+            Dim lines As New StringBuilder
+            For start As Integer = 5 To r.Body.Length Step 4
+                Dim code As String = Mid(r.Body, start, 4)
+                If code.Trim = "" Then Continue For
+                Dim vd As MasterfileRecord = _store.Records("VD").Values.FirstOrDefault(Function(x) Left(x.Body, 4) = code)
+                lines.Append(code).Append(If(vd Is Nothing, "", Part(vd.Body, 5, 30)).PadRight(30))
+            Next
+            Dim info As String = lines.ToString
+            Return New List(Of ServerReply) From {Message("01", "", info.Length, 1), Message("02", info, info.Length, 1), Message("03", "", info.Length, 1)}
+        End Function
+
+        ''' <summary>The command itself when it is a 04.01 list of the benefit plan codes (BMPC), else "" (no match).</summary>
+        Private Shared Function BenefitPlanList(command As String, data As String) As String
+            If command = "HRE.HRMFMN2.GENERAL 04.01" AndAlso Part(data, 1, 4).Trim = "BMPC" Then Return command
+            Return ""
+        End Function
+
+        ''' <summary>04.01 of BMPC: the benefit plans the benefit management system holds for the district (no
+        ''' masterfile of this program: stored records Di2 Plan4 Name30), as a header row and D rows.</summary>
+        Private Function BenefitPlans(data As String) As List(Of ServerReply)
+            Dim dist As String = Part(data, 5, 2)
+            Dim plans As List(Of String) = _store.Records("BMPC").Values.Where(Function(r) r.Dist = dist).
+                OrderBy(Function(r) r.Key, StringComparer.Ordinal).Select(Function(r) "D" & r.Body).ToList()
+            Dim all As New List(Of String) From {"K" & Part(data, 1, 4) & dist & Part(data, 7, 2) & plans.Count.ToString("000000")}
+            all.AddRange(plans)
+            Return Rows(all)
+        End Function
+
+    End Class
+
+End Namespace
