@@ -177,7 +177,7 @@ Partial Public Class frmAIMF
             SetDropDowns(holdvalue)
         Else
             LoadBlankGrid()
-
+            LoadLeaveGroup()
         End If
         EnableDisableFields()
     End Sub

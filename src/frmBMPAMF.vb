@@ -890,9 +890,10 @@ Partial Public Class frmBMPAMF
 
 
                 If Not IsNothing(EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow())) Then
-                    ' Key layout is district as given, then the schedule in grid column 0, the key
-                    ' SaveData writes. For example, district "05" and column 0 "AB" give "05AB".
-                    .MFKey = TELTANORClass.UserDiNo & EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString()
+                    ' Key layout is district as given, then grid column 0 padded right to six,
+                    ' then grid column 1. For example, district "05", column 0 "AB" and column 1
+                    ' "C1" give "05AB    C1".
+                    .MFKey = TELTANORClass.UserDiNo & EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString().PadRight(6, " "c) & EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString()
                 Else
                     .MFKey = ""
                     ' With no grid row, the key is built the same way as in SaveData: the district

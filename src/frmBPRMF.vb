@@ -249,7 +249,7 @@ Partial Public Class frmBPRMF
         With rsTempDateCall2
             .District = TELTANORClass.UserDiNo
             .FY = txtFY.Text
-            .MFKey = ""
+            .MFKey = TELTANORClass.UserDiNo & txtFY.Text
 
             .MFID = "BCT"
             .RC_AdditionalData = ""
@@ -889,11 +889,12 @@ Partial Public Class frmBPRMF
                 ' The district is padded to two digits with zeros, so "5" becomes "05".
                 .mstrDistrict = TELTANORClass.UserDiNo.PadLeft(2, "0"c)
                 .mstrFY = txtFY.Text
-                ' The key is district, year and table, as GetComplicatedMasterFileRecord reads it;
-                ' a district without a benefit-table buffer has the one table "0".
-                .MFKey = .mstrDistrict & .mstrFY & cmbBenefitTable.SelectedValue.ToString
+                .MFKey = .mstrDistrict & .mstrFY
 
                 If Trim(UserSecurityManager.USERSEC_BENTBL.Buffer(TELTANORClass.UserDiNo.PadLeft(2, "0"c))) <> "" Then
+                    ' When the district has a benefit-table buffer, the table value is appended to
+                    ' the district and year key. Otherwise the key is district and year only. The
+                    ' delete prompt uses the same Buffer test.
                     .MFKey = .mstrDistrict & .mstrFY & cmbBenefitTable.SelectedValue.ToString
                 End If
 

@@ -57,8 +57,8 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J104_BenefitLevelCodes()
-        nameColumn = 2
-        Job(Of frmBMLCMF)("BMLC", "J104A", "J104B",
+        nameColumn = 1
+        Job(Of frmBMLCMF)("BMLC", "J14A", "J14B",
             Sub(f, code, name)
                 CodeAndName(f.txtCode, f.txtName, code, name)
                 f.txtAbbrev.Text = "J104"

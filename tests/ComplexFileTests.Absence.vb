@@ -47,6 +47,7 @@ Partial Public Class ComplexFileTests
             Sub(f, code, name)
                 If code = "" Then
                     ' A second bucket to borrow from without a first.
+                    Pick(f.cboLeaveGroups, "98 - ")
                     f.qgrdLeaveBuckets.Item(4, 0).Value = "2"
                     Return
                 End If
@@ -57,6 +58,12 @@ Partial Public Class ComplexFileTests
             Function(f) CStr(f.cboLeaveGroups.SelectedValue) & "-" & CStr(f.cboAbsenceReasons.SelectedValue),
             Function(f) CStr(f.cboLeaveGroups.SelectedValue) & "-" & CStr(f.cboAbsenceReasons.SelectedValue),
             "Please select the borrow buckets serially", names:={"", "", ""})
+        ' Adding, the leave group the list preselects shows its buckets.
+        AddAbsenceLeaveGroup("08", {"J98 FIRST"}, {"01"})
+        Dim first As frmAIMF = Open(Of frmAIMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Assert.Equal("08", h.Ui(Function() CStr(first.cboLeaveGroups.SelectedValue)))
+        Assert.Equal("J98 FIRST", h.Ui(Function() CStr(first.qgrdLeaveBuckets.Item(1, 0).Value)))
+        Close(first)
     End Sub
 
     <Fact>
@@ -123,6 +130,21 @@ Partial Public Class ComplexFileTests
         Assert.True(h.Ui(Function() rule.rbGlobalLeaveGroup.Checked), "Not opened as a leave-group rule")
         Assert.Equal("61", h.Ui(Function() CStr(rule.cboLeaveGroups.SelectedValue)))
         Assert.False(h.Ui(Function() rule.grpDefault.Enabled OrElse rule.cboLeaveGroups.Enabled), "The key is open when changing")
+        Close(rule)
+        ' A rule of a site and leave group keeps its hours mapping to the hundredth.
+        rule = Open(Of frmIRMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub()
+                 rule.rbSiteLeaveGroup.Checked = True
+                 Pick(rule.cboSites, "1001 - ") : Pick(rule.cboLeaveGroups, "61 - ")
+                 Pick(rule.cboGSDownloadEmpDemoData, "Yes") : Pick(rule.cboGSIgnoreEmpWorkDay, "No") : Pick(rule.cboGSUseMappingRules, "Yes")
+                 rule.qgrdGlobalSite.Item(0, 0).Value = "0.25" : rule.qgrdGlobalSite.Item(1, 0).Value = "4.50" : rule.qgrdGlobalSite.Item(2, 0).Value = "3.75"
+             End Sub)
+        Assert.Equal("Add complete.", Press(rule, "tsbSave"))
+        Close(rule)
+        Click("IR")
+        SelectRow("100161")
+        rule = Open(Of frmIRMF)(m.tsmChange)
+        Assert.Equal("0.25|4.50|3.75", h.Ui(Function() String.Join("|", Enumerable.Range(0, 3).Select(Function(c) CStr(rule.qgrdGlobalSite.Item(c, 0).Value)))))
         Close(rule)
     End Sub
 

@@ -63,10 +63,13 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J108_BenefitPackages()
+        ' A coverage level whose whole name the level combo shows.
+        AddComplex("BMLC", "01L108", New TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE With {.BlcDist = "01", .BlcLevel = "L108", .BlcName = "J108 LEVEL WITH A 30-CHAR NAME"}.AsString("QDBN"))
         Job(Of frmBMPKMF)("BMPK", "81", "82",
             Sub(f, code, name)
                 CodeAndName(f.txtCode, f.txtName, code, name)
                 f.txtAbbrev.Text = "J108"
+                Pick(f.qcboCoverageLevel, "L108 - J108 LEVEL WITH A 30-CHAR NAME")
                 f.qgrdPlanCode(0, 0).Value = "MED1"
                 For Each cbo In {f.qcboCobraFlag, f.qcboAmounts, f.qcboFTE, f.qcboFTELock, f.qcboCoverageLevel, f.qcboSalary, f.qcboSalaryLock, f.qcboSect125}
                     If cbo.SelectedIndex < 0 Then cbo.SelectedIndex = 0
@@ -87,7 +90,7 @@ Partial Public Class ComplexFileTests
         nameColumn = 1
         BenefitJob(Of frmBMPAMF)("BMPA", "71", "72",
             Sub(f, code, v)
-                If code <> "" Then Pick(f.qcboSalarySchedule, "J107 SCHEDULE " & code) Else f.qcboSalarySchedule.SelectedIndex = 0
+                If code <> "" Then Pick(f.qcboSalarySchedule, code & " - J107 SCHEDULE " & code) Else f.qcboSalarySchedule.SelectedIndex = 0
                 Pick(f.qcboPackageCode, If(v = 2, "P2 - ", "P1 - "))
             End Sub,
             Function(f) CStr(f.qcboSalarySchedule.SelectedValue), Function(f) CStr(f.qcboPackageCode.SelectedValue),
@@ -158,6 +161,12 @@ Partial Public Class ComplexFileTests
             End Sub,
             Function(f) f.qtxtAllocation1.Text.Trim, Function(f) (CDec(f.qgrdFTEAmounts(2, 0).Value) * 100).ToString("000000000000"),
             Function(code, v) If(v = 2, "000000003000", "000000004000"), "First part of Allocation is required")
+        ' A loaded table's FTE Low shows in the cell editor the grid opens on (Mono's grid once left it empty).
+        Click("BMFT")
+        SelectRow("61")
+        Dim loaded = Open(Of frmBMFTMF)(m.tsmChange)
+        Assert.Contains("0.5000", h.Ui(Function() loaded.qgrdFTEAmounts.EditingControl.Text))
+        Close(loaded)
     End Sub
 
     <Fact>

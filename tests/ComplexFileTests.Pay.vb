@@ -202,6 +202,8 @@ Partial Public Class ComplexFileTests
         Click("PYN")
         SelectPayRow(1, "J71A")
         Dim g As frmPYNMF = Open(Of frmPYNMF)(m.tsmChange)
+        ' The loaded schedule is the padded code its column's list holds.
+        Assert.Equal("J71S  ", h.Ui(Function() CStr(g.qgrdPaySchedules.Rows(0).Cells(0).Value)))
         h.Ui(Sub() FillPayName(g, "J71A", "72"))
         h.Post(Sub()
                    g.qgrdPaySchedules.CurrentCell = g.qgrdPaySchedules.Rows(0).Cells(1)

@@ -375,8 +375,10 @@ Namespace QSSSystem.GUI.Controls
 
         Private _remakingBinding As Boolean
 
+        ''' <summary>Mono only: no CellLeave while the binding is remade, nor for a cell its bound grid dropped while rebuilding
+        ''' its rows (column -1; leaving it would index the row's cells with -1).</summary>
         Protected Overrides Sub OnCellLeave(e As DataGridViewCellEventArgs)
-            If Not (IsMono AndAlso _remakingBinding) Then MyBase.OnCellLeave(e)
+            If Not (IsMono AndAlso (_remakingBinding OrElse e.ColumnIndex < 0)) Then MyBase.OnCellLeave(e)
         End Sub
 
         Protected Overrides Sub OnColumnHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
@@ -434,7 +436,9 @@ Namespace QSSSystem.GUI.Controls
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
             _editing = Not e.Cancel
+            _editColumn = e.ColumnIndex
         End Sub
+        Private _editColumn As Integer = -1
 
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
             MyBase.OnCellEndEdit(e)
@@ -444,6 +448,11 @@ Namespace QSSSystem.GUI.Controls
         ''' <summary>A value the user has edited makes the grid dirty.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
+            ' A new value of the cell being edited shows in its editor, as .NET's bound grid shows it. Mono's, rebuilding its
+            ' rows for the value, leaves the editor on show as it was (empty) and later commits that.
+            If IsMono AndAlso DataSource IsNot Nothing AndAlso EditingControl IsNot Nothing AndAlso e.ColumnIndex = _editColumn AndAlso e.RowIndex = CurrentCellAddress.Y AndAlso Not IsCurrentCellDirty Then
+                EditingControl.Text = Convert.ToString(Me(e.ColumnIndex, e.RowIndex).FormattedValue)
+            End If
             If _editing AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 RaiseEvent Dirty("Cell " & e.ColumnIndex.ToString(CultureInfo.InvariantCulture) & "," & e.RowIndex.ToString(CultureInfo.InvariantCulture) & " changed")
             End If

@@ -38,7 +38,7 @@ Namespace TELTANORSystem.Databases.BENMGT
         Inherits TELTANORSystem.Databases.MasterfileRecord
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_LEVEL_CODE),
-            "BlcDist:2 BlcLevel:8 BlcName:30 BlcNameAbbr:8 BlcLevelType:2 BlcAgeLow:2 BlcAgeHigh:2 " &
+            "BlcDist:2 BlcLevel:4 BlcName:30 BlcNameAbbr:8 BlcLevelType:2 BlcAgeLow:2 BlcAgeHigh:2 " &
             "BlcAuditDate:8 BlcAuditId:4 BlcAuditTime:8")
 
         Public BlcDist As String

@@ -9,10 +9,10 @@ Namespace TELTANORSystem.Databases.PERPAY
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_ABT_INT_RULES),
             "DaiDiNo:2 DaiDistNo:2 DaiDistNo2:2 DaiSite:4 DaiSiteNo:4 DaiSiteNoExt:4 DaiSiteNoSrs:4 " &
             "DaiLeaveGroup:4 DaiUseMapFlag:1 DaiIgnoreMaxFlag:1 DaiLoadEmpFlag:1 DaiLoadSiteFlag:1 " &
-            "DaiAbsHrs1:4 DaiAbsHrs2:4 DaiAbsHrs3:4 DaiAbsHrs4:4 DaiAbsDays1:4 DaiAbsDays2:4 " &
-            "DaiAbsDays3:4 DaiAbsDays4:4 DaiFromHrs11:4 DaiFromHrs12:4 DaiFromHrs13:4 DaiFromHrs14:4 " &
-            "DaiFromHrs21:4 DaiFromHrs22:4 DaiFromHrs23:4 DaiFromHrs24:4 DaiToHrs11:4 DaiToHrs12:4 " &
-            "DaiToHrs13:4 DaiToHrs14:4 DaiToHrs21:4 DaiToHrs22:4 DaiToHrs23:4 DaiToHrs24:4 " &
+            "DaiAbsHrs1:4.2 DaiAbsHrs2:4.2 DaiAbsHrs3:4.2 DaiAbsHrs4:4.2 DaiAbsDays1:4.2 DaiAbsDays2:4.2 " &
+            "DaiAbsDays3:4.2 DaiAbsDays4:4.2 DaiFromHrs11:4.2 DaiFromHrs12:4.2 DaiFromHrs13:4.2 DaiFromHrs14:4.2 " &
+            "DaiFromHrs21:4.2 DaiFromHrs22:4.2 DaiFromHrs23:4.2 DaiFromHrs24:4.2 DaiToHrs11:4.2 DaiToHrs12:4.2 " &
+            "DaiToHrs13:4.2 DaiToHrs14:4.2 DaiToHrs21:4.2 DaiToHrs22:4.2 DaiToHrs23:4.2 DaiToHrs24:4.2 " &
             "DaiAuditDate:8 DaiAuditId:4 DaiAuditTime:8")
 
         Public DaiDiNo As String
@@ -27,30 +27,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public DaiIgnoreMaxFlag As String
         Public DaiLoadEmpFlag As String
         Public DaiLoadSiteFlag As String
-        Public DaiAbsHrs1 As Integer
-        Public DaiAbsHrs2 As Integer
-        Public DaiAbsHrs3 As Integer
-        Public DaiAbsHrs4 As Integer
-        Public DaiAbsDays1 As Integer
-        Public DaiAbsDays2 As Integer
-        Public DaiAbsDays3 As Integer
-        Public DaiAbsDays4 As Integer
-        Public DaiFromHrs11 As Integer
-        Public DaiFromHrs12 As Integer
-        Public DaiFromHrs13 As Integer
-        Public DaiFromHrs14 As Integer
-        Public DaiFromHrs21 As Integer
-        Public DaiFromHrs22 As Integer
-        Public DaiFromHrs23 As Integer
-        Public DaiFromHrs24 As Integer
-        Public DaiToHrs11 As Integer
-        Public DaiToHrs12 As Integer
-        Public DaiToHrs13 As Integer
-        Public DaiToHrs14 As Integer
-        Public DaiToHrs21 As Integer
-        Public DaiToHrs22 As Integer
-        Public DaiToHrs23 As Integer
-        Public DaiToHrs24 As Integer
+        Public DaiAbsHrs1 As Double
+        Public DaiAbsHrs2 As Double
+        Public DaiAbsHrs3 As Double
+        Public DaiAbsHrs4 As Double
+        Public DaiAbsDays1 As Double
+        Public DaiAbsDays2 As Double
+        Public DaiAbsDays3 As Double
+        Public DaiAbsDays4 As Double
+        Public DaiFromHrs11 As Double
+        Public DaiFromHrs12 As Double
+        Public DaiFromHrs13 As Double
+        Public DaiFromHrs14 As Double
+        Public DaiFromHrs21 As Double
+        Public DaiFromHrs22 As Double
+        Public DaiFromHrs23 As Double
+        Public DaiFromHrs24 As Double
+        Public DaiToHrs11 As Double
+        Public DaiToHrs12 As Double
+        Public DaiToHrs13 As Double
+        Public DaiToHrs14 As Double
+        Public DaiToHrs21 As Double
+        Public DaiToHrs22 As Double
+        Public DaiToHrs23 As Double
+        Public DaiToHrs24 As Double
         Public DaiAuditDate As Date
         Public DaiAuditId As String
         Public DaiAuditTime As Integer

@@ -932,8 +932,11 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AuditId As String
         Public AuditTime As Integer
 
+        ''' <summary>The schedules (Ps) keep their padding, as the schedule lists they are picked from hold them.</summary>
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PAY_NAME
-            Return CType(_layout.Read(recordString), M_PAY_NAME)
+            Dim record As M_PAY_NAME = CType(_layout.Read(recordString), M_PAY_NAME)
+            record.Ps = record.Ps.Select(Function(p) If(p = "", p, p.PadRight(6))).ToArray()
+            Return record
         End Function
 
         Public Function AsString(serverDataType As String) As String
@@ -1131,8 +1134,11 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public YrNo() As String
         Public PcNo() As String
 
+        ''' <summary>The schedules (Ps) keep their padding, as the schedule lists they are picked from hold them.</summary>
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PN_DEF_PAY
-            Return CType(_layout.Read(recordString), M_PN_DEF_PAY)
+            Dim record As M_PN_DEF_PAY = CType(_layout.Read(recordString), M_PN_DEF_PAY)
+            record.Ps = record.Ps.Select(Function(p) If(p = "", p, p.PadRight(6))).ToArray()
+            Return record
         End Function
 
         Public Function AsString(serverDataType As String) As String

@@ -89,8 +89,8 @@ Namespace TELTANORSystem.StandIn
         End Function
 
 #Region "04.01 list and 05.03 delete"
-        ''' <summary>04.01 of SS/SSN: the schedule-model headers of the district and year; columns FY, Code "SS-MM",
-        ''' Name; the hidden key is Di FY Sched Model.</summary>
+        ''' <summary>04.01 of SS/SSN: the schedule-model headers of the district and year, each row Di FY, Code "SS-MM",
+        ''' Name (frmBMPAMF reads the schedule at 6-7 and the name at 11-40); columns FY, Code, Name.</summary>
         Private Function ScheduleList(data As String) As List(Of ServerReply)
             Dim mfid As String = Part(data, 1, 4)
             Dim fy As String = Part(data, 7, 2)
@@ -106,10 +106,10 @@ Namespace TELTANORSystem.StandIn
                 If fromFilter <> "" AndAlso String.CompareOrdinal(code, fromFilter) < 0 Then Continue For
                 If toFilter <> "" AndAlso String.CompareOrdinal(code, toFilter) > 0 Then Continue For
                 If nameFilter <> "" AndAlso Not If(name, "").StartsWith(nameFilter, StringComparison.OrdinalIgnoreCase) Then Continue For
-                dataRows.Add("D" & Left(r.Body, SCHEDULE_PREFIX).PadRight(12) & fy & code & If(name, "").PadRight(30))
+                dataRows.Add("D" & Left(r.Body, 4) & code & If(name, "").PadRight(30))
             Next
             Dim all As New List(Of String) From {"K" & mfid & Part(data, 5, 2) & fy & dataRows.Count.ToString("000000"),
-                Column(1, 13, 2, "X", "FY"), Column(2, 15, 5, "X", "Code"), Column(3, 20, 30, "X", "Name")}
+                Column(1, 3, 2, "X", "FY"), Column(2, 5, 5, "X", "Code"), Column(3, 10, 30, "X", "Name")}
             all.AddRange(dataRows)
             Return Rows(all)
         End Function

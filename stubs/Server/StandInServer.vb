@@ -111,6 +111,8 @@ Namespace TELTANORSystem.StandIn
                 Case BenefitPlanList(command, data) : Return BenefitPlans(data)
                 Case "HRE.HRMFMN2.GENERAL 04.01" : Return List(data)
                 Case BenefitClassGet(command, data) : Return BenefitClassLines(data)
+                Case BenefitLevelKeyed(command, data) : Return BenefitLevelRecord(request, command)
+                Case BenefitKeyed(command, data) : Return BenefitKeyedRecord(request, command)
                 Case "HRE.HRMFMN2.GENERAL 05.01" : Return GetRecord(data)
                 Case "HRE.HRMFMN2.GENERAL 05.02" : Return UpdateRecord(request)
                 Case "HRE.HRMFMN2.GENERAL 05.03" : Return DeleteRecord(data)
