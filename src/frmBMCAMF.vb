@@ -343,8 +343,8 @@ Partial Public Class frmBMCAMF
 
                         If Mid(strData(intCount), 1, 1) = "D" Then
                             drowAdd = _Level.NewRow()
-                            drowAdd.Item("Value") = Mid(strData(intCount), 4, 2)
-                            drowAdd.Item("Description") = Mid(strData(intCount), 4, 2) & " - " & Mid(strData(intCount), 6, 30)
+                            drowAdd.Item("Value") = Mid(strData(intCount), 4, 4)
+                            drowAdd.Item("Description") = Mid(strData(intCount), 4, 4) & " - " & Mid(strData(intCount), 8, 30)
                             _Level.Rows.Add(drowAdd)
                         End If
                     Next

@@ -198,6 +198,24 @@ Partial Public Class ComplexFileTests
         Assert.Contains("75", shownCodes())
     End Sub
 
+    <Fact>
+    Public Sub J103_LevelsOfferedWhereCapsGoByLevel()
+        ' A site whose caps go by level (BMCAP "LC") is offered the district's benefit levels, four characters wide.
+        AddComplex("BMLC", "01L103", New TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE With {.BlcDist = "01", .BlcLevel = "L103", .BlcName = "J103 LEVEL"}.AsString("QDBN"))
+        Dim base As Reflection.FieldInfo = GetType(UserSecurityManager.USERSEC_BMCAP).GetField("_BaseParticipation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim was As String = UserSecurityManager.USERSEC_BMCAP.BaseParticipation
+        base.SetValue(Nothing, "LC")
+        Try
+            Click("BMCA")
+            Dim f As frmBMCAMF = Open(Of frmBMCAMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+            h.Ui(Sub() Pick(f.qcmbLevel, "L103 - J103 LEVEL"))
+            Assert.Equal("L103", h.Ui(Function() CStr(f.qcmbLevel.SelectedValue)))
+            Close(f)
+        Finally
+            base.SetValue(Nothing, was)
+        End Try
+    End Sub
+
     ''' <summary>Row i of the rate grid: name, base type, base amount, reference number.</summary>
     Private Shared Sub BenefitRate(f As frmBPRMF, i As Integer, name As String, type As String, amount As String, ref As String)
         Dim row As DataRow = CType(f.qgrdBenefitRates.DataSource, DataTable).Rows(i)

@@ -63,7 +63,10 @@ Public Class PositionTests
 
     ''' <summary>Clicks the file's node (Auto Select lists it).</summary>
     Private Sub Click(mfid As String)
-        h.Ui(Sub() ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node(mfid), MouseButtons.Left, 1, 0, 0)))
+        h.Ui(Sub()
+                 m.tvMasterfiles.SelectedNode = Node(mfid)
+                 ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(Node(mfid), MouseButtons.Left, 1, 0, 0))
+             End Sub)
     End Sub
 
     ''' <summary>Starts a main-window command that opens a window, and gives the window of that type once loaded.</summary>

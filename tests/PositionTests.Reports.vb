@@ -6,43 +6,9 @@
 
 Imports TELTANORSystem.Databases.PERPAY
 
-<Collection("Program")>
-Public Class PositionReportTests
-
-    Private ReadOnly h As ProgramHarness
-    Private ReadOnly m As frmMain
-
-    Private Shared _referenceData As Boolean
-
-    Public Sub New(harness As ProgramHarness)
-        h = harness
-        m = harness.Main
-        If Not _referenceData Then
-            _referenceData = True
-            ' The job code and location of the positions (the list form lists the district's job codes and locations
-            ' as filters); the same as the position tests add.
-            For Each r In {New String() {"JC", "01900001", ("01900001" & "SCIENCE TEACHER".PadRight(30) & "SCITCH  " & "9001").PadRight(M_JOB_CODE.GetSize(""))},
-                           New String() {"LOC", "019010", "019010" & "NORTH CAMPUS".PadRight(30) & "NORTH   "}}
-                h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
-                    .MFID = r(0), .District = "01", .FY = "", .MFKey = r(1), .RC_AdditionalData = r(2)}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
-            Next
-        End If
-    End Sub
+Partial Public Class PositionTests
 
 #Region "Helpers"
-    Private ReadOnly Property FY As String
-        Get
-            Return TELTANORClass.UserYear
-        End Get
-    End Property
-
-    ''' <summary>The year after this one: the district does not number its positions then (12.29).</summary>
-    Private ReadOnly Property NextFY As String
-        Get
-            Return ((CInt(FY) + 1) Mod 100).ToString("00")
-        End Get
-    End Property
-
     ''' <summary>Stores a position of this year (DAPN, or DAP) through the program's masterfile call (05.04).</summary>
     Private Sub AddPosition(position As String, name As String, abbr As String, Optional mfid As String = "DAPN")
         Dim p As Object = If(mfid = "DAP", CObj(D_DIST_POSITION.FromString("", "QDBN")), D_PC_POSITION.FromString("", "QDBN"))
@@ -51,19 +17,6 @@ Public Class PositionReportTests
         Dim key As String = "01" & FY & position
         Assert.True(h.Ui(Function() GlobalServerCalls.SendMasterFileRecord(GlobalServerCalls.MFOption.MF_OPTION_ADD,
                                                                           mfid.PadRight(4) & "01" & FY & key.PadRight(30) & CStr(p.AsString("QDBN")))))
-    End Sub
-
-    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
-
-    ''' <summary>A mouse click on the file's node: with Auto Select on, it lists the file's positions.</summary>
-    Private Sub Click(mfid As String)
-        h.Ui(Sub()
-                 Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
-                 m.tvMasterfiles.SelectedNode = node
-                 ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
-             End Sub)
     End Sub
 
     Private Sub SelectRow(code As String)
@@ -79,20 +32,6 @@ Public Class PositionReportTests
         Return f
     End Function
 
-    ''' <summary>Answers the program's message box with the button of that text; gives the box's text.</summary>
-    Private Function Answer(button As String) As String
-        Dim box As Form = Nothing
-        Assert.True(h.WaitFor(Function()
-                                  box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                                  Return box IsNot Nothing
-                              End Function, 30))
-        Return h.Ui(Function()
-                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                        box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-                        Return text
-                    End Function)
-    End Function
-
     ''' <summary>The message on a form's status strip (run on the UI thread).</summary>
     Private Shared Function Status(f As Form) As String
         Return f.Controls.OfType(Of StatusStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Name = "MessagePanel").Text
@@ -104,15 +43,6 @@ Public Class PositionReportTests
                         .Select(Function(r) String.Join("|", {0, 1, 2, 4}.Select(Function(c) CStr(r.Cells(c).Value).Trim()))).ToArray())
     End Function
 
-    Private Function StoreText(mfid As String) As String
-        Dim file As String = Path.Combine(h.Store, "mf", mfid & ".txt")
-        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
-    End Function
-
-    Private Sub CloseForm(f As Form)
-        h.Post(Sub() f.Close())
-        Assert.True(h.WaitFor(Function() Not f.Visible, 20))
-    End Sub
 #End Region
 
 #Region "J28 copy positions"
@@ -265,7 +195,7 @@ Public Class PositionReportTests
         Assert.Equal(CInt(Right(sent(0), 7)), ReportLog().Count(Function(l) True))
     End Sub
 
-    Private ReadOnly Property InYear As Date
+    Private ReadOnly Property DateInYear As Date
         Get
             Return New Date(1999 + CInt(FY), 9, 1)
         End Get
@@ -284,17 +214,17 @@ Public Class PositionReportTests
             sent = SendReport(Of frmPositionReport1)("DAPN", Function(r) r.btnAuthorized,
                                                      Sub(f)
                                                          org = f.txtOrg1.Text
-                                                         f.dtpPositionDate.DateOnScreen = InYear
+                                                         f.dtpPositionDate.DateOnScreen = DateInYear
                                                      End Sub, Function(f) f.txtOrg3.Text <> "")
         Finally
             h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(level, GlobalServerCalls.MFOption.MF_OPTION_DELETE))
         End Try
         AssertCreated(sent, "DAPN", "frmPositionReport1")
         Assert.Equal("00010100", org.Trim)
-        Assert.Equal("111" & InYear.ToString("MMddyyyy"), Mid(sent(1), 36, 11))
+        Assert.Equal("111" & DateInYear.ToString("MMddyyyy"), Mid(sent(1), 36, 11))
         Assert.Equal(String.Concat(Enumerable.Repeat("00010100".PadRight(20), 3)), Mid(sent(1), 96, 60))
         Assert.DoesNotContain("0100010100", StoreText("LO"))
-        sent = SendReport(Of frmPositionReport1DAP)("DAP", Function(r) r.btnAuthorized, Sub(f) f.dtpPositionDate.DateOnScreen = InYear)
+        sent = SendReport(Of frmPositionReport1DAP)("DAP", Function(r) r.btnAuthorized, Sub(f) f.dtpPositionDate.DateOnScreen = DateInYear)
         AssertCreated(sent, "DAP", "frmPositionReport1DAP")
     End Sub
 
@@ -308,13 +238,13 @@ Public Class PositionReportTests
     Public Sub J32_AbbreviatedPositionReportInBothForms()
         AssertCreated(SendReport(Of frmPositionReport3)("DAPN", Function(r) r.btnAbbreviated,
                                                         Sub(f)
-                                                            f.dtpPositionDateStart.DateOnScreen = InYear
-                                                            f.dtpPositionDateEnd.DateOnScreen = InYear.AddMonths(3)
+                                                            f.dtpPositionDateStart.DateOnScreen = DateInYear
+                                                            f.dtpPositionDateEnd.DateOnScreen = DateInYear.AddMonths(3)
                                                         End Sub), "DAPN", "frmPositionReport3")
         AssertCreated(SendReport(Of frmPositionReport3DAP)("DAP", Function(r) r.btnAbbreviated,
                                                            Sub(f)
-                                                               f.dtpPositionDateStart.DateOnScreen = InYear
-                                                               f.dtpPositionDateEnd.DateOnScreen = InYear.AddMonths(3)
+                                                               f.dtpPositionDateStart.DateOnScreen = DateInYear
+                                                               f.dtpPositionDateEnd.DateOnScreen = DateInYear.AddMonths(3)
                                                            End Sub), "DAP", "frmPositionReport3DAP")
     End Sub
 
@@ -328,13 +258,13 @@ Public Class PositionReportTests
     Public Sub J34_AccountDistributionNotAHundredPercentReportInBothForms()
         AssertCreated(SendReport(Of frmPositionReport5)("DAPN", Function(r) r.btnIncomplete,
                                                         Sub(f)
-                                                            f.dtpDateStart.DateOnScreen = InYear
-                                                            f.dtpDateEnd.DateOnScreen = InYear.AddMonths(3)
+                                                            f.dtpDateStart.DateOnScreen = DateInYear
+                                                            f.dtpDateEnd.DateOnScreen = DateInYear.AddMonths(3)
                                                         End Sub), "DAPN", "frmPositionReport5")
         AssertCreated(SendReport(Of frmPositionReport5DAP)("DAP", Function(r) r.btnIncomplete,
                                                            Sub(f)
-                                                               f.dtpDateStart.DateOnScreen = InYear
-                                                               f.dtpDateEnd.DateOnScreen = InYear.AddMonths(3)
+                                                               f.dtpDateStart.DateOnScreen = DateInYear
+                                                               f.dtpDateEnd.DateOnScreen = DateInYear.AddMonths(3)
                                                            End Sub), "DAP", "frmPositionReport5DAP")
     End Sub
 
@@ -348,8 +278,8 @@ Public Class PositionReportTests
         Assert.True(h.WaitFor(Function() f.Visible, 30))
         Dim logged As Integer = ReportLog().Length
         h.Ui(Sub()
-                 f.dtpDateStart.DateOnScreen = InYear.AddYears(-1)
-                 f.dtpDateEnd.DateOnScreen = InYear
+                 f.dtpDateStart.DateOnScreen = DateInYear.AddYears(-1)
+                 f.dtpDateEnd.DateOnScreen = DateInYear
                  f.tsbProcess.PerformClick()
              End Sub)
         Assert.Equal("Start and end dates must be in the selected fiscal year", h.Ui(Function() Status(f)))
