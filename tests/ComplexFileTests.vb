@@ -259,6 +259,28 @@ Partial Public Class ComplexFileTests
     End Sub
 
     <Fact>
+    Public Sub J73_PayrollCodesAreTheYearsPayrolls()
+        ' The year's payrolls are its pay names (PYN, kept under year + code): a code that is none of them is refused.
+        AddComplex("PYN", TELTANORClass.UserYear & "73", TELTANORClass.UserYear & "0073")
+        Click("DS")
+        Dim f As frmDSMF = Open(Of frmDSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub()
+                 f.txtFiscalYear.Text = TELTANORClass.UserYear : f.txtDeductionSchedule.Text = "75" : f.txtName.Text = "PAYROLLS 73"
+                 For Each code In {"73", "74"}
+                     CType(f.qgrdDedSchedule.DataSource, DataTable).Rows.Add(code, "", "", "", "", "", "")
+                 Next
+             End Sub)
+        Assert.Contains("Please change the invalid Payroll codes marked red", Press(f, "tsbSave"))
+        Assert.Equal(Color.Red, h.Ui(Function() f.qgrdDedSchedule.Rows(1).Cells(0).Style.BackColor))
+        Assert.NotEqual(Color.Red, h.Ui(Function() f.qgrdDedSchedule.Rows(0).Cells(0).Style.BackColor))
+        h.Ui(Sub() CType(f.qgrdDedSchedule.DataSource, DataTable).Rows(1)(0) = "")
+        Assert.Equal("Add complete.", Press(f, "tsbSave"))
+        Close(f)
+        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
+            .MFID = "PYN", .District = "01", .FY = "", .MFKey = TELTANORClass.UserYear & "73"}, GlobalServerCalls.MFOption.MF_OPTION_DELETE))
+    End Sub
+
+    <Fact>
     Public Sub J75_StatutoryDeductionProfiles()
         Job(Of frmSPMF)("SP", "P7501", "P7502",
             Sub(f, code, name)

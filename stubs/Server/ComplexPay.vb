@@ -44,6 +44,22 @@ Namespace TELTANORSystem.StandIn
             Return replies
         End Function
 
+        ''' <summary>HRMFMNT 13.01: FY2 + the payroll codes (2 characters each, their count in MessParm_4_2); answers
+        ''' code + Y or N for each, in the order sent: Y when the user's district has a payroll (pay name, PYN) of that code
+        ''' in that year (stored under FY + code).</summary>
+        Private Function PayrollsExist(request As ServerRequest) As List(Of ServerReply)
+            Dim fy As String = Left(request.Data, 2)
+            Dim dist As String = StandInStore.Value(_store.Session, "UserDiNo")
+            Dim count As Integer = CInt(Val(request.MessParm_4_2))
+            Dim answers As New List(Of String)
+            For i As Integer = 0 To count - 1
+                Dim code As String = Part(request.Data, 3 + i * 2, 2)
+                Dim found As Boolean = _store.Records("PYN").Values.Any(Function(r) r.Dist = dist AndAlso r.Key.Trim = fy & code.Trim)
+                answers.Add(code & If(found, "Y", "N"))
+            Next
+            Return Rows({String.Concat(answers)}, count * 3)
+        End Function
+
     End Class
 
 End Namespace

@@ -119,6 +119,7 @@ Namespace TELTANORSystem.StandIn
                 Case "HRE.HRMFMN2.GENERAL 05.04" : Return AddRecord(request)
                 Case "HRE.HRMFMN2.GENERAL 05.05" : Return RecordExists(data)
                 Case "HRE.HRMFMNT.GENERAL 03.04" : Return AdditionalFieldDefinitions(data)
+                Case "HRE.HRMFMNT.GENERAL 13.01" : Return PayrollsExist(request)
                 Case "HRE.HRMFMNT.GENERAL 13.02" : Return SalaryScheduleExists(data)
                 Case "HRE.HRMFMN2.GENERAL 06.01", "HRE.HRXSUB.GENERAL 04.01" : Return Report(command, data)
                 Case "QHRE.PROSET.GENERAL 08.01" : Return RetrieveBlob(data)
