@@ -31,7 +31,7 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J91_Credentials()
-        AddSimple("CT", "91", Space(30) & "J91 TYPE".PadRight(30) & "J91TYPE ")
+        AddRecord("CT", "91", Space(30) & "J91 TYPE".PadRight(30) & "J91TYPE ")
         Job(Of frmCRMF)("CR", "J91CRED1", "J91CRED2",
             Sub(f, code, name)
                 CodeAndName(f.txtCode, f.txtName, code, name)
@@ -43,8 +43,8 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J97_AccrualSchedules()
-        AddSimple("RO", "97", Space(30) & "J97 ROLL".PadRight(30) & "J97ROLL ")
-        AddSimple("LG", "97", Space(30) & "J97 GROUP".PadRight(30) & "J97GRP  ")
+        AddRecord("RO", "97", Space(30) & "J97 ROLL".PadRight(30) & "J97ROLL ")
+        AddRecord("LG", "97", Space(30) & "J97 GROUP".PadRight(30) & "J97GRP  ")
         Job(Of frmASMF)("AS", "71", "72",
             Sub(f, code, name)
                 CodeAndName(f.txtCode, f.txtName, code, name)

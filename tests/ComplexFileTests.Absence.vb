@@ -34,14 +34,14 @@ Partial Public Class ComplexFileTests
             String.Concat(Enumerable.Range(0, 12).Select(Function(i) If(i < serviceYears.Length, serviceYears(i), "").PadRight(4))) &
             String.Concat(Enumerable.Range(0, 12).Select(Function(i) If(i < serviceYears.Length, i * 5, 0).ToString("00"))) &
             String.Concat(Enumerable.Range(0, 12).Select(Function(i) If(i < serviceYears.Length, i * 5 + 4, 0).ToString("00")))
-        AddSimple("LG", code, Space(30) & (code & " GROUP").PadRight(30) & ("LG" & code).PadRight(8) & Space(16) & data)
+        AddRecord("LG", code, Space(30) & (code & " GROUP").PadRight(30) & ("LG" & code).PadRight(8) & Space(16) & data)
     End Sub
 
     <Fact>
     Public Sub J98_AbsenceIndices()
         AddAbsenceLeaveGroup("98", {"SICK", "VACATION"}, {"01"})
-        AddSimple("AR", "81", Space(30) & "J98 REASON 81".PadRight(30) & "AR81    ")
-        AddSimple("AR", "82", Space(30) & "J98 REASON 82".PadRight(30) & "AR82    ")
+        AddRecord("AR", "81", Space(30) & "J98 REASON 81".PadRight(30) & "AR81    ")
+        AddRecord("AR", "82", Space(30) & "J98 REASON 82".PadRight(30) & "AR82    ")
         nameColumn = 0
         Job(Of frmAIMF)("AI", "98-81", "98-82",
             Sub(f, code, name)
@@ -100,7 +100,7 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J100_AbsenceInterfaceRules()
         For Each site As String In {"1001", "1003"}
-            AddComplex("LOC", "01" & site, ("01" & site & ("J100 SITE " & site).PadRight(30)).PadRight(TELTANORSystem.Databases.PERPAY.LOCATION.GetSize("")))
+            AddRecord("LOC", "01" & site, ("01" & site & ("J100 SITE " & site).PadRight(30)).PadRight(TELTANORSystem.Databases.PERPAY.LOCATION.GetSize("")))
         Next
         nameColumn = 0
         Job(Of frmIRMF)("IR", "1001", "1003",

@@ -4,67 +4,10 @@
 
 Partial Public Class ComplexFileTests
 
-    ''' <summary>A complex record of this district and the user's year (AddComplex keeps no year).</summary>
-    Private Sub AddBenefitYearRecord(mfid As String, key As String, body As String)
-        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
-            .MFID = mfid, .District = "01", .FY = TELTANORClass.UserYear, .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
-    End Sub
-
-    ''' <summary>The common job for files whose list shows no name: fill sets a record's code and variant v (0, 1 for the
-    ''' two adds, 2 for the change); shown gives what the list's nameColumn and shownOf(form) show for that code and
-    ''' variant. Two adds, the list, a change of the first, First/Last/Next/Previous, a delete of the second and the
-    ''' form's own check of a record with no code.</summary>
-    Private Sub BenefitJob(Of T As Form)(mfid As String, code1 As String, code2 As String, fill As Action(Of T, String, Integer),
-                                         codeOf As Func(Of T, String), shownOf As Func(Of T, String), shown As Func(Of String, Integer, String),
-                                         emptyCodeMessage As String)
-        For Each left As Form In h.Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is frmMain AndAlso x.Visible).ToList())
-            Close(left)
-        Next
-        Click(mfid)
-        For Each c In {code1, code2}
-            Dim added As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-            h.Ui(Sub() fill(added, c, If(c = code1, 0, 1)))
-            Assert.Equal("Add complete.", Press(added, "tsbSave"))
-            Close(added)
-        Next
-        Click(mfid)
-        Assert.Contains(code1 & "|" & shown(code1, 0), Rows())
-        Assert.Contains(code2 & "|" & shown(code2, 1), Rows())
-        SelectRow(code1)
-        Dim f As T = Open(Of T)(m.tsmChange)
-        Assert.Equal(code1, h.Ui(Function() codeOf(f)))
-        Assert.Equal(shown(code1, 0), h.Ui(Function() shownOf(f)))
-        h.Ui(Sub() fill(f, code1, 2))
-        Assert.Equal("Update complete.", Press(f, "tsbSave"))
-        Dim all As String() = Rows()
-        Assert.Contains(code1 & "|" & shown(code1, 2), all)
-        Press(f, "tsbLast")
-        Assert.Equal(all.Last().Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbFirst")
-        Assert.Equal(all.First().Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbNext")
-        Assert.Equal(all(1).Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Press(f, "tsbPrevious")
-        Assert.Equal(all(0).Split("|"c)(0), h.Ui(Function() codeOf(f)))
-        Close(f)
-        Click(mfid)
-        SelectRow(code2)
-        f = Open(Of T)(m.tsmChange)
-        Assert.Equal(code2, h.Ui(Function() codeOf(f)))
-        Assert.Equal("Delete complete.", Press(f, "tsbDelete"))
-        Close(f)
-        Click(mfid)
-        Assert.DoesNotContain(code2 & "|" & shown(code2, 1), Rows())
-        f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, "", 0))
-        Assert.Equal(emptyCodeMessage, Press(f, "tsbSave"))
-        Close(f)
-    End Sub
-
     <Fact>
     Public Sub J108_BenefitPackages()
         ' A coverage level whose whole name the level combo shows.
-        AddComplex("BMLC", "01L108", New TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE With {.BlcDist = "01", .BlcLevel = "L108", .BlcName = "J108 LEVEL WITH A 30-CHAR NAME"}.AsString("QDBN"))
+        AddRecord("BMLC", "01L108", New TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE With {.BlcDist = "01", .BlcLevel = "L108", .BlcName = "J108 LEVEL WITH A 30-CHAR NAME"}.AsString("QDBN"))
         Job(Of frmBMPKMF)("BMPK", "81", "82",
             Sub(f, code, name)
                 CodeAndName(f.txtCode, f.txtName, code, name)
@@ -82,13 +25,13 @@ Partial Public Class ComplexFileTests
     Public Sub J107_BenefitPackageAssignments()
         ' Two salary schedules of this year and a package to assign.
         For Each s In {"71", "72"}
-            AddBenefitYearRecord("SS", s & "01", "01" & TELTANORClass.UserYear & s & "01" & ("J107 SCHEDULE " & s).PadRight(30))
+            AddRecord("SS", s & "01", "01" & TELTANORClass.UserYear & s & "01" & ("J107 SCHEDULE " & s).PadRight(30), TELTANORClass.UserYear)
         Next
         For Each p In {"P1", "P2"}
-            AddComplex("BMPK", "01" & p, "01" & p & ("J107 PACKAGE " & p).PadRight(30) & "J107".PadRight(8) & "MED1".PadRight(84) & Space(16) & "00000000    00000000")
+            AddRecord("BMPK", "01" & p, "01" & p & ("J107 PACKAGE " & p).PadRight(30) & "J107".PadRight(8) & "MED1".PadRight(84) & Space(16) & "00000000    00000000")
         Next
         nameColumn = 1
-        BenefitJob(Of frmBMPAMF)("BMPA", "71", "72",
+        JobOfVariants(Of frmBMPAMF)("BMPA", "71", "72",
             Sub(f, code, v)
                 If code <> "" Then Pick(f.qcboSalarySchedule, code & " - J107 SCHEDULE " & code) Else f.qcboSalarySchedule.SelectedIndex = 0
                 Pick(f.qcboPackageCode, If(v = 2, "P2 - ", "P1 - "))
@@ -100,10 +43,10 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J105_BenefitClasses()
         For Each vd In {"V051", "V052"}
-            AddComplex("VD", vd, vd & ("J105 DEDUCTION " & vd).PadRight(30))
+            AddRecord("VD", vd, vd & ("J105 DEDUCTION " & vd).PadRight(30))
         Next
         nameColumn = 1
-        BenefitJob(Of frmBMCLMF)("BMCL", "03", "04",
+        JobOfVariants(Of frmBMCLMF)("BMCL", "03", "04",
             Sub(f, code, v)
                 If code = "" Then Return
                 f.cboSiblings.SelectedValue = code
@@ -151,7 +94,7 @@ Partial Public Class ComplexFileTests
     Public Sub J106_BenefitFteTables()
         ' An employee-type table of one FTE range; the change moves 10 percent from the employee to the employer.
         nameColumn = 1
-        BenefitJob(Of frmBMFTMF)("BMFT", "61", "62",
+        JobOfVariants(Of frmBMFTMF)("BMFT", "61", "62",
             Sub(f, code, v)
                 f.qtxtAllocation1.Text = code
                 f.qcboType.SelectedValue = "E"
@@ -174,10 +117,10 @@ Partial Public Class ComplexFileTests
         ' Caps by bargaining unit from a start date; the change moves the end date. Then Hide Inactive in frmMain's
         ' list hides a cap that has ended.
         For Each bu In {"73", "74"}
-            AddSimple("BU", bu, Space(30) & ("J103 UNIT " & bu).PadRight(30) & "J103    ")
+            AddRecord("BU", bu, Space(30) & ("J103 UNIT " & bu).PadRight(30) & "J103    ")
         Next
         nameColumn = 2
-        BenefitJob(Of frmBMCAMF)("BMCA", "73", "74",
+        JobOfVariants(Of frmBMCAMF)("BMCA", "73", "74",
             Sub(f, code, v)
                 f.qtxtDistrict.Text = If(code = "", "", "01")
                 Pick(f.qcmbBU, "J103 UNIT " & If(code = "", "73", code))
@@ -187,7 +130,7 @@ Partial Public Class ComplexFileTests
             End Sub,
             Function(f) CStr(f.cboSiblings.SelectedValue).Trim, Function(f) f.qdateEndDate.DateOnScreen.ToString("MM/dd/yyyy"),
             Function(code, v) If(v = 2, "12/31/2098", "12/31/2099"), "District is required")
-        AddComplex("BMCA", "0175    01/01/2020", "0175    2020010120201231")
+        AddRecord("BMCA", "0175    01/01/2020", "0175    2020010120201231")
         Click("BMCA")
         Dim shownCodes = Function() h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible AndAlso Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value).Trim()).ToArray())
         Assert.Contains("75", shownCodes())
@@ -201,7 +144,7 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J103_LevelsOfferedWhereCapsGoByLevel()
         ' A site whose caps go by level (BMCAP "LC") is offered the district's benefit levels, four characters wide.
-        AddComplex("BMLC", "01L103", New TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE With {.BlcDist = "01", .BlcLevel = "L103", .BlcName = "J103 LEVEL"}.AsString("QDBN"))
+        AddRecord("BMLC", "01L103", New TELTANORSystem.Databases.BENMGT.M_LEVEL_CODE With {.BlcDist = "01", .BlcLevel = "L103", .BlcName = "J103 LEVEL"}.AsString("QDBN"))
         Dim base As Reflection.FieldInfo = GetType(UserSecurityManager.USERSEC_BMCAP).GetField("_BaseParticipation", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
         Dim was As String = UserSecurityManager.USERSEC_BMCAP.BaseParticipation
         base.SetValue(Nothing, "LC")

@@ -121,7 +121,7 @@ Partial Public Class ComplexFileTests
     ''' (HRMFMNT 12.02, from the SD record).</summary>
     <Fact>
     Public Sub J76_RetirementEdits()
-        AddSimple("RS", "T1", Space(30) & "J76 SYSTEM".PadRight(30) & "J76RS   ")
+        AddRecord("RS", "T1", Space(30) & "J76 SYSTEM".PadRight(30) & "J76RS   ")
         StoreStatutoryDeductions("RE76", "J76 RETIRE", "RE77", "J76 OTHER")
         Dim fill = Sub(r As frmREMF, ac As String)
                        Pick(r.qcmbRS, "T1 - J76 SYSTEM")

@@ -86,7 +86,7 @@ Partial Public Class ComplexFileTests
     ''' <summary>A location is put under an organisation level (the levels come from 11.04) and shows it again.</summary>
     <Fact>
     Public Sub J83_LocationUnderOrganizationLevel()
-        AddComplex("LO", "01" & "8391".PadRight(20), ("01" & "8391".PadRight(20) & "J83 DIVISION".PadRight(30) & "J83DIV  ").PadRight(TELTANORSystem.Databases.PERPAY.M_ORG_LEVEL.GetSize("")))
+        AddRecord("LO", "01" & "8391".PadRight(20), ("01" & "8391".PadRight(20) & "J83 DIVISION".PadRight(30) & "J83DIV  ").PadRight(TELTANORSystem.Databases.PERPAY.M_ORG_LEVEL.GetSize("")))
         ' The levels are fetched once a run; this test starts from a run that has not fetched them yet.
         h.Ui(Sub()
                  modGlobal._OrgLevelFormats = New DataTable

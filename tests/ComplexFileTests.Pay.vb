@@ -18,9 +18,7 @@ Partial Public Class ComplexFileTests
     Private Sub PayJob(Of T As Form)(mfid As String, code1 As String, code2 As String, fill As Action(Of T, String, String),
                                      codeOf As Func(Of T, String), valueOf As Func(Of T, String), values As String(), emptyCodeMessage As String,
                                      Optional nameCol As Integer = 2)
-        For Each left As Form In h.Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is frmMain AndAlso x.Visible).ToList())
-            Close(left)
-        Next
+        CloseLeftForms()
         Click(mfid)
         For Each add In {code1, code2}
             Dim f As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
@@ -90,7 +88,7 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J69_PaySchedules()
         ' The expected pay periods are the STRS earnings periods on file (HRMFMNT 12.32).
-        AddComplex("SCEP", "J69E", "EPJ69E" & "J69 MONTHLY PERIOD".PadRight(30) & "J69     N 00000000    00000000")
+        AddRecord("SCEP", "J69E", "EPJ69E" & "J69 MONTHLY PERIOD".PadRight(30) & "J69     N 00000000    00000000")
         PayJob(Of frmPSMF)("PS", "J69A", "J69B", Sub(f, code, name) FillSchedule(f, code, name, "01", If(code = "", "", "J69E")),
             Function(f) f.txtPaySchedule.Text.Trim, Function(f) f.txtName.Text.Trim, {"FIRST J69", "SECOND J69", "CHANGED J69"},
             "Pay Schedule Code is required")
@@ -193,8 +191,8 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J71_PayNames()
-        AddSimple("PC", "71", Space(30) & "J71 REGULAR".PadRight(30) & "J71REG  ")
-        AddSimple("PC", "72", Space(30) & "J71 OVERTIME".PadRight(30) & "J71OVT  ")
+        AddRecord("PC", "71", Space(30) & "J71 REGULAR".PadRight(30) & "J71REG  ")
+        AddRecord("PC", "72", Space(30) & "J71 OVERTIME".PadRight(30) & "J71OVT  ")
         AddSchedule("J71S", "01")
         PayJob(Of frmPYNMF)("PYN", "J71A", "J71B", AddressOf FillPayName, Function(f) f.txtPayrollName.Text.Trim,
             Function(f) CStr(f.qgrdPaySchedules.Rows(0).Cells(2).Value), {"71", "71", "72"}, "Payroll Name is required", nameCol:=1)

@@ -126,14 +126,10 @@ Partial Public Class ComplexFileTests
         Assert.False(h.Ui(Function() f.Visible))
     End Sub
 
-    Private Sub AddComplex(mfid As String, key As String, body As String)
+    ''' <summary>Stores a record of this district (of the year given, else of none) through the program's masterfile call.</summary>
+    Private Sub AddRecord(mfid As String, key As String, body As String, Optional fy As String = "")
         h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
-            .MFID = mfid, .District = "01", .FY = "", .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
-    End Sub
-
-    Private Sub AddSimple(mfid As String, key As String, body As String)
-        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
-            .MFID = mfid, .District = "01", .FY = "", .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
+            .MFID = mfid, .District = "01", .FY = fy, .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
     End Sub
 
     ''' <summary>The common job: two adds (fill sets the fields of a code and name), the list, a change of the first
@@ -142,31 +138,37 @@ Partial Public Class ComplexFileTests
                                   codeOf As Func(Of T, String), nameIn As Func(Of T, String), emptyCodeMessage As String,
                                   Optional saveButton As String = "tsbSave", Optional names As String() = Nothing, Optional navigate As Boolean = True)
         names = If(names, {"FIRST ", "SECOND ", "CHANGED "})
-        ' A form a failed test left open is closed first.
-        For Each left As Form In h.Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is frmMain AndAlso x.Visible).ToList())
-            Close(left)
+        JobOfVariants(Of T)(mfid, code1, code2, Sub(f, code, v) fill(f, code, If(code = "", "NO CODE", names(v) & code)),
+                            codeOf, nameIn, Function(code, v) names(v) & code, emptyCodeMessage, saveButton, navigate)
+    End Sub
+
+    ''' <summary>The common job for any file: fill sets a record's code and variant v (0, 1 for the two adds, 2 for the
+    ''' change); shown gives what the list's nameColumn and shownOf(form) show for that code and variant. Two adds,
+    ''' the list, a change of the first, First/Last/Next/Previous, a delete of the second and the form's own check
+    ''' of a record with no code.</summary>
+    Private Sub JobOfVariants(Of T As Form)(mfid As String, code1 As String, code2 As String, fill As Action(Of T, String, Integer),
+                                            codeOf As Func(Of T, String), shownOf As Func(Of T, String), shown As Func(Of String, Integer, String),
+                                            emptyCodeMessage As String, Optional saveButton As String = "tsbSave", Optional navigate As Boolean = True)
+        CloseLeftForms()
+        Click(mfid)
+        For Each c In {code1, code2}
+            Dim added As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
+            h.Ui(Sub() fill(added, c, If(c = code1, 0, 1)))
+            Assert.Equal("Add complete.", Press(added, saveButton))
+            Close(added)
         Next
         Click(mfid)
-        Dim f As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, code1, names(0) & code1))
-        Assert.Equal("Add complete.", Press(f, saveButton))
-        Close(f)
-        f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, code2, names(1) & code2))
-        Assert.Equal("Add complete.", Press(f, saveButton))
-        Close(f)
-        Click(mfid)
-        Assert.Contains(code1 & "|" & names(0) & code1, Rows())
-        Assert.Contains(code2 & "|" & names(1) & code2, Rows())
+        Assert.Contains(code1 & "|" & shown(code1, 0), Rows())
+        Assert.Contains(code2 & "|" & shown(code2, 1), Rows())
         ' Change the first record.
         SelectRow(code1)
-        f = Open(Of T)(m.tsmChange)
+        Dim f As T = Open(Of T)(m.tsmChange)
         Assert.Equal(code1, h.Ui(Function() codeOf(f)))
-        Assert.Equal(names(0) & code1, h.Ui(Function() nameIn(f)))
-        h.Ui(Sub() fill(f, code1, names(2) & code1))
+        Assert.Equal(shown(code1, 0), h.Ui(Function() shownOf(f)))
+        h.Ui(Sub() fill(f, code1, 2))
         Assert.Equal("Update complete.", Press(f, saveButton))
         Dim all As String() = Rows()
-        Assert.Contains(code1 & "|" & names(2) & code1, all)
+        Assert.Contains(code1 & "|" & shown(code1, 2), all)
         ' Move through frmMain's list.
         If navigate Then
             Press(f, "tsbLast")
@@ -188,12 +190,19 @@ Partial Public Class ComplexFileTests
         Assert.Equal("Delete complete.", Press(f, "tsbDelete"))
         Close(f)
         Click(mfid)
-        Assert.DoesNotContain(code2 & "|" & names(1) & code2, Rows())
+        Assert.DoesNotContain(code2 & "|" & shown(code2, 1), Rows())
         ' The form's own check.
         f = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() fill(f, "", "NO CODE"))
+        h.Ui(Sub() fill(f, "", 0))
         Assert.Equal(emptyCodeMessage, Press(f, saveButton))
         Close(f)
+    End Sub
+
+    ''' <summary>Closes a form a failed test left open.</summary>
+    Private Sub CloseLeftForms()
+        For Each left As Form In h.Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is frmMain AndAlso x.Visible).ToList())
+            Close(left)
+        Next
     End Sub
 
     Private Shared Sub Pick(cbo As ComboBox, text As String)
@@ -213,7 +222,7 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J82_JobCodes()
-        AddSimple("JB", "8201", Space(30) & "J82 CATEGORY".PadRight(30) & "J82CAT  ")
+        AddRecord("JB", "8201", Space(30) & "J82 CATEGORY".PadRight(30) & "J82CAT  ")
         Job(Of frmJCMF)("JC", "820001", "820002",
             Sub(f, code, name)
                 f.txtCode.Text = code : f.txtName.Text = name : f.qtxtAbbr.Text = "J82"
@@ -261,7 +270,7 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J73_PayrollCodesAreTheYearsPayrolls()
         ' The year's payrolls are its pay names (PYN, kept under year + code): a code that is none of them is refused.
-        AddComplex("PYN", TELTANORClass.UserYear & "73", TELTANORClass.UserYear & "0073")
+        AddRecord("PYN", TELTANORClass.UserYear & "73", TELTANORClass.UserYear & "0073")
         Click("DS")
         Dim f As frmDSMF = Open(Of frmDSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
         h.Ui(Sub()
@@ -300,7 +309,7 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J85_PafActionCodes()
-        AddComplex("PA", "0185", "0185" & "J85 CATEGORY".PadRight(30) & "J85CAT  ")
+        AddRecord("PA", "0185", "0185" & "J85 CATEGORY".PadRight(30) & "J85CAT  ")
         Job(Of frmPFMF)("PF", "8501", "8502",
             Sub(f, code, name)
                 f.txtCode.Text = code : f.txtName.Text = name : f.qtxtAbbr.Text = "J85"
