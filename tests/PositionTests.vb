@@ -454,29 +454,35 @@ Public Class PositionTests
         Assert.True(h.WaitFor(Function() Not d.Visible, 10))
     End Sub
 
+    ''' <summary>Adds a DAPN position with one account line, then changes it on its Functions tab, where allocations are
+    ''' added.</summary>
+    Private Function AddedPositionInChange(name As String, abbr As String, number As String) As frmDAPNMF
+        Dim f As frmDAPNMF = Open(Of frmDAPNMF)(m.tsmAddNewDownloadDefinition)
+        Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Editable, 30))
+        FillPosition(f, name, abbr)
+        h.Ui(Sub()
+                 f.txtPosition.Text = number
+                 EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
+             End Sub)
+        h.Post(Sub() f.tsbSaveandStay.PerformClick())
+        Assert.Equal("Position " & number & " Added", Answer("OK"))
+        h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+        h.Ui(Sub()
+                 f.tsbChange.PerformClick()
+                 f.TabAddresses.SelectedTab = f.tabFunctions
+             End Sub)
+        Assert.True(h.Ui(Function() f.tsbAddAllocation.Enabled))
+        Return f
+    End Function
+
     <Fact>
     Public Sub J60_AddFunctionAllocationsToAPosition()
         AtAllocationSite(
             Sub()
                 InYear("DAPN", NextFY,
                        Sub()
-                           Dim f As frmDAPNMF = Open(Of frmDAPNMF)(m.tsmAddNewDownloadDefinition)
-                           Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Editable, 30))
-                           FillPosition(f, "LIBRARY TECHNICIAN", "LIBTECH")
-                           h.Ui(Sub()
-                                    f.txtPosition.Text = "000720"
-                                    EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
-                                End Sub)
-                           h.Post(Sub() f.tsbSaveandStay.PerformClick())
-                           Assert.Equal("Position 000720 Added", Answer("OK"))
-                           h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
-
-                           ' Change: two functions share the position, 60 and 40 percent.
-                           h.Ui(Sub()
-                                    f.tsbChange.PerformClick()
-                                    f.TabAddresses.SelectedTab = f.tabFunctions
-                                End Sub)
-                           Assert.True(h.Ui(Function() f.tsbAddAllocation.Enabled))
+                           ' Two functions share the position, 60 and 40 percent.
+                           Dim f As frmDAPNMF = AddedPositionInChange("LIBRARY TECHNICIAN", "LIBTECH", "000720")
                            AddAllocation(f, "CLASSROOM INSTRUCTION", "60", 8, 11)
                            AddAllocation(f, "LIBRARY SERVICES", "40", 13, 15)
                            Assert.Equal(2, h.Ui(Function() f.POS_ALLOCATION_dataset.Tables("pc_pos_allocation").Rows.Count))
@@ -501,22 +507,7 @@ Public Class PositionTests
             Sub()
                 InYear("DAPN", NextFY,
                        Sub()
-                           Dim f As frmDAPNMF = Open(Of frmDAPNMF)(m.tsmAddNewDownloadDefinition)
-                           Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Editable, 30))
-                           FillPosition(f, "MEDIA TECHNICIAN", "MEDIA")
-                           h.Ui(Sub()
-                                    f.txtPosition.Text = "000730"
-                                    EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
-                                End Sub)
-                           h.Post(Sub() f.tsbSaveandStay.PerformClick())
-                           Assert.Equal("Position 000730 Added", Answer("OK"))
-                           h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
-                           ' Allocations are added in Change.
-                           h.Ui(Sub()
-                                    f.tsbChange.PerformClick()
-                                    f.TabAddresses.SelectedTab = f.tabFunctions
-                                End Sub)
-                           Assert.True(h.Ui(Function() f.tsbAddAllocation.Enabled))
+                           Dim f As frmDAPNMF = AddedPositionInChange("MEDIA TECHNICIAN", "MEDIA", "000730")
                            h.Post(Sub() f.tsbAddAllocation.PerformClick())
                            Dim d As frmDAPNAddAllocation = h.OpenForm(Of frmDAPNAddAllocation)(20)
                            Assert.NotNull(d)
