@@ -12,10 +12,9 @@ Namespace TELTANORSystem.StandIn
             Return Rows(New List(Of String) From {If(StandInStore.Value(_store.Session, "BenefitManagement").Trim.ToUpper = "Y", "Y", "N")}, 1)
         End Function
 
-        ''' <summary>The command itself when it is a 05.01 get of a benefit class (BMCL), else "" (no match).</summary>
-        Private Shared Function BenefitClassGet(command As String, data As String) As String
-            If command = "HRE.HRMFMN2.GENERAL 05.01" AndAlso Part(data, 1, 4).Trim = "BMCL" Then Return command
-            Return ""
+        ''' <summary>A 05.01 get of a benefit class (BMCL).</summary>
+        Private Shared Function IsBenefitClassGet(command As String, data As String) As Boolean
+            Return command = "HRE.HRMFMN2.GENERAL 05.01" AndAlso Part(data, 1, 4).Trim = "BMCL"
         End Function
 
         ''' <summary>05.01 of BMCL: the class is the district and class code that start the key (Di2 Class2; what
@@ -37,52 +36,37 @@ Namespace TELTANORSystem.StandIn
             Return New List(Of ServerReply) From {Message("01", "", info.Length, 1), Message("02", info, info.Length, 1), Message("03", "", info.Length, 1)}
         End Function
 
-        ''' <summary>The command itself when it is a 05.01-05.05 of a benefit level (BMLC) whose key runs past Di2 Level4,
-        ''' else "" (no match).</summary>
-        Private Shared Function BenefitLevelKeyed(command As String, data As String) As String
-            If command Like "HRE.HRMFMN2.GENERAL 05.0[1-5]" AndAlso Part(data, 1, 4).Trim = "BMLC" AndAlso Part(data, 9, 30).TrimEnd.Length > 6 Then Return command
-            Return ""
-        End Function
-
-        ''' <summary>05.01-05.05 of BMLC: the level is the district and 4-character level code that start the key (Di2
-        ''' Level4); what follows (the list row's name that frmBMLCMF's get adds, a longer typed code) is not part of it.</summary>
-        Private Function BenefitLevelRecord(request As ServerRequest, command As String) As List(Of ServerReply)
-            request.Data = Left(request.Data, 8) & Left(Part(request.Data, 9, 30), 6).PadRight(30) & Mid(request.Data, 39)
-            Return Dispatch(request, command)
-        End Function
-
         ''' <summary>The key a benefit record is stored under, from the key a 05.01-05.05 sends: BCT is one record per
         ''' district under "" whatever key part is sent (frmBPRMF's get sends district and year); BPR is district, year
         ''' and table, where district and year alone (frmBPRMF's save when the district has no benefit-table buffer)
         ''' mean the one table "0" its table combo then holds; BMPA is district and schedule (Di2 Sched, the schedule
-        ''' read padded to six: frmBMPAMF's fetch adds the list row's package, which is not part of it).</summary>
+        ''' read padded to six: frmBMPAMF's fetch adds the list row's package, which is not part of it); BMLC is district
+        ''' and 4-character level (Di2 Level4: frmBMLCMF's get adds the list row's name, a typed code may run longer).</summary>
         Private Shared Function BenefitRecordKey(mfid As String, key As String) As String
             Select Case mfid.Trim
                 Case "BCT" : Return ""
                 Case "BPR" : Return If(key.Length = 4, key & "0", key)
                 Case "BMPA" : Return Left(key, 8).TrimEnd
+                Case "BMLC" : Return Left(key, 6)
             End Select
             Return key
         End Function
 
-        ''' <summary>The command itself when it is a 05.01-05.05 of BCT, BPR or BMPA whose key is not the one the
-        ''' record is stored under, else "" (no match).</summary>
-        Private Shared Function BenefitKeyed(command As String, data As String) As String
+        ''' <summary>A 05.01-05.05 of BCT, BPR, BMPA or BMLC whose key is not the one the record is stored under.</summary>
+        Private Shared Function IsBenefitRecordUnderOtherKey(command As String, data As String) As Boolean
             Dim key As String = Part(data, 9, 30).TrimEnd
-            If command Like "HRE.HRMFMN2.GENERAL 05.0[1-5]" AndAlso BenefitRecordKey(Part(data, 1, 4), key) <> key Then Return command
-            Return ""
+            Return command Like "HRE.HRMFMN2.GENERAL 05.0[1-5]" AndAlso BenefitRecordKey(Part(data, 1, 4), key) <> key
         End Function
 
-        ''' <summary>05.01-05.05 of BCT, BPR or BMPA under the key the record is stored under.</summary>
+        ''' <summary>05.01-05.05 of BCT, BPR, BMPA or BMLC under the key the record is stored under.</summary>
         Private Function BenefitKeyedRecord(request As ServerRequest, command As String) As List(Of ServerReply)
             request.Data = Left(request.Data, 8) & BenefitRecordKey(Part(request.Data, 1, 4), Part(request.Data, 9, 30).TrimEnd).PadRight(30) & Mid(request.Data, 39)
             Return Dispatch(request, command)
         End Function
 
-        ''' <summary>The command itself when it is a 04.01 list of the benefit plan codes (BMPC), else "" (no match).</summary>
-        Private Shared Function BenefitPlanList(command As String, data As String) As String
-            If command = "HRE.HRMFMN2.GENERAL 04.01" AndAlso Part(data, 1, 4).Trim = "BMPC" Then Return command
-            Return ""
+        ''' <summary>A 04.01 list of the benefit plan codes (BMPC).</summary>
+        Private Shared Function IsBenefitPlanList(command As String, data As String) As Boolean
+            Return command = "HRE.HRMFMN2.GENERAL 04.01" AndAlso Part(data, 1, 4).Trim = "BMPC"
         End Function
 
         ''' <summary>04.01 of BMPC: the benefit plans the benefit management system holds for the district (no
