@@ -909,8 +909,7 @@ Partial Public Class frmLOCMF
                 End If
                 txtContactPerson.Text = .Contact
                 cmbType.SelectedValue = .UseFlag
-                ' Full Use is the list value " "; the record reads it back without its trailing space.
-                cmbSelection.SelectedValue = (.Filler & " ").Substring(0, 1)
+                cmbSelection.SelectedValue = .Filler
                 Try
                     ' A date the picker rejects clears it instead.
                     dtpLastAllowableUseDate.Value = .LastAllowableUseDate

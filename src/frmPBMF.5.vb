@@ -417,7 +417,7 @@ Partial Public Class frmPBMF
                                 ' Fixed layout per record: 8-11 type code, 12-61 description, 62
                                 ' rule flag (Y), 63 prorate (R), 64 FTE (R), 65 level flag, 66-67
                                 ' level count. A non-numeric count becomes 0.
-                                dr.Item("TypeCode") = Trim(Mid(strRecords(i), 8, 4))
+                                dr.Item("TypeCode") = Mid(strRecords(i), 8, 4)
                                 dr.Item("Description") = Mid(strRecords(i), 12, 50)
                                 dr.Item("RuleFlag") = IIf(Mid(strRecords(i), 62, 1) = "Y", True, False)
                                 dr.Item("ProrateFlag") = IIf(Mid(strRecords(i), 63, 1) = "R", True, False)

@@ -227,9 +227,7 @@ Partial Public Class uctlPlacement
         Set(ByVal Value As String)
             Try
                 If EditMode = EditModes.Edit Then
-                    ' The list values are padded to four characters (the blank entry is ""); a record's
-                    ' range may come trimmed.
-                    cboPlacementRange.SelectedValue = If(Value.Trim() = "", "", Value.PadRight(4))
+                    cboPlacementRange.SelectedValue = Value
                 Else
                     cboPlacementRange.Text = Value
                 End If

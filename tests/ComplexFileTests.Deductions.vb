@@ -243,6 +243,7 @@ Partial Public Class ComplexFileTests
         Dim f As frmPBMF = Open(Of frmPBMF)(m.tsmChange)
         Assert.Equal("J81X", h.Ui(Function() f.txtCode.Text))
         Assert.Equal("J81A", h.Ui(Function() CStr(f.qcmbBC1.SelectedValue)))
+        Assert.Contains("Fixed amount", h.Ui(Function() f.qcmbType.Text))  ' the bonus type is shown again
         h.Ui(Sub() f.txtName.Text = "CHANGED J81X")
         Assert.Equal("Update complete.", Press(f, "tsbSave"))
         DeductionRange("J81X", "J81Y")
