@@ -40,6 +40,7 @@ Partial Public Class frmMain
                     ' reloaded.
                     ReDim mstrEditedCodes(0)
                     GetMasterFileData(tvMasterfiles.SelectedNode)
+                    ShowHideSearchResults()
                     MFID = mcmCurrentMasterFile.SecurityID
                     Select Case MFID
                         ' SecurityID is compared untrimmed here, so the cases carry trailing

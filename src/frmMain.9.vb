@@ -19,7 +19,8 @@ Partial Public Class frmMain
     ''' the cursor.
     ''' </summary>
     Private Sub GetMasterFileData(ByVal Node As TreeNode)
-        If Node Is Nothing Then
+        ' A refused filter ends here, so that the Finally below does not wipe the reason VerifyFilter shows.
+        If Node Is Nothing OrElse (Node.GetNodeCount(False) = 0 AndAlso Not VerifyFilter()) Then
             Exit Sub
         End If
         Try

@@ -1098,8 +1098,11 @@ Partial Public Class frmPDMF
 
                 ' Must follow SetFieldDropdown, which rebinds qcmbItem to the data set's fields.
                 ' Selecting the item moves the bound view, and the stored type and length written
-                ' below then replace the bound values.
+                ' below then replace the bound values. A '*SC' item is typed, not listed: the box is
+                ' set up for typing as qcmbDataSet_Validated does, and takes the item as its text.
+                Me.qcmbItem.DropDownStyle = If(.MdcDataSet = "*SC", ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
                 Me.qcmbItem.SelectedValue = .MdcItemName
+                If .MdcDataSet = "*SC" Then Me.qcmbItem.Text = .MdcItemName
                 Me.qtxtStartingPosition.Text = CStr(.MdcSubItemStart)
                 Me.qtxtCharacters.Text = CStr(.MdcSubItemNumChars)
                 Me.qtxtDecimals.Text = CStr(.MdcNumDecPlaces)

@@ -147,6 +147,10 @@ Partial Public Class frmWCMFChanges
                     Return "Paid Holiday"
                 Case "X"
                     Return "Special Non-work Day"
+                Case "\"
+                    Return "Quarter Day"
+                Case "V"
+                    Return "Paid Vacation"
                 Case Else
                     Return ""
             End Select
