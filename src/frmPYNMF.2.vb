@@ -135,6 +135,8 @@ Partial Public Class frmPYNMF
         BuildDT()
         LoadMasterFiles()
         GlobalServerCalls.CallForPayrollEditRules()
+        ' An added pay name takes the fiscal year the main window lists, preloaded record or none.
+        If Mode = TELTANOREnumerations.DATA_FORM_MODE.Add Then txtFY.Text = ShortYear(EntryPoint._mainForm.FiscalYear)
         BuildGrid()
         LoadSettings()
         SetUpStatusStrips()

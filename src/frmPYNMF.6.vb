@@ -81,7 +81,7 @@ Partial Public Class frmPYNMF
                     txtPayrollName.Text = .Paynam
                     txtFY.Text = .Yr
                 Else
-                    txtFY.Text = _mainForm.FiscalYear
+                    txtFY.Text = ShortYear(_mainForm.FiscalYear)
                 End If
                 'MASTER FILE DEFAULT
                 qchkDirectDeposit.Checked = IIf(.CancelApd = "Y", True, False)

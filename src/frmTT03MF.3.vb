@@ -338,8 +338,8 @@ Partial Public Class frmTT03MF
         Dim editstate As Boolean
         Try
             Select Case datamode
-                ' Delete and change mode set the toolbar the same way. Any other mode leaves the
-                ' buttons as they were.
+                ' Delete, change and add mode set the toolbar the same way. Any other mode leaves
+                ' the buttons as they were.
                 Case TELTANOREnumerations.DATA_FORM_MODE.DELETE_MODE
                     With Me
                         tsbAdd.Enabled = False
@@ -352,7 +352,7 @@ Partial Public Class frmTT03MF
                         qddSiblings.Editable = False
                     End With
 
-                Case TELTANOREnumerations.DATA_FORM_MODE.CHANGE_MODE
+                Case TELTANOREnumerations.DATA_FORM_MODE.CHANGE_MODE, TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE
                     With Me
                         tsbAdd.Enabled = False
                         tsbChange.Enabled = False

@@ -638,20 +638,20 @@ Partial Public Class frmTT03MF
         strResult.AppendLine()
 
         strLine = New StringBuilder
-        strLine.Append(qlTxficaMediRateEe.Text & " ")
-        strLine.Append(qmbTxficaMediRateEe.Text)
+        strLine.Append(qlTxficaPlusMediRateEe.Text & " ")
+        strLine.Append(qmbTxficaPlusMediRateEE.Text)
         strLine.Append("%")
         strResult.AppendLine(strLine.ToString)
         strLine = New StringBuilder
 
-        strLine.Append(qlTxficaMediRateEr.Text & " ")
-        strLine.Append(qmbTxficaMediRateEr.Text)
+        strLine.Append(qlTxficaPlusMediRateEr.Text & " ")
+        strLine.Append(qmbTxficaPlusMediRateER.Text)
         strLine.Append("%")
         strResult.AppendLine(strLine.ToString)
         strLine = New StringBuilder
 
-        strLine.Append(qlTxficaMediRateBo.Text & " ")
-        strLine.Append(qmbTxficaMediRateBo.Text)
+        strLine.Append(qlTxficaPlusMediRateBo.Text & " ")
+        strLine.Append(qmbTxficaPlusMediRateBO.Text)
         strLine.Append("% (Optional)")
         strResult.AppendLine(strLine.ToString)
         strLine = New StringBuilder

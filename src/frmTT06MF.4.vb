@@ -17,7 +17,7 @@ Partial Public Class frmTT06MF
 #Region " Private Methods - 2 "
 
     ''' <summary>
-    ''' In add mode, change, add and delete are turned off and inspect and both saves are turned on.
+    ''' In add mode, change, add and delete are turned off and inspect, both saves and import are turned on.
     ''' Every field of the table becomes editable.
     ''' </summary>
     Private Sub EnableControls_Add()
@@ -28,12 +28,14 @@ Partial Public Class frmTT06MF
         tsbInspect.Enabled = True
         tsbSaveandStay.Enabled = True
         tsbSaveandReturn.Enabled = True
+        tsbImport.Enabled = True
         mnuOptions_Change.Enabled = False
         mnuOptions_Add.Enabled = False
         mnuOptions_Delete.Enabled = False
         mnuOptions_Inspect.Enabled = True
         mnuOptions_SaveAndStay.Enabled = True
         mnuOptions_SaveAndReturn.Enabled = True
+        mnuImport.Enabled = True
 
         ' The list of existing tables cannot be used while adding, so a different record cannot be
         ' picked mid-entry.
