@@ -68,6 +68,7 @@ Namespace TELTANORSystem.TELTANORNetBase
             _socketName = socketName
             Me.TaskInfo = taskInfo
             _callBack = callBack
+            TELTANORGlobal.AddStatus(2, "Socket " & socketName & ": connected to " & taskInfo.Task_App & "/" & taskInfo.Task_Module & "/" & taskInfo.Task_Task)
         End Sub
 
         ''' <summary>Opens another connection whose replies go to the given callback.</summary>

@@ -19,9 +19,10 @@ Namespace TELTANORSystem.TELTANORNetBase
             End Get
         End Property
 
-        ''' <summary>Starts the framework on the UI thread.</summary>
+        ''' <summary>Starts the framework on the UI thread and shows the start's progress display.</summary>
         Public Shared Sub TELTANORStartUp(ByVal minimized As Boolean, ByVal displayType As TELTANORDisplayType, ByVal level As Integer)
             UiThread.Capture()
+            TELTANORGlobal.ShowProgress(TELTANORGlobal.ApplicationFriendlyName, "Starting ...", 0, True, False, level)
         End Sub
 
         ''' <summary>Connects to the control center: here, makes sure the stand-in server is there.</summary>
@@ -29,6 +30,7 @@ Namespace TELTANORSystem.TELTANORNetBase
             SyncLock UiThread.EngineLock
                 If UiThread.Engine Is Nothing Then Throw New InvalidOperationException("No server engine.")
             End SyncLock
+            TELTANORGlobal.AddStatus(1, "Control center: connected to server " & UiThread.SessionValue("Server") & ", session " & UiThread.SessionValue("SessionID"))
         End Sub
 
         ''' <summary>Opens the program's main socket for the task; replies go to the registered socket callback.</summary>
@@ -41,6 +43,7 @@ Namespace TELTANORSystem.TELTANORNetBase
         ''' <summary>Reads the user's settings of an application/module; DoneGettingSettings follows on the
         ''' registered XDS callback.</summary>
         Public Shared Sub GetSettings(ByVal userName As String, ByVal application As String, ByVal moduleName As String, ByVal section As String, ByVal filter As Object, ByVal refresh As Boolean, ByVal includeGlobal As Boolean)
+            TELTANORGlobal.AddStatus(2, "XDS service: connected for " & application & "/" & moduleName)
             QSSXDSProxy.LoadSettings(userName, application, moduleName)
         End Sub
 

@@ -12,6 +12,16 @@ Namespace TELTANORSystem.StandIn
             Return Rows(New List(Of String) From {If(StandInStore.Value(_store.Session, "BenefitManagement").Trim.ToUpper = "Y", "Y", "N")}, 1)
         End Function
 
+        ''' <summary>HRPHMN 11.06: the 24 benefit names of the user's district, 8 characters each, as one record: the names
+        ''' of its benefit control record (BCT: two records of 12 names, keyed 00 and 01).</summary>
+        Private Function BenefitNames() As List(Of ServerReply)
+            Dim r As MasterfileRecord = Nothing
+            If Not _store.Records("BCT").TryGetValue(StandInStore.Value(_store.Session, "UserDiNo") & "||", r) Then Return NotFound("BCT", "")
+            Dim size As Integer = Databases.PERPAY.BENEFIT_CTL.GetSize("")
+            Dim names As String = String.Concat({0, size}.SelectMany(Function(i) Databases.PERPAY.BENEFIT_CTL.FromString(Mid(r.Body.PadRight(2 * size), i + 1, size), "").Bcname.Select(Function(n) Left(n, 8).PadRight(8))))
+            Return Rows(New List(Of String) From {names})
+        End Function
+
         ''' <summary>A 05.01 get of a benefit class (BMCL).</summary>
         Private Shared Function IsBenefitClassGet(command As String, data As String) As Boolean
             Return command = "HRE.HRMFMN2.GENERAL 05.01" AndAlso Part(data, 1, 4).Trim = "BMCL"

@@ -331,7 +331,7 @@ Namespace TELTANORSystem.StandIn
                 End If
             End If
             ' One message: the program reads every 18.02 message it gets as this answer.
-            Dim info As String = field.ToString("000000000") & status.ToString("0000000000;-000000000") & account.PadRight(46)
+            Dim info As String = field.ToString("000000000") & status.ToString("00000000000;-0000000000") & account.PadRight(46)
             Return New List(Of ServerReply) From {Message("03", info, info.Length, 1)}
         End Function
 

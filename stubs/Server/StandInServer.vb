@@ -151,6 +151,7 @@ Namespace TELTANORSystem.StandIn
                 Case "HRE.HRPPMN.GENERAL 08.04" : Return PlacementSteps(data)
                 Case "HRE.HRPPMN.GENERAL 12.17" : Return CalendarHeaders(data)
                 Case "HRE.HRMFMNT.GENERAL 12.05" : Return BenefitManagementExists(data)
+                Case "HRE.HRPHMN.GENERAL 11.06" : Return BenefitNames()
                 Case "HRE.HRMFMNT.GENERAL 12.01" : Return VoluntaryDeductionPresets(data)
                 Case "HRE.HRMFMNT.GENERAL 12.02" : Return StatutoryDeductionCodes(data)
                 Case "HRE.HRMFMNT.GENERAL 15.01" : Return BusinessRules(data)

@@ -1,0 +1,89 @@
+' What the stand-ins serve jobs with (issue 20): the status window's connections (J9), the GL account check of an
+' account line (J58/J59), the benefit names of an original salary schedule (J56), driven from frmMain.
+
+<Collection("Program")>
+Public Class StandInServiceTests
+
+    Private ReadOnly h As ProgramHarness
+    Private ReadOnly m As frmMain
+
+    Public Sub New(harness As ProgramHarness)
+        h = harness
+        m = harness.Main
+    End Sub
+
+    Private Sub Click(mfid As String)
+        h.Ui(Sub()
+                 Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
+                 m.tvMasterfiles.SelectedNode = node
+                 ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
+             End Sub)
+    End Sub
+
+    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
+        h.Post(Sub() command.PerformClick())
+        Dim f As T = h.OpenForm(Of T)(30)
+        Assert.NotNull(f)
+        Assert.True(h.WaitFor(Function() f.Visible AndAlso m.Cursor <> Cursors.WaitCursor, 60))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub J9_ShowStatusListsTheConnectionsOfTheRunningProgram()
+        h.Post(Sub() m.tsmShowStatus.PerformClick())
+        Dim lines As String() = Nothing
+        Assert.True(h.WaitFor(Function()
+                                  Dim list As ListBox = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Text.EndsWith(" - Status")).SelectMany(Function(f) f.Controls.OfType(Of ListBox)()).FirstOrDefault()
+                                  If list IsNot Nothing Then lines = list.Items.Cast(Of String)().Select(Function(s) s.Trim()).ToArray()
+                                  Return list IsNot Nothing
+                              End Function))
+        Assert.Equal({"Control center: connected to server localhost, session 000001", "Setup communication to TELTANORControlCenter",
+                      "Socket CLIENT: connected to HRE/HRMFMN2/GENERAL", "Socket GLDSOCKET: connected to QGLD/GLD/GENERAL",
+                      "XDS service: connected for HRE/VELRILIA"}, lines)
+    End Sub
+
+    <Fact>
+    Public Sub J59_AnAccountLineIsCheckedAgainstTheDistrictsAccountStructure()
+        ' The reference lists a position needs, as the position tests add them (once).
+        Dim references As New PositionTests(h)
+        Dim nextFY As String = ((CInt(TELTANORClass.UserYear) + 1) Mod 100).ToString("00")
+        Dim thisYear As String = h.Ui(Function() m.qcboFilter.Text)
+        Try
+            h.Ui(Sub() m.qcboFilter.Text = "20" & nextFY)
+            Click("DAPN")
+            h.Ui(Sub() m.tsmProcess.PerformClick())
+            Dim f As frmDAPNMF = Open(Of frmDAPNMF)(m.tsmAddNewDownloadDefinition)
+            h.Ui(Sub() f.TabAddresses.SelectedTab = f.tabAccounts)
+            ' The user types an account into the line and leaves the cell: the program asks the GL server.
+            Dim enter As Func(Of String, String) = Function(account)
+                                                       h.Ui(Sub()
+                                                                f.grdMain.CurrentCell = f.grdMain(4, 0)
+                                                                f.grdMain.BeginEdit(True)
+                                                                f.grdMain.EditingControl.Text = account
+                                                            End Sub)
+                                                       h.Post(Sub() f.grdMain.CurrentCell = f.grdMain(1, 0))
+                                                       Return h.TakeMessage(5)
+                                                   End Function
+            Assert.Null(enter("11-0000-1100"))
+            Assert.Equal("Account not on file: No such RS on file.", enter("21-00A0-1100"))
+        Finally
+            h.Ui(Sub() m.qcboFilter.Text = thisYear)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J56_AnOriginalScheduleShowsTheBenefitNamesOfTheBenefitControlRecord()
+        Dim control As Func(Of String, String, String, String) = Function(k, first, last) k & (first.PadRight(88) & last).PadRight(96) & New String("0"c, 202) & "00000000    00000000"
+        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {.MFID = "BCT", .District = "01", .FY = "", .MFKey = "",
+            .RC_AdditionalData = control("00", "J56MED", "J56DEN12") & control("01", "J56VIS", "J56LIFE")}, GlobalServerCalls.MFOption.MF_OPTION_UPDATE))
+        Click("SS")
+        Dim f As frmSSMF = Open(Of frmSSMF)(m.tsmAddNewDownloadDefinition)
+        Assert.Equal("J56MED|Benefit 2|J56DEN12|J56VIS|J56LIFE", h.Ui(Function() String.Join("|", {0, 1, 11, 12, 23}.Select(Function(i) CStr(f.grdBenefits(0, i).Value)))))
+        h.Ui(Sub() f.Close())
+    End Sub
+
+End Class
