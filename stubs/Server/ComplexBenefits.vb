@@ -1,6 +1,6 @@
 ' Stands in for the vendor's application server: what the benefit masterfile forms (benefit control, rates, caps,
-' classes, FTE tables, package assignments, packages) ask of it beyond the stored records, computed from those records
-' and the site's session. Not the vendor's code.
+' classes, FTE tables, package assignments, packages) and the salary schedules' benefit names ask of it beyond the
+' stored records, computed from those records and the site's session. Not the vendor's code.
 
 Namespace TELTANORSystem.StandIn
 
