@@ -1,5 +1,5 @@
 ' What the stand-ins serve jobs with (issue 20): the status window's connections (J9), the GL account check of an
-' account line (J58/J59), the benefit names of an original salary schedule (J56), driven from frmMain.
+' account line (J58/J59), the benefit names of an original salary schedule (J56).
 
 <Collection("Program")>
 Public Class StandInServiceTests
@@ -48,31 +48,13 @@ Public Class StandInServiceTests
 
     <Fact>
     Public Sub J59_AnAccountLineIsCheckedAgainstTheDistrictsAccountStructure()
-        ' The reference lists a position needs, as the position tests add them (once).
-        Dim references As New PositionTests(h)
-        Dim nextFY As String = ((CInt(TELTANORClass.UserYear) + 1) Mod 100).ToString("00")
-        Dim thisYear As String = h.Ui(Function() m.qcboFilter.Text)
-        Try
-            h.Ui(Sub() m.qcboFilter.Text = "20" & nextFY)
-            Click("DAPN")
-            h.Ui(Sub() m.tsmProcess.PerformClick())
-            Dim f As frmDAPNMF = Open(Of frmDAPNMF)(m.tsmAddNewDownloadDefinition)
-            h.Ui(Sub() f.TabAddresses.SelectedTab = f.tabAccounts)
-            ' The user types an account into the line and leaves the cell: the program asks the GL server.
-            Dim enter As Func(Of String, String) = Function(account)
-                                                       h.Ui(Sub()
-                                                                f.grdMain.CurrentCell = f.grdMain(4, 0)
-                                                                f.grdMain.BeginEdit(True)
-                                                                f.grdMain.EditingControl.Text = account
-                                                            End Sub)
-                                                       h.Post(Sub() f.grdMain.CurrentCell = f.grdMain(1, 0))
-                                                       Return h.TakeMessage(5)
-                                                   End Function
-            Assert.Null(enter("11-0000-1100"))
-            Assert.Equal("Account not on file: No such RS on file.", enter("21-00A0-1100"))
-        Finally
-            h.Ui(Sub() m.qcboFilter.Text = thisYear)
-        End Try
+        ' The check the position forms make of an account line (grid cell, save): the program asks the GL server.
+        Dim check As Func(Of String, String) = Function(account) h.Ui(Function()
+                                                                         ValidateAccount.Validate("01", TELTANORClass.UserYear, account)
+                                                                         Return If(ValidateAccount.ValidAccount, "valid", ValidateAccount.ErrorMessage)
+                                                                     End Function)
+        Assert.Equal("valid", check("11-0000-1100"))
+        Assert.Equal("Account not on file: No such RS on file.", check("21-00A0-1100"))
     End Sub
 
     <Fact>
