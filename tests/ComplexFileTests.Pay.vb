@@ -202,6 +202,7 @@ Partial Public Class ComplexFileTests
         Dim g As frmPYNMF = Open(Of frmPYNMF)(m.tsmChange)
         ' The loaded schedule is the padded code its column's list holds.
         Assert.Equal("J71S  ", h.Ui(Function() CStr(g.qgrdPaySchedules.Rows(0).Cells(0).Value)))
+        Assert.Contains("J71S  ", h.Ui(Function() CType(CType(g.qgrdPaySchedules.Columns(0), DataGridViewComboBoxColumn).DataSource, DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("Code"))).ToArray()))
         h.Ui(Sub() FillPayName(g, "J71A", "72"))
         h.Post(Sub()
                    g.qgrdPaySchedules.CurrentCell = g.qgrdPaySchedules.Rows(0).Cells(1)

@@ -413,11 +413,12 @@ Namespace TELTANORSystem.StandIn
             Dim prefix As String = If(def.IsSimple, KeyPrefix(def, dist, fy), "")
             Normalise(def, dist, fy)
             Dim dataRows As New List(Of KeyValuePair(Of String, String))
+            ' A year sent blank (the list call that pads the year with spaces) lists every year.
             For Each r In _store.Records(mfid).Values
                 Dim row As String = "D" & If(def.IsSimple, NativeRecord(def, r), r.Body)
                 If def.IsSimple Then
                     If Not r.Key.StartsWith(prefix) Then Continue For
-                ElseIf r.Dist <> dist OrElse r.FY <> fy OrElse Not InTaxTableDistrict(mfid, Part(data, 5, 2), r.Key) Then
+                ElseIf r.Dist <> dist OrElse (fy <> "  " AndAlso r.FY <> fy) OrElse Not InTaxTableDistrict(mfid, Part(data, 5, 2), r.Key) Then
                     Continue For
                 End If
                 Dim code As String = Part(row, def.CodeBegin + 1, def.CodeLength).Trim
