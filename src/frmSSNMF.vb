@@ -140,7 +140,7 @@ Partial Public Class frmSSNMF
 
         Dim degreeBonus As DataTable = NewLookupTable()
         For Each b As M_PC_BONUS_CODE In GlobalServerCalls.CallForBonusCodes(_Dist, _FY)
-            If b IsNot Nothing AndAlso b.MpbCode IsNot Nothing AndAlso b.MpbCode.Trim <> "" Then degreeBonus.Rows.Add(b.MpbCode.Trim, b.MpbCode.Trim & " - " & b.MpbName)
+            If b.MpbCode IsNot Nothing AndAlso b.MpbCode.Trim <> "" Then degreeBonus.Rows.Add(b.MpbCode.Trim, b.MpbCode.Trim & " - " & b.MpbName)
         Next
         BindLookup(cboDegreeBonus, degreeBonus)
         ' Each combo gets its own table, so a choice in one does not move the other.

@@ -80,8 +80,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Structure
 
-    Public Class D_CALENDAR
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure D_CALENDAR
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CALENDAR),
             "Dist:3 Year:4 Calendar:4 DiNo:2 YrNo:2 Name:30 StartDate:8 EndDate:8 ContractFrom:8 " &
@@ -107,42 +107,28 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AuditId As String
         Public AuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
-            Layout.Clear(Me)
+            Year = ""
+            Calendar = ""
+            DiNo = ""
+            YrNo = ""
+            Name = ""
+            Rfu = ""
+            AuditId = ""
+            Day = Enumerable.Repeat("", 366).ToArray()
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_CALENDAR
-            Return Read(Of D_CALENDAR)(recordString)
+            Return CType(_layout.Read(recordString), D_CALENDAR)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
-        End Function
-    End Class
-
-    Public Structure D_CRED_EXP_DESC
-        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
-
-        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CRED_EXP_DESC),
-            "CdedSeqNo:2 CdedDesc:60")
-
-        Public CdedSeqNo As String
-        Public CdedDesc As String
-
-        Public Shared Function FromString(recordString As String, serverDataType As String) As D_CRED_EXP_DESC
-            Return CType(_layout.Read(recordString), D_CRED_EXP_DESC)
         End Function
 
         Public Function AsString(serverDataType As String) As String
             Return _layout.Write(Me)
-        End Function
-
-        Public Shared Function GetSize(serverDataType As String) As Integer
-            Return _layout.Size
         End Function
 
         Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
@@ -151,6 +137,48 @@ Namespace TELTANORSystem.Databases.PERPAY
 
         Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
             Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure D_CRED_EXP_DESC
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
+
+        ' A description line is read after its key: 12 characters where the server data type is QDBI, else 10.
+        Private Shared ReadOnly _layoutQdbi As New TELTANORSystem.Databases.RecordLayout(GetType(D_CRED_EXP_DESC),
+            "CdedKey:12 CdedSeqNo:2 CdedDesc:60")
+        Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CRED_EXP_DESC),
+            "CdedKey:10 CdedSeqNo:2 CdedDesc:60")
+
+        Private CdedKey As String
+        Public CdedSeqNo As String
+        Public CdedDesc As String
+
+        Private Shared Function LayoutOf(serverDataType As String) As TELTANORSystem.Databases.RecordLayout
+            Return If(serverDataType = "QDBI", _layoutQdbi, _layout)
+        End Function
+
+        Public Shared Function FromString(recordString As String, serverDataType As String) As D_CRED_EXP_DESC
+            Return CType(LayoutOf(serverDataType).Read(recordString), D_CRED_EXP_DESC)
+        End Function
+
+        Public Function AsString(serverDataType As String) As String
+            Return LayoutOf(serverDataType).Write(Me)
+        End Function
+
+        Public Shared Function GetSize(serverDataType As String) As Integer
+            Return LayoutOf(serverDataType).Size
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return LayoutOf(serverDataType).Write(Me)
         End Function
 
         Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue

@@ -81,8 +81,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class LOCATION
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure LOCATION
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(LOCATION),
             "DiNo:2 No:4 Name:30 NameAbbr:8 Street:30 City:18 State:2 ZipCode:10 AreaCode:3 PhoneNo:7 " &
@@ -108,17 +108,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AuditId As String
         Public AuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As LOCATION
-            Return Read(Of LOCATION)(recordString)
+            Return CType(_layout.Read(recordString), LOCATION)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure M_ABT_AC_RULES
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
@@ -579,8 +592,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_EXP_TYPE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_EXP_TYPE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_EXP_TYPE),
             "Dist:3 Code:2 Name:30")
@@ -589,17 +602,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Code As String
         Public Name As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_EXP_TYPE
-            Return Read(Of M_EXP_TYPE)(recordString)
+            Return CType(_layout.Read(recordString), M_EXP_TYPE)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure M_FTE_TABLE
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
@@ -695,8 +721,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Structure
 
-    Public Class M_JOB_CAT
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_JOB_CAT
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_JOB_CAT),
             "Dist:2 Code:4 Name:30")
@@ -705,20 +731,33 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public Code As String
         Public Name As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_JOB_CAT
-            Return Read(Of M_JOB_CAT)(recordString)
+            Return CType(_layout.Read(recordString), M_JOB_CAT)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
 
-    Public Class M_JOB_CODE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
+
+    Public Structure M_JOB_CODE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_JOB_CODE),
             "Dist:2 Code:6 Name:30 NameAbbr:8 Category:4 Eeo1:6 Eeo2:6 ReqCr:1*4 ReqCredential:8*4 " &
@@ -755,17 +794,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AuditId As String
         Public AuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_JOB_CODE
-            Return Read(Of M_JOB_CODE)(recordString)
+            Return CType(_layout.Read(recordString), M_JOB_CODE)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class M_LOCATION_EXT
         Inherits TELTANORSystem.Databases.MasterfileRecord
@@ -1072,8 +1124,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class M_PC_BONUS_CODE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_PC_BONUS_CODE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PC_BONUS_CODE),
             "MpbDiNo:2 MpbYrNo:2 MpbCode:6 MpbName:30 MpbAbbr:8 MpbType:2 MpbDPFlag:1 MpbClassFlag:1 " &
@@ -1104,22 +1156,54 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public MpbAuditId As String
         Public MpbAuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
-            Layout.Clear(Me)
+            MpbDiNo = ""
+            MpbYrNo = ""
+            MpbCode = ""
+            MpbName = ""
+            MpbAbbr = ""
+            MpbType = ""
+            MpbDPFlag = ""
+            MpbClassFlag = ""
+            MpbPayrollLoadFlag = ""
+            MpbLoadPayType = ""
+            MpbDefPayBonusCode = ""
+            MpbInclInHistFlag = ""
+            MpbRule = ""
+            MpbProrateFlag = ""
+            MpbUseFteFlag = ""
+            MpbFlagsRfu = ""
+            MpbAuditId = ""
+            MpbLevel = Enumerable.Repeat("", 21).ToArray()
+            ReDim MpbAmount(20)
+            MpbLevelBonusCode = Enumerable.Repeat("", 21).ToArray()
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PC_BONUS_CODE
-            Return Read(Of M_PC_BONUS_CODE)(recordString)
+            Return CType(_layout.Read(recordString), M_PC_BONUS_CODE)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure M_PN_DEF_PAY
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever

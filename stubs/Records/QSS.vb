@@ -123,22 +123,30 @@ Namespace QSSSystem.Databases.PERPAY
     Public Structure D_CRED_EXP_DESC
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
+        ' A description line is read after its key: 12 characters where the server data type is QDBI, else 10.
+        Private Shared ReadOnly _layoutQdbi As New TELTANORSystem.Databases.RecordLayout(GetType(D_CRED_EXP_DESC),
+            "CdedKey:12 CdedSeqNo:2 CdedDesc:60")
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_CRED_EXP_DESC),
-            "CdedSeqNo:2 CdedDesc:60")
+            "CdedKey:10 CdedSeqNo:2 CdedDesc:60")
 
+        Private CdedKey As String
         Public CdedSeqNo As String
         Public CdedDesc As String
 
+        Private Shared Function LayoutOf(serverDataType As String) As TELTANORSystem.Databases.RecordLayout
+            Return If(serverDataType = "QDBI", _layoutQdbi, _layout)
+        End Function
+
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_CRED_EXP_DESC
-            Return CType(_layout.Read(recordString), D_CRED_EXP_DESC)
+            Return CType(LayoutOf(serverDataType).Read(recordString), D_CRED_EXP_DESC)
         End Function
 
         Public Function AsString(serverDataType As String) As String
-            Return _layout.Write(Me)
+            Return LayoutOf(serverDataType).Write(Me)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
-            Return _layout.Size
+            Return LayoutOf(serverDataType).Size
         End Function
 
         Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
@@ -146,7 +154,7 @@ Namespace QSSSystem.Databases.PERPAY
         End Function
 
         Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
-            Return _layout.Write(Me)
+            Return LayoutOf(serverDataType).Write(Me)
         End Function
 
         Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
