@@ -82,7 +82,7 @@ Partial Public Class ComplexFileTests
         h.Ui(Sub() setAside.Keys.ToList().ForEach(Sub(k) bonusCodes.Remove(k)))
         Try
             Click("DAPN")
-            h.Post(Sub() m.tsmAddNewDownloadDefinition.PerformClick())
+            h.Post(Sub() m.tsmAddNewDownloadDefinitionNoPreload.PerformClick())
             ' The form loads to its end (its bonus lists bound), or the program shows its exception message, answered
             ' No (not to report it, not to close the program).
             Dim f As frmDAPNMF = Nothing

@@ -320,8 +320,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Class
 
-    Public Class D_PC_POSITION
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure D_PC_POSITION
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(D_PC_POSITION),
             "Dist:3 Year:4 Code:6 RefDi:2 RefYear:2 RefDiFm:2 RefYearFm:2 CodeFm:6 Name:30 NameAbbr:8 " &
@@ -403,22 +403,72 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AuditId As String
         Public AuditTime As Integer
 
-        Public Sub New()
-        End Sub
-
         ''' <summary>A record with every text field "" and every array allocated (New() leaves them Nothing).</summary>
         Public Sub New(initialValue As String)
-            Layout.Clear(Me)
+            RefDi = ""
+            RefYear = ""
+            RefDiFm = ""
+            RefYearFm = ""
+            Name = ""
+            NameAbbr = ""
+            Comment = ""
+            PositionStatus = ""
+            RolloverStatus = ""
+            DaysWeek = ""
+            Shift = ""
+            SchedDi = ""
+            SchedYr = ""
+            SchedNo = ""
+            SchedRange = ""
+            SchedStep = ""
+            SSType = ""
+            SSFteFactor = ""
+            CalcFlag = ""
+            BonusCode = Enumerable.Repeat("", 5).ToArray()
+            PayType = ""
+            Notice = ""
+            SplitFlag = ""
+            UsePosForBens = ""
+            OpenProjFlag = ""
+            JobSharingRule = ""
+            ContractType = ""
+            ExperienceType = ""
+            SeniorityClass = ""
+            SupDiNo = ""
+            BenMaskX1 = Enumerable.Repeat("", 32).ToArray()
+            BenMaskX2 = Enumerable.Repeat("", 32).ToArray()
+            FlagRfu = ""
+            Rfu = ""
+            Rfu2 = ""
+            Rfu3 = ""
+            Rfu6 = ""
+            AuditId = ""
         End Sub
 
         Public Shared Function FromString(recordString As String, serverDataType As String) As D_PC_POSITION
-            Return Read(Of D_PC_POSITION)(recordString)
+            Return CType(_layout.Read(recordString), D_PC_POSITION)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Class D_PC_POS_REQ
         Inherits TELTANORSystem.Databases.MasterfileRecord

@@ -1099,8 +1099,8 @@ Namespace TELTANORSystem.Databases.PERPAY
         End Function
     End Structure
 
-    Public Class M_PAY_TYPE
-        Inherits TELTANORSystem.Databases.MasterfileRecord
+    Public Structure M_PAY_TYPE
+        Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
 
         Private Shared ReadOnly _layout As New TELTANORSystem.Databases.RecordLayout(GetType(M_PAY_TYPE),
             "Code:4 Name:30 NameAbbr:8 Kind:2 AuditDate:8 AuditId:4")
@@ -1112,17 +1112,30 @@ Namespace TELTANORSystem.Databases.PERPAY
         Public AuditDate As Date
         Public AuditId As String
 
-        Public Sub New()
-        End Sub
-
         Public Shared Function FromString(recordString As String, serverDataType As String) As M_PAY_TYPE
-            Return Read(Of M_PAY_TYPE)(recordString)
+            Return CType(_layout.Read(recordString), M_PAY_TYPE)
         End Function
 
         Public Shared Function GetSize(serverDataType As String) As Integer
             Return _layout.Size
         End Function
-    End Class
+
+        Public Function AsString(serverDataType As String) As String
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFromString(recordString As String, serverDataType As String) As TELTANORSystem.TELTANORNetBase.IMasterfileRetriever Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFromString
+            Return FromString(recordString, serverDataType)
+        End Function
+
+        Public Function RetrieveAsString(serverDataType As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveAsString
+            Return _layout.Write(Me)
+        End Function
+
+        Public Function RetrieveFieldValue(fieldName As String) As String Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever.RetrieveFieldValue
+            Return _layout.FieldText(Me, fieldName)
+        End Function
+    End Structure
 
     Public Structure M_PC_BONUS_CODE
         Implements TELTANORSystem.TELTANORNetBase.IMasterfileRetriever
