@@ -12,6 +12,7 @@
 '   Object            (element of an array the program allocates As Object) a Double as above; Nothing is blank
 ' "Name:width*n" is an array field of n elements (element 0 first); callers may ReDim it, missing
 ' elements are written blank/zero, extra ones are not written. Fields may be Private (key parts no caller reads).
+' A record whose layout differs by server data type (QDBI/QDBN) declares one RecordLayout for each.
 Imports System.Globalization
 Imports System.Reflection
 Imports TELTANORSystem.TELTANORNetBase
