@@ -146,8 +146,8 @@ Partial Public Class frmDAPNList
 #Region "Form Events"
     Private Sub frmDAPNList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A normal close is turned into Hide so the loaded grid and year survive. Only CloseForm
-        ' sets _Closing and lets the form really close.
-        If Not _Closing Then
+        ' sets _Closing and lets the form really close. Shown as a dialog, it ends as one: hidden, not disposed.
+        If Not _Closing AndAlso Not Modal Then
             e.Cancel = True
             Me.Hide()
         End If
@@ -562,7 +562,7 @@ Partial Public Class frmDAPNList
 
                     RaiseEvent SelectionMade(s, _year)
 
-                    Me.Hide()
+                    Me.DialogResult = DialogResult.OK
 
                 Case "SelectAll"
 
@@ -584,7 +584,7 @@ Partial Public Class frmDAPNList
                     Me.UpdateSelectedCount()
 
                 Case "Exit"
-                    Me.Hide()
+                    Me.DialogResult = DialogResult.Cancel
 
                 Case "PrintScreen"
                     PrintForm(Me)

@@ -69,8 +69,8 @@ Partial Public Class PositionTests
         Assert.Equal({"008001 - COPY SOURCE ONE", "008002 - COPY SOURCE TWO"}, h.Ui(Function() list.lstSelected.Items.Cast(Of Object)().Select(Function(x) x.ToString()).ToArray()))
         h.Ui(Sub() list.tsbSaveAndReturn.PerformClick())
         Assert.True(h.WaitFor(Function() Not list.Visible))
-        ' Mono ends ShowDialog when the dialog hides itself but leaves the other windows disabled (.NET enables them).
-        h.Ui(Sub() Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(x) x.Enabled = True))
+        ' The list ends as a dialog: the copy form and the main window take clicks again.
+        Assert.True(h.WaitFor(Function() f.Enabled AndAlso m.Enabled))
         Assert.Equal({"008001|COPY SOURCE ONE|20" & FY & "|", "008002|COPY SOURCE TWO|20" & FY & "|"}, Copies(f))
         Assert.Equal("Multiple", h.Ui(Function() f.qtbFromPositionNo.Text))
 
