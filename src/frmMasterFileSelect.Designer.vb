@@ -1187,6 +1187,7 @@ Partial Class frmMasterFileSelect
         '
         'tstFilterFrom
         '
+        Me.tstFilterFrom.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.tstFilterFrom.Name = "tstFilterFrom"
         Me.tstFilterFrom.Size = New System.Drawing.Size(100, 31)
         '
@@ -1199,6 +1200,7 @@ Partial Class frmMasterFileSelect
         '
         'tstFilterTo
         '
+        Me.tstFilterTo.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.tstFilterTo.Name = "tstFilterTo"
         Me.tstFilterTo.Size = New System.Drawing.Size(100, 31)
         '

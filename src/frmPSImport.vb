@@ -346,7 +346,7 @@ Partial Public Class frmPSImport
     Private Function BuildDT() As String
 
         With _PayScheduleGridDT
-            .Columns.Add(_GRD_IMPORT_NAME)
+            .Columns.Add(_GRD_IMPORT_NAME, GetType(Boolean))
             .Columns.Add(_GRD_PAYROLL_NAME)
             .Columns.Add(_GRD_DEFERRED_NAME)
             .Columns.Add(_GRD_START_NAME)
@@ -502,8 +502,8 @@ Partial Public Class frmPSImport
             ' it is handed out.
             Me.ValidateChildren()
             ' The whole grid table is passed, unticked rows included, so the handler must filter
-            ' on the Import column. BuildDT adds untyped columns, which default to String, so
-            ' Import holds "True" or "False" as text. The location is "B" or "T" from
+            ' on the Import column, which BuildDT makes Boolean (its other columns default to
+            ' String). The location is "B" or "T" from
             ' _LoadLocationDT. With no location selected, ToString throws and Save returns False
             ' without closing.
             RaiseEvent ReturnData(_PayScheduleGridDT, Me.qcmbInsertLocation.SelectedValue.ToString)

@@ -483,6 +483,13 @@ Namespace QSSSystem.GUI.Controls
         End Sub
         Private _validating As Boolean
 
+        ''' <summary>Validating the grid (a form's ValidateChildren before it saves) ends the edit in progress, as .NET does;
+        ''' Mono ends it only when the grid is left.</summary>
+        Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            If IsMono AndAlso Not MyBase.EndEdit(DataGridViewDataErrorContexts.LeaveControl) Then e.Cancel = True
+            MyBase.OnValidating(e)
+        End Sub
+
         Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
             MyBase.OnRowValidating(e)
             If e.RowIndex >= 0 Then RaiseEvent ValidateRow(e.RowIndex)
