@@ -5,8 +5,12 @@ Partial Public Class ComplexFileTests
 
     ''' <summary>A mouse click on a grid cell, as the user gives it (down, up, click at the cell's middle).</summary>
     Private Sub ClickCell(grid As DataGridView, col As Integer, row As Integer)
+        Dim r As Rectangle
+        Assert.True(h.WaitFor(Function()
+                                  r = grid.GetCellDisplayRectangle(col, row, False)
+                                  Return r.Width > 0
+                              End Function))
         h.Ui(Sub()
-                 Dim r As Rectangle = grid.GetCellDisplayRectangle(col, row, False)
                  For Each onEvent As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
                      ProgramHarness.Raise(grid, onEvent, New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
                  Next
@@ -51,11 +55,12 @@ Partial Public Class PositionTests
 
     <Fact>
     Public Sub J63_TheFilterBoxesOfThePickListShowAndFilter()
-        AddPosition("008051", "FILTER ONE", "FLTONE", "DAP")
-        AddPosition("008052", "FILTER TWO", "FLTTWO", "DAP")
         Click("DAP")
         Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
         Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
+        AddDistrictPosition(f, "FILTER ONE", "FLTONE")
+        h.Ui(Sub() f.tsbAdd.PerformClick())
+        Dim two As String = AddDistrictPosition(f, "FILTER TWO", "FLTTWO")
         h.Post(Sub() ProgramHarness.Raise(f.UcD_Dist_Position1.Button1, "OnClick", EventArgs.Empty))
         Dim sel As frmMasterFileSelect = h.OpenForm(Of frmMasterFileSelect)(20)
         Assert.NotNull(sel)
@@ -65,11 +70,11 @@ Partial Public Class PositionTests
                                     sel.tstFilterTo.Bounds.Left >= sel.tstFilterFrom.Bounds.Right))
         h.Ui(Sub()
                  sel.tstFilterFrom.Focus()
-                 sel.tstFilterFrom.Text = "008052"
-                 sel.tstFilterTo.Text = "008052"
+                 sel.tstFilterFrom.Text = two
+                 sel.tstFilterTo.Text = two
                  sel.tsbApplyFilter.PerformClick()
              End Sub)
-        Assert.Equal({"008052"}, h.Ui(Function() sel.qlstBxFrom.Items.Cast(Of Object)().Select(Function(x) Left(x.ToString(), 6)).ToArray()))
+        Assert.Equal({two}, h.Ui(Function() sel.qlstBxFrom.Items.Cast(Of Object)().Select(Function(x) Left(x.ToString(), 6)).ToArray()))
         h.Post(Sub() sel.Close())
         Assert.True(h.WaitFor(Function() Not sel.Visible, 10))
         CloseForm(f)

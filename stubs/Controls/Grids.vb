@@ -483,10 +483,12 @@ Namespace QSSSystem.GUI.Controls
         End Sub
         Private _validating As Boolean
 
-        ''' <summary>Validating the grid (a form's ValidateChildren before it saves) ends the edit in progress, as .NET does;
+        ''' <summary>Validating the grid (a form's ValidateChildren before it saves) ends an edit the user made, as .NET does;
         ''' Mono ends it only when the grid is left.</summary>
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
-            If IsMono AndAlso Not MyBase.EndEdit(DataGridViewDataErrorContexts.LeaveControl) Then e.Cancel = True
+            Dim box = TryCast(CurrentCell, IDataGridViewEditingCell)
+            Dim edited As Boolean = IsCurrentCellDirty OrElse (box IsNot Nothing AndAlso box.EditingCellValueChanged)
+            If IsMono AndAlso edited AndAlso Not MyBase.EndEdit(DataGridViewDataErrorContexts.LeaveControl) Then e.Cancel = True
             MyBase.OnValidating(e)
         End Sub
 
