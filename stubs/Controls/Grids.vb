@@ -447,6 +447,12 @@ Namespace QSSSystem.GUI.Controls
 
         ''' <summary>A value the user has edited makes the grid dirty.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
+            ' The text picked from a drop-down cell's list is kept as the item's value (setting it raises this again).
+            Dim picked As Object = If(e.ColumnIndex < 0 OrElse e.RowIndex < 0, Nothing, ListMatch(e.ColumnIndex, e.RowIndex, Me(e.ColumnIndex, e.RowIndex).Value, True))
+            If picked IsNot Nothing Then
+                Me(e.ColumnIndex, e.RowIndex).Value = picked
+                Return
+            End If
             MyBase.OnCellValueChanged(e)
             ' A new value of the cell being edited shows in its editor, as .NET's bound grid shows it. Mono's, rebuilding its
             ' rows for the value, leaves the editor on show as it was (empty) and later commits that.
@@ -456,6 +462,44 @@ Namespace QSSSystem.GUI.Controls
             If _editing AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 RaiseEvent Dirty("Cell " & e.ColumnIndex.ToString(CultureInfo.InvariantCulture) & "," & e.RowIndex.ToString(CultureInfo.InvariantCulture) & " changed")
             End If
+        End Sub
+
+        ''' <summary>Mono's drop-down cell with a list (DataSource, DisplayMember, ValueMember) shows and keeps the text of the item
+        ''' picked and opens on no item; .NET's shows the text of its value, opens on that item and keeps the item's value. Mono
+        ''' only: the value of the item whose text is key (toValue, when key is no item's value), else the text of the item whose
+        ''' value is key; Nothing for none, or for another cell.</summary>
+        Private Function ListMatch(column As Integer, row As Integer, key As Object, toValue As Boolean) As Object
+            Dim cell = TryCast(Me(column, row), DataGridViewComboBoxCell)
+            If Not IsMono OrElse key Is Nothing OrElse cell Is Nothing OrElse cell.DataSource Is Nothing OrElse String.IsNullOrEmpty(cell.ValueMember) OrElse String.IsNullOrEmpty(cell.DisplayMember) Then Return Nothing
+            Dim items = TryCast(ListBindingHelper.GetList(cell.DataSource), IList)
+            If items Is Nothing Then Return Nothing
+            Dim valueOf = ListBindingHelper.GetListItemProperties(items).Find(cell.ValueMember, True)
+            Dim textOf = ListBindingHelper.GetListItemProperties(items).Find(cell.DisplayMember, True)
+            If valueOf Is Nothing OrElse textOf Is Nothing Then Return Nothing
+            Dim values = items.Cast(Of Object).Select(Function(item) valueOf.GetValue(item)).ToList
+            If Not toValue Then
+                Dim i As Integer = values.FindIndex(Function(v) Equals(v, key))
+                Return If(i < 0, Nothing, textOf.GetValue(items(i)))
+            End If
+            If values.Any(Function(v) Equals(v, key)) Then Return Nothing
+            For i As Integer = 0 To items.Count - 1
+                If Convert.ToString(textOf.GetValue(items(i))) = Convert.ToString(key) Then Return values(i)
+            Next
+            Return Nothing
+        End Function
+
+        Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            Dim text As Object = If(e.FormattingApplied OrElse e.ColumnIndex < 0 OrElse e.RowIndex < 0, Nothing, ListMatch(e.ColumnIndex, e.RowIndex, e.Value, False))
+            If text Is Nothing Then Exit Sub
+            e.Value = text
+            e.FormattingApplied = True
+        End Sub
+
+        Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
+            Dim combo = TryCast(e.Control, ComboBox)
+            If combo IsNot Nothing AndAlso ListMatch(CurrentCell.ColumnIndex, CurrentCell.RowIndex, CurrentCell.Value, False) IsNot Nothing Then combo.SelectedValue = CurrentCell.Value
+            MyBase.OnEditingControlShowing(e)
         End Sub
 
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
@@ -468,20 +512,44 @@ Namespace QSSSystem.GUI.Controls
             RaiseEvent Dirty("Row deleted")
         End Sub
 
-        ' A validating handler that ends the edit (EndEdit) does not validate the cell again (Mono would).
+        ' A validating or validated handler that ends the edit (EndEdit) does not validate the cell again (Mono would, and
+        ' a validated handler's EndEdit would raise it again without end).
         Protected Overrides Sub OnCellValidating(e As DataGridViewCellValidatingEventArgs)
             If _validating Then Return
             _validating = True
+            _validCell = New KeyValuePair(Of Integer, Object)(e.ColumnIndex, BoundRow(e.RowIndex))
             Try
                 MyBase.OnCellValidating(e)
             Finally
                 _validating = False
+                _validCell = Nothing
             End Try
+            _validValue = e.FormattedValue
             If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 RaiseEvent ValidateCell(e.RowIndex, e.ColumnIndex, If(e.FormattedValue Is Nothing, "", e.FormattedValue.ToString), e.Cancel)
             End If
         End Sub
         Private _validating As Boolean
+        Private _validValue As Object
+        Private _validCell As KeyValuePair(Of Integer, Object)
+
+        Private Function BoundRow(index As Integer) As Object
+            If index < 0 OrElse index >= Rows.Count Then Return Nothing
+            Dim item As Object = Rows(index).DataBoundItem
+            Return If(CObj(TryCast(item, DataRowView)?.Row), item)
+        End Function
+
+        Protected Overrides Sub OnCellValidated(e As DataGridViewCellEventArgs)
+            If _validating Then Return
+            ' Mono raises this before it stores the value edited (parsed, as it passes it to CellValidating), .NET after.
+            If IsMono AndAlso IsCurrentCellInEditMode Then CurrentCell.Value = _validValue
+            _validating = True
+            Try
+                MyBase.OnCellValidated(e)
+            Finally
+                _validating = False
+            End Try
+        End Sub
 
         Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
             MyBase.OnRowValidating(e)
@@ -496,7 +564,38 @@ Namespace QSSSystem.GUI.Controls
             MyBase.OnCellMouseDown(e)
         End Sub
 
+        ''' <summary>Mono takes the cell to move to (Tab, a click) before it ends the edit of the current one; a validating handler
+        ''' that rebuilds a bound grid's rows (AcceptChanges, a sorted view) leaves that cell in a row no longer there, and the
+        ''' move ends in ArgumentOutOfRangeException. .NET moves by index: here the edit ends first.</summary>
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            ' A validating handler that makes a bound grid rebuild its rows (AcceptChanges, a sorted view) has Mono's grid make
+            ' the first column of the binding's row current, and store the value edited there; .NET keeps the cell.
+            If IsMono AndAlso _validCell.Value IsNot Nothing Then
+                rowIndex = Enumerable.Range(0, Rows.Count).Where(Function(i) BoundRow(i) Is _validCell.Value).DefaultIfEmpty(rowIndex).First
+                columnIndex = _validCell.Key
+            End If
+            If IsMono AndAlso IsCurrentCellInEditMode AndAlso Not _endingEdit AndAlso CurrentCellAddress <> New Point(columnIndex, rowIndex) Then
+                _endingEdit = True
+                Try
+                    If Not EndEdit() Then Return False
+                Finally
+                    _endingEdit = False
+                End Try
+                If rowIndex >= Rows.Count OrElse columnIndex >= Columns.Count Then Return False
+            End If
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        End Function
+        Private _endingEdit As Boolean
+
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            ' Tab from the last column shown goes on to the next row (Mono's grid counts hidden columns and loses the cell).
+            If keyData = Keys.Tab AndAlso Not StandardTab AndAlso CurrentCell IsNot Nothing AndAlso CurrentCellAddress.Y < Rows.Count - 1 Then
+                Dim shown = Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
+                If shown.Last.Index = CurrentCellAddress.X Then
+                    CurrentCell = Me(shown(0).Index, CurrentCellAddress.Y + 1)
+                    Return True
+                End If
+            End If
             If AutoTabInReadOnlyCell AndAlso (keyData And Keys.KeyCode) = Keys.Tab AndAlso Not StandardTab AndAlso CurrentCell IsNot Nothing Then
                 Dim back As Boolean = (keyData And Keys.Shift) = Keys.Shift
                 Dim result As Boolean = MyBase.ProcessDialogKey(keyData)

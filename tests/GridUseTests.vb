@@ -1,0 +1,91 @@
+' The forms' grids used as the user uses them (issue 21): a pick from a drop-down cell's list, Tab through a grid and
+' out of its last column, a tick in a check box cell and a click on another cell.
+
+Partial Public Class ComplexFileTests
+
+    ''' <summary>A key the user presses in the grid, as the message loop hands a dialog key (Tab) to it.</summary>
+    Private Shared Sub PressKey(grid As DataGridView, key As Keys)
+        GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {key})
+    End Sub
+
+    <Fact>
+    Public Sub J102_BaseTypePickedFromTheListIsKeptAsItsCode()
+        Click("BPR")
+        Dim f As frmBPRMF = Open(Of frmBPRMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim g As DataGridView = f.qgrdBenefitRates
+        ' The first line's Base Type: its list opens, Dollar is picked, then the Base Amount cell is clicked.
+        h.Ui(Sub()
+                 g.CurrentCell = g(2, 0)
+                 g.BeginEdit(True)
+                 Dim list As ComboBox = CType(g.EditingControl, ComboBox)
+                 list.SelectedIndex = list.FindString("Dollar")
+                 g.CurrentCell = g(3, 0)
+             End Sub)
+        Assert.Equal("D", h.Ui(Function() CStr(g(2, 0).Value)))
+        ' The cell shows the pick's text, and its list opens on it again.
+        Assert.StartsWith("Dollar", h.Ui(Function() CStr(g(2, 0).FormattedValue)))
+        h.Ui(Sub()
+                 g.CurrentCell = g(2, 0)
+                 g.BeginEdit(True)
+             End Sub)
+        Assert.StartsWith("Dollar", h.Ui(Function() g.EditingControl.Text))
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub J73_TabThroughThePayrollGridAndOutOfItsLastColumn()
+        Click("DS")
+        Dim f As frmDSMF = Open(Of frmDSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim g As DataGridView = f.qgrdDedSchedule
+        h.Ui(Sub()
+                 f.qcmdAddLine.PerformClick()
+                 f.qcmdAddLine.PerformClick()
+             End Sub)
+        ' A payroll code typed on the first line, then Tab; Local Use typed in the last column, then Tab.
+        For Each typed In {New With {.Column = 0, .Text = "01", .Next = New Point(1, 0)}, New With {.Column = 6, .Text = "L", .Next = New Point(0, 1)}}
+            h.Ui(Sub()
+                     g.CurrentCell = g(typed.Column, 0)
+                     g.BeginEdit(True)
+                     g.EditingControl.Text = typed.Text
+                     PressKey(g, Keys.Tab)
+                 End Sub)
+            Assert.Equal(typed.Next, h.Ui(Function() g.CurrentCellAddress))
+        Next
+        Assert.Equal("01||L", h.Ui(Function() String.Join("|", {0, 2, 6}.Select(Function(c) CStr(g(c, 0).Value)))))
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub J106_TabOutOfTheEmployerAmount()
+        Click("BMFT")
+        Dim f As frmBMFTMF = Open(Of frmBMFTMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim g As DataGridView = f.qgrdFTEAmounts
+        h.Ui(Sub()
+                 g.CurrentCell = g(3, 0)
+                 g.BeginEdit(True)
+                 g.EditingControl.Text = "60"
+                 PressKey(g, Keys.Tab)
+             End Sub)
+        Assert.Equal(New Point(0, 1), h.Ui(Function() g.CurrentCellAddress))
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub J98_TickedBucketThenAnotherCell()
+        AddAbsenceLeaveGroup("97", {"SICK", "VACATION"}, {"01"})
+        Click("AI")
+        Dim f As frmAIMF = Open(Of frmAIMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim g As DataGridView = f.qgrdLeaveBuckets
+        h.Ui(Sub() Pick(f.cboLeaveGroups, "97 - "))
+        h.Ui(Sub()
+                 g.CurrentCell = g(2, 0)
+                 g.BeginEdit(True)
+                 ProgramHarness.Raise(g, "OnKeyDown", New KeyEventArgs(Keys.Space))
+                 g.CurrentCell = g(1, 1)
+             End Sub)
+        Assert.Equal("True", h.Ui(Function() CStr(g(2, 0).Value)))
+        Assert.False(h.Ui(Function() g(3, 0).ReadOnly))
+        Close(f)
+    End Sub
+
+End Class
