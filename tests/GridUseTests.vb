@@ -72,16 +72,18 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J98_TickedBucketThenAnotherCell()
-        AddAbsenceLeaveGroup("97", {"SICK", "VACATION"}, {"01"})
+        AddAbsenceLeaveGroup("21", {"SICK", "VACATION"}, {"01"})
         Click("AI")
         Dim f As frmAIMF = Open(Of frmAIMF)(m.tsmAddNewDownloadDefinitionNoPreload)
         Dim g As DataGridView = f.qgrdLeaveBuckets
-        h.Ui(Sub() Pick(f.cboLeaveGroups, "97 - "))
+        h.Ui(Sub() Pick(f.cboLeaveGroups, "21 - "))
         h.Ui(Sub()
                  g.CurrentCell = g(2, 0)
-                 g.BeginEdit(True)
                  ProgramHarness.Raise(g, "OnKeyDown", New KeyEventArgs(Keys.Space))
-                 g.CurrentCell = g(1, 1)
+                 Dim other = g.GetCellDisplayRectangle(1, 1, False)
+                 Dim click As New MouseEventArgs(MouseButtons.Left, 1, other.X + 5, other.Y + 5, 0)
+                 ProgramHarness.Raise(g, "OnMouseDown", click)
+                 ProgramHarness.Raise(g, "OnMouseUp", click)
              End Sub)
         Assert.Equal("True", h.Ui(Function() CStr(g(2, 0).Value)))
         Assert.False(h.Ui(Function() g(3, 0).ReadOnly))
