@@ -2,40 +2,13 @@
 ' range is refused stays in the main window's status line (J13), Retrieve Data keeps expired caps hidden (J18), View
 ' Changes names every day code frmWCMF sets (J67), and a saved *SC data-dictionary record can be saved again (J87).
 
-<Collection("Program")>
-Public Class MainAndFormSlipTests
-
-    Private ReadOnly h As ProgramHarness
-    Private ReadOnly m As frmMain
-
-    Public Sub New(harness As ProgramHarness)
-        h = harness
-        m = harness.Main
-    End Sub
-
-    ''' <summary>A mouse click on the file's node: with Auto Select on, it lists the file.</summary>
-    Private Sub Click(mfid As String)
-        h.Ui(Sub()
-                 Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
-                 m.tvMasterfiles.SelectedNode = node
-                 ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
-             End Sub)
-    End Sub
-
-    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
+Partial Public Class ComplexFileTests
 
     ''' <summary>The codes (column 0) of the list's rows shown.</summary>
     Private Function Shown() As String()
         Return h.Ui(Function() m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow AndAlso r.Visible) _
                                 .Select(Function(r) CStr(r.Cells(0).Value).Trim()).ToArray())
     End Function
-
-    Private Sub AddRecord(mfid As String, key As String, body As String)
-        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
-            .MFID = mfid, .District = "01", .FY = "", .MFKey = key, .RC_AdditionalData = body}, GlobalServerCalls.MFOption.MF_OPTION_ADD))
-    End Sub
 
     <Fact>
     Public Sub J13_RefusedCodeRangeSaysWhyInTheStatusLine()
@@ -90,7 +63,7 @@ Public Class MainAndFormSlipTests
             .MdcDataSet = "*SC", .MdcItemName = "MolName", .MdcItemLen = 20, .MdcSubItemStart = 1, .MdcSubItemNumChars = 20,
             .MdcEditType = "X", .MdcRetrievalTime = "L"}.AsString("QDBN"))
         Click("PD")
-        h.Ui(Sub() m.qgrdMasterFileData.CurrentCell = m.qgrdMasterFileData.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value).Trim() = "P87SC").Cells(0))
+        SelectRow("P87SC")
         h.Post(Sub() m.tsmChange.PerformClick())
         Dim f As frmPDMF = h.OpenForm(Of frmPDMF)()
         Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtCode.Text = "P87SC"))

@@ -1,36 +1,7 @@
 ' What the stand-ins serve jobs with (issue 20): the status window's connections (J9), the GL account check of an
 ' account line (J58/J59), the benefit names of an original salary schedule (J56).
 
-<Collection("Program")>
-Public Class StandInServiceTests
-
-    Private ReadOnly h As ProgramHarness
-    Private ReadOnly m As frmMain
-
-    Public Sub New(harness As ProgramHarness)
-        h = harness
-        m = harness.Main
-    End Sub
-
-    Private Sub Click(mfid As String)
-        h.Ui(Sub()
-                 Dim node As TreeNode = AllNodes(m.tvMasterfiles.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso CStr(n.Tag).Trim = mfid)
-                 m.tvMasterfiles.SelectedNode = node
-                 ProgramHarness.Raise(m.tvMasterfiles, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
-             End Sub)
-    End Sub
-
-    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
-    End Function
-
-    Private Function Open(Of T As Form)(command As ToolStripMenuItem) As T
-        h.Post(Sub() command.PerformClick())
-        Dim f As T = h.OpenForm(Of T)(30)
-        Assert.NotNull(f)
-        Assert.True(h.WaitFor(Function() f.Visible AndAlso m.Cursor <> Cursors.WaitCursor, 60))
-        Return f
-    End Function
+Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J9_ShowStatusListsTheConnectionsOfTheRunningProgram()
