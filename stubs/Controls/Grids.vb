@@ -496,6 +496,31 @@ Namespace QSSSystem.GUI.Controls
             e.FormattingApplied = True
         End Sub
 
+        ''' <summary>Mono's check box cell draws a tick only for a Boolean value; .NET's draws its value converted, so a cell
+        ''' bound to text shows "True" ticked. Mono only: such a cell (not being ticked) is drawn as its text says.</summary>
+        Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            Dim box = TryCast(If(e.RowIndex < 0 OrElse e.ColumnIndex < 0, Nothing, Me(e.ColumnIndex, e.RowIndex)), DataGridViewCheckBoxCell)
+            Dim ticked As Boolean
+            If e.Handled OrElse Not IsMono OrElse box Is Nothing OrElse TypeOf e.Value IsNot String OrElse box.EditingCellValueChanged OrElse Not Boolean.TryParse(CStr(e.Value), ticked) Then Exit Sub
+            e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+            Dim at As New Point(e.CellBounds.X + (e.CellBounds.Width - 13) \ 2, e.CellBounds.Y + (e.CellBounds.Height - 13) \ 2)
+            If (e.PaintParts And DataGridViewPaintParts.ContentForeground) <> 0 Then CheckBoxRenderer.DrawCheckBox(e.Graphics, at, If(ticked, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+            e.Handled = True
+        End Sub
+
+        ''' <summary>Mono toggles a check box from a Boolean value only, so a box over the text "True" stays ticked; here its
+        ''' toggle (a click, Space) starts from the tick its text gives, as .NET's does.</summary>
+        Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
+            Dim box = TryCast(If(e.RowIndex < 0 OrElse e.ColumnIndex < 0, Nothing, Me(e.ColumnIndex, e.RowIndex)), DataGridViewCheckBoxCell)
+            Dim ticked As Boolean
+            If IsMono AndAlso box IsNot Nothing AndAlso Not box.ReadOnly AndAlso Not box.EditingCellValueChanged AndAlso TypeOf box.Value Is String AndAlso Boolean.TryParse(CStr(box.Value), ticked) AndAlso ticked Then
+                box.EditingCellFormattedValue = True
+                box.EditingCellValueChanged = True
+            End If
+            MyBase.OnCellContentClick(e)
+        End Sub
+
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
             Dim combo = TryCast(e.Control, ComboBox)
             If combo IsNot Nothing AndAlso ListMatch(CurrentCell.ColumnIndex, CurrentCell.RowIndex, CurrentCell.Value, False) IsNot Nothing Then combo.SelectedValue = CurrentCell.Value
