@@ -108,7 +108,7 @@ Partial Public Class ComplexFileTests
         Click("BMFT")
         SelectRow("61")
         Dim loaded = Open(Of frmBMFTMF)(m.tsmChange)
-        Assert.Contains("0.5000", h.Ui(Function() loaded.qgrdFTEAmounts.EditingControl.Text))
+        Assert.Contains(".5000", h.Ui(Function() loaded.qgrdFTEAmounts.EditingControl.Text))
         Close(loaded)
     End Sub
 

@@ -59,7 +59,7 @@ Public Class ControlBehaviourTests
                                                         rate.Text = "123.456"
                                                         Return rate.Text & "|" & rate.UnformattedValue
                                                     End Function))
-            Assert.Equal("0.0000|0000000000", h.Ui(Function()
+            Assert.Equal(".0000|0000000000", h.Ui(Function()
                                                        rate.Text = "-5"
                                                        Return rate.Text & "|" & rate.UnformattedValue
                                                    End Function))

@@ -32,7 +32,7 @@ Partial Public Class TaxTableTests
         Dim before As String() = Directory.GetFiles(h.PrintDir)
         h.Ui(Sub() form.tsbInstaprint.PerformClick())
         Dim printed As String = IO.File.ReadAllText(NewFiles("*.txt", before).Single())
-        Assert.Contains("+MEDICARE tax rate employee: 0.90%", printed)
+        Assert.Contains("+MEDICARE tax rate employee: .90%", printed)
         CloseForm(form)
     End Sub
 

@@ -71,6 +71,36 @@ Partial Public Class ComplexFileTests
     End Sub
 
     <Fact>
+    Public Sub J106_TypedFteRangesAreSaved()
+        Click("BMFT")
+        Dim f As frmBMFTMF = Open(Of frmBMFTMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim g As DataGridView = f.qgrdFTEAmounts
+        h.Ui(Sub()
+                 f.qtxtAllocation1.Text = "65"
+                 f.qcboType.SelectedValue = "E"
+                 f.qcboAmounts.SelectedValue = "P"
+                 g.CurrentCell = g(0, 0)
+                 ' Each range typed into its FTE Low, Employee and Employer cells, Tab after each (past FTE High). The second
+                 ' range's lower FTE Low moves its line to the top, where its Employee cell is clicked.
+                 For Each typed In {"0.5", "", "40", "60", "0.1", "click", "25", "75"}
+                     If typed = "click" Then
+                         g.CurrentCell = g(2, 0)
+                     Else
+                         If typed <> "" Then g.EditingControl.Text = typed
+                         PressKey(g, Keys.Tab)
+                     End If
+                 Next
+             End Sub)
+        Assert.Equal("Add complete.", Press(f, "tsbSave"))
+        Close(f)
+        Click("BMFT")
+        SelectRow("65")
+        f = Open(Of frmBMFTMF)(m.tsmChange)
+        Assert.Equal("0.1000 0.4999 25.00 75.00|0.5000 1.0000 40.00 60.00", h.Ui(Function() String.Join("|", {0, 1}.Select(Function(r) String.Join(" ", {0, 1, 2, 3}.Select(Function(c) f.qgrdFTEAmounts(c, r).Value))))))
+        Close(f)
+    End Sub
+
+    <Fact>
     Public Sub J98_TickedBucketThenAnotherCell()
         AddAbsenceLeaveGroup("21", {"SICK", "VACATION"}, {"01"})
         Click("AI")

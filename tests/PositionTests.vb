@@ -403,7 +403,7 @@ Public Class PositionTests
         Dim asked As String = IO.File.ReadAllLines(log).Skip(before).First(Function(l) l.Contains("GENERAL 12.28"))
         Assert.Contains("DAP 01" & FY & "00120" & FY & code, asked)
         Assert.Equal(0, h.Ui(Function() f.grdList.Rows.Count))
-        Assert.Equal("1.0000|0.0000|1.0000", h.Ui(Function() f.txtTotalFTE.Text & "|" & f.txtAssignedFTE.Text & "|" & f.txtOpenFTE.Text))
+        Assert.Equal("1.0000|.0000|1.0000", h.Ui(Function() f.txtTotalFTE.Text & "|" & f.txtAssignedFTE.Text & "|" & f.txtOpenFTE.Text))
         CloseForm(f)
     End Sub
 

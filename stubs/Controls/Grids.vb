@@ -443,7 +443,19 @@ Namespace QSSSystem.GUI.Controls
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
             MyBase.OnCellEndEdit(e)
             _editing = False
+            Dim edited As IEditableObject = _rowEdit
+            _rowEdit = Nothing
+            edited?.EndEdit()
         End Sub
+
+        ''' <summary>.NET edits a bound row as a whole (IEditableObject), and a sorted view moves the row once its edit ends; Mono's
+        ''' view moves it at each value. Mono only: the row of a cell validated is edited so until the cell's edit ends.</summary>
+        Private Sub EditRow(index As Integer)
+            If Not IsMono OrElse index < 0 OrElse index >= Rows.Count Then Exit Sub
+            _rowEdit = TryCast(Rows(index).DataBoundItem, IEditableObject)
+            _rowEdit?.BeginEdit()
+        End Sub
+        Private _rowEdit As IEditableObject
 
         ''' <summary>A value the user has edited makes the grid dirty.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
@@ -518,6 +530,7 @@ Namespace QSSSystem.GUI.Controls
             If _validating Then Return
             _validating = True
             _validCell = New KeyValuePair(Of Integer, Object)(e.ColumnIndex, BoundRow(e.RowIndex))
+            EditRow(e.RowIndex)
             Try
                 MyBase.OnCellValidating(e)
             Finally
@@ -531,6 +544,12 @@ Namespace QSSSystem.GUI.Controls
         End Sub
         Private _validating As Boolean
         Private _validValue As Object
+
+        ''' <summary>In EditOnEnter mode .NET's EndEdit only commits the value and keeps the editor; Mono's removes it. Mono only: a
+        ''' validation handler's EndEdit there keeps the editor (the validation going on commits its value).</summary>
+        Public Overloads Function EndEdit() As Boolean
+            Return (IsMono AndAlso _validating AndAlso EditMode = DataGridViewEditMode.EditOnEnter) OrElse MyBase.EndEdit()
+        End Function
         Private _validCell As KeyValuePair(Of Integer, Object)
 
         Private Function BoundRow(index As Integer) As Object
@@ -542,7 +561,10 @@ Namespace QSSSystem.GUI.Controls
         Protected Overrides Sub OnCellValidated(e As DataGridViewCellEventArgs)
             If _validating Then Return
             ' Mono raises this before it stores the value edited (parsed, as it passes it to CellValidating), .NET after.
-            If IsMono AndAlso IsCurrentCellInEditMode Then CurrentCell.Value = _validValue
+            If IsMono AndAlso IsCurrentCellInEditMode Then
+                EditRow(CurrentCellAddress.Y)
+                CurrentCell.Value = _validValue
+            End If
             _validating = True
             Try
                 MyBase.OnCellValidated(e)
@@ -586,7 +608,9 @@ Namespace QSSSystem.GUI.Controls
             If IsMono AndAlso IsCurrentCellInEditMode AndAlso Not _endingEdit AndAlso CurrentCellAddress <> New Point(columnIndex, rowIndex) Then
                 _endingEdit = True
                 Try
-                    If Not EndEdit() Then Return False
+                    If Not MyBase.EndEdit() Then Return False
+                    ' The row moved as its edit ended has Mono's rebuilt grid edit its current cell again; nothing is edited there.
+                    If IsCurrentCellInEditMode Then MyBase.CancelEdit()
                 Finally
                     _endingEdit = False
                 End Try

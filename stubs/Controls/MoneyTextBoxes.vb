@@ -150,7 +150,7 @@ Namespace QSSSystem.GUI.Controls
             End Set
         End Property
 
-        ''' <summary>The amount as shown: sign, optional dollar sign and commas, MoneyPrecision decimals.</summary>
+        ''' <summary>The amount as shown: sign, optional dollar sign and commas, MoneyPrecision decimals; without commas no 0 before the point (".50").</summary>
         Public Property FormattedValue As String
             Get
                 CommitTyped()
@@ -305,6 +305,7 @@ Namespace QSSSystem.GUI.Controls
             If empty AndAlso Not _displayZeroWhenEmpty Then Return ""
             Dim nfi As NumberFormatInfo = CType(CultureInfo.InvariantCulture.NumberFormat.Clone, NumberFormatInfo)
             Dim body As String = Math.Abs(amount).ToString(If(_displayCommas, "N", "F") & _precision, nfi)
+            If Not _displayCommas AndAlso body.StartsWith("0.") Then body = body.Substring(1)
             If _displayDollarSign Then body = "$" & body
             If amount < 0 Then body = "-" & body
             Return body
