@@ -108,12 +108,11 @@ Partial Public Class ComplexFileTests
         Dim g As DataGridView = f.qgrdLeaveBuckets
         h.Ui(Sub() Pick(f.cboLeaveGroups, "21 - "))
         Dim tickThenClickAnother As Action = Sub()
-                                                 g.CurrentCell = g(2, 0)
-                                                 ProgramHarness.Raise(g, "OnKeyDown", New KeyEventArgs(Keys.Space))
-                                                 Dim other = g.GetCellDisplayRectangle(1, 1, False)
-                                                 Dim click As New MouseEventArgs(MouseButtons.Left, 1, other.X + 5, other.Y + 5, 0)
-                                                 ProgramHarness.Raise(g, "OnMouseDown", click)
-                                                 ProgramHarness.Raise(g, "OnMouseUp", click)
+                                                 h.Ui(Sub()
+                                                          g.CurrentCell = g(2, 0)
+                                                          ProgramHarness.Raise(g, "OnKeyDown", New KeyEventArgs(Keys.Space))
+                                                      End Sub)
+                                                 ClickCell(g, 1, 1)
                                              End Sub
         ' The dark pixels drawn in a row's Affected cell: a tick adds to the box's frame.
         Dim drawnDark As Func(Of Integer, Integer) = Function(row)
@@ -123,12 +122,12 @@ Partial Public Class ComplexFileTests
                                                              Return Enumerable.Range(cell.X, cell.Width).Sum(Function(x) Enumerable.Range(cell.Y, cell.Height).Count(Function(y) picture.GetPixel(x, y).GetBrightness < 0.3F))
                                                          End Using
                                                      End Function
-        h.Ui(tickThenClickAnother)
+        tickThenClickAnother()
         Assert.Equal("True", h.Ui(Function() CStr(g(2, 0).Value)))
         Assert.False(h.Ui(Function() g(3, 0).ReadOnly))
         Assert.True(h.Ui(Function() drawnDark(0) > drawnDark(1)))
         ' Space on the ticked box and another cell: it is unticked (the text "False" kept).
-        h.Ui(tickThenClickAnother)
+        tickThenClickAnother()
         Assert.Equal("False", h.Ui(Function() CStr(g(2, 0).Value)))
         Close(f)
     End Sub

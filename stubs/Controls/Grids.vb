@@ -485,19 +485,15 @@ Namespace QSSSystem.GUI.Controls
             If Not IsMono OrElse key Is Nothing OrElse cell Is Nothing OrElse cell.DataSource Is Nothing OrElse String.IsNullOrEmpty(cell.ValueMember) OrElse String.IsNullOrEmpty(cell.DisplayMember) Then Return Nothing
             Dim items = TryCast(ListBindingHelper.GetList(cell.DataSource), IList)
             If items Is Nothing Then Return Nothing
-            Dim valueOf = ListBindingHelper.GetListItemProperties(items).Find(cell.ValueMember, True)
-            Dim textOf = ListBindingHelper.GetListItemProperties(items).Find(cell.DisplayMember, True)
+            Dim properties = ListBindingHelper.GetListItemProperties(items)
+            Dim valueOf = properties.Find(cell.ValueMember, True)
+            Dim textOf = properties.Find(cell.DisplayMember, True)
             If valueOf Is Nothing OrElse textOf Is Nothing Then Return Nothing
-            Dim values = items.Cast(Of Object).Select(Function(item) valueOf.GetValue(item)).ToList
-            If Not toValue Then
-                Dim i As Integer = values.FindIndex(Function(v) Equals(v, key))
-                Return If(i < 0, Nothing, textOf.GetValue(items(i)))
-            End If
-            If values.Any(Function(v) Equals(v, key)) Then Return Nothing
-            For i As Integer = 0 To items.Count - 1
-                If Convert.ToString(textOf.GetValue(items(i))) = Convert.ToString(key) Then Return values(i)
-            Next
-            Return Nothing
+            Dim withValue = items.Cast(Of Object).FirstOrDefault(Function(item) Equals(valueOf.GetValue(item), key))
+            If withValue IsNot Nothing Then Return If(toValue, Nothing, textOf.GetValue(withValue))
+            If Not toValue Then Return Nothing
+            Dim withText = items.Cast(Of Object).FirstOrDefault(Function(item) Convert.ToString(textOf.GetValue(item)) = Convert.ToString(key))
+            Return If(withText Is Nothing, Nothing, valueOf.GetValue(withText))
         End Function
 
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
@@ -512,9 +508,8 @@ Namespace QSSSystem.GUI.Controls
         ''' bound to text shows "True" ticked. Mono only: such a cell (not being ticked) is drawn as its text says.</summary>
         Protected Overrides Sub OnCellPainting(e As DataGridViewCellPaintingEventArgs)
             MyBase.OnCellPainting(e)
-            Dim box = TryCast(If(e.RowIndex < 0 OrElse e.ColumnIndex < 0, Nothing, Me(e.ColumnIndex, e.RowIndex)), DataGridViewCheckBoxCell)
             Dim ticked As Boolean
-            If e.Handled OrElse Not IsMono OrElse box Is Nothing OrElse TypeOf e.Value IsNot String OrElse box.EditingCellValueChanged OrElse Not Boolean.TryParse(CStr(e.Value), ticked) Then Exit Sub
+            If e.Handled OrElse TextCheckBox(e.ColumnIndex, e.RowIndex, e.Value, ticked) Is Nothing Then Exit Sub
             e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
             Dim at As New Point(e.CellBounds.X + (e.CellBounds.Width - 13) \ 2, e.CellBounds.Y + (e.CellBounds.Height - 13) \ 2)
             If (e.PaintParts And DataGridViewPaintParts.ContentForeground) <> 0 Then CheckBoxRenderer.DrawCheckBox(e.Graphics, at, If(ticked, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
@@ -524,14 +519,22 @@ Namespace QSSSystem.GUI.Controls
         ''' <summary>Mono toggles a check box from a Boolean value only, so a box over the text "True" stays ticked; here its
         ''' toggle (a click, Space) starts from the tick its text gives, as .NET's does.</summary>
         Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
-            Dim box = TryCast(If(e.RowIndex < 0 OrElse e.ColumnIndex < 0, Nothing, Me(e.ColumnIndex, e.RowIndex)), DataGridViewCheckBoxCell)
             Dim ticked As Boolean
-            If IsMono AndAlso box IsNot Nothing AndAlso Not box.ReadOnly AndAlso Not box.EditingCellValueChanged AndAlso TypeOf box.Value Is String AndAlso Boolean.TryParse(CStr(box.Value), ticked) AndAlso ticked Then
+            Dim box = TextCheckBox(e.ColumnIndex, e.RowIndex, If(e.RowIndex < 0 OrElse e.ColumnIndex < 0, Nothing, Me(e.ColumnIndex, e.RowIndex).Value), ticked)
+            If box IsNot Nothing AndAlso Not box.ReadOnly AndAlso ticked Then
                 box.EditingCellFormattedValue = True
                 box.EditingCellValueChanged = True
             End If
             MyBase.OnCellContentClick(e)
         End Sub
+
+        ''' <summary>Mono only: the check box cell whose value is the text "True" or "False" (ticked as it says) and that is not
+        ''' being ticked; Nothing for any other cell.</summary>
+        Private Function TextCheckBox(column As Integer, row As Integer, value As Object, ByRef ticked As Boolean) As DataGridViewCheckBoxCell
+            Dim box = TryCast(If(row < 0 OrElse column < 0, Nothing, Me(column, row)), DataGridViewCheckBoxCell)
+            If Not IsMono OrElse box Is Nothing OrElse TypeOf value IsNot String OrElse box.EditingCellValueChanged OrElse Not Boolean.TryParse(CStr(value), ticked) Then Return Nothing
+            Return box
+        End Function
 
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
             Dim combo = TryCast(e.Control, ComboBox)
