@@ -7,12 +7,14 @@ Namespace TELTANORSystem.ConstantsAndStructures
     Public Module TELTANOREnumerations
 
         ''' <summary>Form modes. The many names are aliases used by different forms: names of the same mode share
-        ''' a value (0 none/query, 1 inquiry, 2 add, 3 change, 4 delete, 5 copy; others their own).</summary>
+        ''' a value (0 none/query, 1 inquiry, 2 add, 3 change, 4 delete, 5 copy; others their own). A form's own name
+        ''' for a branch takes the value of the mode frmMain opens it in that the branch serves (a form's "none",
+        ''' "lock" or "find" branch is its inquiry).</summary>
         Public Enum DATA_FORM_MODE
             _QSSL_NO_MODE = 0
             AC_ADD = 2
             AC_CHG = 3
-            AC_NOP = 0
+            AC_NOP = 1
             Add = 2
             ADD_DATA_MODE = 2
             ADD_MODE = 2
@@ -33,7 +35,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             BLANK_MODE = 0
             BLANK_SCREEN = 1
             BREAK_MODE = 1 ' frmDAPNMF's state after a save, as its Inspect (ViewMode) leaves it
-            BROWSE_MODE = 12
+            BROWSE_MODE = 12 ' frmDAPNMF and frmTT08MF read it as browsing (as 3, a changed supervisor would go unmarked), frmJCMF as Change
             ByValInsertMode = 2
             ByValUpdateMode = 3
             CHANGE = 3
@@ -43,9 +45,9 @@ Namespace TELTANORSystem.ConstantsAndStructures
             ChangeMode = 3
             ChangeRecMode = 3
             ChangeRecordMode = 3
-            ClearMode = 0
+            ClearMode = 1
             cModeAdd = 2
-            cModeNotSet = 0
+            cModeNotSet = 1
             cModeUpdate = 3
             COPY = 5
             DATA_ACCESS_READ_ONLY = 1
@@ -60,9 +62,9 @@ Namespace TELTANORSystem.ConstantsAndStructures
             DATA_FORM_MODE_DISPLAY_ONLY = 1
             DATA_FORM_MODE_EDIT = 3
             DATA_FORM_MODE_EDIT_CURRENT_RECORD = 3
-            DATA_FORM_MODE_NONE = 0
+            DATA_FORM_MODE_NONE = 1
             DATA_FORM_MODE_UPDATE_ONLY = 3
-            DATA_INACTIVE_MODE = 13
+            DATA_INACTIVE_MODE = 1
             DATA_LOOKUP_MODE = 14
             DATA_MODE_ADD = 2
             DATA_MODE_INSPECT = 1
@@ -87,12 +89,12 @@ Namespace TELTANORSystem.ConstantsAndStructures
             dfmInquiry = 1
             dfmNew = 2
             dfmUpdate = 3
-            dfNone = 0
+            dfNone = 1
             DISPLAY_MODE = 1
             DisplayMode = 1
             DM_ADD = 2
-            DM_LOCKED = 17
-            DM_NONE = 0
+            DM_LOCKED = 1
+            DM_NONE = 1
             DM_UPD = 3
             DM_UPDATE = 3
             dmModeAdd = 2
@@ -111,15 +113,15 @@ Namespace TELTANORSystem.ConstantsAndStructures
             EditRecord = 3
             eEdit = 3
             eEditMode = 3
-            eLockMode = 18
-            eMenuDrivenMode = 19
+            eLockMode = 1
+            eMenuDrivenMode = 1
             eModeAdd = 2
             eModeReadOnly = 1
-            eModeUndefined = 0
+            eModeUndefined = 1
             eModeUpdate = 3
-            ENTRY_MODE = 20
-            FIND_MODE = 21
-            FindMode = 22
+            ENTRY_MODE = 2
+            FIND_MODE = 1
+            FindMode = 1
             FM_ADD = 2
             FM_EDIT = 3
             FM_VIEW = 1
@@ -127,8 +129,8 @@ Namespace TELTANORSystem.ConstantsAndStructures
             FORM_MODE_UPDATE = 3
             FORMMODE_ADD = 2
             FORMMODE_EDIT = 3
-            FORMMODE_NORMAL = 0
-            Impact = 23
+            FORMMODE_NORMAL = 1
+            Impact = 2
             INQUIRE_MODE = 1
             INQUIRY_MODE = 1
             InquiryMode = 1
@@ -142,7 +144,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             INSPECTION = 1
             InspectMode = 1
             LoadMode = 1 ' frmDAPNMF tests it for the state its Inspect (ViewMode) leaves it in
-            LOOKUP_MODE = 25
+            LOOKUP_MODE = 1
             MAINT_MODE = 26
             Maintenance = 27
             mdDataEntry = 28
@@ -151,7 +153,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             MODE_COPY = 5
             MODE_DELETE = 4
             MODE_EDIT = 3
-            MODE_ERROR_CORRECTION = 29
+            MODE_ERROR_CORRECTION = 3
             MODE_INITIAL_STATE = 0
             MODE_INQUIRE = 1
             MODE_NONE = 1
@@ -162,10 +164,10 @@ Namespace TELTANORSystem.ConstantsAndStructures
             ModeAdd = 2
             ModeDisplay = 1
             ModeEdit = 3
-            MODELESS_MODE = 30
-            ModeNone = 0
-            ModeNull = 0
-            ModeUndefined = 0
+            MODELESS_MODE = 1
+            ModeNone = 1
+            ModeNull = 1
+            ModeUndefined = 1
             ModeUpdate = 3
             ModeView = 1
             MODIFY_CALLER = 3
@@ -173,13 +175,13 @@ Namespace TELTANORSystem.ConstantsAndStructures
             ModifyMode = 3
             Navigating = 32
             NEWRECORD = 0 ' frmTT01MF enters it when its shown table is deleted and tests for it as NO_RECORD_MODE
-            NO_DATA_MODE = 0
-            NO_MODE = 0
+            NO_DATA_MODE = 1
+            NO_MODE = 1
             NO_RECORD_MODE = 0
             NO_RECORDS_MODE = 0
             NONE = 0
-            NONE_MODE = 0
-            NotSet = 0
+            NONE_MODE = 1
+            NotSet = 1
             OPEN_MODE = 33
             qdfmAdd = 2
             qdfmView = 1
@@ -194,11 +196,11 @@ Namespace TELTANORSystem.ConstantsAndStructures
             ScreenIsVirgin = 0
             SearchMode = 34
             SELECT_MODE = 1
-            SelectMode = 36
+            SelectMode = 1
             ShowOnly = 1
-            StructGridDisplayForEdit = 37
-            StructGridEdit = 38
-            StructInit = 0
+            StructGridDisplayForEdit = 3
+            StructGridEdit = 2
+            StructInit = 1
             teltanor_ALLMAINTENANCEMODE = 39
             teltanorAdd = 2
             teltanorChange = 3
@@ -575,20 +577,20 @@ End Namespace
 Namespace QSSSystem.ConstantsAndStructures.QSSEnumerations
 
     ''' <summary>Form modes. The many names are aliases used by different forms: names of the same mode share
-    ''' a value (0 none/query, 1 inquiry, 2 add, 3 change, 4 delete, 5 copy; others their own).</summary>
+    ''' a value (0 none/query, 1 inquiry, 2 add, 3 change, 4 delete, 5 copy; others their own), as in TELTANOREnumerations.</summary>
     Public Enum DATA_FORM_MODE
         ADD_RECORD_MODE = 2
         ADMS_ADD_MODE = 2
         ADMS_DISPLAY_MODE = 1
         ADMS_EDIT_MODE = 3
         DATA_FORM_MODE_ADD = 2
-        DATA_FORM_MODE_NONE = 0
+        DATA_FORM_MODE_NONE = 1
         DATA_FORM_MODE_UPDATE = 3
         INQUIRE_RECORD_MODE = 1
         ModeAdd = 2
         ModeEdit = 3
-        ModeNA = 0
-        ModeNoMode = 0
+        ModeNA = 1
+        ModeNoMode = 1
         ModeUpdate = 3
         None = 0
         ocMODEAdd = 2

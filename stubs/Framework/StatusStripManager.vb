@@ -58,8 +58,10 @@ Namespace QSSSystem.QSSNetBase
             _message.Text = message
         End Sub
 
+        ''' <summary>Shows the mode in words, as the main window and the program's ModeString word it; no words for no mode.</summary>
         Public Sub setDataAccessMode(ByVal dataMode As DATA_FORM_MODE)
-            _mode.Text = dataMode.ToString()
+            Dim words() As String = {"", "Inspect", "Add", "Change", "Delete", "Copy"}
+            _mode.Text = If(dataMode >= 0 AndAlso dataMode < words.Length, words(CInt(dataMode)), "")
         End Sub
 
         Public Sub setUsersecString(ByVal text As String)
