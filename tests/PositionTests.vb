@@ -486,8 +486,6 @@ Public Class PositionTests
                            AddAllocation(f, "CLASSROOM INSTRUCTION", "60", 8, 11)
                            AddAllocation(f, "LIBRARY SERVICES", "40", 13, 15)
                            Assert.Equal(2, h.Ui(Function() f.POS_ALLOCATION_dataset.Tables("pc_pos_allocation").Rows.Count))
-                           ' (Mono's grid shows the first of the two only: it loses rows when its table is cleared and
-                           ' refilled, so the total beside it is not checked here.)
                            h.Post(Sub() f.tsbSaveandStay.PerformClick())
                            Assert.Equal("Position 000720 Saved", Answer("OK"))
                            h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)

@@ -197,6 +197,11 @@ Namespace TELTANORControls
                 e.Handled = True
             End If
             MyBase.OnKeyPress(e)
+            ' A typed line break is CR LF, as Windows' box writes it (Mono's puts a line feed alone).
+            If Not e.Handled AndAlso Multiline AndAlso e.KeyChar = vbCr Then
+                SelectedText = vbCrLf
+                e.Handled = True
+            End If
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
