@@ -81,14 +81,10 @@ Partial Public Class ComplexFileTests
                  f.qcboAmounts.SelectedValue = "P"
                  g.CurrentCell = g(0, 0)
                  ' Each range typed into its FTE Low, Employee and Employer cells, Tab after each (past FTE High). The second
-                 ' range's lower FTE Low moves its line to the top, where its Employee cell is clicked.
-                 For Each typed In {"0.5", "", "40", "60", "0.1", "click", "25", "75"}
-                     If typed = "click" Then
-                         g.CurrentCell = g(2, 0)
-                     Else
-                         If typed <> "" Then g.EditingControl.Text = typed
-                         PressKey(g, Keys.Tab)
-                     End If
+                 ' range's lower FTE Low moves its line to the top once the line is left.
+                 For Each typed In {"0.5", "", "40", "60", "0.1", "", "25", "75"}
+                     If typed <> "" Then g.EditingControl.Text = typed
+                     PressKey(g, Keys.Tab)
                  Next
              End Sub)
         Assert.Equal("Add complete.", Press(f, "tsbSave"))

@@ -443,19 +443,18 @@ Namespace QSSSystem.GUI.Controls
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
             MyBase.OnCellEndEdit(e)
             _editing = False
-            Dim edited As IEditableObject = _rowEdit
-            _rowEdit = Nothing
-            edited?.EndEdit()
         End Sub
 
-        ''' <summary>.NET edits a bound row as a whole (IEditableObject), and a sorted view moves the row once its edit ends; Mono's
-        ''' view moves it at each value. Mono only: the row of a cell validated is edited so until the cell's edit ends.</summary>
+        ''' <summary>.NET edits a bound row as a whole (IEditableObject), and a sorted view moves the row once its edit ends as the
+        ''' user leaves the row; Mono's view moves it at each value. Mono only: the row of a cell validated is edited so until the
+        ''' current cell leaves the row (SetCurrentCellAddressCore); none is begun while the grid's rows go (its table reset).</summary>
         Private Sub EditRow(index As Integer)
-            If Not IsMono OrElse index < 0 OrElse index >= Rows.Count Then Exit Sub
+            If Not IsMono OrElse index < 0 OrElse index >= Rows.Count OrElse _rowsGoing Then Exit Sub
             _rowEdit = TryCast(Rows(index).DataBoundItem, IEditableObject)
             _rowEdit?.BeginEdit()
         End Sub
         Private _rowEdit As IEditableObject
+        Private _rowsGoing As Boolean
 
         ''' <summary>A value the user has edited makes the grid dirty.</summary>
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
@@ -633,14 +632,21 @@ Namespace QSSSystem.GUI.Controls
                 rowIndex = Enumerable.Range(0, Rows.Count).Where(Function(i) BoundRow(i) Is _validCell.Value).DefaultIfEmpty(rowIndex).First
                 columnIndex = _validCell.Key
             End If
-            If IsMono AndAlso IsCurrentCellInEditMode AndAlso Not _endingEdit AndAlso CurrentCellAddress <> New Point(columnIndex, rowIndex) Then
+            If IsMono AndAlso (IsCurrentCellInEditMode OrElse _rowEdit IsNot Nothing) AndAlso Not _endingEdit AndAlso CurrentCellAddress <> New Point(columnIndex, rowIndex) Then
                 _endingEdit = True
+                _rowsGoing = rowIndex < 0
                 Try
-                    If Not MyBase.EndEdit() Then Return False
+                    If IsCurrentCellInEditMode AndAlso Not MyBase.EndEdit() Then Return False
+                    ' Leaving the row ends its edit, and the row may move. Rows going (a table reset: the table's AcceptChanges or
+                    ' Clear ends the edit itself) drop it; ending it amid the table's index rebuild would corrupt the table.
+                    Dim edited As IEditableObject = _rowEdit
+                    If rowIndex < 0 OrElse rowIndex >= Rows.Count OrElse Rows(rowIndex).DataBoundItem IsNot edited Then _rowEdit = Nothing
+                    If rowIndex >= 0 AndAlso _rowEdit Is Nothing Then edited?.EndEdit()
                     ' The row moved as its edit ended has Mono's rebuilt grid edit its current cell again; nothing is edited there.
                     If IsCurrentCellInEditMode Then MyBase.CancelEdit()
                 Finally
                     _endingEdit = False
+                    _rowsGoing = False
                 End Try
                 If rowIndex >= Rows.Count OrElse columnIndex >= Columns.Count Then Return False
             End If
