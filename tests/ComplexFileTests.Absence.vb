@@ -59,9 +59,9 @@ Partial Public Class ComplexFileTests
             Function(f) CStr(f.cboLeaveGroups.SelectedValue) & "-" & CStr(f.cboAbsenceReasons.SelectedValue),
             "Please select the borrow buckets serially", names:={"", "", ""})
         ' Adding, the leave group the list preselects shows its buckets.
-        AddAbsenceLeaveGroup("08", {"J98 FIRST"}, {"01"})
+        AddAbsenceLeaveGroup("00", {"J98 FIRST"}, {"01"})
         Dim first As frmAIMF = Open(Of frmAIMF)(m.tsmAddNewDownloadDefinitionNoPreload)
-        Assert.Equal("08", h.Ui(Function() CStr(first.cboLeaveGroups.SelectedValue)))
+        Assert.Equal("00", h.Ui(Function() CStr(first.cboLeaveGroups.SelectedValue)))
         Assert.Equal("J98 FIRST", h.Ui(Function() CStr(first.qgrdLeaveBuckets.Item(1, 0).Value)))
         Close(first)
     End Sub

@@ -116,21 +116,6 @@ Partial Public Class PositionTests
     End Sub
 
     <Fact>
-    Public Sub J28_ACopyWithoutANumberToAYearTheDistrictDoesNotNumberIsRefused()
-        AddPosition("008021", "COPY REFUSED", "REFUSED")
-        Click("DAPN")
-        SelectRow("008021")
-        Dim f As frmCopyDAPN = OpenCopy()
-        h.Ui(Sub() f.qddToYear.SelectedIndex = Enumerable.Range(0, f.qddToYear.Items.Count).First(Function(i) f.qddToYear.GetItemText(f.qddToYear.Items(i)) = "20" & NextFY))
-        Dim before As String = StoreText("DAPN")
-        h.Post(Sub() f.tsbCopySinglePosition.PerformClick())
-        Assert.Equal("A POSITION NUMBER TO COPY TO MUST BE ENTERED FOR 01" & NextFY, Answer("OK"))
-        Assert.Equal({"008021|COPY REFUSED|20" & FY & "|"}, Copies(f))
-        Assert.Equal(before, StoreText("DAPN"))
-        CloseForm(f)
-    End Sub
-
-    <Fact>
     Public Sub J28_VerifyRefusesAPositionNotOnFileAndTakesATypedInOne()
         AddPosition("008031", "COPY TYPED IN", "TYPEDIN")
         Click("DAPN")

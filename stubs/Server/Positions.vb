@@ -163,7 +163,8 @@ Namespace TELTANORSystem.StandIn
 
         ''' <summary>05.06 copy of one position: MFID4 Di2 FY2 blank30 Dist3 YearFrom4 PosFrom6 YearTo4 PosTo6 and
         ''' the flags copy description (name, abbreviation), requirements, accounts (Y/N). A blank PosTo takes the next
-        ''' number when the district numbers the positions of YearTo. 03 with the new number (6) + message.</summary>
+        ''' number of YearTo when the district numbers the positions of YearFrom (the year the copy form asks the odometer
+        ''' about, 12.29, before it offers *AUTO*) or of YearTo. 03 with the new number (6) + message.</summary>
         Private Function CopyPosition(data As String) As List(Of ServerReply)
             Dim mfid As String = Left(data, 4).Trim
             Dim dist As String = Right(Part(data, 39, 3), 2)
@@ -179,7 +180,7 @@ Namespace TELTANORSystem.StandIn
                 Return Failure("POSITION " & fromPos & " NOT ON FILE FOR " & dist & fromFy)
             End If
             If toPos.Trim = "" Then
-                If Not NumbersPositions(dist, toFy) Then Return Failure("A POSITION NUMBER TO COPY TO MUST BE ENTERED FOR " & dist & toFy)
+                If Not NumbersPositions(dist, fromFy) AndAlso Not NumbersPositions(dist, toFy) Then Return Failure("A POSITION NUMBER TO COPY TO MUST BE ENTERED FOR " & dist & toFy)
                 Dim taken As SortedDictionary(Of String, MasterfileRecord) = Positions(mfid, dist, toFy)
                 toPos = ((If(taken.Count = 0, 0, CInt(taken.Keys.Last))) + 1).ToString("000000")
             ElseIf Not IsNumeric(toPos) Then

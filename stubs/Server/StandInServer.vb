@@ -1,6 +1,7 @@
 ' Stands in for the vendor's application servers (HRE/HRMFMN2, HRMFMNT, HRXSUB, QHRE/PROSET, the GL server and
 ' the XDS data and settings service): a plain in-process engine that answers each request from its file-backed
-' store (StandInStore). Not the vendor's code; it stores and returns what the program gives it.
+' store (StandInStore). Not the vendor's code; it stores and returns what the program gives it, stamped with who
+' changed it and when.
 
 Namespace TELTANORSystem.StandIn
 
@@ -342,10 +343,40 @@ Namespace TELTANORSystem.StandIn
                 .Dist = p(0), .FY = p(1), .Key = p(2), .Body = If(data.Length > 38, data.Substring(38), ""),
                 .RecordSize = request.RecordSize, .NumberOfRecords = request.NumberOfRecords,
                 .Parm4_2 = request.MessParm_4_2, .Parm4_3 = request.MessParm_4_3, .Parm6_2 = request.MessParm_6_2}
-            If def IsNot Nothing AndAlso def.IsSimple Then r.Body = SimpleBody(r.Key, r.Body)
+            If def IsNot Nothing AndAlso def.IsSimple Then r.Body = SimpleBody(r.Key, r.Body) Else r.Body = Stamped(mfid, r.Body)
             _store.Records(mfid)(r.Identity) = r
             _store.SaveRecords(mfid)
             Return Done()
+        End Function
+
+        ''' <summary>The record class (stubs/Records) of the record that starts the body of each complex file whose form
+        ''' shows who changed it and when.</summary>
+        Private Shared ReadOnly AuditedRecords As String() = (
+            "AC PERPAY.M_ABT_AC_RULES AF PERPAY.M_FTE_TABLE AI PERPAY.M_ABT_INDICES AS PERPAY.M_ABT_AC_SCHED BCT PERPAY.BENEFIT_CTL " &
+            "BD PERPAY.M_BOARD_DATES BMCA BENMGT.D_CAP_AMOUNT BMFT BENMGT.M_BEN_FTE_TBL BMLC BENMGT.M_LEVEL_CODE BMPA BENMGT.M_PKG_ASSIGN " &
+            "BMPK BENMGT.M_PACKAGE_CODE CA PERPAY.M_CRED_MASTERS CB PERPAY.M_CRED_MASTERS CV PERPAY.M_CRED_MASTERS CW PERPAY.M_CRED_MASTERS " &
+            "DP PERPAY.DISTRICT DS PERPAY.M_DED_SCHEDULE HO PERPAY.M_HOSPITAL IR PERPAY.D_ABT_INT_RULES JC PERPAY.M_JOB_CODE " &
+            "LO PERPAY.M_ORG_LEVEL LOC PERPAY.LOCATION PA PERPAY.M_PAF_CATEGORIES PB PERPAY.M_PC_BONUS_CODE PD PERPAY.M_DICTIONARY " &
+            "PEG PERPAY.D_RULE_HEADER PF PERPAY.M_PAF_CODES PS PERPAY.M_PAY_SCHEDULE PYN PERPAY.M_PAY_NAME RE PERPAY.RET_EDITS " &
+            "SCEP RETSYS.M_RCA_STRS_CODES SCET RETSYS.M_RCA_STRS_CODES SCST RETSYS.M_RCA_STRS_CODES SCTB RETSYS.M_RCA_STRS_CODES " &
+            "SD PERPAY.M_STA_DEDUCTIONS SP PERPAY.M_STA_DED_PROFLE TT16 PERPAY.TXUTRET VD PERPAY.VOL_DEDS VF PERPAY.VOLDED_FREQ " &
+            "VRC GLDSYS.VENDOR_RELATIONSHIP WC PERPAY.D_CALENDAR").Split(" "c)
+
+        ''' <summary>The body with its first record stamped with the session's user, today's date and the time (HHMMSShh) in
+        ''' the audit fields its layout names (…AuditId, …AuditDate, …AuditTime); as sent for other files.</summary>
+        Private Function Stamped(mfid As String, body As String) As String
+            Dim i As Integer = Array.IndexOf(AuditedRecords, mfid.Trim)
+            If i < 0 Then Return body
+            Dim layout As Databases.RecordLayout = Databases.RecordLayout.Of(GetType(Databases.RecordLayout).Assembly.GetTypes().First(Function(t) t.FullName.EndsWith("Databases." & AuditedRecords(i + 1))))
+            If body.Length < layout.Size Then Return body
+            Dim stamp As New Dictionary(Of String, Object) From {{"AuditId", StandInStore.Value(_store.Session, "UserName")}, {"AuditDate", Date.Today}, {"AuditTime", CInt(Date.Now.ToString("HHmmssff"))}}
+            Dim result As New StringBuilder(body)
+            For Each f In layout.Fields
+                For Each s In stamp.Where(Function(k) f.Name.EndsWith(k.Key, StringComparison.OrdinalIgnoreCase))
+                    result.Remove(f.Offset, f.Width).Insert(f.Offset, f.Format(s.Value))
+                Next
+            Next
+            Return result.ToString
         End Function
 
         Private Function DeleteRecord(data As String) As List(Of ServerReply)
