@@ -605,14 +605,44 @@ Namespace QSSSystem.GUI.Controls
         ''' Mono ends it only when the grid is left.</summary>
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
             Dim box = TryCast(CurrentCell, IDataGridViewEditingCell)
-            Dim edited As Boolean = IsCurrentCellDirty OrElse (box IsNot Nothing AndAlso box.EditingCellValueChanged)
+            Dim edited As Boolean = IsCurrentCellDirty OrElse _editorChanged OrElse (box IsNot Nothing AndAlso box.EditingCellValueChanged)
             If IsMono AndAlso edited AndAlso Not MyBase.EndEdit(DataGridViewDataErrorContexts.LeaveControl) Then e.Cancel = True
             MyBase.OnValidating(e)
+        End Sub
+
+        ''' <summary>Mono's grid never marks its cell dirty (its editors tell it of no typing or pick), so a form's ValidateChildren
+        ''' before it saves did not take the cell the user was typing into or had picked; .NET's editors mark it. Mono only: a
+        ''' change of the editor's text after its edit began (typed, picked) is an edit.</summary>
+        Public Overrides Function BeginEdit(selectAll As Boolean) As Boolean
+            Dim wasEditing As Boolean = IsCurrentCellInEditMode
+            Dim began As Boolean = MyBase.BeginEdit(selectAll)
+            If Not wasEditing Then _editorChanged = False
+            Return began
+        End Function
+        Private _editorChanged As Boolean
+
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If Not TypeOf e.Control Is IDataGridViewEditingControl Then Exit Sub
+            AddHandler e.Control.TextChanged, AddressOf EditorChanged
+            If TypeOf e.Control Is ComboBox Then AddHandler DirectCast(e.Control, ComboBox).SelectedIndexChanged, AddressOf EditorChanged
+        End Sub
+
+        Private Sub EditorChanged(sender As Object, e As EventArgs)
+            _editorChanged = _editorChanged OrElse sender Is EditingControl
         End Sub
 
         Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
             MyBase.OnRowValidating(e)
             If e.RowIndex >= 0 Then RaiseEvent ValidateRow(e.RowIndex)
+        End Sub
+
+        ''' <summary>A left click focuses the grid, as .NET's does. Mono's only makes the grid its form's active control, which
+        ''' takes no focus while a control of another form has it (the main window's tree, after a save refreshed its list), and
+        ''' what the user types next is lost. Mono only.</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If IsMono AndAlso e.Button = MouseButtons.Left AndAlso Not ContainsFocus AndAlso CanFocus Then Focus()
+            MyBase.OnMouseDown(e)
         End Sub
 
         Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
