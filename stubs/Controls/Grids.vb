@@ -536,10 +536,26 @@ Namespace QSSSystem.GUI.Controls
             Return box
         End Function
 
+        ''' <summary>Mono's list of a drop-down cell opens on the item last picked from the same list (in any line), and leaving
+        ''' the cell stores it; .NET's opens on the cell's item, on none for an empty cell. Mono only: the list opens on the
+        ''' cell's item or on none.</summary>
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
             Dim combo = TryCast(e.Control, ComboBox)
-            If combo IsNot Nothing AndAlso ListMatch(CurrentCell.ColumnIndex, CurrentCell.RowIndex, CurrentCell.Value, False) IsNot Nothing Then combo.SelectedValue = CurrentCell.Value
+            If combo IsNot Nothing AndAlso ListMatch(CurrentCell.ColumnIndex, CurrentCell.RowIndex, CurrentCell.Value, False) IsNot Nothing Then
+                combo.SelectedValue = CurrentCell.Value
+            ElseIf combo IsNot Nothing AndAlso IsMono AndAlso combo.DataSource IsNot Nothing AndAlso Not String.IsNullOrEmpty(combo.ValueMember) Then
+                combo.SelectedIndex = -1
+            End If
             MyBase.OnEditingControlShowing(e)
+        End Sub
+
+        ''' <summary>Mono hands each key to the editor of the cell being edited and also moves the current cell for it while
+        ''' the grid keeps the focus (an edit begun by a click); .NET's editor has the focus, and its open list keeps the keys
+        ''' that move in it. Mono only: a key an open drop-down list takes stays in the cell.</summary>
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            Dim list = TryCast(EditingControl, ComboBox)
+            If IsMono AndAlso list IsNot Nothing AndAlso list.DroppedDown AndAlso DirectCast(list, IDataGridViewEditingControl).EditingControlWantsInputKey(e.KeyData, True) Then Return
+            MyBase.OnKeyDown(e)
         End Sub
 
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
