@@ -1,24 +1,7 @@
-' What the stand-in server adds to the records and holds for a site (issue 27, items 2, 5, 6): the audit stamp a
-' complex form shows after a save, the number of the year a copy with the odometer goes to, the leave group the
-' absence files work on.
+' What the stand-in server holds for a site (issue 27, items 5, 6): the number of the year a copy with the odometer goes
+' to, the leave group the absence files work on. (Its audit stamp, item 2, is checked in tests/GridRowEditTests.vb.)
 
 Partial Public Class ComplexFileTests
-
-    <Fact>
-    Public Sub J73_ASavedDeductionScheduleShowsWhoChangedItAndWhen()
-        Click("DS")
-        Dim added As frmDSMF = Open(Of frmDSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub()
-                 added.txtFiscalYear.Text = TELTANORClass.UserYear : added.txtDeductionSchedule.Text = "72" : added.txtName.Text = "AUDITED 72"
-             End Sub)
-        Assert.Equal("Add complete.", Press(added, "tsbSave"))
-        Close(added)
-        Click("DS")
-        SelectRow("72")
-        Dim f As frmDSMF = Open(Of frmDSMF)(m.tsmChange)
-        Assert.Matches("^JDOE-" & Date.Today.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "-\d\d:\d\d:\d\d$", h.Ui(Function() f.tslAudit.Text))
-        Close(f)
-    End Sub
 
     <Fact>
     Public Sub J96_TheSitesLeaveGroupGivesTheAccrualRulesItsHoursBucketsAndServiceYears()
