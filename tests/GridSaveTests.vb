@@ -3,13 +3,6 @@
 
 Partial Public Class ComplexFileTests
 
-    ''' <summary>Characters typed while the grid has the focus, each handed to it as the message loop hands a key.</summary>
-    Private Shared Sub TypeKeys(grid As DataGridView, text As String)
-        For Each c As Char In text
-            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {Message.Create(grid.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
-        Next
-    End Sub
-
     <Fact>
     Public Sub J71_SaveTakesTheCellBeingEdited()
         AddRecord("PC", "26", Space(30) & "J71 SAVED PAY".PadRight(30) & "J71SAV  ")
@@ -30,7 +23,7 @@ Partial Public Class ComplexFileTests
              End Sub)
         Assert.Equal("At least one Pay Code is required for each Pay Schedule", Press(f, "tsbSave"))
         ClickCell(g, 2, 0)
-        h.Ui(Sub() TypeKeys(g, "26"))
+        h.Ui(Sub() Type(g, "26"))
         Assert.Equal("Add complete.", Press(f, "tsbSave"))
         Close(f)
     End Sub
@@ -66,7 +59,7 @@ Partial Public Class ComplexFileTests
         ClickCell(g, 1, 0)
         Assert.True(h.Ui(Function() g.ContainsFocus), "The typing goes elsewhere")
         h.Ui(Sub()
-                 TypeKeys(g, "12")
+                 Type(g, "12")
                  PressKey(g, Keys.Tab)
              End Sub)
         Assert.Equal("12.00", h.Ui(Function() CStr(g(1, 0).Value)))
