@@ -598,7 +598,7 @@ Partial Public Class frmCAMF
                     BreakForced = True
                 Else
                     tstrHoldTail = Mid(NewString, CharPos + 1, 61 - CharPos)
-                    NewString = Mid(NewString, 1, CharPos)
+                    NewString = Mid(NewString, 1, Math.Min(CharPos, 60))
                     BreakForced = True
                 End If
             End If

@@ -547,7 +547,7 @@ Partial Public Class frmCBMF
 
     'This function grabs the contents of the long pv txtbox and loads them into an array for processing
     Private Function LoadCommentsIntoArray() As String
-        ' Word-wraps txtComments into lines of at most about 60 characters, stored in
+        ' Word-wraps txtComments into lines of at most 60 characters, stored in
         ' strHoldArray. The returned string is always empty.
         Dim strToken As String          'Temporary value holding Token
         Dim strAllData As String        'Temporary Data to be tokenized
@@ -606,7 +606,7 @@ Partial Public Class frmCBMF
                     ' Example: 61 characters with the last space at position 55. The line keeps
                     ' positions 1 to 55, including the space, and positions 56 to 61 carry over as
                     ' the start of the next line.
-                    strTemp = Mid(strTemp, 1, lngSpcPosition)
+                    strTemp = Mid(strTemp, 1, Math.Min(lngSpcPosition, 60))
 
                     'set carriage return bit
                     blnCrLf = True

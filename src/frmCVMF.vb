@@ -512,7 +512,7 @@ Partial Public Class frmCVMF
                     blnFlag = True
                 Else
                     strExtension = Mid$(strAA, lngSpacePosition + 1, 61 - lngSpacePosition)
-                    strAA = Mid$(strAA, 1, lngSpacePosition)
+                    strAA = Mid$(strAA, 1, Math.Min(lngSpacePosition, 60))
                     blnFlag = True
                 End If
             End If

@@ -518,7 +518,7 @@ Partial Public Class frmCWMF
         intLine = 0
         lngLineLength = 0
         ' Turns txtComments.Text into strHoldArray, one entry per stored description line of at
-        ' most about 60 characters. A CR ends the current line, LF is ignored, and text longer
+        ' most 60 characters. A CR ends the current line, LF is ignored, and text longer
         ' than 60 wraps at the last space. The return value is always an empty string; callers
         ' read strHoldArray instead.
         For X = 1 To Len(strHold)
@@ -552,7 +552,7 @@ Partial Public Class frmCWMF
                     blnProcess = True
                 Else
                     strNextPart = Mid(strLine, d + 1, 61 - d)
-                    strLine = Mid(strLine, 1, d)
+                    strLine = Mid(strLine, 1, Math.Min(d, 60))
                     blnProcess = True
                 End If
             End If

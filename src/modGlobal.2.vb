@@ -196,12 +196,13 @@ Partial Friend NotInheritable Class modGlobal
     End Function
 
     ''' <summary>
-    ''' The digits of a masked phone number: "(602) 555-1212" gives "6025551212".
+    ''' The area code and number of a masked phone number, digits alone, joined by "#" where the
+    ''' area code's ")" stands: "(602) 555-1212" gives "602#5551212".
     ''' </summary>
     Friend Shared Function ParseMaskedPhoneValue(ByVal pstrMasked As String) As String
         Dim sb As New System.Text.StringBuilder
         For Each c As Char In (pstrMasked & "")
-            If Char.IsDigit(c) Then sb.Append(c)
+            If Char.IsDigit(c) Then sb.Append(c) Else If c = ")"c Then sb.Append("#"c)
         Next
         Return sb.ToString
     End Function
