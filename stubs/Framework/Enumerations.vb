@@ -153,7 +153,7 @@ Namespace TELTANORSystem.ConstantsAndStructures
             MODE_COPY = 5
             MODE_DELETE = 4
             MODE_EDIT = 3
-            MODE_ERROR_CORRECTION = 3
+            MODE_ERROR_CORRECTION = 2 ' frmJCMF's add, the mode frmMain's Add New gives it: its add without preload starts empty (as 3, it preloaded the current row)
             MODE_INITIAL_STATE = 0
             MODE_INQUIRE = 1
             MODE_NONE = 1
