@@ -1,0 +1,42 @@
+' The forms' Close key (issue 28): after a save that refreshes frmMain's list, a click in a box of the form gives it the
+' keyboard back (README, Under Mono), and F12 then closes that form only.
+
+Partial Public Class ComplexFileTests
+
+    <Fact>
+    Public Sub J103_F12AfterASaveAndAClickInTheFormClosesTheFormOnly()
+        AddRecord("BU", "M7", Space(30) & "BU M7 UNIT".PadRight(30) & "M7      ")
+        CloseLeftForms()
+        Click("BMCA")
+        Dim f As frmBMCAMF = Open(Of frmBMCAMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub()
+                 Pick(f.qcmbBU, "M7 - BU M7 UNIT")
+                 f.qdateStartDate.DateOnScreen = #1/1/2026#
+                 f.qdateEndDate.DateOnScreen = #12/31/2030#
+                 f.qtxtCapAmount.Text = "2000.00"
+             End Sub)
+        Assert.Equal("Add complete.", Press(f, "tsbSave"))
+        ' The user clicks the Cap Amount box, then presses F12 where the keyboard is, as the message loop hands it on.
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        h.Ui(Sub()
+                 For Each msg In {&H201, &H202}
+                     wndProc.Invoke(f.qtxtCapAmount, New Object() {Message.Create(f.qtxtCapAmount.Handle, msg, New IntPtr(1), New IntPtr(&H50005))})
+                 Next
+             End Sub)
+        h.Ui(Sub() m.tsmExit.Enabled = False)  ' were the key to reach File, Exit, the test's program would end
+        Try
+            h.Post(Sub()
+                       Dim target As Control = Application.OpenForms.Cast(Of Form)().First(Function(x) x.ContainsFocus)
+                       Do While TypeOf target Is ContainerControl AndAlso CType(target, ContainerControl).ActiveControl IsNot Nothing
+                           target = CType(target, ContainerControl).ActiveControl
+                       Loop
+                       target.PreProcessMessage(Message.Create(target.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
+                   End Sub)
+            Assert.True(h.WaitFor(Function() Not f.Visible, 5), "F12 did not close the form")
+            Assert.True(h.Ui(Function() m.Visible AndAlso Not m.IsDisposed))
+        Finally
+            h.Ui(Sub() m.tsmExit.Enabled = True)
+        End Try
+    End Sub
+
+End Class
