@@ -133,7 +133,8 @@ Partial Public Class frmMain
 
                 .Visible = True
             End With
-            tvMasterfiles.Focus()
+            ' A refresh after another form's save leaves the keyboard with that form.
+            If Not DoNotCloseComplexMasterFiles Then tvMasterfiles.Focus()
             ' This is reached only when the load completes. An exception above leaves the flag as
             ' it was.
             mFilterChanged = False

@@ -95,7 +95,7 @@ Partial Public Class frmMain
 	End Sub
 	
 	
-	Private Sub tvMasterfiles_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tvMasterfiles.KeyDown
+	Private Sub tvMasterfiles_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tvMasterfiles.KeyUp
 
 		If e.KeyValue = System.Windows.Forms.Keys.Enter Then
             If tvMasterfiles.SelectedNode Is Nothing Then Exit Sub

@@ -1,10 +1,10 @@
-' The forms' Close key (issue 28): after a save that refreshes frmMain's list, a click in a box of the form gives it the
-' keyboard back (README, Under Mono), and F12 then closes that form only.
+' The forms' Close key (issue 28): after a save that refreshes frmMain's list, the keyboard stays with the form, and F12
+' closes that form only.
 
 Partial Public Class ComplexFileTests
 
     <Fact>
-    Public Sub J103_F12AfterASaveAndAClickInTheFormClosesTheFormOnly()
+    Public Sub J103_F12AfterASaveClosesTheFormOnly()
         AddRecord("BU", "M7", Space(30) & "BU M7 UNIT".PadRight(30) & "M7      ")
         CloseLeftForms()
         Click("BMCA")
@@ -16,13 +16,7 @@ Partial Public Class ComplexFileTests
                  f.qtxtCapAmount.Text = "2000.00"
              End Sub)
         Assert.Equal("Add complete.", Press(f, "tsbSave"))
-        ' The user clicks the Cap Amount box, then presses F12 where the keyboard is, as the message loop hands it on.
-        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        h.Ui(Sub()
-                 For Each msg In {&H201, &H202}
-                     wndProc.Invoke(f.qtxtCapAmount, New Object() {Message.Create(f.qtxtCapAmount.Handle, msg, New IntPtr(1), New IntPtr(&H50005))})
-                 Next
-             End Sub)
+        ' The user presses F12 where the keyboard is, as the message loop hands it on.
         h.Ui(Sub() m.tsmExit.Enabled = False)  ' were the key to reach File, Exit, the test's program would end
         Try
             h.Post(Sub()

@@ -139,7 +139,7 @@ Public Class MainWindowTests
         Assert.True(h.Ui(Function() m.tvMasterfiles.Nodes.Cast(Of TreeNode)().All(Function(n) Not n.IsExpanded)))
         Dim expanded As Boolean = h.Ui(Function()
                                            m.tvMasterfiles.SelectedNode = m.tvMasterfiles.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Benefits")
-                                           ProgramHarness.Raise(m.tvMasterfiles, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                           ProgramHarness.Raise(m.tvMasterfiles, "OnKeyUp", New KeyEventArgs(Keys.Enter))
                                            Return m.tvMasterfiles.SelectedNode.IsExpanded
                                        End Function)
         Assert.True(expanded)

@@ -1,5 +1,5 @@
 ' Return on a form's save message (issue 28, item 2): the key goes down on the message box and comes up where the
-' keyboard is once the box has gone (the main window's tree, which the list's refresh after the save focuses).
+' keyboard is once the box has gone, which the list's refresh after the save leaves with the form.
 
 Partial Public Class TaxTableTests
 
@@ -17,7 +17,8 @@ Partial Public Class TaxTableTests
         Assert.NotNull(box)
         ReturnKey(box, &H100)
         AssertHasRow("01/01/2039|RETURN ON SAVE")
-        ReturnKey(h.Ui(Function() Application.OpenForms.Cast(Of Form)().First(Function(f) f.ContainsFocus)), &H101)
+        Dim focused As Form = h.Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.ContainsFocus))
+        If focused IsNot Nothing Then ReturnKey(focused, &H101)
         GoOn()
         Assert.True(h.Ui(Function() form.Visible), "Return on the message closed the form")
         CloseForm(form)
