@@ -19,13 +19,7 @@ Partial Public Class ComplexFileTests
         ' The user presses F12 where the keyboard is, as the message loop hands it on.
         h.Ui(Sub() m.tsmExit.Enabled = False)  ' were the key to reach File, Exit, the test's program would end
         Try
-            h.Post(Sub()
-                       Dim target As Control = Application.OpenForms.Cast(Of Form)().First(Function(x) x.ContainsFocus)
-                       Do While TypeOf target Is ContainerControl AndAlso CType(target, ContainerControl).ActiveControl IsNot Nothing
-                           target = CType(target, ContainerControl).ActiveControl
-                       Loop
-                       target.PreProcessMessage(Message.Create(target.Handle, &H100, New IntPtr(Keys.F12), IntPtr.Zero))
-                   End Sub)
+            h.Post(Sub() ProgramHarness.KeyWhereFocused(Application.OpenForms.Cast(Of Form)().First(Function(x) x.ContainsFocus), Keys.F12, &H100))
             Assert.True(h.WaitFor(Function() Not f.Visible, 5), "F12 did not close the form")
             Assert.True(h.Ui(Function() m.Visible AndAlso Not m.IsDisposed))
         Finally

@@ -15,27 +15,13 @@ Partial Public Class TaxTableTests
                       Return box IsNot Nothing
                   End Function, 30)
         Assert.NotNull(box)
-        ReturnKey(box, &H100)
+        h.Ui(Sub() ProgramHarness.KeyWhereFocused(box, Keys.Return, &H100))
         AssertHasRow("01/01/2039|RETURN ON SAVE")
         Dim focused As Form = h.Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.ContainsFocus))
-        If focused IsNot Nothing Then ReturnKey(focused, &H101)
+        If focused IsNot Nothing Then h.Ui(Sub() ProgramHarness.KeyWhereFocused(focused, Keys.Return, &H101))
         GoOn()
         Assert.True(h.Ui(Function() form.Visible), "Return on the message closed the form")
         CloseForm(form)
-    End Sub
-
-    ''' <summary>Hands the Return key's message (down or up) to the focused control of the window, as the message loop does.</summary>
-    Private Sub ReturnKey(window As Form, message As Integer)
-        h.Ui(Sub()
-                 Dim target As Control = window
-                 Do While TypeOf target Is ContainerControl AndAlso CType(target, ContainerControl).ActiveControl IsNot Nothing
-                     target = CType(target, ContainerControl).ActiveControl
-                 Loop
-                 Dim msg As Message = System.Windows.Forms.Message.Create(target.Handle, message, New IntPtr(Keys.Return), IntPtr.Zero)
-                 If message <> &H100 OrElse Not target.PreProcessMessage(msg) Then
-                     GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {msg})
-                 End If
-             End Sub)
     End Sub
 
 End Class

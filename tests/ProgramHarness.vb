@@ -124,6 +124,18 @@ Public Class ProgramHarness
         t.GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Invoke(control, New Object() {e})
     End Sub
 
+    ''' <summary>Hands a key's message (down or up) to the focused control of the window, as the message loop does.</summary>
+    Public Shared Sub KeyWhereFocused(window As Form, key As Keys, message As Integer)
+        Dim target As Control = window
+        Do While TypeOf target Is ContainerControl AndAlso CType(target, ContainerControl).ActiveControl IsNot Nothing
+            target = CType(target, ContainerControl).ActiveControl
+        Loop
+        Dim msg As Message = System.Windows.Forms.Message.Create(target.Handle, message, New IntPtr(key), IntPtr.Zero)
+        If message <> &H100 OrElse Not target.PreProcessMessage(msg) Then
+            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {msg})
+        End If
+    End Sub
+
     Public Shared Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "velrilia-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
