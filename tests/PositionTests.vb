@@ -464,9 +464,10 @@ Public Class PositionTests
                  f.txtPosition.Text = number
                  EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
              End Sub)
-        h.Post(Sub() f.tsbSaveandStay.PerformClick())
+        ' After its message the save relists the positions and reloads the job functions; Change waits for it.
+        Dim saving As IAsyncResult = h.Post(Sub() f.tsbSaveandStay.PerformClick())
         Assert.Equal("Position " & number & " Added", Answer("OK"))
-        h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+        h.WaitFor(Function() saving.IsCompleted)
         h.Ui(Sub()
                  f.tsbChange.PerformClick()
                  f.TabAddresses.SelectedTab = f.tabFunctions

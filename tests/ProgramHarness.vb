@@ -76,10 +76,10 @@ Public Class ProgramHarness
         Next
     End Sub
 
-    ''' <summary>Starts an action that opens a modal window, without waiting for it.</summary>
-    Public Sub Post(a As Action)
-        Main.BeginInvoke(a)
-    End Sub
+    ''' <summary>Starts an action that opens a modal window, without waiting for it; IsCompleted tells when it has run.</summary>
+    Public Function Post(a As Action) As IAsyncResult
+        Return Main.BeginInvoke(a)
+    End Function
 
     ''' <summary>Checks the condition on the UI thread until it holds or the time is up.</summary>
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 30) As Boolean
