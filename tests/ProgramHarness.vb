@@ -12,6 +12,7 @@ Public Class ProgramCollection
 End Class
 
 Public Class ProgramHarness
+    Implements IDisposable
 
     Public ReadOnly Store As String
     Public ReadOnly PrintDir As String
@@ -64,16 +65,22 @@ Public Class ProgramHarness
            End Function)
     End Sub
 
-    ''' <summary>Closes what an earlier test left open (every window but the main one, message boxes included).</summary>
+    ''' <summary>Closes what an earlier test left open (every window but the main one, message boxes included), then
+    ''' has the closed windows' fonts and pictures freed while the UI thread waits: under Mono, libgdiplus frees them on
+    ''' the finalizer thread and is not safe while the UI thread draws (the test host died of a double free).</summary>
     Public Sub Tidy()
         For round As Integer = 1 To 8
             Dim open As Form() = Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Main).ToArray())
-            If open.Length = 0 Then Return
+            If open.Length = 0 Then Exit For
             For Each f As Form In open.Reverse()
                 If round < 6 Then Post(Sub() f.Close()) Else Post(Sub() f.Dispose())
             Next
             Thread.Sleep(300)
         Next
+        Ui(Sub()
+               GC.Collect()
+               GC.WaitForPendingFinalizers()
+           End Sub)
     End Sub
 
     ''' <summary>Starts an action that opens a modal window, without waiting for it; IsCompleted tells when it has run.</summary>
@@ -134,6 +141,17 @@ Public Class ProgramHarness
         If message <> &H100 OrElse Not target.PreProcessMessage(msg) Then
             GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {msg})
         End If
+    End Sub
+
+    ''' <summary>After the last test the program's UI thread is parked, so that it draws nothing while the test host
+    ''' ends: Mono then frees every font and picture on the finalizer thread (see Tidy).</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim parked As New ManualResetEvent(False)
+        Post(Sub()
+                 parked.Set()
+                 Thread.Sleep(Timeout.Infinite)
+             End Sub)
+        parked.WaitOne(TimeSpan.FromSeconds(30))
     End Sub
 
     Public Shared Function NewFolder() As String
