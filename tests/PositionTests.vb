@@ -437,10 +437,29 @@ Public Class PositionTests
         End Try
     End Sub
 
+    ''' <summary>The position form is idle: after its save message the list's reply reloads the position and its job
+    ''' functions, in wait loops that run what the test asks for inside them.</summary>
+    Private Shared Function Idle(f As frmDAPNMF) As Boolean
+        Dim functions As Object = GetType(frmDAPNMF).GetField("_JobFunctionRecords", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        Dim loading As Boolean = CBool(GetType(frmDAPNMF).GetField("_LoadingPositionData", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+        Dim waiting As Boolean = CBool(GetType(frmDAPNMF).GetField("_IsProcessing", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing))
+        Return functions IsNot Nothing AndAlso Not loading AndAlso Not waiting
+    End Function
+
     ''' <summary>Adds an allocation through frmDAPNMF's Add Allocation dialog: the function, its percent and Monday's
     ''' hours.</summary>
     Private Sub AddAllocation(f As frmDAPNMF, func As String, percent As String, fromHour As Integer, toHour As Integer)
-        h.Post(Sub() f.tsbAddAllocation.PerformClick())
+        ' The click is made while the form is idle: the dialog is offered only with the job functions in.
+        Dim clicked As Boolean
+        Dim deadline As Date = Now.AddSeconds(20)
+        Do Until clicked OrElse Now > deadline
+            h.Post(Sub()
+                       If clicked OrElse Not Idle(f) Then Return
+                       clicked = True
+                       f.tsbAddAllocation.PerformClick()
+                   End Sub)
+            Thread.Sleep(200)
+        Loop
         Dim d As frmDAPNAddAllocation = h.OpenForm(Of frmDAPNAddAllocation)(20)
         Assert.NotNull(d)
         h.Ui(Sub()
@@ -464,10 +483,9 @@ Public Class PositionTests
                  f.txtPosition.Text = number
                  EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
              End Sub)
-        ' After its message the save relists the positions and reloads the job functions; Change waits for it.
         Dim saving As IAsyncResult = h.Post(Sub() f.tsbSaveandStay.PerformClick())
         Assert.Equal("Position " & number & " Added", Answer("OK"))
-        h.WaitFor(Function() saving.IsCompleted)
+        h.WaitFor(Function() saving.IsCompleted AndAlso Idle(f))
         h.Ui(Sub()
                  f.tsbChange.PerformClick()
                  f.TabAddresses.SelectedTab = f.tabFunctions
