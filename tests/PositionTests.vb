@@ -449,18 +449,19 @@ Public Class PositionTests
     ''' <summary>Adds an allocation through frmDAPNMF's Add Allocation dialog: the function, its percent and Monday's
     ''' hours.</summary>
     Private Sub AddAllocation(f As frmDAPNMF, func As String, percent As String, fromHour As Integer, toHour As Integer)
-        ' The click is made while the form is idle: the dialog is offered only with the job functions in.
-        Dim clicked As Boolean
+        ' The click is made while the form is idle (the dialog is offered only with the job functions in), again until
+        ' the dialog shows.
+        Dim d As frmDAPNAddAllocation = Nothing
         Dim deadline As Date = Now.AddSeconds(20)
-        Do Until clicked OrElse Now > deadline
+        Do While d Is Nothing AndAlso Now < deadline
             h.Post(Sub()
-                       If clicked OrElse Not Idle(f) Then Return
-                       clicked = True
-                       f.tsbAddAllocation.PerformClick()
+                       If Idle(f) AndAlso Not Application.OpenForms.OfType(Of frmDAPNAddAllocation)().Any(Function(x) x.Visible) Then f.tsbAddAllocation.PerformClick()
                    End Sub)
-            Thread.Sleep(200)
+            h.WaitFor(Function()
+                          d = Application.OpenForms.OfType(Of frmDAPNAddAllocation)().FirstOrDefault(Function(x) x.Visible)
+                          Return d IsNot Nothing
+                      End Function, 2)
         Loop
-        Dim d As frmDAPNAddAllocation = h.OpenForm(Of frmDAPNAddAllocation)(20)
         Assert.NotNull(d)
         h.Ui(Sub()
                  Pick(d.qcbFunctions, func)

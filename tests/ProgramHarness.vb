@@ -65,9 +65,10 @@ Public Class ProgramHarness
            End Function)
     End Sub
 
-    ''' <summary>Closes what an earlier test left open (every window but the main one, message boxes included), then
-    ''' has the closed windows' fonts and pictures freed while the UI thread waits: under Mono, libgdiplus frees them on
-    ''' the finalizer thread and is not safe while the UI thread draws (the test host died of a double free).</summary>
+    ''' <summary>Closes what an earlier test left open (every window but the main one, message boxes included). Then
+    ''' the finalizer thread frees what was let go of while the UI thread waits, and is held at FinalizerGate until the
+    ''' next test's tidying: under Mono, libgdiplus frees fonts and pictures on the finalizer thread and is not safe
+    ''' while the UI thread draws (the test host died of a double free).</summary>
     Public Sub Tidy()
         For round As Integer = 1 To 8
             Dim open As Form() = Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot Main).ToArray())
@@ -77,11 +78,23 @@ Public Class ProgramHarness
             Next
             Thread.Sleep(300)
         Next
+        FinalizerGate.Set()
         Ui(Sub()
                GC.Collect()
                GC.WaitForPendingFinalizers()
            End Sub)
+        FinalizerGate.Reset()
+        Dim holdsTheFinalizer As New FinalizerStop()
     End Sub
+
+    Private Shared ReadOnly FinalizerGate As New ManualResetEvent(True)
+
+    ''' <summary>Its finalizer waits at the gate: it holds Mono's finalizer thread from the next collection on.</summary>
+    Private Class FinalizerStop
+        Protected Overrides Sub Finalize()
+            FinalizerGate.WaitOne()
+        End Sub
+    End Class
 
     ''' <summary>Starts an action that opens a modal window, without waiting for it; IsCompleted tells when it has run.</summary>
     Public Function Post(a As Action) As IAsyncResult
@@ -144,7 +157,7 @@ Public Class ProgramHarness
     End Sub
 
     ''' <summary>After the last test the program's UI thread is parked, so that it draws nothing while the test host
-    ''' ends: Mono then frees every font and picture on the finalizer thread (see Tidy).</summary>
+    ''' ends: Mono then frees every font and picture on the finalizer thread (see Tidy), let go at the gate.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim parked As New ManualResetEvent(False)
         Post(Sub()
@@ -152,6 +165,7 @@ Public Class ProgramHarness
                  Thread.Sleep(Timeout.Infinite)
              End Sub)
         parked.WaitOne(TimeSpan.FromSeconds(30))
+        FinalizerGate.Set()
     End Sub
 
     Public Shared Function NewFolder() As String
@@ -191,6 +205,7 @@ Public Class ProgramHarness
 
     ''' <summary>Runs the program in a process of its own (ChildRun) on the store; gives the exit code and what it printed.</summary>
     Public Shared Function RunAlone(storeFolder As String, Optional clearSettings As Boolean = False) As Tuple(Of Integer, String)
+        FinalizerGate.Set()  ' a child run needs the finalizer thread (J02 hung while it was held)
         Dim exe As String = New Uri(GetType(ProgramHarness).Assembly.CodeBase).LocalPath  ' not the shadow copy
         Dim args As String = """" & storeFolder & """" & If(clearSettings, " clear", "")
         Dim start As New ProcessStartInfo With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True,
