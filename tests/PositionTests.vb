@@ -451,14 +451,15 @@ Public Class PositionTests
     Private Sub AddAllocation(f As frmDAPNMF, func As String, percent As String, fromHour As Integer, toHour As Integer)
         ' The click is made while the form is idle (the dialog is offered only with the job functions in), again until
         ' the dialog shows.
+        Dim shown As Func(Of frmDAPNAddAllocation) = Function() Application.OpenForms.OfType(Of frmDAPNAddAllocation)().FirstOrDefault(Function(x) x.Visible)
         Dim d As frmDAPNAddAllocation = Nothing
         Dim deadline As Date = Now.AddSeconds(20)
         Do While d Is Nothing AndAlso Now < deadline
             h.Post(Sub()
-                       If Idle(f) AndAlso Not Application.OpenForms.OfType(Of frmDAPNAddAllocation)().Any(Function(x) x.Visible) Then f.tsbAddAllocation.PerformClick()
+                       If Idle(f) AndAlso shown() Is Nothing Then f.tsbAddAllocation.PerformClick()
                    End Sub)
             h.WaitFor(Function()
-                          d = Application.OpenForms.OfType(Of frmDAPNAddAllocation)().FirstOrDefault(Function(x) x.Visible)
+                          d = shown()
                           Return d IsNot Nothing
                       End Function, 2)
         Loop
