@@ -34,7 +34,7 @@ Partial Public Class ComplexFileTests
     Private Shared Sub Type(box As Control, text As String)
         Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each c As Char In text
-            Dim key As Keys = If(c = vbCr, Keys.Return, CType(AscW(Char.ToUpperInvariant(c)), Keys))
+            Dim key As Keys = If(c = vbCr, Keys.Return, If(c = "."c, Keys.OemPeriod, CType(AscW(Char.ToUpperInvariant(c)), Keys)))
             wndProc.Invoke(box, New Object() {Message.Create(box.Handle, &H100, CType(key, IntPtr), IntPtr.Zero)})
             wndProc.Invoke(box, New Object() {Message.Create(box.Handle, &H102, CType(AscW(c), IntPtr), IntPtr.Zero)})
         Next

@@ -354,6 +354,8 @@ Namespace QSSSystem.GUI.Controls
                     e.Handled = True
                 ElseIf e.KeyChar = "."c AndAlso (_precision = 0 OrElse afterTyping.IndexOf("."c) <> afterTyping.LastIndexOf("."c)) Then
                     e.Handled = True
+                    ' A point typed where the text holds one goes past it; the decimals typed next replace the old ones.
+                    If _precision > 0 Then [Select](MyBase.Text.IndexOf("."c) + 1, MyBase.Text.Length - MyBase.Text.IndexOf("."c) - 1)
                 ElseIf Char.IsDigit(e.KeyChar) AndAlso afterTyping.Contains(".") AndAlso afterTyping.Length - afterTyping.IndexOf("."c) - 1 > _precision Then
                     e.Handled = True
                 End If
