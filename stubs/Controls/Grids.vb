@@ -413,6 +413,31 @@ Namespace QSSSystem.GUI.Controls
         End Sub
         Private _rebinding As Boolean
 
+        ''' <summary>Mono's grid binds again as its window is made (a tab page first shown) and makes its generated columns anew,
+        ''' with none of the settings the program gave them; .NET's does not bind again. Mono only: each new column takes the
+        ''' settings of the one it replaces (bound to the same field), and every column its place. A read-only grid's columns all
+        ''' read read-only, so theirs is kept only when the grid is not.</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            Dim order = Columns.Cast(Of DataGridViewColumn).Where(Function(c) IsMono).ToDictionary(Function(c) c, Function(c) c.DisplayIndex)
+            MyBase.OnHandleCreated(e)
+            For Each kept In order.OrderBy(Function(x) x.Value)
+                Dim old As DataGridViewColumn = kept.Key
+                Dim c As DataGridViewColumn = If(Columns.Contains(old), old, Columns.Cast(Of DataGridViewColumn).Except(order.Keys).FirstOrDefault(Function(x) x.DataPropertyName = old.DataPropertyName))
+                If c Is Nothing Then Continue For
+                If c IsNot old Then
+                    c.HeaderText = old.HeaderText
+                    c.HeaderCell.Style = old.HeaderCell.Style
+                    c.Width = old.Width
+                    c.Visible = old.Visible
+                    If Not [ReadOnly] Then c.ReadOnly = old.ReadOnly
+                    c.DefaultCellStyle = old.DefaultCellStyle
+                    c.SortMode = old.SortMode
+                    c.Frozen = old.Frozen
+                End If
+                c.DisplayIndex = Math.Min(kept.Value, Columns.Count - 1)
+            Next
+        End Sub
+
         Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
             MyBase.OnColumnAdded(e)
             If GetTotalRows() > 0 AndAlso e.Column.Visible Then RaiseEvent FetchCellValue(e.Column.Index)
