@@ -87,6 +87,12 @@ Namespace TELTANORSystem.GUI.Controls
             Return d.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
         End Function
 
+        ''' <summary>A blank date editor gives the style's null value for the data (DBNull), not Mono's Date.MinValue.</summary>
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+            If Not TimeOnly AndAlso Equals(formattedValue, cellStyle.NullValue) Then Return cellStyle.DataSourceNullValue
+            Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+
         Friend Overrides Sub SetUpEditor(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
             Dim picker = TryCast(DataGridView.EditingControl, TELTANORDateTimePickerEditingControl)
             If picker Is Nothing Then
