@@ -1,5 +1,7 @@
 ' The grid shows every row of its refilled table (issue 26, item 4: J60 DAPN allocations) and a line break typed in a
 ' multi-line text box is the carriage return and line feed Windows' box writes (issue 27, item 4: J92-J95 descriptions).
+' The allocation grid keeps the columns the program hid and named when its tab is first shown, and allocations added
+' without dates are stored alike, the blank editor of row 1's Start cell as a cell never edited (issue 32, items 2, 3).
 
 Partial Public Class PositionTests
 
@@ -9,7 +11,10 @@ Partial Public Class PositionTests
             Sub()
                 InYear("DAPN", NextFY,
                        Sub()
+                           ' Change sets the columns while the Allocation tab was never shown; the tab is then clicked.
                            Dim f As frmDAPNMF = AddedPositionInChange("MEDIA CLERK", "MEDCLRK", "000740")
+                           Assert.Equal("Start|End|Schedule|Function|Name|Location|%|Funding Class|Comment|AuditId|AuditDate|AuditTime",
+                                        h.Ui(Function() String.Join("|", f.grdFunctions.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.HeaderText))))
                            AddAllocation(f, "CLASSROOM INSTRUCTION", "70", 8, 11)
                            AddAllocation(f, "LIBRARY SERVICES", "30", 13, 15)
                            Dim shown As Func(Of String) = Function() h.Ui(Function() String.Join("|", f.grdFunctions.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("PcpaPercentage").FormattedValue).Trim)))
@@ -17,6 +22,10 @@ Partial Public Class PositionTests
                            h.Post(Sub() f.tsbSaveandStay.PerformClick())
                            Assert.Equal("Position 000740 Saved", Answer("OK"))
                            h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
+                           Dim stored() As String = StoreText("DAPN-ALLOC").Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Split(ControlChars.Tab)).Single(Function(p) p(2).EndsWith("000740"))
+                           Dim size As Integer = TELTANORSystem.Databases.PERPAY.PC_POS_ALLOCATION.GetSize("QDBI")
+                           Dim dates() As String = Enumerable.Range(0, stored(8).Length \ size).Select(Function(i) TELTANORSystem.Databases.PERPAY.PC_POS_ALLOCATION.FromString(stored(8).Substring(i * size, size), "QDBI")).Select(Function(a) a.PcpaDateStart.ToString("yyyyMMdd") & "-" & a.PcpaDateEnd.ToString("yyyyMMdd")).ToArray()
+                           Assert.Equal({"18991231-18991231", "18991231-18991231"}, dates)
                            h.Ui(Sub() f.tsbInspect.PerformClick())
                            h.Ui(Sub() Pick(f.cboSelectPosition, "000740"))
                            h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)

@@ -418,8 +418,9 @@ Namespace QSSSystem.GUI.Controls
         ''' settings of the one it replaces (bound to the same field), and every column its place. A read-only grid's columns all
         ''' read read-only, so theirs is kept only when the grid is not.</summary>
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
-            Dim order = Columns.Cast(Of DataGridViewColumn).Where(Function(c) IsMono).ToDictionary(Function(c) c, Function(c) c.DisplayIndex)
+            Dim order = Columns.Cast(Of DataGridViewColumn).ToDictionary(Function(c) c, Function(c) c.DisplayIndex)
             MyBase.OnHandleCreated(e)
+            If Not IsMono Then Exit Sub
             For Each kept In order.OrderBy(Function(x) x.Value)
                 Dim old As DataGridViewColumn = kept.Key
                 Dim c As DataGridViewColumn = If(Columns.Contains(old), old, Columns.Cast(Of DataGridViewColumn).Except(order.Keys).FirstOrDefault(Function(x) x.DataPropertyName = old.DataPropertyName))
