@@ -37,6 +37,19 @@ Partial Public Class ComplexFileTests
         AddRecord("LG", code, Space(30) & (code & " GROUP").PadRight(30) & ("LG" & code).PadRight(8) & Space(16) & data)
     End Sub
 
+    ''' <summary>AC, Add New No Preload, on a new leave group (as AddAbsenceLeaveGroup) and its first service years.</summary>
+    Private Function NewAccrualRules(code As String, buckets As String(), serviceYears As String()) As frmACMF
+        AddAbsenceLeaveGroup(code, buckets, serviceYears)
+        CloseLeftForms()
+        Click("AC")
+        Dim f As frmACMF = Open(Of frmACMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub()
+                 Pick(f.cboLeaveGroups, code & " - ")
+                 Pick(f.cboServiceYears, "01")
+             End Sub)
+        Return f
+    End Function
+
     <Fact>
     Public Sub J98_AbsenceIndices()
         AddAbsenceLeaveGroup("98", {"SICK", "VACATION"}, {"01"})

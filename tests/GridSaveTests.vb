@@ -30,15 +30,8 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J96_TypingAfterASaveIsKept()
-        AddAbsenceLeaveGroup("26", {"SICK", "VACATION", "PERSONAL"}, {"01", "02"})
-        CloseLeftForms()
-        Click("AC")
-        Dim f As frmACMF = Open(Of frmACMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim f As frmACMF = NewAccrualRules("26", {"SICK", "VACATION", "PERSONAL"}, {"01", "02"})
         Dim g As DataGridView = f.qgrdACBuckets
-        h.Ui(Sub()
-                 Pick(f.cboLeaveGroups, "26 - ")
-                 Pick(f.cboServiceYears, "01")
-             End Sub)
         ' Three buckets typed from the rate on (rate, carry over, maximum, then Tab through to the reset value), Save.
         For row As Integer = 0 To 2
             ClickCell(g, 1, row)

@@ -4,15 +4,8 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J96_APointTypedBeforeTheEditorsPointStartsTheDecimals()
-        AddAbsenceLeaveGroup("32", {"SICK"}, {"01"})
-        CloseLeftForms()
-        Click("AC")
-        Dim f As frmACMF = Open(Of frmACMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim f As frmACMF = NewAccrualRules("32", {"SICK"}, {"01"})
         Dim g As DataGridView = f.qgrdACBuckets
-        h.Ui(Sub()
-                 Pick(f.cboLeaveGroups, "32 - ")
-                 Pick(f.cboServiceYears, "01")
-             End Sub)
         ' Rate 1, Tab: the carry over's editor shows ".00"; a click on its left puts the caret before the point; 40.01, Tab.
         ClickCell(g, 1, 0)
         h.Ui(Sub()
