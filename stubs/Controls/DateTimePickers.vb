@@ -71,7 +71,7 @@ Namespace TELTANORSystem.GUI.Controls
             Get
                 If _maskedTB.Focused Then
                     Dim typed As Date
-                    If TryReadTyped(typed) Then Return typed
+                    If ReadTyped(_maskedTB.Text, typed) Then Return typed
                 End If
                 Return _date
             End Get
@@ -119,8 +119,10 @@ Namespace TELTANORSystem.GUI.Controls
             If before <> _date Then MyBase.OnValueChanged(EventArgs.Empty)
         End Sub
 
-        Private Function TryReadTyped(ByRef d As Date) As Boolean
-            Dim text As String = _maskedTB.Text.Trim
+        ''' <summary>Reads a typed date (M/D/YY, M/D/YYYY, MMDDYY, MMDDYYYY and the like; a blank text is ZERO_DATE), for the
+        ''' box and the grid's date editor alike.</summary>
+        Friend Shared Function ReadTyped(typed As String, ByRef d As Date) As Boolean
+            Dim text As String = typed.Trim
             If text = "" Then
                 d = ZERO_DATE
                 Return True
@@ -133,7 +135,7 @@ Namespace TELTANORSystem.GUI.Controls
         ''' <summary>Takes the typed text as the date, or handles it as DateOnError says.</summary>
         Private Sub CommitTyped()
             Dim typed As Date
-            If TryReadTyped(typed) Then
+            If ReadTyped(_maskedTB.Text, typed) Then
                 ShowDate(typed)
                 Exit Sub
             End If

@@ -443,7 +443,9 @@ Namespace TELTANORSystem.GUI.Controls
         End Sub
     End Class
 
-    ''' <summary>A date picker as the editor of a date cell; Delete empties the cell.</summary>
+    ''' <summary>A date picker as the editor of a date cell; Delete empties the cell. A date is also typed, as the date box
+    ''' takes it: digits and slashes are shown as typed and read (TELTANORDateTimePicker2.ReadTyped) as the cell is left, a
+    ''' text that is no date keeps the cell's date; Backspace takes back the last one typed.</summary>
     Public Class TELTANORDateTimePickerEditingControl
         Inherits DateTimePicker
         Implements IDataGridViewEditingControl
@@ -453,6 +455,7 @@ Namespace TELTANORSystem.GUI.Controls
         Private _changed As Boolean
         Private _empty As Boolean
         Private _setting As Boolean
+        Private _typed As String
 
         Public Sub New()
             Format = DateTimePickerFormat.Custom
@@ -464,6 +467,7 @@ Namespace TELTANORSystem.GUI.Controls
             _setting = True
             Try
                 _empty = Not d.HasValue
+                _typed = Nothing
                 If d.HasValue Then
                     Dim shown As Date = d.Value
                     If ForTime Then shown = Date.Today + shown.TimeOfDay
@@ -478,7 +482,8 @@ Namespace TELTANORSystem.GUI.Controls
         End Sub
 
         Protected Overridable Sub ShowFormat()
-            CustomFormat = If(_empty, " ", "MM/dd/yyyy")
+            CustomFormat = If(_typed IsNot Nothing, "'" & _typed & "'", If(_empty, " ", "MM/dd/yyyy"))
+            Invalidate()
         End Sub
 
         ''' <summary>True for an editor of times (the date part is not kept).</summary>
@@ -557,7 +562,10 @@ Namespace TELTANORSystem.GUI.Controls
             Return Not dataGridViewWantsInputKey
         End Function
 
+        ''' <summary>A typed text becomes the date shown as the grid takes the value (a text that is no date, the date before).</summary>
         Public Function GetEditingControlFormattedValue(context As DataGridViewDataErrorContexts) As Object Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
+            Dim typed As Date
+            If _typed IsNot Nothing Then SetDate(If(TELTANORDateTimePicker2.ReadTyped(_typed, typed), typed, If(_empty, Nothing, New Date?(Value))))
             Return EditingControlFormattedValue
         End Function
 
@@ -572,20 +580,37 @@ Namespace TELTANORSystem.GUI.Controls
 
         Protected Overrides Sub OnValueChanged(eventargs As EventArgs)
             MyBase.OnValueChanged(eventargs)
-            If Not _setting AndAlso _empty Then
+            If Not _setting AndAlso (_empty OrElse _typed IsNot Nothing) Then
                 _empty = False
+                _typed = Nothing
                 ShowFormat()
             End If
             Changed()
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            If e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then
+            If e.KeyCode = Keys.Back AndAlso _typed IsNot Nothing Then
+                _typed = If(_typed.Length > 1, _typed.Remove(_typed.Length - 1), Nothing)
+                ShowFormat()
+                e.Handled = True
+            ElseIf e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then
                 SetDate(Nothing)
                 Changed()
                 e.Handled = True
             End If
             MyBase.OnKeyDown(e)
+        End Sub
+
+        ''' <summary>Digits and slashes of a date editor are typed text, not Mono's date parts.</summary>
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            If ForTime OrElse Not (Char.IsDigit(e.KeyChar) OrElse e.KeyChar = "/"c) Then
+                MyBase.OnKeyPress(e)
+                Exit Sub
+            End If
+            _typed &= e.KeyChar
+            ShowFormat()
+            Changed()
+            e.Handled = True
         End Sub
     End Class
 
