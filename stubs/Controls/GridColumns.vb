@@ -457,6 +457,9 @@ Namespace TELTANORSystem.GUI.Controls
         Public Sub New()
             Format = DateTimePickerFormat.Custom
             CustomFormat = "MM/dd/yyyy"
+            ' Mono raises no CloseUp: its drop-down calendar (month_calendar) closes itself on a pick (DateSelected).
+            Dim calendar = TryCast(GetType(DateTimePicker).GetField("month_calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Me), MonthCalendar)
+            If calendar IsNot Nothing Then AddHandler calendar.DateSelected, Sub(sender, e) OnCloseUp(e)
         End Sub
 
         ''' <summary>Shows a date, or nothing.</summary>
@@ -479,6 +482,7 @@ Namespace TELTANORSystem.GUI.Controls
 
         Protected Overridable Sub ShowFormat()
             CustomFormat = If(_empty, " ", "MM/dd/yyyy")
+            Invalidate() ' Mono's CustomFormat does not repaint the box (a pick of the hidden date, Delete)
         End Sub
 
         ''' <summary>True for an editor of times (the date part is not kept).</summary>
@@ -577,6 +581,12 @@ Namespace TELTANORSystem.GUI.Controls
                 ShowFormat()
             End If
             Changed()
+        End Sub
+
+        ''' <summary>A pick from the calendar fills an empty cell, also a pick of the date its hidden Value holds (no ValueChanged).</summary>
+        Protected Overrides Sub OnCloseUp(eventargs As EventArgs)
+            If _empty Then OnValueChanged(eventargs)
+            MyBase.OnCloseUp(eventargs)
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
