@@ -575,11 +575,29 @@ Namespace QSSSystem.GUI.Controls
         End Sub
 
         ''' <summary>Mono hands each key to the editor of the cell being edited and also moves the current cell for it while
-        ''' the grid keeps the focus (an edit begun by a click); .NET's editor has the focus, and its open list keeps the keys
-        ''' that move in it. Mono only: a key an open drop-down list takes stays in the cell.</summary>
+        ''' the grid keeps the focus (an edit begun by a click), twice for a key the editor hands back (the grid's key preview);
+        ''' .NET's editor has the focus and keeps the keys it wants (asked before it takes them), an open list the keys that
+        ''' move in it. Mono only: such a key stays in the cell, another moves the cell once; Mono's list editor counts only
+        ''' while open (it wants the moving keys closed too, and Up and Down go to another row there).</summary>
+        Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
+            If Not IsMono Then Return MyBase.ProcessKeyEventArgs(m)
+            Dim editor = TryCast(EditingControl, IDataGridViewEditingControl)
+            _editorKey = editor IsNot Nothing AndAlso TypeOf editor IsNot DataGridViewComboBoxEditingControl AndAlso editor.EditingControlWantsInputKey(CType(m.WParam.ToInt32, Keys) Or ModifierKeys, True)
+            Try
+                Return MyBase.ProcessKeyEventArgs(m)
+            Finally
+                _editorKey = Nothing
+            End Try
+        End Function
+        Private _editorKey As Boolean?
+
+        Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+            Return _editorKey Is Nothing AndAlso MyBase.ProcessKeyPreview(m)
+        End Function
+
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             Dim list = TryCast(EditingControl, ComboBox)
-            If IsMono AndAlso list IsNot Nothing AndAlso list.DroppedDown AndAlso DirectCast(list, IDataGridViewEditingControl).EditingControlWantsInputKey(e.KeyData, True) Then Return
+            If _editorKey.GetValueOrDefault OrElse (IsMono AndAlso list IsNot Nothing AndAlso list.DroppedDown AndAlso DirectCast(list, IDataGridViewEditingControl).EditingControlWantsInputKey(e.KeyData, True)) Then Return
             MyBase.OnKeyDown(e)
         End Sub
 
