@@ -8,10 +8,15 @@ Partial Friend NotInheritable Class modGlobal
 #Region "Dates and times"
 
     ''' <summary>
-    ''' True for the date pickers' empty date (and for an unset Date).
+    ''' True for the date pickers' empty date (and for an unset Date); a date text is read as a
+    ''' date, and a blank one is the empty date.
     ''' </summary>
     Friend Shared Function isZeroDate(ByVal pDate As Date) As Boolean
         Return pDate = TELTANORDateTimePicker2.ZERO_DATE OrElse pDate = Date.MinValue
+    End Function
+
+    Friend Shared Function isZeroDate(ByVal pstrDate As String) As Boolean
+        Return Trim(pstrDate) = "" OrElse isZeroDate(CDate(pstrDate))
     End Function
 
     ''' <summary>
