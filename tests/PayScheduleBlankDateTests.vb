@@ -8,7 +8,7 @@ Partial Public Class ComplexFileTests
         Dim f As frmPSMF = Open(Of frmPSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
         ' A second line added, its Start never filled.
         h.Ui(Sub()
-                 FillSchedule(f, "J69K", "BLANK START", "01")
+                 FillSchedule(f, "J69S", "BLANK START", "01")
                  f.qcmdAddLine.PerformClick()
                  f.qgrdPayrolls.Rows(1).SetValues("02", "N", "", "08/31/2025", "08/31/2025", "21")
              End Sub)
