@@ -31,11 +31,13 @@ Public Class ProgramHarness
         Current = Me
         Environment.SetEnvironmentVariable("VELRILIA_STORE", Store)
         Environment.SetEnvironmentVariable("VELRILIA_PRINT_DIR", PrintDir)
+        ' Read before the program's thread starts: Mono's first use of the culture's comparer on two threads at once
+        ' (here the local time zone, there the program's first string comparer) was seen to deadlock a child run.
+        Dim deadline As Date = Now.AddSeconds(120)
         Dim ui As New Thread(Sub() EntryPoint.main(New String() {})) With {.IsBackground = True}
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
         ' The program makes frmMain on its own thread; it is touched only once it is open.
-        Dim deadline As Date = Now.AddSeconds(120)
         Do While Main Is Nothing AndAlso Now < deadline
             Thread.Sleep(100)
             Try
