@@ -107,10 +107,16 @@ Partial Public Class ComplexFileTests
         Close(g)
     End Sub
 
-    Private Sub AddSchedule(code As String, payroll As String)
+    ''' <summary>PS, Add New No Preload, filled by FillSchedule (one payroll line), not saved.</summary>
+    Private Function NewPaySchedule(code As String, name As String, Optional payroll As String = "01") As frmPSMF
         Click("PS")
         Dim f As frmPSMF = Open(Of frmPSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
-        h.Ui(Sub() FillSchedule(f, code, "SCHEDULE " & code, payroll))
+        h.Ui(Sub() FillSchedule(f, code, name, payroll))
+        Return f
+    End Function
+
+    Private Sub AddSchedule(code As String, payroll As String)
+        Dim f As frmPSMF = NewPaySchedule(code, "SCHEDULE " & code, payroll)
         Assert.Equal("Add complete.", Press(f, "tsbSave"))
         Close(f)
     End Sub

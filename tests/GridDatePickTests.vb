@@ -5,12 +5,10 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J69_TodayPickedInAnEmptyDateCellFillsIt()
         CloseLeftForms()
-        Click("PS")
-        Dim f As frmPSMF = Open(Of frmPSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim f As frmPSMF = NewPaySchedule("PK69", "PICKED TODAY")
         Dim g As DataGridView = f.qgrdPayrolls
         Dim today As String = Date.Today.ToString("MM/dd/yyyy"), tomorrow As String = Date.Today.AddDays(1).ToString("MM/dd/yyyy")
         h.Ui(Sub()
-                 FillSchedule(f, "PK69", "PICKED TODAY", "01")
                  g(2, 0).Value = DBNull.Value : g(3, 0).Value = tomorrow : g(4, 0).Value = tomorrow
              End Sub)
         ' The empty Start cell clicked, its calendar opened at the arrow, today's date clicked in it, Tab.

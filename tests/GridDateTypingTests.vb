@@ -6,11 +6,9 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J69_DatesTypedIntoPayrollLinesAreSaved()
         CloseLeftForms()
-        Click("PS")
-        Dim f As frmPSMF = Open(Of frmPSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim f As frmPSMF = NewPaySchedule("J69T", "TYPED DATES")
         Dim grid = f.qgrdPayrolls
         h.Ui(Sub()
-                 FillSchedule(f, "J69T", "TYPED DATES", "01")
                  f.qcmdAddLine.PerformClick()
                  Dim cells = grid.Rows(1).Cells
                  cells(0).Value = "02" : cells(1).Value = "N" : cells(4).Value = "07/31/2026" : cells(5).Value = "21"

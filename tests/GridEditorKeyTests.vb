@@ -6,10 +6,8 @@ Partial Public Class ComplexFileTests
     <Fact>
     Public Sub J69_KeysAfterOneClickEditTheCell()
         CloseLeftForms()
-        Click("PS")
-        Dim f As frmPSMF = Open(Of frmPSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim f As frmPSMF = NewPaySchedule("J69K", "KEYS J69")
         Dim g As DataGridView = f.qgrdPayrolls
-        h.Ui(Sub() FillSchedule(f, "J69K", "KEYS J69", "01"))
         ' Days clicked once: 1, Home, 9, Left (from 1 to the start), 3 give 391; Left, Left: the start, then Paid (one cell).
         ClickCell(g, 5, 0)
         h.Ui(Sub()

@@ -4,11 +4,9 @@ Partial Public Class ComplexFileTests
 
     <Fact>
     Public Sub J69_ALineWithABlankStartIsRefused()
-        Click("PS")
-        Dim f As frmPSMF = Open(Of frmPSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim f As frmPSMF = NewPaySchedule("J69S", "BLANK START")
         ' A second line added, its Start never filled.
         h.Ui(Sub()
-                 FillSchedule(f, "J69S", "BLANK START", "01")
                  f.qcmdAddLine.PerformClick()
                  f.qgrdPayrolls.Rows(1).SetValues("02", "N", "", "08/31/2025", "08/31/2025", "21")
              End Sub)
