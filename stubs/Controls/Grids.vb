@@ -582,7 +582,7 @@ Namespace QSSSystem.GUI.Controls
         Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
             If Not IsMono Then Return MyBase.ProcessKeyEventArgs(m)
             Dim editor = TryCast(EditingControl, IDataGridViewEditingControl)
-            _editorKey = editor IsNot Nothing AndAlso TypeOf editor IsNot DataGridViewComboBoxEditingControl AndAlso editor.EditingControlWantsInputKey(CType(m.WParam.ToInt32, Keys) Or ModifierKeys, True)
+            _editorKey = editor IsNot Nothing AndAlso (TypeOf editor IsNot DataGridViewComboBoxEditingControl OrElse CType(editor, ComboBox).DroppedDown) AndAlso editor.EditingControlWantsInputKey(CType(m.WParam.ToInt32, Keys) Or ModifierKeys, True)
             Try
                 Return MyBase.ProcessKeyEventArgs(m)
             Finally
@@ -596,8 +596,7 @@ Namespace QSSSystem.GUI.Controls
         End Function
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            Dim list = TryCast(EditingControl, ComboBox)
-            If _editorKey.GetValueOrDefault OrElse (IsMono AndAlso list IsNot Nothing AndAlso list.DroppedDown AndAlso DirectCast(list, IDataGridViewEditingControl).EditingControlWantsInputKey(e.KeyData, True)) Then Return
+            If _editorKey.GetValueOrDefault Then Return
             MyBase.OnKeyDown(e)
         End Sub
 
