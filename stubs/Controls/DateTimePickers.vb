@@ -119,7 +119,7 @@ Namespace TELTANORSystem.GUI.Controls
             If before <> _date Then MyBase.OnValueChanged(EventArgs.Empty)
         End Sub
 
-        ''' <summary>Reads a typed date (M/D/YY, M/D/YYYY, MMDDYY, MMDDYYYY and the like; a blank text is ZERO_DATE), for the
+        ''' <summary>Reads a typed date (M/D/YY, M/D/YYYY, MDDYY, MMDDYY, MDDYYYY, MMDDYYYY and the like; a blank text is ZERO_DATE), for the
         ''' box and the grid's date editor alike.</summary>
         Friend Shared Function ReadTyped(typed As String, ByRef d As Date) As Boolean
             Dim text As String = typed.Trim
@@ -127,6 +127,7 @@ Namespace TELTANORSystem.GUI.Controls
                 d = ZERO_DATE
                 Return True
             End If
+            If text Like "#####" OrElse text Like "#######" Then text = "0" & text ' MDDYY, MDDYYYY
             Dim formats() As String = {"MM/dd/yyyy", "M/d/yyyy", "MM/dd/yy", "M/d/yy", "MMddyyyy", "MMddyy", "yyyy-MM-dd", "yyyyMMdd"}
             If Date.TryParseExact(text, formats, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return True
             Return Date.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, d)

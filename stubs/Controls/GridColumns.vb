@@ -579,6 +579,7 @@ Namespace TELTANORSystem.GUI.Controls
             If _setting Then Exit Sub
             _changed = True
             If _grid IsNot Nothing Then _grid.NotifyCurrentCellDirty(True)
+            OnTextChanged(EventArgs.Empty) ' the grid's sign of an edit, which a save commits (Mono's shows a typed text with no TextChanged)
         End Sub
 
         Protected Overrides Sub OnValueChanged(eventargs As EventArgs)
