@@ -4,7 +4,7 @@
 Partial Public Class ComplexFileTests
 
     ''' <summary>A mouse click on a grid cell, as the user gives it (down, up, click at the cell's middle).</summary>
-    Private Sub ClickCell(grid As DataGridView, col As Integer, row As Integer)
+    Friend Sub ClickCell(grid As DataGridView, col As Integer, row As Integer)
         Dim r As Rectangle
         Assert.True(h.WaitFor(Function()
                                   r = grid.GetCellDisplayRectangle(col, row, False)
