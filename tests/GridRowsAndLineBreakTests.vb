@@ -40,7 +40,7 @@ End Class
 Partial Public Class ComplexFileTests
 
     ''' <summary>Types the text into the box as keys arrive from the keyboard (key down, then the character).</summary>
-    Private Shared Sub Type(box As Control, text As String)
+    Friend Shared Sub Type(box As Control, text As String)
         Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each c As Char In text
             Dim key As Keys = If(c = vbCr, Keys.Return, If(c = "."c, Keys.OemPeriod, CType(AscW(Char.ToUpperInvariant(c)), Keys)))

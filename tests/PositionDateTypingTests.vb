@@ -20,10 +20,8 @@ Partial Public Class PositionTests
         For Each typed In {(5, "701" & (first Mod 100).ToString("00")), (6, "630" & (first + 1))}
             Call New ComplexFileTests(h).ClickCell(f.grdMain, typed.Item1, 0)
             h.Ui(Sub()
-                     For Each key In typed.Item2.Select(Function(c) CType(AscW(c), Keys)).Append(Keys.Tab)
-                         ProgramHarness.KeyWhereFocused(f, key, &H100)
-                         If key <> Keys.Tab Then ProgramHarness.KeyWhereFocused(f, key, &H102)
-                     Next
+                     ComplexFileTests.Type(f.grdMain, typed.Item2)
+                     ProgramHarness.KeyWhereFocused(f, Keys.Tab, &H100)
                  End Sub)
         Next
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
