@@ -444,7 +444,7 @@ Namespace TELTANORSystem.GUI.Controls
     End Class
 
     ''' <summary>A date picker as the editor of a date cell; Delete empties the cell. A date is also typed, as the date box
-    ''' takes it: digits and slashes are shown as typed and read (TELTANORDateTimePicker2.ReadTyped) as the cell is left, a
+    ''' takes it: digits and slashes are shown as typed and read (TELTANORDateTimePicker2.ReadTyped) as the cell is left or saved, a
     ''' text that is no date keeps the cell's date; Backspace takes back the last one typed.</summary>
     Public Class TELTANORDateTimePickerEditingControl
         Inherits DateTimePicker
