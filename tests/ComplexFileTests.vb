@@ -90,9 +90,14 @@ Partial Public Class ComplexFileTests
     ''' <summary>Clicks one of the form's toolbar buttons by name and gives the status line after it.</summary>
     Private Function Press(f As Form, button As String) As String
         Assert.True(h.Ui(Function() FindItem(f, button).Enabled), button & " is disabled")
+        Return Press(f, Sub() FindItem(f, button).PerformClick())
+    End Function
+
+    ''' <summary>Does what the user does on the form (a toolbar button, a key) and gives its status and the messages answered.</summary>
+    Private Function Press(f As Form, action As Action) As String
         Dim done As Boolean
         h.Post(Sub()
-                   FindItem(f, button).PerformClick()
+                   action()
                    done = True
                End Sub)
         Answered(Function() done)

@@ -15,13 +15,7 @@ Partial Public Class ComplexFileTests
         Dim typeAndSave = Function(col As Integer, row As Integer, text As String) As String
                               ClickCell(f.qgrdPayrolls, col, row)
                               h.Ui(Sub() Type(f.qgrdPayrolls, text))
-                              Dim done As Boolean = False
-                              h.Post(Sub()
-                                         ProgramHarness.KeyWhereFocused(f, Keys.F9, &H100)
-                                         done = True
-                                     End Sub)
-                              Answered(Function() done)
-                              Return Status(f) & String.Concat(Messages.Select(Function(x) " [" & x & "]"))
+                              Return Press(f, Sub() ProgramHarness.KeyWhereFocused(f, Keys.F9, &H100))
                           End Function
         Assert.Equal("Add complete.", typeAndSave(4, 1, "103026"))
         Close(f)
