@@ -454,7 +454,7 @@ Namespace QSSSystem.GUI.Controls
 
         Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
             MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty AndAlso CurrentCell IsNot Nothing Then
+            If (IsCurrentCellDirty OrElse _cellDirty) AndAlso CurrentCell IsNot Nothing Then
                 RaiseEvent Dirty("Cell " & CurrentCell.ColumnIndex.ToString(CultureInfo.InvariantCulture) & "," & CurrentCell.RowIndex.ToString(CultureInfo.InvariantCulture) & " edited")
             End If
         End Sub
@@ -469,6 +469,7 @@ Namespace QSSSystem.GUI.Controls
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
             MyBase.OnCellEndEdit(e)
             _editing = False
+            If _cellDirty Then CellDirty(False)
         End Sub
 
         ''' <summary>.NET edits a bound row as a whole (IEditableObject), and a sorted view moves the row once its edit ends as the
@@ -494,7 +495,9 @@ Namespace QSSSystem.GUI.Controls
             ' A new value of the cell being edited shows in its editor, as .NET's bound grid shows it. Mono's, rebuilding its
             ' rows for the value, leaves the editor on show as it was (empty) and later commits that.
             If IsMono AndAlso DataSource IsNot Nothing AndAlso EditingControl IsNot Nothing AndAlso e.ColumnIndex = _editColumn AndAlso e.RowIndex = CurrentCellAddress.Y AndAlso Not IsCurrentCellDirty Then
+                _fillingEditor = True
                 EditingControl.Text = Convert.ToString(Me(e.ColumnIndex, e.RowIndex).FormattedValue)
+                _fillingEditor = False
             End If
             If _editing AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 RaiseEvent Dirty("Cell " & e.ColumnIndex.ToString(CultureInfo.InvariantCulture) & "," & e.RowIndex.ToString(CultureInfo.InvariantCulture) & " changed")
@@ -669,15 +672,26 @@ Namespace QSSSystem.GUI.Controls
         End Sub
 
         ''' <summary>Mono's grid never marks its cell dirty (its editors tell it of no typing or pick), so a form's ValidateChildren
-        ''' before it saves did not take the cell the user was typing into or had picked; .NET's editors mark it. Mono only: a
-        ''' change of the editor's text after its edit began (typed, picked) is an edit.</summary>
+        ''' before it saves did not take the cell the user was typing into or had picked, and CurrentCellDirtyStateChanged (a
+        ''' form's mark of a change) was never raised; .NET's editors mark it. Mono only: a change of the editor's text after
+        ''' its edit began (typed, picked) is an edit, and makes the cell dirty until its edit ends.</summary>
         Public Overrides Function BeginEdit(selectAll As Boolean) As Boolean
             Dim wasEditing As Boolean = IsCurrentCellInEditMode
+            _fillingEditor = True
             Dim began As Boolean = MyBase.BeginEdit(selectAll)
-            If Not wasEditing Then _editorChanged = False
+            _fillingEditor = False
+            If Not wasEditing Then _editorChanged = False : _cellDirty = False
             Return began
         End Function
         Private _editorChanged As Boolean
+        Private _fillingEditor As Boolean
+        Private _cellDirty As Boolean
+
+        ''' <summary>Mono only: the current cell's dirty state, raised as .NET raises it.</summary>
+        Private Sub CellDirty(dirty As Boolean)
+            _cellDirty = dirty
+            OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+        End Sub
 
         Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
             MyBase.OnControlAdded(e)
@@ -687,7 +701,9 @@ Namespace QSSSystem.GUI.Controls
         End Sub
 
         Private Sub EditorChanged(sender As Object, e As EventArgs)
-            _editorChanged = _editorChanged OrElse sender Is EditingControl
+            If sender IsNot EditingControl Then Exit Sub
+            _editorChanged = True
+            If IsMono AndAlso Not _cellDirty AndAlso Not _fillingEditor Then CellDirty(True)
         End Sub
 
         Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
