@@ -1,0 +1,42 @@
+' A board date typed into an empty cell of a saved year (issue 41 item 2, J88 BD) marks the form changed, so that its
+' Exit asks before the date is lost.
+
+Partial Public Class ComplexFileTests
+
+    <Fact>
+    Public Sub J88_ADateTypedIntoASavedYearIsNotLostOnExit()
+        CloseLeftForms()
+        Click("BD")
+        Dim f As frmBDMF = Open(Of frmBDMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        h.Ui(Sub()
+                 f.txtCode.Text = "84"
+                 f.qgDates(0, 0).Value = "07/01/2083"
+                 f.qgDates(1, 0).Value = "08/01/2083"
+             End Sub)
+        Assert.Equal("Add complete.", Press(f, "tsbSave"))
+        Close(f)
+        Click("BD")
+        SelectRow("84")
+        f = Open(Of frmBDMF)(m.tsmChange)
+        ' One click into the third cell, the date's keys, Tab.
+        ClickCell(f.qgDates, 2, 0)
+        h.Ui(Sub()
+                 Type(f.qgDates, "09012083")
+                 ProgramHarness.KeyWhereFocused(f, Keys.Tab, &H100)
+             End Sub)
+        ' F12 asks before the typed date is lost; No keeps the form.
+        h.Post(Sub() ProgramHarness.KeyWhereFocused(f, Keys.F12, &H100))
+        Dim asked As String = Nothing
+        h.WaitFor(Function()
+                      Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                      If box Is Nothing Then Return Not f.Visible
+                      asked = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                      box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "No").PerformClick()
+                      Return True
+                  End Function, 10)
+        Assert.Equal("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", asked)
+        Assert.True(h.Ui(Function() f.Visible))
+        Close(f)
+    End Sub
+
+End Class
