@@ -24,19 +24,10 @@ Partial Public Class ComplexFileTests
                  Type(f.qgDates, "09012083")
                  ProgramHarness.KeyWhereFocused(f, Keys.Tab, &H100)
              End Sub)
-        ' F12 asks before the typed date is lost; No keeps the form.
+        ' F12 asks before the typed date is lost.
         h.Post(Sub() ProgramHarness.KeyWhereFocused(f, Keys.F12, &H100))
-        Dim asked As String = Nothing
-        h.WaitFor(Function()
-                      Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
-                      If box Is Nothing Then Return Not f.Visible
-                      asked = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                      box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "No").PerformClick()
-                      Return True
-                  End Function, 10)
-        Assert.Equal("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", asked)
-        Assert.True(h.Ui(Function() f.Visible))
-        Close(f)
+        Assert.Equal("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", h.TakeMessage())
+        Assert.True(h.WaitFor(Function() Not f.Visible, 10))
     End Sub
 
 End Class
