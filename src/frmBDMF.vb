@@ -1158,7 +1158,8 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
             ' against MbdBoardDate(13).
             iIndex = (5 * row) + col
 
-            strOldValue = CovertValueToDate(Me._BoardDates.MbdBoardDate(iIndex).ToString)
+            ' A new year (no record read) holds no dates yet: its old value stays blank.
+            If Me._BoardDates.MbdBoardDate IsNot Nothing Then strOldValue = CovertValueToDate(Me._BoardDates.MbdBoardDate(iIndex).ToString)
 
             If strOldValue = "1/1/0001" Then
                 strOldValue = ""

@@ -1,5 +1,5 @@
 ' A board date typed into an empty cell of a saved year (issue 41 item 2, J88 BD) marks the form changed, so that its
-' Exit asks before the date is lost.
+' Exit asks before the date is lost; a new year's first date typed before its year is taken too.
 
 Partial Public Class ComplexFileTests
 
@@ -8,9 +8,11 @@ Partial Public Class ComplexFileTests
         CloseLeftForms()
         Click("BD")
         Dim f As frmBDMF = Open(Of frmBDMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        ' The first date typed before the year: no record was read, so it is compared with a blank date.
+        ClickCell(f.qgDates, 0, 0)
         h.Ui(Sub()
+                 Type(f.qgDates, "07012083")
                  f.txtCode.Text = "84"
-                 f.qgDates(0, 0).Value = "07/01/2083"
                  f.qgDates(1, 0).Value = "08/01/2083"
              End Sub)
         Assert.Equal("Add complete.", Press(f, "tsbSave"))
