@@ -5,15 +5,8 @@ Partial Public Class PositionTests
 
     <Fact>
     Public Sub J58_DatesTypedWithAOneDigitMonthInAnAccountLineAreSaved()
-        Click("DAP")
-        Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
-        Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
-        Dim code As String = AddDistrictPosition(f, "TYPED DATES J58", "TYPDAT58")
-        h.Ui(Sub()
-                 f.tsbChange.PerformClick()
-                 f.TabAddresses.SelectedTab = f.tabAccounts
-                 EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
-             End Sub)
+        Dim added = PositionWithAnAccountLine("TYPED DATES J58", "TYPDAT58")
+        Dim f As frmDAPMF = added.Form, code As String = added.Code
         ' The fiscal year's first and last day (7/01/YY, 6/30/YYYY: 70126, 6302027), typed after one click into the
         ' empty Start and End cells, then Tab.
         Dim first As Integer = 2000 + CInt(FY) - 1
@@ -30,5 +23,19 @@ Partial Public Class PositionTests
         Assert.Contains(first & "0701" & (first + 1) & "0630", line)
         CloseForm(f)
     End Sub
+
+    ''' <summary>Opens DAP's add, adds a district position and gives it, in Change, one account line (100.00, 01-0000-1100).</summary>
+    Private Function PositionWithAnAccountLine(name As String, abbr As String) As (Form As frmDAPMF, Code As String)
+        Click("DAP")
+        Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
+        Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
+        Dim code As String = AddDistrictPosition(f, name, abbr)
+        h.Ui(Sub()
+                 f.tsbChange.PerformClick()
+                 f.TabAddresses.SelectedTab = f.tabAccounts
+                 EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
+             End Sub)
+        Return (f, code)
+    End Function
 
 End Class

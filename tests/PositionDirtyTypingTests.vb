@@ -5,15 +5,8 @@ Partial Public Class PositionTests
 
     <Fact>
     Public Sub J58_ADateTypedInAnAccountLineIsSavedWithF9AtOnce()
-        Click("DAP")
-        Dim f As frmDAPMF = Open(Of frmDAPMF)(m.tsmAddNewDownloadDefinition)
-        Assert.True(h.WaitFor(Function() f.Visible AndAlso f.txtPosition.Text = "*AUTO*", 30))
-        Dim code As String = AddDistrictPosition(f, "DIRTY TYPING J58", "DIRTYP58")
-        h.Ui(Sub()
-                 f.tsbChange.PerformClick()
-                 f.TabAddresses.SelectedTab = f.tabAccounts
-                 EnterAccount(f.grdMain, 0, "100.00", "01-0000-1100")
-             End Sub)
+        Dim added = PositionWithAnAccountLine("DIRTY TYPING J58", "DIRTYP58")
+        Dim f As frmDAPMF = added.Form, code As String = added.Code
         h.Post(Sub() f.tsbSaveandStay.PerformClick())
         Assert.Equal("Position " & code & " Saved", Answer("OK"))
         h.WaitFor(Function() f.Cursor <> Cursors.WaitCursor)
