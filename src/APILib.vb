@@ -58,7 +58,7 @@ Module APILib
             Dim sBuf As String = New String(vbNullChar, 512)
 
             ' Language id 0 lets the system pick the message language.
-            iRtn = FormatMessage(FMT_MSG_FROM_SYSTEM, API_NULL, ErrCode, API_NULL, sBuf, Len(sBuf), API_NULL)
+            iRtn = FormatMessage(FMT_MSG_FROM_SYSTEM Or &H200, API_NULL, ErrCode, API_NULL, sBuf, Len(sBuf), API_NULL)
             If iRtn > API_NULL Then
                 ' Keeps only the characters written, dropping the null padding.
                 ErrorDesc = Left(sBuf, iRtn)
@@ -70,7 +70,7 @@ Module APILib
                 ' The first lookup failed, so this formats the error from that failed
                 ' FormatMessage call, not ErrCode. The text then describes why the lookup failed.
                 ' &H1000S is the same flag as FMT_MSG_FROM_SYSTEM.
-                iRtn = FormatMessage(&H1000S, API_NULL, GetLastError, API_NULL, sBuf, Len(sBuf), IGNORE)
+                iRtn = FormatMessage(&H1000S Or &H200, API_NULL, System.Runtime.InteropServices.Marshal.GetLastWin32Error(), API_NULL, sBuf, Len(sBuf), IGNORE)
 
 
                 If iRtn > API_NULL Then
@@ -98,7 +98,7 @@ Module APILib
         ' or write access where you simulate last error codes in your DLL or to
         ' clear any error condition by setting LastError = 0
         Get
-            LastError = GetLastError()
+            LastError = System.Runtime.InteropServices.Marshal.GetLastWin32Error()
         End Get
         Set(ByVal Value As Int32)
             ' Setting 0 clears the condition, the same as ClearLastError.
@@ -108,7 +108,7 @@ Module APILib
 
     Public ReadOnly Property LastErrorDesc() As String
         Get
-            LastErrorDesc = ErrorDesc(GetLastError)
+            LastErrorDesc = ErrorDesc(LastError)
         End Get
     End Property
 
@@ -118,7 +118,7 @@ Module APILib
 
     ''' <summary>
     ''' Raises only when the thread's last-error value is non-zero. HasLastError, LastError and
-    ''' LastErrorDesc each call GetLastError again, so call this straight after the API call.
+    ''' LastErrorDesc each read the last error again, so call this straight after the API call.
     ''' Because APICall is ByRef, a caller's variable holding "" is changed to "API".
     ''' </summary>
     Public Sub RaiseLastError( _
