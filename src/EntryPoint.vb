@@ -399,9 +399,9 @@ Module EntryPoint
     End If
 
     'Make sure that background masterfiles are done before showing anything.
-    If BackgroundMFReceived = False Then
+    Do While BackgroundMFReceived = False
       System.Windows.Forms.Application.DoEvents()
-    End If
+    Loop
 
     TELTANORGlobal.CloseProgress()
     ' Blocks until the main form closes.
@@ -470,7 +470,7 @@ Module EntryPoint
 
         Else
           y = 1
-          For i = 0 To CInt(A(x).Length() / reclen) - 1
+          For i = 0 To CInt(Math.Ceiling(A(x).Length() / reclen)) - 1
             cnt += 1
             ReDim Preserve AA(cnt - 1)
             strx = Mid(A(x), y, reclen)
@@ -986,8 +986,7 @@ Module EntryPoint
       _FieldMasterDictionary = TELTANORSystem.TELTANORNetBase.QSSXDSProxy.ReturnMFAsObjectDictionary(dicKPs, New TELTANORSystem.Databases.GLDSYS.M_FIELD_MASTER, _MySocketProxy.ServerDataType)
 
       ' Any exception here ends the table build silently and keeps only the rows already added.
-      ' One example is CurrentDistRecord being Nothing because the district masterfile came back
-      ' empty.
+      ' When the user's district record was not found, only the blank line is listed.
       Try
         With _dtM_Field_Master
           .Clear()
@@ -1007,7 +1006,7 @@ Module EntryPoint
             ' the first field master whose trimmed FieldId matches. For example, FieldMnemonic
             ' "FD" and FieldName "Fund" give the Description "FD - Fund".
             For i As Integer = 0 To 15
-              If CurrentDistRecord.AcFieldId(i).Trim() <> "" Then
+              If _booDistrictFound AndAlso CurrentDistRecord.AcFieldId(i).Trim() <> "" Then
                 For Each kvpFM As KeyValuePair(Of String, TELTANORSystem.TELTANORNetBase.IMasterfileRetriever) In _FieldMasterDictionary
                   fmrec = kvpFM.Value
                   If CurrentDistRecord.AcFieldId(i).Trim = fmrec.FieldId.Trim Then
