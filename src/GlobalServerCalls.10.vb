@@ -63,6 +63,11 @@ Partial Public NotInheritable Class GlobalServerCalls
         Else
             ' Returns this text rather than a two-character status, so callers that test for
             ' status codes see neither "03" nor "04".
+            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete,
+                New MySocketCallBack.NotifyReceiveCompleteEventHandler(AddressOf ProcessCallForTXCARSTable_UpdateAdd)
+            RemoveHandler EntryPoint._SCB.NotifyServerTimeout,
+                New MySocketCallBack.NotifyServerTimeoutEventHandler(AddressOf HandleTimeout)
+            _IsProcessing = False
             Return "CallForTXCARSTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
@@ -355,6 +360,11 @@ Partial Public NotInheritable Class GlobalServerCalls
         ElseIf Update Then
             InstructionCode = "02"
         Else
+            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete,
+                New MySocketCallBack.NotifyReceiveCompleteEventHandler(AddressOf ProcessCallForTXCASTRHTable_UpdateAdd)
+            RemoveHandler EntryPoint._SCB.NotifyServerTimeout,
+                New MySocketCallBack.NotifyServerTimeoutEventHandler(AddressOf HandleTimeout)
+            _IsProcessing = False
             Return "CallForTXCASTRHTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
@@ -571,13 +581,13 @@ Partial Public NotInheritable Class GlobalServerCalls
             Select Case MH.strStatus
                 Case "03"
                     _TXSIT03Rec = Nothing
-                    ' No padding here, so a record shorter than TXSIT03.GetSize throws in
-                    ' Substring; the Catch leaves _TXSIT03Rec as Nothing.
-                    _TXSIT03Rec = _TXSIT03Rec.FromString(_Records(0).Substring(0, TXSIT03.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
+                    ' Short records are padded with spaces to TXSIT03.GetSize so Substring cannot
+                    ' throw.
+                    _TXSIT03Rec = _TXSIT03Rec.FromString(_Records(0).PadRight(TXSIT03.GetSize(EntryPoint._MySocketProxy.ServerDataType)).Substring(0, TXSIT03.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     _LastErrorInfo = ""
                 Case "04"
                     _LastErrorInfo = strInfo
-                    _TXWCMPRec = Nothing
+                    _TXSIT03Rec = Nothing
             End Select
             _LastMessageHeader = MH
 
@@ -627,6 +637,11 @@ Partial Public NotInheritable Class GlobalServerCalls
             InstructionCode = "02"
             SendString = Database + "0000" + "0000000" + EffectiveDate + Email + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
         Else
+            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete,
+                New MySocketCallBack.NotifyReceiveCompleteEventHandler(AddressOf ProcessCallForTXSIT03Table_UpdateAdd)
+            RemoveHandler EntryPoint._SCB.NotifyServerTimeout,
+                New MySocketCallBack.NotifyServerTimeoutEventHandler(AddressOf HandleTimeout)
+            _IsProcessing = False
             Return "CallForTXSIT03Table_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
