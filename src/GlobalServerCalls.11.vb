@@ -196,7 +196,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                             _LastErrorInfo = ""
                         Case "04" 'an error occurred in processing
                             _LastErrorInfo = strInfo
-                            _TXWCMPRec = Nothing
+                            _TXAZRETRec = Nothing
                     End Select
                     ' Skipped if parsing throws, so _LastMessageHeader may still hold an earlier
                     ' reply.
@@ -246,6 +246,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         Else
             ' With neither flag set, this text comes back in place of a status code and no request
             ' is sent.
+            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXAZRETTable_UpdateAdd
+            RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForTXAZRETTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
@@ -466,6 +469,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         ElseIf Update = True Then
             strOption = "02"
         Else
+            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXWCMPTable_UpdateAdd
+            RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForTXWCMPTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
         ' Built after the option is chosen because add and update use the same key layout for this
