@@ -72,7 +72,7 @@ Partial Public NotInheritable Class GlobalServerCalls
           RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
           Dim Records() As String = SplitRecords(_SCB.Records, MH.strRec_Size, False)
           _LastErrorInfo = ""
-          ' The raw status is kept in _MFStatus so callers can tell 03 (records), 04 (error text
+          ' The status is kept in _MFStatus so callers can tell 03 (records), 04 (error text
           ' in _LastErrorInfo) and other statuses apart.
           _MFStatus = MH.strStatus
           Try
@@ -94,8 +94,10 @@ Partial Public NotInheritable Class GlobalServerCalls
             _LastMessageHeader = MH
           Catch ex As Exception
             ' A parse failure discards partial results and leaves _LastMessageHeader from the
-            ' previous reply.
+            ' previous reply. It is reported as status 04 with the message in _LastErrorInfo.
             ReDim _CalcValues(0)
+            _MFStatus = "04"
+            _LastErrorInfo = ex.Message
           End Try
           _IsProcessing = False
         End If
@@ -355,6 +357,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                     ' path through the handler.
                     Exit Sub
                 Catch ex As Exception
+                    _CopyDistrictAuthorizedPositionResult = New CopyDistrictAuthorizedPositionResult(ex.Message)
                 Finally
                     _IsProcessing = False
                 End Try
