@@ -382,7 +382,7 @@ Partial Public NotInheritable Class GlobalServerCalls
          Loop
 
       Catch ex As Exception
-
+         _IsSearching = False
       End Try
       ' The result is True only for status 03. On status 04 the server text is left in
       ' _DeleteAllSSRangesResultErrorMsg. A swallowed exception also returns False.
