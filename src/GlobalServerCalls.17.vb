@@ -410,12 +410,12 @@ Partial Public NotInheritable Class GlobalServerCalls
                             _ProgOption = WorkUnit
                         Next
                     Case "04"
-                        ReDim _JobCodes(0)
+                        _ProgOption = Nothing
                     Case "05"
                 End Select
                 _LastMessageHeader = MH
             Catch Ex As Exception
-                ReDim _JobCodes(0)
+                _ProgOption = Nothing
             End Try
             _IsProcessing = False
         End If
