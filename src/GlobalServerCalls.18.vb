@@ -297,6 +297,8 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _GLSCB.Caching = MySocketCallBack.CACHING_MODE.CACHE_RECORDS
         _GLSCB.ResetRecords()
+        RemoveHandler _GLSCB.NotifyReceiveComplete, AddressOf ProcessGetResolvedAcctClassFromPseudoCode
+        RemoveHandler _GLSCB.NotifyServerTimeout, AddressOf HandleTimeout
         AddHandler _GLSCB.NotifyReceiveComplete, AddressOf ProcessGetResolvedAcctClassFromPseudoCode
         AddHandler _GLSCB.NotifyServerTimeout, AddressOf HandleTimeout
 
@@ -327,6 +329,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         If (Trim(MH.strTask_App) & "." & Trim(MH.strTask_Module) & "." & Trim(MH.strTask_Task) & "." & MH.strCmd & "." & MH.strOption) = cltTxnID Then
             Try
                 RemoveHandler _GLSCB.NotifyReceiveComplete, AddressOf ProcessGetResolvedAcctClassFromPseudoCode
+                RemoveHandler _GLSCB.NotifyServerTimeout, AddressOf HandleTimeout
                 ' Success here is status "00", not the "03" the HR requests use.
                 If MH.strStatus = STR_00 Then
                     If Not String.IsNullOrEmpty(strInfo) AndAlso strInfo.Length >= 28 Then
@@ -404,7 +407,7 @@ Partial Public NotInheritable Class GlobalServerCalls
     Friend Sub ReloadAccountClassCombo(ByRef qac As TELTANORSystem.GUI.Controls.TELTANORAccountClass)
         Try
             If __mruAccounts Is Nothing Then Exit Sub
-            For i As Integer = 0 To __mruAccounts.Length - 1
+            For i As Integer = __mruAccounts.Length - 1 To 0 Step -1
                 ' Passing reloading as True keeps the MRU array unchanged while it is being
                 ' walked.
                 Call PopulateAccountClassCombo(qac, __mruAccounts(i), True)
