@@ -10,9 +10,9 @@ Partial Public NotInheritable Class GlobalServerCalls
     Friend Shared Function GetAllSalarySchedules(ByRef SearchSocket As TELTANORSocketProxy, ByVal District As String, ByVal Year As String, ByVal Mode As PlacementMode) As SalarySchedule()
         Try
             ' The cached schedules are returned only when district, year and mode all match the
-            ' last request. The key is stored before the reply arrives, so a failed or empty
-            ' result for the same key comes back as Nothing without a new request.
-            If _SalScheduleDist = District And _SalScheduleYear = Year And _SalScheduleMode = Mode Then Return _SalSchedule
+            ' last request and schedules were loaded. A failed or empty result for the same key
+            ' is not reused, so the server is asked again.
+            If _SalSchedule IsNot Nothing AndAlso _SalScheduleDist = District And _SalScheduleYear = Year And _SalScheduleMode = Mode Then Return _SalSchedule
         Catch ex As Exception
         End Try
 
@@ -166,7 +166,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 Dim Recs() As String = _SCB.Records
 
                 If Recs(LBound(Recs)) Is Nothing Then
-                    _JobCodes = New M_JOB_CODE(0) {}
+                    _BenefitDBExists = False
                     _IsProcessing = False
                     Exit Sub
                 End If
@@ -177,11 +177,12 @@ Partial Public NotInheritable Class GlobalServerCalls
                     Select Case MH.strStatus
                         Case "03"
                             Try
-                                ' Only a leading "Y" sets the flag. Nothing here clears it before
-                                ' the request, so other replies keep the earlier value unless
-                                ' status 04 or an exception sets it False.
+                                ' Only a leading "Y" sets the flag. Any other first character
+                                ' sets it False.
                                 If Mid(Temp(0), 1, 1) = "Y" Then
                                     _BenefitDBExists = True
+                                Else
+                                    _BenefitDBExists = False
                                 End If
                             Catch ex As Exception
                                 _BenefitDBExists = False
@@ -318,6 +319,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         ElseIf Update Then
             Opt = "02"
         Else
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForUtahStateRetirementTable_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForUtahStateRetirementTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
