@@ -26,9 +26,8 @@ Partial Public NotInheritable Class GlobalServerCalls
     Public Shared Function GetCSSFOptionRecord(ByRef SearchSocket As TELTANORSocketProxy) As CSSFOptionRecord
         Static bExecuted As Boolean
 
-        ' The option record is fetched once per run. Every later call returns what the first call
-        ' stored, and that includes Nothing when the server sent no record or parsing failed.
-        ' There is no retry.
+        ' The option record is fetched once per run once it has loaded. When a call ends with
+        ' Nothing, because the server sent no record or parsing failed, a later call asks again.
         If bExecuted = True Then Return _getCSSFOptionRecordResult
         ' The flag is set before the request goes out. A nested call made while DoEvents pumps
         ' below therefore returns the field as it stands, which is still Nothing.
@@ -69,6 +68,8 @@ Partial Public NotInheritable Class GlobalServerCalls
         Do While _IsProcessing = True
             Application.DoEvents()
         Loop
+
+        If _getCSSFOptionRecordResult Is Nothing Then bExecuted = False
 
         Return _getCSSFOptionRecordResult
     End Function
@@ -310,6 +311,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 ' only after parsing ends.
                 _IsProcessing = True
                 _IsSearching = False
+                Try
 
                 ' There is no status check here, so any matching reply is parsed as batch
                 ' environments.
@@ -333,7 +335,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                     X += 1
                 Next sRecord
 
+                Finally
                 _IsProcessing = False
+                End Try
             End If
         End If
     End Sub
@@ -453,6 +457,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
                 _IsProcessing = True
                 _IsSearching = False
+                Try
                 Dim aRecords As String() = _SCB.Records
                 If (aRecords(LBound(aRecords)) Is Nothing) Then
                     _IsProcessing = False
@@ -468,7 +473,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                     _GetOpenBatchesResult(X) = BatchMetaData.Parse(sRecord)
                     X += 1
                 Next sRecord
+                Finally
                 _IsProcessing = False
+                End Try
             End If
         End If
     End Sub
