@@ -37,6 +37,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         ElseIf Update Then
             Option_Renamed = "02"
         Else
+            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessCallForUtahStateIncomeTaxTable_UpdateAdd
+            RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             CallForUtahStateIncomeTaxTable_UpdateAdd = "CallForUtahStateIncomeTaxTable_UpdateAdd: incorrect calling convention - must be Add or Update"
             Exit Function
         End If
@@ -469,7 +472,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                             RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
                     End Select
                 Catch ex As Exception
-                    ReDim modGlobal._JobCodes(0)
+                    RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseTablesFields
+                    RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
+                    _IsProcessing = False
                 End Try
 
             End If
@@ -499,6 +504,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseSCItem
         AddHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
+        _RecordExists = False
         _IsProcessing = True
 
         Dim SearchTask As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
@@ -544,22 +550,22 @@ Partial Public NotInheritable Class GlobalServerCalls
                                 _RecordExists = False
                             End If
 
-                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseTablesFields
+                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseSCItem
                             RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
                             _IsProcessing = False
 
                         Case "04"
-                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseTablesFields
+                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseSCItem
                             RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
                             _IsProcessing = False
 
                         Case "05"
-                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseTablesFields
+                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseSCItem
                             RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
                             _IsProcessing = False
 
                         Case Else
-                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseTablesFields
+                            RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessDatabaseSCItem
                             RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
                     End Select
                 Catch ex As Exception
