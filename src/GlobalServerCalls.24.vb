@@ -238,11 +238,9 @@ Partial Public NotInheritable Class GlobalServerCalls
 
             ' A blank or Nothing result leaves both flags False and the message Nothing.
             If Not String.IsNullOrEmpty(Trim(str)) Then
-                ' This is a substring test, not an equality test. "04" gives a hard error. Every
-                ' other status found inside "0405" gives a warning, including "05", "40", "405"
-                ' and the empty string. A status of Nothing makes String.Contains throw
-                ' ArgumentNullException.
-                If Not "0405".Contains(status) Then
+                ' This is an equality test. "04" gives a hard error and "05" gives a warning. Any
+                ' other status, including the empty string and Nothing, is unmatched.
+                If status <> "04" AndAlso status <> "05" Then
                     _isHardError = False
                     _isWarning = False
                     ' For an unmatched status the message is kept untrimmed. Matched statuses trim
