@@ -267,7 +267,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             End If
 
             For Index = 0 To _StepCount - 1 Step 1
-                RetBuffer.Append(GetFixedLengthString(Fix(_CellValue(Index) * Divisor).ToString(), _FieldSize, "0", False))
+                RetBuffer.Append(GetFixedLengthString(Convert.ToInt64(Math.Truncate(CDec(_CellValue(Index)) * CDec(Divisor))).ToString(), _FieldSize, "0", False))
             Next
 
             Divisor = 100000
