@@ -671,7 +671,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             Dim c As String() = SplitStringIntoFixedSizeStringArray(Mid(s, 201), 200)
             Dim lenC As Integer = c.Length
 
-            Dim recIdx As Integer 'identifies index of first data rec in string array
+            Dim recIdx As Integer = recs.Length 'identifies index of first data rec in string array
 
             'now check all the rest of the recs to see if any are column recs. If any are,
             'need to add them to the array. Stop if find the first data rec
@@ -732,8 +732,8 @@ Partial Public NotInheritable Class GlobalServerCalls
             Next
 
             ' RecLen from the header sets the width each detail record is cut to, so it must match
-            ' the server's detail layout.
-            Details = SplitRecords(detailRecs, RecLen, False)
+            ' the server's detail layout. A reply with no data records gives an empty array.
+            Details = If(SplitRecords(detailRecs, RecLen, False), New String() {})
 
             Return Me
         End Function
