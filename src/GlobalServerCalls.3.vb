@@ -245,6 +245,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' This reset means a reply that fails to parse returns ZERO_DATE to a non-login caller
         ' instead of the date from the last fiscal year.
         _getSoftwareDateResult = TELTANORSystem.GUI.Controls.TELTANORDateTimePicker2.ZERO_DATE
+        _FY = Nothing
         Task = New ServerTaskInfo("GLD", "GLD", "GENERAL")
         ci = New ServerCommandInfo(Task, "36", "01", STR_00, "N", FY)
         ci.DatabaseName = "GLDSYS" : ci.RecordName = "APP-DATES"
@@ -328,7 +329,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
         _IsProcessing = True
         Task = New ServerTaskInfo("GLD", "GLD", "GENERAL")
-        _MySocketProxy.SendCommand(Task, New ServerCommandInfo(Task, "11", "15", STR_00, "Y", SpecString))
+        SearchSocket.SendCommand(Task, New ServerCommandInfo(Task, "11", "15", STR_00, "Y", SpecString))
         Do While _IsProcessing : Application.DoEvents() : Loop
         Return _CheckOdometerResult
     End Function
@@ -368,7 +369,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
         _IsProcessing = True
         Task = New ServerTaskInfo("GLD", "GLD", "GENERAL")
-        _MySocketProxy.SendCommand(Task, New ServerCommandInfo(Task, "09", "04", STR_00, "Y", SpecString))
+        SearchSocket.SendCommand(Task, New ServerCommandInfo(Task, "09", "04", STR_00, "Y", SpecString))
         Do While _IsProcessing : Application.DoEvents() : Loop
         Return _CheckAutonumberAllowedResult
     End Function
@@ -432,7 +433,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' A line number is padded to two digits, so 7 becomes "07". PadLeft does not truncate, so
         ' 123 is sent as "123".
         ci.MessParm_4_2 = lineNumber.ToString.PadLeft(2, "0"c)
-        _MySocketProxy.SendCommand(Task, ci)
+        SearchSocket.SendCommand(Task, ci)
         Do While _IsProcessing : Application.DoEvents() : Loop
         Return _PerformBudgetCheckResult
     End Function
