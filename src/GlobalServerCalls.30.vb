@@ -36,7 +36,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             Get
                 Dim s = Me.StepAmounts
                 Dim dec As Decimal = 0.0
-                Dim theArray(60) As Decimal
+                Dim theArray(59) As Decimal
 
                 For i As Integer = 0 To 59
                     ' Slot i covers characters i*14 to i*14+13; for example, slot 2 is characters
