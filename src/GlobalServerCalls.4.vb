@@ -16,14 +16,14 @@ Partial Public NotInheritable Class GlobalServerCalls
                 RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
                 If strInfo IsNot Nothing Then
                     ' The reply is padded with spaces to BudgetCheckResultInfo.SIZE so Parse
-                    ' always sees a fixed-length string. Parse errors are swallowed, so a
-                    ' partly parsed result can remain.
+                    ' always sees a fixed-length string. A parse error discards the partly
+                    ' parsed result and leaves Nothing.
                     strInfo = TELTANORSystem.TELTANORNetBase.CoreRoutines.GetFixedLengthString(strInfo, BudgetCheckResultInfo.SIZE, " "c, True)
                     _PerformBudgetCheckResult = New BudgetCheckResultInfo
                     Try
                         _PerformBudgetCheckResult.Parse(strInfo, MH.strStatus)
                     Catch ex As Exception
-
+                        _PerformBudgetCheckResult = Nothing
                     End Try
                 End If
                 ' This is cleared whether or not data came back. A reply with no info keeps
@@ -57,12 +57,13 @@ Partial Public NotInheritable Class GlobalServerCalls
                                     ' starting at offset 57 and repeating every 77 characters.
                                     ' For example, entry 0 reads 57–76, entry 1 reads 134–153
                                     ' and entry 2 reads 211–230. A record too short for
-                                    ' _detailRcdNum entries throws and is swallowed, which
-                                    ' leaves later entries empty.
+                                    ' _detailRcdNum entries throws, and the partial result
+                                    ' is replaced with an empty BalanceAmt.
                                     _BalanceAmt.BalanceRt(i) = strData(0).Substring(int, 20)
                                     int = int + intSize
                                 Next
                             Catch ex As Exception
+                                _BalanceAmt = New BalanceAmt
                             End Try
                         ' An error reply yields an empty BalanceAmt whose BalanceRt array is
                         ' never allocated.
