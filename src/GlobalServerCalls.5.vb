@@ -101,6 +101,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessCheckForBenefitMgmtDatabase
         AddHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
+        _LastMFRecord = ""
         _IsProcessing = True
 
         Dim TI As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
@@ -138,9 +139,8 @@ Partial Public NotInheritable Class GlobalServerCalls
 
                         Case "02"   'Access is OK 
 
-                            ' Only the first character of the reply is kept. _LastMFRecord is not
-                            ' cleared before sending, so on status 01, 03 or 04 it still holds an
-                            ' earlier value.
+                            ' Only the first character of the reply is kept. _LastMFRecord is
+                            ' cleared before sending, so on status 01, 03 or 04 it stays empty.
                             _LastMFRecord = Left(strInfo, 1)
 
                         Case "03"
