@@ -453,6 +453,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         Else
             ' With neither flag set, this text is returned in place of a status and nothing is
             ' sent.
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForFederalTaxTable_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForFederalTaxTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
