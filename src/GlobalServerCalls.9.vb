@@ -63,6 +63,9 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
                             _TXCAPERSRec = New Databases.PERPAY.TXCAPERS
                             Dim lngRecSize As Integer = Databases.PERPAY.TXCAPERS.GetSize(_MySocketProxy.ServerDataType)
                             Dim strRecReceived As String = RecordsReceived(0)
+                            If strRecReceived.Length < lngRecSize Then
+                                strRecReceived = strRecReceived.PadRight(lngRecSize)
+                            End If
                             ' The record is parsed from the first GetSize characters of the first
                             ' cached record, using the current ServerDataType.
                             _TXCAPERSRec = _TXCAPERSRec.FromString(strRecReceived.Substring(0, lngRecSize), _MySocketProxy.ServerDataType)
@@ -130,6 +133,9 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         Else
             ' This message is returned in place of a two-character status code, so callers
             ' comparing against "03" or "04" will treat it as neither.
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXCAPERSTable_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForTXCAPERSTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
@@ -429,6 +435,9 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         ElseIf Update Then
             strMFOperator = "02"
         Else
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXCASTRSTable_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForTXCASTRSTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
@@ -642,6 +651,9 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
                             _TXCARSRec = New Databases.PERPAY.TXCARS
                             Dim lngRecSize As Integer = Databases.PERPAY.TXCARS.GetSize(_MySocketProxy.ServerDataType)
                             Dim strRecReceived As String = RecordsReceived(0)
+                            If strRecReceived.Length < lngRecSize Then
+                                strRecReceived = strRecReceived.PadRight(lngRecSize)
+                            End If
                             ' The record is parsed from the first GetSize characters of the first
                             ' cached record.
                             _TXCARSRec = _TXCARSRec.FromString(strRecReceived.Substring(0, lngRecSize), _MySocketProxy.ServerDataType)
