@@ -120,11 +120,6 @@ Public NotInheritable Class RequiredFieldsHighlighter
             ' unregisters the form first to replace the list.
             If DataFormReqdFieldsMapDictionaryEx.ContainsKey(theForm) Then Exit Sub
 
-            DataFormReqdFieldsMapDictionaryEx.Add(theForm, controlDescPair)
-            ' On close the form is unregistered, which restores its look and removes it from the
-            ' shared dictionaries.
-            AddHandler theForm.FormClosed, AddressOf HandleMemberClosed
-
             'now save the initial backcolor
             Dim c(0 To controlDescPair.Length - 1) As Color
             Dim ii As Integer = 0
@@ -175,6 +170,10 @@ Public NotInheritable Class RequiredFieldsHighlighter
             RequiredFieldsHighlighter.OriginalBackColorsDictionary.Add(theForm, c)
             RequiredFieldsHighlighter.OriginalDatePickersStyle.Add(theForm, dpStyle)
             RequiredFieldsHighlighter.DataFormInfoProviderMapDictionary.Add(theForm, prov)
+            DataFormReqdFieldsMapDictionaryEx.Add(theForm, controlDescPair)
+            ' On close the form is unregistered, which restores its look and removes it from the
+            ' shared dictionaries.
+            AddHandler theForm.FormClosed, AddressOf HandleMemberClosed
         Catch ex As Exception
         End Try
     End Sub
@@ -213,7 +212,14 @@ Public NotInheritable Class RequiredFieldsHighlighter
 
                 RequiredFieldsHighlighter.OriginalBackColorsDictionary.Remove(theForm)
                 RequiredFieldsHighlighter.OriginalDatePickersStyle.Remove(theForm)
+                Dim provs() As ErrorProvider = Nothing
+                If RequiredFieldsHighlighter.DataFormInfoProviderMapDictionary.TryGetValue(theForm, provs) Then
+                    For Each prov As ErrorProvider In provs
+                        prov.Dispose()
+                    Next
+                End If
                 RequiredFieldsHighlighter.DataFormInfoProviderMapDictionary.Remove(theForm)
+                RequiredFieldsHighlighter.OriginalHighlightedStateDictionary.Remove(theForm)
             End If
         Catch ex As Exception
         End Try
