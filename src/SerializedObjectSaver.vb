@@ -259,7 +259,11 @@ Public Class SerializedObjectSaver
     Public Sub SaveSerializedObject(userID As String, theKey As String, theString As String)
 
         'open connection
+        _IsSearching = True
         InitSocketConnection(userID, theKey)
+        Do While _IsSearching
+            Application.DoEvents()
+        Loop
 
         Dim kvpSettings As New TELTANORSystem.Databases.SYSCTL.D_SETTINGS(Nothing)
 
@@ -304,6 +308,8 @@ Public Class SerializedObjectSaver
             ' The flag is set again after the chunks are sent, so the wait below covers the
             ' terminator. It ends only when a handler clears _IsSearching.
             _IsSearching = True
+            AddHandler _SCB.NotifyProcessCommand, AddressOf ProcessCommand
+            AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
             theRec = ""
 
             x = New ServerCommandInfo(_socketProxy.TaskInfo, "08", "02", "03", "Y", theRec)
