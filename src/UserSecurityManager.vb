@@ -32,40 +32,41 @@ Friend NotInheritable Class UserSecurityManager
             If String.IsNullOrEmpty(Trim(buf)) Then Exit Do
             If buf.Length < 60 Then
                 buf = GetFixedLengthString(buf, 60, Space(1), True)
-                Dim V() As String = SplitStringIntoFixedSizeStringArray(buf, 10)
-                'Now V is each... row of 10 characters, checking from 0 to 9
-                Dim district1 As Integer = 0
-                Dim district2 As Integer = 0
-                For Each item As String In V
-                    ' A blank slot ends the whole Do loop, not just this record, so no later pass
-                    ' is read. Districts already added stay in the array.
-                    If String.IsNullOrEmpty(Trim(item)) Then Exit Do
-
-                    ' The slot layout is two digits, any separator, two digits, and the character
-                    ' at index 2 is never checked. For example, "05-08" adds 5, 6, 7 and 8, while
-                    ' "12-12" adds only 12.
-                    Integer.TryParse(item.Substring(0, 2), district1)
-                    Integer.TryParse(item.Substring(3, 2), district2)
-                    If (district1 = 0) OrElse (district2 = 0) OrElse (district2 < district1) Then
-                        ' Likewise, a zero, non-numeric or reversed range stops all further
-                        ' reading. TryParse leaves 0 on failure, so "AB" counts as zero here.
-                        Exit Do
-                    End If
-                    If district1 = district2 Then
-                        'just add district1 to the district array
-                        ReDim Preserve _ChangeSSNDistricts(i)
-                        _ChangeSSNDistricts(i) = district1
-                        i = i + 1
-                    Else
-                        'you have 2 or whatever districts first to 2nd and everything in between
-                        For j As Integer = district1 To district2
-                            ReDim Preserve _ChangeSSNDistricts(i)
-                            _ChangeSSNDistricts(i) = j
-                            i = i + 1
-                        Next j
-                    End If
-                Next
             End If
+            Dim V() As String = SplitStringIntoFixedSizeStringArray(buf, 10)
+            'Now V is each... row of 10 characters, checking from 0 to 9
+            Dim district1 As Integer = 0
+            Dim district2 As Integer = 0
+            For Each item As String In V
+                ' A blank slot ends the whole Do loop, not just this record, so no later pass
+                ' is read. Districts already added stay in the array.
+                If String.IsNullOrEmpty(Trim(item)) Then Exit Do
+
+                ' The slot layout is two digits, any separator, two digits, and the character
+                ' at index 2 is never checked. For example, "05-08" adds 5, 6, 7 and 8, while
+                ' "12-12" adds only 12.
+                Integer.TryParse(item.Substring(0, 2), district1)
+                Integer.TryParse(item.Substring(3, 2), district2)
+                If (district1 = 0) OrElse (district2 = 0) OrElse (district2 < district1) Then
+                    ' Likewise, a zero, non-numeric or reversed range stops all further
+                    ' reading. TryParse leaves 0 on failure, so "AB" counts as zero here.
+                    Exit Do
+                End If
+                If district1 = district2 Then
+                    'just add district1 to the district array
+                    ReDim Preserve _ChangeSSNDistricts(i)
+                    _ChangeSSNDistricts(i) = district1
+                    i = i + 1
+                Else
+                    'you have 2 or whatever districts first to 2nd and everything in between
+                    For j As Integer = district1 To district2
+                        ReDim Preserve _ChangeSSNDistricts(i)
+                        _ChangeSSNDistricts(i) = j
+                        i = i + 1
+                    Next j
+                End If
+            Next
+            usersecIndex += 1
             X += 1
         Loop Until X = 10
     End Sub
@@ -1308,6 +1309,9 @@ Friend NotInheritable Class UserSecurityManager
             ' initial value. Asking for two years in turn refetches on every switch.
             If FY <> _CurrFY Then
                 _CurrFY = FY
+                _ApprovalMode = AppMode.MemoOnly
+                _NumberOfApprovers = 0
+                _UsesOdometer = False
                 _Buffer = ProcessRequestForUSERSEC(_ID & FY, 1, 70).PadRight(60, " "c)
                 FromString(_Buffer)
             End If
@@ -1483,6 +1487,12 @@ Friend NotInheritable Class UserSecurityManager
         Public Shared Sub Initialize(ByVal FY As String)
             If FY <> _CurrFY Then
                 _CurrFY = FY
+                _AddMode = ModeForAdd.NoApproval
+                _ApprovalMode1 = AppMode.NoApproval
+                _ApprovalMode2 = AppMode.NoApproval
+                _ApprovalMode3 = AppMode.NoApproval
+                _ApprovalMode4 = AppMode.NoApproval
+                _ApprovalMode5 = AppMode.NoApproval
                 _Buffer = ProcessRequestForUSERSEC(_ID & FY, 1, 70).PadRight(60, " "c)
                 FromString(_Buffer)
             End If
@@ -1788,6 +1798,10 @@ Friend NotInheritable Class UserSecurityManager
         Public Shared Sub Initialize(ByVal FY As String)
             If FY <> _CurrFY Then
                 _CurrFY = FY
+                _AddMode = ModeForAdd.NoApproval
+                _ApprovalMode1 = AppMode.NoApproval
+                _ApprovalMode2 = AppMode.NoApproval
+                _ApprovalMode3 = AppMode.NoApproval
                 _Buffer = ProcessRequestForUSERSEC(_ID & FY, 1, 70).PadRight(60, " "c)
                 FromString(_Buffer)
             End If
@@ -1920,6 +1934,7 @@ Friend NotInheritable Class UserSecurityManager
             NewRow("Value") = "0"
             _BenefitTable.Rows.Add(NewRow)
             If String.IsNullOrEmpty(Trim(str)) Then
+                _BenefitCopyTable = _BenefitTable.Copy()
                 Return ""
             Else
                 Dim Chars As Char() = str.Trim.ToCharArray
@@ -2692,6 +2707,9 @@ Friend NotInheritable Class UserSecurityManager
 
         Private Shared Sub Parse(ByVal str As String)
             Try
+                _usersecfound = False
+                _ChangeDistrict = False
+                _AllowDistrictZero = False
                 If String.IsNullOrEmpty(Trim(str)) Then Exit Sub
                 _usersecfound = True
                 If Mid(str.ToUpper, 1, 1) = "Y" Then
