@@ -406,7 +406,15 @@ Public Class ValidateAccount
                 ValidateAccountObject = ""
                 Exit Function
             End Try
-            Dim intObject As Integer = CInt(Mid(_NoFormattingAcct, intStartObject, LengthObject))
+            Dim intObject As Integer = 0
+            Try
+                intObject = CInt(Mid(_NoFormattingAcct, intStartObject, LengthObject))
+            Catch ex As Exception
+                _ValidAccount = False
+                _ErrorMessage = " Invalid Account Object: Object must be numeric."
+                ValidateAccountObject = ""
+                Exit Function
+            End Try
             Dim intObjectPreText As Integer
             ' Example: an object length of 4 gives 5, so the option fields are read at characters
             ' 5–8, the rightmost four of an eight-character field.
@@ -754,6 +762,9 @@ Public Class ValidateAccount
                             ' Status 4 marks the class invalid without reading the reply text.
                             If CLng(MH.strStatus) = 4 Then
                                 _booValidAcctClass = False
+                                intFieldErr = 0
+                                intAcctStat = 0
+                                strRetAcct = ""
                             Else
                                 ' Reply layout: characters 1–9 field error number, 10–20 account
                                 ' status, 21–66 returned account. Status 0 means valid.
