@@ -586,7 +586,7 @@ Partial Public Class frmACMF
                 For r = 0 To 9
                     If qgrdACBuckets.Rows.Item(r).ReadOnly = True Then Continue For
                     ' CDbl throws on an empty or non-numeric cell. The Catch at the end then
-                    ' returns False without any message.
+                    ' shows the error message and returns False.
                     .AcrRate(r) = CDbl(qgrdACBuckets(_GRD_ACCR_RATE_NAME, r).Value.ToString)
                     .AcrCarryover(r) = CDbl(qgrdACBuckets(_GRD_CARRY_OVER_NAME, r).Value.ToString)
                     .AcrMax(r) = CDbl(qgrdACBuckets(_GRD_MAX_ACCR_NAME, r).Value.ToString)
@@ -667,6 +667,7 @@ Partial Public Class frmACMF
 
         Catch ex As Exception
 
+            DisplayMessage(ex.Message)
             Cursor = Cursors.Default
             Return False
         End Try
