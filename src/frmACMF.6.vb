@@ -16,7 +16,7 @@ Partial Public Class frmACMF
 
 	''' <summary>
 	''' Any exception (for example a null cell value or a non-numeric amount) makes Verify return
-	''' False with no message. Otherwise the first failing check wins, shows its message and moves
+	''' False with a general message. Otherwise the first failing check wins, shows its message and moves
 	''' focus to the offending cell.
 	''' </summary>
 	Private Function Verify(Optional ByRef msg As String = "") As Boolean Implements _IComplicatedMasterFile.Verify
@@ -204,6 +204,7 @@ Partial Public Class frmACMF
 
 		Catch ex As System.Exception
 
+			DisplayMessage("A grid value is missing or is not a valid number.")
 			Verify = False
 			Exit Function
 
@@ -621,7 +622,12 @@ Partial Public Class frmACMF
 
 					objRecord = Nothing
 
-					objRecord = objRecord.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_ABT_AC_RULES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
+					Dim iSize As Integer = M_ABT_AC_RULES.GetSize(EntryPoint._MySocketProxy.ServerDataType)
+					If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
+						iSize = iSize - _GRD_M2
+					End If
+
+					objRecord = objRecord.FromString(GlobalServerCalls._LastMFRecord.Substring(0, iSize), EntryPoint._MySocketProxy.ServerDataType)
 
 				Catch ex As Exception
 
