@@ -182,9 +182,9 @@ Partial Public Class frmACMF
       Select Case e.ColumnIndex
         Case _GRD_J To _GRD_J3
 
-          'After validing the cell is not empty lets make sure it gets 2 decimals.
-          lobjNumeric = CType(DirectCast(sender, TELTANORGridNET).EditingControl, TELTANORMoneyTextBoxEditingControl)
-          qgrdACBuckets.SetCellValue(e.ColumnIndex, e.RowIndex, lobjNumeric.FormattedValue)
+          'The monthly indicator is a single character and is kept as entered.
+          lobjNumbersOnly = CType(DirectCast(sender, TELTANORGridNET).EditingControl, TELTANORTextBoxEditingControl)
+          qgrdACBuckets.SetCellValue(e.ColumnIndex, e.RowIndex, lobjNumbersOnly.Text)
         ' Column 24 is the third work calendar column and is handled together with _GRD_WORK_CAL2.
         Case _GRD_WORK_CAL2, 24
           lobjNumbersOnly = CType(DirectCast(sender, TELTANORGridNET).EditingControl, TELTANORTextBoxEditingControl)
@@ -362,6 +362,8 @@ Partial Public Class frmACMF
             _LeaveGroupRec = New PERPAY.M_ABT_LV_GROUP
             _LeaveGroupRec = _LeaveGroupRec.FromString(GlobalServerCalls._LastMFRecord.Substring(0, lintLength), EntryPoint._MySocketProxy.ServerDataType)
           Catch ex As Exception
+            _LeaveGroupRec = Nothing
+            DisplayMessage("Leave group record could not be read")
           End Try
         Case "04"
           DisplayMessage("Server did not respond")
@@ -415,22 +417,22 @@ Partial Public Class frmACMF
             ' The digit after "#" is the band width, and 0 means 10.
             If lintZ = 0 Then lintZ = _GRD_J ' 10
 
-            ' For example, From 1, To 20 and "#5" give 1-5, 6-10, 11-15 and 16-20. CInt rounds, so
-            ' a 13-year span with width 5 gives three bands, and the last band ends two years past
-            ' To.
-            For lint = 0 To CInt((_LeaveGroupRec.LvgSyTo(lintY - 1) - _LeaveGroupRec.LvgSyFrom(lintY - 1) + 1) / lintZ) - 1
+            ' For example, From 1, To 20 and "#5" give 1-5, 6-10, 11-15 and 16-20. The count is
+            ' rounded up, so a 13-year span with width 5 gives three bands, and the last band ends
+            ' at To.
+            For lint = 0 To CInt(Math.Ceiling((_LeaveGroupRec.LvgSyTo(lintY - 1) - _LeaveGroupRec.LvgSyFrom(lintY - 1) + 1) / lintZ)) - 1
 
               lrowNewData = .NewRow()
               ' Expanded bands are numbered "00", "01" and so on, and the count continues across
               ' every "#" slot.
               lrowNewData("Value") = lintCount.ToString.PadLeft(2, "0"c)
               lrowNewData("Description") = lintCount.ToString.PadLeft(2, "0"c)
-              lrowNewData("Label") = _LeaveGroupRec.LvgSyFrom(lintY - 1) + (lint * lintZ) & " - " & _LeaveGroupRec.LvgSyFrom(lintY - 1) + ((lint + 1) * lintZ) - 1
+              lrowNewData("Label") = _LeaveGroupRec.LvgSyFrom(lintY - 1) + (lint * lintZ) & " - " & Math.Min(_LeaveGroupRec.LvgSyFrom(lintY - 1) + ((lint + 1) * lintZ) - 1, _LeaveGroupRec.LvgSyTo(lintY - 1))
               .Rows.Add(lrowNewData)
 
               lrowNewData = _ServiceYears2.NewRow()
               lrowNewData("Value") = lintCount.ToString.PadLeft(2, "0"c)
-              lrowNewData("Description") = lintCount.ToString.PadLeft(2, "0"c) & " (" & _LeaveGroupRec.LvgSyFrom(lintY - 1) + (lint * lintZ) & " - " & _LeaveGroupRec.LvgSyFrom(lintY - 1) + ((lint + 1) * lintZ) - 1 & ")"
+              lrowNewData("Description") = lintCount.ToString.PadLeft(2, "0"c) & " (" & _LeaveGroupRec.LvgSyFrom(lintY - 1) + (lint * lintZ) & " - " & Math.Min(_LeaveGroupRec.LvgSyFrom(lintY - 1) + ((lint + 1) * lintZ) - 1, _LeaveGroupRec.LvgSyTo(lintY - 1)) & ")"
               _ServiceYears2.Rows.Add(lrowNewData)
 
               lintCount += 1
