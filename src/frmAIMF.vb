@@ -1016,6 +1016,7 @@ Partial Public Class frmAIMF
 
         Catch ex As Exception
 
+            Call DisplayMessage("Save failed: " & ex.Message)
             Me.Cursor = Cursors.Default
             Return False
 
@@ -1903,6 +1904,10 @@ Partial Public Class frmAIMF
             With _AbsenceIndicesCopy
                 Dim X As Integer
                 Dim Y As Integer
+
+                For X = 0 To 9
+                    Me.qgrdLeaveBuckets.Item(_GRD_CHECK_BOX, X).Value = False
+                Next
 
                 For X = 0 To 9
 
