@@ -360,6 +360,7 @@ Partial Public Class frmASMF
 
 		Catch ex As Exception
 
+			DisplayMessage("Save failed: " & ex.Message)
 			Cursor = Cursors.Default
 			Return False
 		End Try
@@ -458,6 +459,7 @@ Partial Public Class frmASMF
 
 		Catch ex As Exception
 			' Any exception is treated as failed verification.
+			DisplayMessage("Verification failed: " & ex.Message)
 			Return False
 
 		End Try
