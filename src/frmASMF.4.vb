@@ -216,7 +216,7 @@ Partial Public Class frmASMF
                         Dim iRecLength As Integer = M_ABT_AC_SCHED.GetSize(EntryPoint._MySocketProxy.ServerDataType)
                         If _boofromCopy Then
                             _ACScheduleCopy = New M_ABT_AC_SCHED()
-                            _ACScheduleCopy = _ACSchedule.FromString(_LastMFRecord.Substring(0, iRecLength), EntryPoint._MySocketProxy.ServerDataType)
+                            _ACScheduleCopy = _ACScheduleCopy.FromString(_LastMFRecord.Substring(0, iRecLength), EntryPoint._MySocketProxy.ServerDataType)
                         Else
                             _ACSchedule = New M_ABT_AC_SCHED
                             _ACSchedule = _ACSchedule.FromString(_LastMFRecord.Substring(0, iRecLength), EntryPoint._MySocketProxy.ServerDataType)
