@@ -180,8 +180,8 @@ Partial Public Class frmAddSSNRange
     End Sub
 
     Private Sub optStepDeltaDollarForRange_CheckedChanged(sender As Object, e As EventArgs) Handles optStepDeltaDollarForRange.CheckedChanged, optStepDeltaPercentForRange.CheckedChanged
-        ' Appending "0" lets an empty box parse as zero instead of making CDbl throw.
-        Dim Temp As Double = CDbl(qmbStepDeltaForRange.Text & "0")
+        ' An empty box counts as zero instead of making CDbl throw.
+        Dim Temp As Double = If(CoreRoutines.BlankStringValue(qmbStepDeltaForRange.Text), 0, CDbl(qmbStepDeltaForRange.Text))
         ' Dollar mode allows 2 decimals up to 9999.99, and "9,999.99" fits in 8 characters.
         ' Percent mode allows 4 decimals up to 99.9999, which is 7 characters.
         If optStepDeltaDollarForRange.Checked Then
