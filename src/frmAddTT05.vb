@@ -58,7 +58,7 @@ Partial Public Class frmAddTT05
             qdpEffDate.Value = ParseDate(SelectedItem)
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table"
-            If isZeroDate(GlobalSoftwareDate) Then
+            If isZeroDate(GlobalLoginSoftwareDate) Then
                 GetSoftwareDateForLogonFY()
             End If
             qdpEffDate.Value = GlobalLoginSoftwareDate
@@ -195,7 +195,7 @@ Partial Public Class frmAddTT05
         If qddSiblings.Text = "" Then
             qckAddFrom.Text = "Use current values from selected Tax Table"
             qckAddFrom.Checked = False
-            If isZeroDate(GlobalSoftwareDate) Then
+            If isZeroDate(GlobalLoginSoftwareDate) Then
                 GetSoftwareDateForLogonFY()
             End If
             qdpEffDate.Value = GlobalLoginSoftwareDate
@@ -329,7 +329,8 @@ Partial Public Class frmAddTT05
         If IsNumeric(s) Then
             s = s.PadLeft(2, "0"c)
             ' Accepted districts are 1 through 999.
-            If CInt(s) <= 0 OrElse CInt(s) > 999 Then
+            Dim d As Double = Math.Round(CDbl(s))
+            If d <= 0 OrElse d > 999 Then
                 DisplayMessage("Invalid district")
                 Return False
             Else
