@@ -49,7 +49,7 @@ Partial Public Class frmAddTT06
         Else
             Me.qckAddFrom.Text = "Use current values from selected Tax Table"
             ' The software date is fetched when it has not been loaded yet.
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             Me.qdpEffDate.Value = GlobalLoginSoftwareDate
         End If
         SetSiblingsLabel()
