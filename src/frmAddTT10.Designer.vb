@@ -96,7 +96,7 @@ Partial Class frmAddTT10
         'tsbClearForm
         '
         Me.tsbClearForm.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.tsbClearForm.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.tsbClearForm.Image = CType(resources.GetObject("tsbClearForm.Image"), System.Drawing.Image)
         Me.tsbClearForm.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbClearForm.Name = "tsbClearForm"
         Me.tsbClearForm.Size = New System.Drawing.Size(28, 28)
