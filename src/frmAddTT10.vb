@@ -55,7 +55,7 @@ Partial Public Class frmAddTT10
 
     End Sub
     ' "Clear Form"
-    Private Sub tsbClearForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClearForm.Click
+    Private Sub tsbClearForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClearForm.Click, mnuOptions_ClearForm.Click
 
         Me.InitValues()
 
