@@ -46,8 +46,10 @@ Partial Public Class frmAddTT23
         End If
         ' The leading blank entry means "no source table". InitValues selects it as index 0, and
         ' SetSiblingsLabel leaves it out of the count.
-        li = New TELTANORListItem("")
-        qddSiblings.Items.Add(li)
+        If qddSiblings.Items.Count = 0 Then
+            li = New TELTANORListItem("")
+            qddSiblings.Items.Add(li)
+        End If
         For Each li In Siblings
             If Not BlankStringValue(li.ToString) Then
                 qddSiblings.Items.Add(li)
@@ -60,7 +62,7 @@ Partial Public Class frmAddTT23
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table"
             ' The software date is loaded on first use, while it is still zero.
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             qdpEffDate.Value = GlobalLoginSoftwareDate
         End If
         SetSiblingsLabel()
@@ -159,7 +161,7 @@ Partial Public Class frmAddTT23
         If qddSiblings.Text = "" Then
             qckAddFrom.Text = "Use current values from selected Tax Table"
             qckAddFrom.Checked = False
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             qdpEffDate.Value = GlobalLoginSoftwareDate
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table" & vbCrLf & qddSiblings.Text
