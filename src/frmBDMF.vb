@@ -460,6 +460,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
 
             Return True
         Catch ex As Exception
+            Me.DisplayMessage("Save failed: " & ex.Message)
             Return False
         End Try
 
