@@ -230,7 +230,7 @@ Partial Public Class frmBMCAMF
         If Mode <> DATA_FORM_MODE.AddMode OrElse ModeAddNoPreload = False Then
             Dim strSelection As String = ""
 
-            strSelection = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow).ToString
+            strSelection = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow).ToString.Trim
 
             SetDropDowns(strSelection)
         End If
@@ -1011,7 +1011,8 @@ Partial Public Class frmBMCAMF
 
 
         Catch ex As Exception
-            ' Nothing to do
+            ' Tell the user the record was not saved.
+            DisplayMessage("The record could not be saved: " & ex.Message)
             Me.Cursor = Cursors.Default
             Return False
         End Try
@@ -1114,7 +1115,7 @@ Partial Public Class frmBMCAMF
 
             If qtxtBasis.Text <> "" Then
                 ' Basis must be 1 to 12 when given.
-                If CInt(qtxtBasis.Text) < 1 OrElse CInt(qtxtBasis.Text) > 12 Then
+                If Not IsNumeric(qtxtBasis.Text) OrElse CInt(qtxtBasis.Text) < 1 OrElse CInt(qtxtBasis.Text) > 12 Then
                     DisplayMessage("Basis must be between 1 and 12 or blank")
                     qtxtBasis.Focus()
                     Return False
@@ -1203,7 +1204,7 @@ Partial Public Class frmBMCAMF
 
                             If dateNewEndDate >= dateCurrentStartDate AndAlso dateNewEndDate <= dateCurrentEndDate Then
                                 DisplayMessage("End date overlaps with an existing Cap Amount")
-                                Me.qdateStartDate.Focus()
+                                Me.qdateEndDate.Focus()
                                 Return True
                             End If
 
@@ -1262,7 +1263,7 @@ Partial Public Class frmBMCAMF
 
                     If dateNewEndDate >= CDate(Trim(EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, intIndex).ToString)) AndAlso dateNewEndDate <= dateCurrentEndDate Then
                         DisplayMessage("End date overlaps with an existing Cap Amount")
-                        Me.qdateStartDate.Focus()
+                        Me.qdateEndDate.Focus()
                         Return True
                     End If
 
@@ -1906,9 +1907,9 @@ Partial Public Class frmBMCAMF
     End Function
 
     ''' <summary>
-    ''' Any edit to district or basis marks the form changed.
+    ''' Any edit to district, basis, cap amount or dates marks the form changed.
     ''' </summary>
-    Private Sub qtxtDistrict_TextChanged(sender As Object, e As EventArgs) Handles qtxtDistrict.TextChanged, qtxtBasis.TextChanged
+    Private Sub qtxtDistrict_TextChanged(sender As Object, e As EventArgs) Handles qtxtDistrict.TextChanged, qtxtBasis.TextChanged, qtxtCapAmount.TextChanged, qdateStartDate.ValueChanged, qdateEndDate.ValueChanged
         ' Writes the backing field, not Dirty, so the DirtyPanel marker and the FindMode rule are
         ' not applied here.
         _Dirty = True
