@@ -166,13 +166,13 @@ Partial Public Class frmBMFTMF
         SetUpStatusStrips()
         SetupIcons()
         ' Add mode without preload starts with an empty grid. Otherwise the code is taken from
-        ' column 1 of the master grid's current row.
+        ' column 0 of the master grid's current row.
         If Me.Mode = QSSSystem.ConstantsAndStructures.QSSEnumerations.DATA_FORM_MODE.ModeAdd AndAlso _ModeAddNoPreload = True Then
             LoadBlankGrid()
         Else
             Dim holdValue As String
             'Get the current row of data in the master table
-            holdValue = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString
+            holdValue = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString
             'Now set up the drop downs
             SetDropDowns(holdValue)
         End If
@@ -1097,14 +1097,16 @@ Partial Public Class frmBMFTMF
 
             ' This is the target total for every row when Type is Plan/Level. If the plan was
             ' found, it is the plan's BplEmprAmount. If not, it is row 0's employee plus employer,
-            ' e.g. 100.00 + 400.00 = 500.00, and every other row must then also total 500.00. If
-            ' row 0 cannot be read as numbers, the target stays 0.
+            ' e.g. 100.00 + 400.00 = 500.00, and every other row must then also total 500.00. A
+            ' blank side of row 0 counts as 0. If row 0 cannot be read as numbers, the target
+            ' stays 0.
             dblPlanSum = 0
             If _booPlanRead Then
                 dblPlanSum = _PlanLevel.BplEmprAmount
             Else
                 Try
-                    dblPlanSum = CType(CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, Decimal) + CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, Decimal), Double)
+                    If qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString <> "" Then dblPlanSum += CType(CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, Decimal), Double)
+                    If qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString <> "" Then dblPlanSum += CType(CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, Decimal), Double)
                 Catch ex As Exception
                 End Try
             End If
@@ -1207,7 +1209,9 @@ Partial Public Class frmBMFTMF
                     temp = CType(sender, QSSSystem.GUI.Controls.QSSGridNET).EditingControl
                     temp.DisplayZeroWhenEmpty = False
                     temp.MoneyPrecision = 4
-                    If CDec(temp.FormattedValue) < 1 Then
+                    ' An empty Low in a row that holds nothing leaves the grid as it is.
+                    If temp.FormattedValue.ToString = "" AndAlso qgrdFTEAmounts(_GRD_NULL_ENTRY_NAME, e.RowIndex).Value.ToString = "" Then Exit Select
+                    If temp.FormattedValue.ToString <> "" AndAlso CDec(temp.FormattedValue) < 1 Then
                         ' Values below 1 get a "0" prefixed before they are stored. The stored
                         ' text is what OrderRows sorts and compares as strings.
                         qgrdFTEAmounts.SetCellValue(e.ColumnIndex, e.RowIndex, "0" & temp.FormattedValue)
@@ -1283,13 +1287,13 @@ Partial Public Class frmBMFTMF
         ' decimals, e.g. "0.2500" before "0.5000" before "1.0000".
         _FTEGrid.DefaultView.Sort = "NULLENTRY DESC, FTELow ASC"
         _FTEGrid.AcceptChanges()
-        ' Stops at RowCount - 2 because each row reads the next row's Low. The last grid row is
-        ' only read, never given a High here.
-        For intRowCount = 0 To qgrdFTEAmounts.RowCount - 2
+        ' Each row reads the next row's Low. The last grid row has no next row, so when filled it
+        ' gets 1.0000.
+        For intRowCount = 0 To qgrdFTEAmounts.RowCount - 1
             If qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount).Value.ToString = "" Then
                 qgrdFTEAmounts(_GRD_FTE_HIGH, intRowCount).Value = ""
 
-            ElseIf qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount + 1).Value.ToString <> "" Then
+            ElseIf intRowCount < qgrdFTEAmounts.RowCount - 1 AndAlso qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount + 1).Value.ToString <> "" Then
                 ' High is one ten-thousandth below the next Low. For Lows 0.0000, 0.5000 and
                 ' 0.7500 the Highs are 0.4999, 0.7499 and 1.0000. The last filled row gets 1.0000
                 ' because the row after it has no Low.

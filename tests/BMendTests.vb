@@ -1,0 +1,32 @@
+' Mends of issue 44, part b: the faults a run shows, driven through frmMain as the user drives the forms.
+
+Partial Public Class ComplexFileTests
+
+    <Fact>
+    Public Sub J106_AllTwentyFteRangesAreSaved()
+        Click("BMFT")
+        Dim f As frmBMFTMF = Open(Of frmBMFTMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim g As DataGridView = f.qgrdFTEAmounts
+        h.Ui(Sub()
+                 f.qtxtAllocation1.Text = "67"
+                 f.qcboType.SelectedValue = "E"
+                 f.qcboAmounts.SelectedValue = "P"
+                 g.CurrentCell = g(0, 0)
+                 ' Twenty ranges, FTE Low 0.04 to 0.80, each typed with its Employee and Employer percent.
+                 For r = 1 To 20
+                     For Each typed In {(r * 0.04).ToString("0.00"), "", "40", "60"}
+                         If typed <> "" Then g.EditingControl.Text = typed
+                         PressKey(g, Keys.Tab)
+                     Next
+                 Next
+             End Sub)
+        Assert.Equal("Add complete.", Press(f, "tsbSave"))
+        Close(f)
+        Click("BMFT")
+        SelectRow("67")
+        f = Open(Of frmBMFTMF)(m.tsmChange)
+        Assert.Equal("0.8000 1.0000 40.00 60.00", h.Ui(Function() String.Join(" ", {0, 1, 2, 3}.Select(Function(c) f.qgrdFTEAmounts(c, 19).Value))))
+        Close(f)
+    End Sub
+
+End Class
