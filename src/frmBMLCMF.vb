@@ -517,7 +517,8 @@ Partial Public Class frmBMLCMF
             Dirty = False
             Me.Cursor = Cursors.Default
             Return True
-        Catch
+        Catch ex As Exception
+            DisplayMessage("Save failed: " & ex.Message)
             Me.Cursor = Cursors.Default
             Return False
         End Try
