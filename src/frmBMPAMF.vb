@@ -167,7 +167,7 @@ Partial Public Class frmBMPAMF
         ' In add mode with ModeAddNoPreload set, no record is fetched and the form opens with the
         ' blank rows selected.
         If Not (Mode = DATA_FORM_MODE.eAddMode And ModeAddNoPreload = True) Then
-            Dim key As String = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(1, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString()
+            Dim key As String = EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString().Trim
             SetDropDowns(key)
         End If
         EnableDisableFields()
@@ -576,6 +576,10 @@ Partial Public Class frmBMPAMF
                     Me.Cursor = Windows.Forms.Cursors.Default
                     Return False
                 End If
+            End If
+
+            If IsNothing(_PackageAssign) Then
+                _PackageAssign = New TELTANORSystem.Databases.BENMGT.M_PKG_ASSIGN
             End If
 
             With _PackageAssign
