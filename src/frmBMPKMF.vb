@@ -841,7 +841,7 @@ Partial Public Class frmBMPKMF
             'setup the pcode string
             With _PackageCode   'most fields are modified throughout the rest of the form, these ones need to be set now.
                 ' SelectedValue.ToString throws when a combo has no selection, and the catch at
-                ' the end then returns False without a message. Every combo here has a "" row, so
+                ' the end then shows the error and returns False. Every combo here has a "" row, so
                 ' a cleared combo still yields "".
                 .BpkDftCobra = Me.qcboCobraFlag.SelectedValue.ToString
                 .BpkDftEmpxRule = Me.qcboAmounts.SelectedValue.ToString
@@ -867,14 +867,13 @@ Partial Public Class frmBMPKMF
                 Dim lintPtr As Integer = 0          'grid pointer
                 ' Plans are packed row by row, left column first, and blanks are dropped. Example:
                 ' row 0 holds "A" and "", row 1 holds "B" and "C", giving BpkPlan(0 to 2) = A, B,
-                ' C. The loop reads rows 0 to 9 without checking the row count, so it relies on
-                ' the 10 rows Setdata builds. A missing row or a Nothing cell throws, and the
-                ' catch returns False.
-                Do     'loop thru grid and get plans
-                    If qgrdPlanCode.Item(_GRD_PLAN_TYPE1, lintPtr).Value.ToString <> "" Then .BpkPlan(lintCount) = qgrdPlanCode.Item(_GRD_PLAN_TYPE1, lintPtr).Value.ToString : lintCount += 1
-                    If qgrdPlanCode.Item(_GRD_PLAN_TYPE2, lintPtr).Value.ToString <> "" Then .BpkPlan(lintCount) = qgrdPlanCode.Item(_GRD_PLAN_TYPE2, lintPtr).Value.ToString : lintCount += 1
+                ' C. The loop reads at most rows 0 to 9, stopping at the grid's row count, and a
+                ' Nothing cell counts as blank.
+                Do While lintPtr <= 9 AndAlso lintPtr < qgrdPlanCode.RowCount     'loop thru grid and get plans
+                    If Convert.ToString(qgrdPlanCode.Item(_GRD_PLAN_TYPE1, lintPtr).Value) <> "" Then .BpkPlan(lintCount) = Convert.ToString(qgrdPlanCode.Item(_GRD_PLAN_TYPE1, lintPtr).Value) : lintCount += 1
+                    If Convert.ToString(qgrdPlanCode.Item(_GRD_PLAN_TYPE2, lintPtr).Value) <> "" Then .BpkPlan(lintCount) = Convert.ToString(qgrdPlanCode.Item(_GRD_PLAN_TYPE2, lintPtr).Value) : lintCount += 1
                     lintPtr += 1
-                Loop While lintPtr <= 9
+                Loop
 
                 'clean out remaining plans
                 For lintPtr = lintCount To 19
@@ -935,6 +934,7 @@ Partial Public Class frmBMPKMF
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            DisplayMessage(ex.Message)
             Return False
 
         End Try
