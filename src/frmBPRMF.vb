@@ -37,7 +37,7 @@ Partial Public Class frmBPRMF
     ''' Holds benefit names by reference number. Index 0 is unused, and indices 1 to 24 are filled
     ''' from the BENEFIT_CTL records.
     ''' </summary>
-    Private _BenCtlData(24) As String
+    Private _BenCtlData(25) As String
     Private _BaseType As New DataTable("_BaseType")
 
     Private _PType As New DataTable("_PType")
@@ -219,6 +219,12 @@ Partial Public Class frmBPRMF
         'Attach any useful data to the form
         BuildDataTables()
 
+        ' The benefit name key needs the two-character year before the record load fills it.
+        If _mainForm.FiscalYear.Length = 4 Then
+            txtFY.Text = Mid(_mainForm.FiscalYear, 3, 2)
+        Else
+            txtFY.Text = _mainForm.FiscalYear
+        End If
         GetBenifitCtlData()
         LoadHardCodedDropDowns()
 
@@ -1051,7 +1057,7 @@ Partial Public Class frmBPRMF
                         End If
                         If .Item(_GRD_PROJ_TYPE, y).Value.ToString = "P" Then
 
-                            If .Item(_GRD_PROJ_AMOUNT, y).Value.ToString Is Nothing OrElse CDbl(.Item(_GRD_PROJ_AMOUNT, y).Value.ToString) > 100 Then
+                            If .Item(_GRD_PROJ_AMOUNT, y).Value IsNot Nothing AndAlso .Item(_GRD_PROJ_AMOUNT, y).Value.ToString <> "" AndAlso CDbl(.Item(_GRD_PROJ_AMOUNT, y).Value.ToString) > 100 Then
                                 DisplayMessage("Project Percent may not be greater than 100.")
                                 .GotoCell(y, _GRD_PROJ_AMOUNT, True)
                                 Return False

@@ -29,4 +29,21 @@ Partial Public Class ComplexFileTests
         Close(f)
     End Sub
 
+    <Fact>
+    Public Sub J102_ReferenceNumber25IsTaken()
+        Click("BPR")
+        Dim f As frmBPRMF = Open(Of frmBPRMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        Dim g As DataGridView = f.qgrdBenefitRates
+        ' The first line's Reference Number: its list opens, 25 is picked, then the Base Amount cell is clicked.
+        h.Ui(Sub()
+                 g.CurrentCell = g(7, 0)
+                 g.BeginEdit(True)
+                 Dim list As ComboBox = CType(g.EditingControl, ComboBox)
+                 list.SelectedIndex = list.FindString("25")
+                 g.CurrentCell = g(3, 0)
+             End Sub)
+        Assert.Equal("25|" & New Point(3, 0).ToString, h.Ui(Function() Convert.ToString(g(7, 0).Value) & "|" & g.CurrentCellAddress.ToString))
+        Close(f)
+    End Sub
+
 End Class
