@@ -490,6 +490,7 @@ Partial Public Class frmCAMF
             End If
             Return True
         Catch ex As Exception
+            DisplayMessage("Unable to save: " & ex.Message)
             Return False
         End Try
     End Function
@@ -504,7 +505,7 @@ Partial Public Class frmCAMF
         ' Each line is written as a 2-digit sequence plus the text padded to 60 characters. For
         ' example, sequence 7 with "ABC" gives "07ABC" followed by 57 spaces. PadRight does not
         ' cut text longer than 60. An element whose read fails is skipped by the per-element Try.
-        For i As Integer = 0 To 95
+        For i As Integer = 0 To UBound(mCredExpDesc)
             Try
                 If Not mCredExpDesc(i).CdedDesc Is Nothing Then
                     strRec = strRec & mCredExpDesc(i).CdedSeqNo.ToString.PadLeft(2, "0"c) & _
@@ -668,7 +669,8 @@ Partial Public Class frmCAMF
         Dim ctl As Control
         Try
             ' Only the form's direct children are visited. txtComments sits inside grpLongPV and
-            ' is not reached, and the lock check box is not one of the cases below.
+            ' is not reached, and the lock check box is not one of the cases below, so both are
+            ' cleared after the loop.
             For Each ctl In Controls
                 ' The match is on the exact class name, so a control of a derived type with
                 ' another name is skipped.
@@ -685,6 +687,8 @@ Partial Public Class frmCAMF
                 End Select
             Next ctl
             ctl = Nothing
+            txtComments.Text = ""
+            qchkLock.Checked = False
         Catch ex As Exception
         End Try
     End Sub
@@ -860,6 +864,7 @@ Partial Public Class frmCAMF
 
             'GET THE RECORD THAT WAS CLICKED IN THE MASTERFILE GRID
             mCredMasters = Nothing
+            mCredExpDesc = New D_CRED_EXP_DESC() {}
 
             'INITIALIZE CRITICAL ELEMENTS BEFORE READING FROM SERVER SETS THE LAST MF RECORD PROPERTY
             'BUILD THE RECORD CALL DATA
@@ -1013,7 +1018,8 @@ Partial Public Class frmCAMF
 #Region " Control Events "
 
     Private Sub qtxtLevel1_TextChanged(sender As Object, e As System.EventArgs) _
-        Handles txtName.TextChanged, txtCode.TextChanged, qtxtAbbr.TextChanged
+        Handles txtName.TextChanged, txtCode.TextChanged, qtxtAbbr.TextChanged, _
+                txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True
     End Sub
 

@@ -22,15 +22,15 @@ Partial Public Class ComplexFileTests
         End Try
     End Sub
 
-    ''' <summary>Adds a credential code with a description through the form, opens it again with Change and gives the
-    ''' description the form shows.</summary>
-    Private Function DescriptionReadBack(Of T As Form)(mfid As String, code As String, comments As Func(Of T, Control)) As String
+    ''' <summary>Adds a credential code with a description (by default "Held by" and the code) through the form, opens
+    ''' it again with Change and gives the description the form shows.</summary>
+    Private Function DescriptionReadBack(Of T As Form)(mfid As String, code As String, comments As Func(Of T, Control), Optional description As String = Nothing) As String
         CloseLeftForms()
         Click(mfid)
         Dim f As T = Open(Of T)(m.tsmAddNewDownloadDefinitionNoPreload)
         h.Ui(Sub()
                  CodeAndName(f.Controls.Find("txtCode", True)(0), f.Controls.Find("txtName", True)(0), code, "DESCRIBED " & code)
-                 comments(f).Text = "Held by " & code
+                 comments(f).Text = If(description, "Held by " & code)
              End Sub)
         Assert.Equal("Add complete.", Press(f, "tsbSave"))
         Close(f)
