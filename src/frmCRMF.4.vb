@@ -55,7 +55,7 @@ Partial Public Class frmCRMF
                 End Try
             End With
         Catch _nex As Exception
-            'do nothing
+            Throw
         Finally
             _FormLoading = False
         End Try
@@ -97,12 +97,12 @@ Partial Public Class frmCRMF
                 Next
             End With
 
-        Catch _Ex As Exception
-            'do nothing
-        Finally
             ' Assigning the fields above fires the change handlers, which set Dirty, so it is
             ' cleared here last to leave a freshly loaded record unchanged.
             Me.Dirty = False
+        Catch _Ex As Exception
+            Throw
+        Finally
             _FormLoading = False
         End Try
 
