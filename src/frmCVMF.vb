@@ -359,7 +359,7 @@ Partial Public Class frmCVMF
                 Dim MyRows() As DataRow
                 ' The duplicate check runs only in Add mode, against the Key column filled by
                 ' LoadSiblings, so _Siblings must be loaded before an add is saved.
-                MyRows = _Siblings.Select("Key = '" & Trim(txtCode.Text) & "'")
+                MyRows = _Siblings.Select("Key = '" & Trim(txtCode.Text).Replace("'", "''") & "'")
                 If (Not MyRows Is Nothing) AndAlso MyRows.Length > 0 Then
                     DisplayMessage(txtCode.Text & " already exists")
                     txtCode.Focus()
@@ -418,6 +418,7 @@ Partial Public Class frmCVMF
             Dirty = False
             Return True
         Catch Ex As Exception
+            DisplayMessage(Ex.Message)
             Return False
 
         End Try
@@ -428,7 +429,7 @@ Partial Public Class frmCVMF
         ' Each filled entry is a 2-digit sequence number plus text padded to 60, 62 characters in
         ' all; sequence 7 is written as "07". This width must match the 62 used when the record is
         ' read back.
-        For loopCount = 0 To 95
+        For loopCount = 0 To 96
             ' Each element has its own Try, so an entry that fails is skipped and the rest are
             ' still appended.
             Try
@@ -571,8 +572,8 @@ Partial Public Class frmCVMF
     Private Sub ClearScreen()
         Try
             Dim cntrl As Control
-            ' Only direct children of the form are visited. txtComments sits inside grpLongPV and
-            ' is not cleared.
+            ' Only direct children of the form are visited. txtComments sits inside grpLongPV, so
+            ' it and the lock check box are cleared after the loop.
             For Each cntrl In Me.Controls
                 Select Case TypeName(cntrl)
                     Case "QSSTextBox" : cntrl.Text = ""
@@ -588,6 +589,8 @@ Partial Public Class frmCVMF
                 End Select
             Next
             cntrl = Nothing
+            txtComments.Text = ""
+            qchkLock.Checked = False
         Catch ex As Exception
         End Try
     End Sub
@@ -732,6 +735,7 @@ Partial Public Class frmCVMF
 
             Dim objCustomSocketRequest As New RecordCall
             mCredMasters = Nothing
+            mCredExpDesc = New D_CRED_EXP_DESC() {}
             With objCustomSocketRequest
                 .District = UserDiNo
                 .FY = UserYear
@@ -875,11 +879,8 @@ Partial Public Class frmCVMF
 
 #End Region 'REQUIRED ROUTINES FOR COMPLICATED MASTER FILES
 
-    ''' <summary>
-    ''' Only the code, name and abbreviation mark the form dirty; edits to the description or lock
-    ''' flag do not.
-    ''' </summary>
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qtxtAbbr.TextChanged, txtCode.TextChanged, txtName.TextChanged
+    Private Sub qtxtLevel1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qtxtAbbr.TextChanged, txtCode.TextChanged, txtName.TextChanged, _
+                txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True
     End Sub
 
