@@ -456,8 +456,8 @@ Partial Public Class frmCWMF
             Dirty = False
             Return True
         Catch ex As Exception
-            ' Every failure returns False without a message. Callers only learn the reason from
-            ' what DisplayMessage already showed.
+            ' Every failure returns False. An unexpected error is shown through DisplayMessage.
+            DisplayMessage("Save failed: " + ex.Message)
             Return False
         End Try
     End Function
@@ -469,7 +469,7 @@ Partial Public Class frmCWMF
         ' GetComplicatedMasterFileRecord splits the reply on the same 62.
         mlstrHoldString = mCredMasters.AsString(_MySocketProxy.ServerDataType)
         'Loop thru the array
-        For x As Integer = 0 To 95
+        For x As Integer = 0 To 96
             ' Empty slots are skipped. The per-slot Try keeps one bad slot from stopping the rest
             ' of the rows.
             Try
@@ -617,7 +617,7 @@ Partial Public Class frmCWMF
     Private Sub ClearScreen()
         Try
             ' Only direct children of the form are visited. txtComments inside grpLongPV and the
-            ' lock check box keep their values. Clearing text boxes marks the form dirty.
+            ' lock check box are cleared after the loop. Clearing text boxes marks the form dirty.
             For Each ctl As Control In Controls
                 Select Case TypeName(ctl)
                     Case "TELTANORTextBox"
@@ -635,6 +635,8 @@ Partial Public Class frmCWMF
 
                 End Select
             Next
+            txtComments.Text = ""
+            qchkLock.Checked = False
         Catch ex As Exception
         End Try
     End Sub
@@ -791,9 +793,10 @@ Partial Public Class frmCWMF
         Try
             Dim mlrcGrid As New GlobalServerCalls.RecordCall
             Dim mlstrResult As String
-            ' A fresh, empty record is created before the call. If the reply is not "03", Setdata
-            ' shows this empty record rather than the previous one.
+            ' A fresh, empty record and description are created before the call. If the reply is
+            ' not "03", Setdata shows this empty record rather than the previous one.
             mCredMasters = New M_CRED_MASTERS
+            mCredExpDesc = New D_CRED_EXP_DESC() {}
             With mlrcGrid
                 .District = UserDiNo
                 .FY = UserYear
@@ -928,11 +931,8 @@ Partial Public Class frmCWMF
             _FormLoading = False
         End Try
     End Sub
-    ''' <summary>
-    ''' Only code, name and abbreviation edits mark the form dirty. Lock and description edits do
-    ''' not.
-    ''' </summary>
-    Private Sub qtxtLevel1_TextChanged(sender As Object, e As EventArgs) Handles txtName.TextChanged, qtxtAbbr.TextChanged, txtCode.TextChanged
+    Private Sub qtxtLevel1_TextChanged(sender As Object, e As EventArgs) Handles txtName.TextChanged, qtxtAbbr.TextChanged, txtCode.TextChanged,
+                                                                                txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True
     End Sub
     Private Sub txtCode_Validated(sender As Object, e As EventArgs) Handles txtCode.Validated
