@@ -182,12 +182,11 @@ Partial Public Class frmCopyDAPN
                 LoadFY()
                 qddToYear.Editable = False
 
-                GetUsersec()
-
                 qtbFromPositionNo.Text = _InitialPos
-                ' This runs after the odometer query, so that query used the year LoadFY picked,
-                ' not _InitialYr.
+                ' This runs before the odometer query, so that query uses _InitialYr.
                 SelectItemByString(qddFromYear, _InitialYr, True, True, -1)
+
+                GetUsersec()
 
                 cFromPos = .Columns("colFromPosition").Index
                 cDesc = .Columns("colDesc").Index
@@ -226,7 +225,7 @@ Partial Public Class frmCopyDAPN
             TELTANORSystem.TELTANORNetBase.CoreRoutines.SetupFormCaption(Me, MYTITLE, TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo & " - " & DirectCast(_DistrictsDictionary(TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo), TELTANORSystem.Databases.PERPAY.DISTRICT).Name, "TELTANOR/OASIS")
         Catch ex As Exception
             Try
-                TELTANORSystem.TELTANORNetBase.CoreRoutines.SetupFormCaption(Me, MYTITLE, DirectCast(_DistrictsDictionary(TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo), TELTANORSystem.Databases.PERPAY.DISTRICT).Name & " - " & TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiName, "TELTANOR/OASIS")
+                TELTANORSystem.TELTANORNetBase.CoreRoutines.SetupFormCaption(Me, MYTITLE, TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo & " - " & TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiName, "TELTANOR/OASIS")
             Catch ex1 As Exception
                 TELTANORSystem.TELTANORNetBase.CoreRoutines.SetupFormCaption(Me, MYTITLE, TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo & " - NO NAME", "TELTANOR/OASIS")
             End Try
@@ -1082,7 +1081,7 @@ Partial Public Class frmCopyDAPN
         Try
             msg = "verifying ..."
             DisplayStatus(msg)
-            If _CopySingle Then
+            If _CopySingle OrElse _SingleSelect Then
                 Dim desc As String = ""
                 ok = VerifyCopySingle(desc)
                 'If there are multiple instances of one position number from a year to copy
