@@ -239,7 +239,7 @@ Partial Public Class frmCopySalarySchedule
             ' assigned and the dropdown keeps its prior contents.
             BargUnits = GlobalServerCalls.CallForBargUnits(qtbDi.Text, _SelectedFY2)
         Catch ex As Exception
-
+            DisplayStatus("Unable to load Bargaining Units: " + ex.Message)
         End Try
     End Sub
     Private Sub LoadBargUnits()
@@ -297,12 +297,12 @@ Partial Public Class frmCopySalarySchedule
 
     Private Sub frmCopySalarySchedule_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Try
-            ' The caption falls back in stages: district number and name, then name and
-            ' UserDiName, then "NO NAME" when the district lookup fails.
+            ' The caption falls back in stages: district number and name, then number and
+            ' UserDiName, then "NO NAME".
             SetupFormCaption(Me, "Copy Salary Schedules", UserDiNo + " - " + CType(_DistrictsDictionary(TELTANORClass.UserDiNo), PERPAY.DISTRICT).Name, "TELTANOR/OASIS")
         Catch ex As Exception
             Try
-                SetupFormCaption(Me, "Copy Salary Schedules", CType(_DistrictsDictionary(TELTANORClass.UserDiNo), PERPAY.DISTRICT).Name + " - " + UserDiName, "TELTANOR/OASIS")
+                SetupFormCaption(Me, "Copy Salary Schedules", UserDiNo + " - " + UserDiName, "TELTANOR/OASIS")
             Catch
                 SetupFormCaption(Me, "Copy Salary Schedules", UserDiNo + " - " + "NO NAME", "TELTANOR/OASIS")
             End Try
@@ -341,7 +341,7 @@ Partial Public Class frmCopySalarySchedule
                 cellvalue = .GetCellValue(C_BU_COLPROJECTION, e.RowIndex)
                 If cellvalue IsNot Nothing AndAlso Not BlankStringValue(cellvalue.ToString) Then
                     If Not IsNumeric(cellvalue.ToString.Trim) Then
-                        .SetCellValue(e.ColumnIndex, e.RowIndex, "")
+                        .SetCellValue(C_BU_COLPROJECTION, e.RowIndex, "")
                         .EndEdit()
                         Exit Sub
                     End If
