@@ -152,7 +152,7 @@ SkipOutModelCheck:  '---
                     If BlankStringValue(UValue.ToString) Then GoTo NextColumn
                     If Not IsNumeric(UValue.ToString.Trim) Then
                         '--- default to Blank, invalid value
-                        .SetCellValue(ColumnIndex, RowIndex, "")
+                        .SetCellValue(C_SS_COLS_PROJECTION, RowIndex, "")
                         .EndEdit()
                         GoTo NextColumn
                     End If
