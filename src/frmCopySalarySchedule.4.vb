@@ -621,12 +621,14 @@ Partial Public Class frmCopySalarySchedule
                     ' j counts valid schedule rows.
                     Dim j As Integer = 0
 
-                    ' Clears a '?' left on the first row by an earlier check.
-                    If qgSelect.Rows(rowNumber).HeaderCell.Value IsNot Nothing Then
-                        If Not CoreRoutines.BlankStringValue(qgSelect.Rows(rowNumber).HeaderCell.Value.ToString) Then
-                            qgSelect.Rows(rowNumber).HeaderCell.Value = ""
+                    ' Clears a '?' left on rows 1 to 10 by an earlier check.
+                    For rowNumber = 0 To Math.Min(9, qgSelect.Rows.Count - 1)
+                        If qgSelect.Rows(rowNumber).HeaderCell.Value IsNot Nothing Then
+                            If Not CoreRoutines.BlankStringValue(qgSelect.Rows(rowNumber).HeaderCell.Value.ToString) Then
+                                qgSelect.Rows(rowNumber).HeaderCell.Value = ""
+                            End If
                         End If
-                    End If
+                    Next
 
                     rowNumber = 0
                     ' Grid row index 0 fills the _1 fields. The grid must have at least ten rows
