@@ -47,7 +47,7 @@ Partial Public Class frmCopySalarySchedule
                     ' Only the first duplicate is reported. The function exits there, so later
                     ' slots are never checked and msgOut holds at most one duplicate message from
                     ' this call.
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -60,7 +60,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_2 & .BUToBU_2
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -74,7 +74,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_3 & .BUToBU_3
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -88,7 +88,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_4 & .BUToBU_4
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -102,7 +102,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_5 & .BUToBU_5
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -116,7 +116,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_6 & .BUToBU_6
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -130,7 +130,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_7 & .BUToBU_7
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -144,7 +144,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_8 & .BUToBU_8
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -158,7 +158,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_9 & .BUToBU_9
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
@@ -172,7 +172,7 @@ Partial Public Class frmCopySalarySchedule
 
                 sTemp = .BUToYear4_10 & .BUToBU_10
                 If bDict.ContainsKey(sTemp) Then
-                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row" & bDict.Item(sTemp).ToString & ".  "
+                    msgOut &= "Row " & nRows.ToString & ": To Year/To Bargaining Unit duplicates row " & bDict.Item(sTemp).ToString & ".  "
                     ValidateCopyBU = False
                     Exit Function
                 Else
