@@ -89,40 +89,58 @@ Partial Public Class frmDAPMF
                     cboTest4.SelectedValue = .ReqTest(3)
                     cboTest5.SelectedValue = .ReqTest(4)
                     cboTest6.SelectedValue = .ReqTest(5)
-                    ' A zero score leaves the text box as it was rather than clearing it. Nonzero
+                    ' A zero score clears the text box. Nonzero
                     ' scores are padded to four digits, so 75 shows as "0075".
                     If .ReqTestScore(0) <> 0 Then
                         txtTest1.Text = .ReqTestScore(0).ToString.PadLeft(4, "0"c)
+                    Else
+                        txtTest1.Text = ""
                     End If
                     If .ReqTestScore(1) <> 0 Then
                         txtTest2.Text = .ReqTestScore(1).ToString.PadLeft(4, "0"c)
+                    Else
+                        txtTest2.Text = ""
                     End If
                     If .ReqTestScore(2) <> 0 Then
                         txtTest3.Text = .ReqTestScore(2).ToString.PadLeft(4, "0"c)
+                    Else
+                        txtTest3.Text = ""
                     End If
                     If .ReqTestScore(3) <> 0 Then
                         txtTest4.Text = .ReqTestScore(3).ToString.PadLeft(4, "0"c)
+                    Else
+                        txtTest4.Text = ""
                     End If
                     If .ReqTestScore(4) <> 0 Then
                         txtTest5.Text = .ReqTestScore(4).ToString.PadLeft(4, "0"c)
+                    Else
+                        txtTest5.Text = ""
                     End If
                     If .ReqTestScore(5) <> 0 Then
                         txtTest6.Text = .ReqTestScore(5).ToString.PadLeft(4, "0"c)
+                    Else
+                        txtTest6.Text = ""
                     End If
                     'Experience
                     cboExpRequired1.SelectedValue = .ReqEx(0)
                     cboExpRequired2.SelectedValue = .ReqEx(1)
                     cboExpRequired3.SelectedValue = .ReqEx(2)
-                    ' Years use the same rule with two digits, so 5 shows as "05" and 0 leaves the
-                    ' box untouched.
+                    ' Years use the same rule with two digits, so 5 shows as "05" and 0 clears the
+                    ' box.
                     If .ReqExpYears(0) <> 0 Then
                         txtYears1.Text = .ReqExpYears(0).ToString.PadLeft(2, "0"c)
+                    Else
+                        txtYears1.Text = ""
                     End If
                     If .ReqExpYears(1) <> 0 Then
                         txtYears2.Text = .ReqExpYears(1).ToString.PadLeft(2, "0"c)
+                    Else
+                        txtYears2.Text = ""
                     End If
                     If .ReqExpYears(2) <> 0 Then
                         txtYears3.Text = .ReqExpYears(2).ToString.PadLeft(2, "0"c)
+                    Else
+                        txtYears3.Text = ""
                     End If
                     cboExperience1.SelectedValue = .ReqExperience(0)
                     cboExperience2.SelectedValue = .ReqExperience(1)
