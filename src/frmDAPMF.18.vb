@@ -448,7 +448,10 @@ Partial Public Class frmDAPMF
             ' Three accounts give intTotSize 246, filling columns 39 through 284.
             Mid(strSendString, 39, intTotSize) = strRecString
         Catch excError As Exception
-
+            _booAccountRecordUpdated = False
+            DisplayMessage("Add failed.")
+            System.Windows.Forms.MessageBox.Show(excError.Message, ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Function
         End Try
 
         DisplayMessage("Registering Callback Delegate..")
