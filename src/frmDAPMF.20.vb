@@ -455,7 +455,7 @@ Partial Public Class frmDAPMF
             If str_Recs(LBound(str_Recs)) Is Nothing Then 'The first cell is nothing then we have no records AND pass it to displaymessage
                 ' With no records, the server's own text is shown instead of a fixed message.
                 DisplayMessage(RTrim(strInfo))
-                _RequiredRecord = Nothing
+                _EmployeeList = Nothing
 
                 Dim emptyList() As String = Nothing
                 ' LoadEmployeeList is passed Nothing so the list can be cleared when the position
@@ -479,13 +479,13 @@ Partial Public Class frmDAPMF
                         DisplayMessage("")
                         Return
                     Case "04" 'Fail
-                        _RequiredRecord = Nothing
+                        _EmployeeList = Nothing
                     Case "05" 'Error
                         'Do nothing
                 End Select
 
             Catch ex As Exception
-                _RequiredRecord = Nothing
+                _EmployeeList = Nothing
             End Try
             _IsProcessing = False
         End If
