@@ -19,8 +19,8 @@ Partial Public Class frmDAPMF
         ' A missing list still recomputes the totals. Since the grid source was just cleared,
         ' assigned FTE comes out 0.
         If pstrData Is Nothing OrElse
-            (pstrData.Length = 0 AndAlso
-            pstrData(0) = "") Then
+            (pstrData.Length = 0 OrElse
+            (pstrData.Length = 1 AndAlso pstrData(0) = "")) Then
 
             'No Records Were Returned
             ComputeFTECalculations()
@@ -233,7 +233,9 @@ Partial Public Class frmDAPMF
             Next intRow
 
         Catch ex As Exception
-
+            DisplayMessage("Unable to load the employee list.")
+            ComputeFTECalculations()
+            Exit Sub
         End Try
 
         Try
