@@ -233,7 +233,7 @@ Partial Public Class frmDAPMF
                     ' An unknown code is added as a "**Not on File**" row and selected, so the
                     ' typed value is kept instead of being cleared.
                     AddSeniority(SeniorityClass, "**Not on File**", True)
-                    If Me.qlSeniorityNotOnFile.Visible = True Then Me.qlSeniorityNotOnFile.Visible = False
+                    If Me.qlSeniorityNotOnFile.Visible = False Then Me.qlSeniorityNotOnFile.Visible = True
                 End If
             End If
         End If
@@ -505,6 +505,7 @@ Partial Public Class frmDAPMF
             MyGraphics.DrawRectangle(Pens.DeepPink, MyRectangle)
         End If
 
+        MyGraphics.Dispose()
         MyGraphics = cboWorkCalendar.Parent.CreateGraphics
         If off = True Then
             MyGraphics.Clear(Color.White)
@@ -517,6 +518,7 @@ Partial Public Class frmDAPMF
             MyGraphics.DrawRectangle(Pens.DeepPink, MyRectangle)
         End If
 
+        MyGraphics.Dispose()
         MyGraphics = dtpPosStart.Parent.CreateGraphics
         If off = True Then
             MyGraphics.Clear(Color.White)
@@ -528,6 +530,7 @@ Partial Public Class frmDAPMF
             MyRectangle.Height = MyRectangle.Height + 6
             MyGraphics.DrawRectangle(Pens.DeepPink, MyRectangle)
         End If
+        MyGraphics.Dispose()
     End Sub
 
     Private Sub DrawComboTextBoxToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DrawComboTextBoxToolStripMenuItem.Click
