@@ -75,7 +75,7 @@ Partial Public Class frmDAPMF
         End If
     End Sub
 
-    Private Sub grdMain_BeforeColumSort(ByVal ColumnNumber As Integer, ByVal Cancel As Boolean) Handles grdMain.BeforeColumSort
+    Private Sub grdMain_BeforeColumSort(ByVal ColumnNumber As Integer, ByRef Cancel As Boolean) Handles grdMain.BeforeColumSort
         'Disallow sorting of the accounts that can hold multiple placement related accounts
         Cancel = True
     End Sub
@@ -452,7 +452,7 @@ Partial Public Class frmDAPMF
     Private Sub cboSelectPosition_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboSelectPosition.SelectedIndexChanged
         ' While _MySetup is set, selecting a position does nothing.
         If Not _MySetup Then
-            ' The form is disabled during the load and re-enabled after the Try, so a swallowed
+            ' The form is disabled during the load and re-enabled after the Try, so an
             ' exception still leaves it enabled.
             Me.Enabled = False
             Try
@@ -482,6 +482,7 @@ Partial Public Class frmDAPMF
                     Me.EnableDisableFields()
                 End If
             Catch ex As Exception
+                MessageBox.Show(ex.Message, ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             Me.Enabled = True
         End If
