@@ -626,7 +626,7 @@ Partial Public Class frmDAPMF
             ' empty previous value matches the blank row and never reaches here.
             If Me.cboSeniority.SelectedValue Is Nothing Then
                 AddSeniority(strSelected, "**Not on File**", True)
-                Me.qlSeniorityNotOnFile.Visible = False
+                Me.qlSeniorityNotOnFile.Visible = True
             End If
         Catch exNC As Exception
         End Try
