@@ -200,7 +200,7 @@ Partial Public Class frmDAPNAddAllocation
                 .PcpaFunction = selectedItem.ListItemTag.ToString
             End If
 
-            .PcpaFundingClass = qtbFundingClass.Text.Trim
+            .PcpaFundingClass = qtbFundingClass.Text.Trim.ToUpper
             ' Location is fixed again here because it can be saved without passing through its
             ' Validating handler.
             .PcpaLocation = GetFixedLengthString(qtbLocation.Text.Trim, 4, "0"c, False)
@@ -346,7 +346,7 @@ Partial Public Class frmDAPNAddAllocation
             DisplayStatus("")
 
             If Not Trim(.Text) = "" Then
-                ' Funding class is upper-cased on leaving the box; GetData only trims it.
+                ' Funding class is upper-cased on leaving the box; GetData also trims and upper-cases it.
                 .Text = .Text.ToUpper
             End If
 
