@@ -185,7 +185,7 @@ Partial Public Class frmDAPNList
             SetupFormCaption(Me, _MyTitle, UserDiNo & " - " & CType(_DistrictsDictionary(UserDiNo), PERPAY.DISTRICT).Name, "TELTANOR/OASIS")
         Catch ex As Exception
             Try
-                SetupFormCaption(Me, _MyTitle, CType(_DistrictsDictionary(UserDiNo), PERPAY.DISTRICT).Name & " - " & UserDiName, "TELTANOR/OASIS")
+                SetupFormCaption(Me, _MyTitle, UserDiNo & " - " & UserDiName, "TELTANOR/OASIS")
             Catch ex2 As Exception
                 SetupFormCaption(Me, _MyTitle, UserDiNo & " - NO NAME", "TELTANOR/OASIS")
             End Try
@@ -381,7 +381,9 @@ Partial Public Class frmDAPNList
 
                 ' This adds one empty row per detail record. The loop below fills them in order
                 ' through rowIndex.
-                qgMain.Rows.Add(.Details.Length)
+                If .Details.Length > 0 Then
+                    qgMain.Rows.Add(.Details.Length)
+                End If
 
                 For Each Det As String In .Details
                     qgMain.Rows(rowIndex).Cells(SELCHK).Value = False
@@ -549,9 +551,9 @@ Partial Public Class frmDAPNList
                         s(ctr) = New PositionData
                         With s(ctr)
                             .FromPositionNo = Mid(posdesc, 1, 6)
-                            ' Every entry is stamped with the current year. GetMasterFileData
+                            ' Every entry is stamped with the year last fetched. GetMasterFileData
                             ' clears the list on each fetch, so all entries come from this year.
-                            .FromYear = Year
+                            .FromYear = _SavedYear
                             .Description = Mid(posdesc, 10)
                         End With
 
@@ -560,7 +562,7 @@ Partial Public Class frmDAPNList
 
                     _selections = s
 
-                    RaiseEvent SelectionMade(s, _year)
+                    RaiseEvent SelectionMade(s, _SavedYear)
 
                     Me.DialogResult = DialogResult.OK
 
