@@ -87,6 +87,7 @@ Partial Public Class frmDAPNMF
                 TELTANORNetBase.GLLookupWrapper.ShowLookUp(strAcct)
                 ' If a previous poll is still running, no second worker starts and that running
                 ' poll picks up the result.
+                BackgroundWorker2.WorkerSupportsCancellation = True
                 If Not BackgroundWorker2.IsBusy Then BackgroundWorker2.RunWorkerAsync()
             Catch ex As Exception
 
@@ -99,17 +100,21 @@ Partial Public Class frmDAPNMF
     Private Sub BackgroundWorker2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Try
             Dim strTemp As String = ""
-            ' Polls every 100 ms. Only a non-blank AccountReturned ends the loop, so this worker
-            ' keeps running until the lookup hands back an account.
-            While strTemp.Trim.Length <= 0
+            ' Polls every 100 ms. A non-blank AccountReturned or a cancel request (sent when the
+            ' form closes) ends the loop.
+            While strTemp.Trim.Length <= 0 AndAlso Not BackgroundWorker2.CancellationPending
                 strTemp = TELTANORNetBase.GLLookupWrapper.AccountReturned
                 System.Threading.Thread.Sleep(100)
             End While
-            UpdateAccountClass(strTemp)
+            If strTemp.Trim.Length > 0 Then UpdateAccountClass(strTemp)
         Catch ex As Exception
 
         End Try
 
+    End Sub
+
+    Private Sub StopAccountLookupPoll(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If BackgroundWorker2.IsBusy AndAlso BackgroundWorker2.WorkerSupportsCancellation Then BackgroundWorker2.CancelAsync()
     End Sub
 
     Private Sub UpdateAccountClass(ByVal clipText As String)
