@@ -1131,11 +1131,11 @@ Partial Public Class frmDAPNMF
                             End If
                             If IsDate(strToDate) Then
                                 If Not isZeroDate(CDate(strToDate)) Then
-                                    If IsDateBeforeFiscalYear(CurrentYear2Digits, CDate(strToDate)) OrElse IsDateAfterFiscalYear(CurrentYear2Digits, CDate(strToDate)) Then
-                                        ' An end date on either side of the fiscal year is
-                                        ' replaced by endDate, again only locally. The order and
-                                        ' prior-year checks below then compare against the fiscal
-                                        ' year end instead of the typed date.
+                                    If IsDateAfterFiscalYear(CurrentYear2Digits, CDate(strToDate)) Then
+                                        ' An end date after the fiscal year is replaced by
+                                        ' endDate, again only locally. The order check below then
+                                        ' compares against the fiscal year end instead of the
+                                        ' typed date.
                                         strToDate = endDate.ToShortDateString
                                     End If
                                 End If
