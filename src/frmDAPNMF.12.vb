@@ -324,6 +324,7 @@ Partial Public Class frmDAPNMF
             .Columns("AuditDate").SortMode = DataGridViewColumnSortMode.NotSortable
             .Columns.Item("AuditDate").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns.Item("AuditDate").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns.Item("AuditDate").DataPropertyName = "gAuditDate"
 
         End With
     End Sub
