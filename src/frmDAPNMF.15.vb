@@ -22,7 +22,7 @@ Partial Public Class frmDAPNMF
     Private Sub LoadRequiredTab()
         If IsNothing(_RequiredRecord) = False Then
             If _RequiredRecord.ReqCr IsNot Nothing Then
-                ' Any exception in this block is swallowed, so a failure on one slot leaves every
+                ' Any exception in this block is reported, but a failure on one slot leaves every
                 ' later slot on the tab unset. Keep the slot order in mind when adding fields.
                 Try
                     ' Each slot follows the same rule. Assigning SelectedValue leaves it Nothing
@@ -182,7 +182,7 @@ Partial Public Class frmDAPNMF
 
                     End With
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
 
             End If
