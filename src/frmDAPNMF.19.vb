@@ -1182,7 +1182,6 @@ Partial Public Class frmDAPNMF
             _newPosition.PerDiem = 0
 
             _newPosition.SplitFlag = ""
-            _newPosition.Rfu2 = ""
             Try
                 Integer.TryParse(UcD_PC_Position1.PositionNumber, _newPosition.SupPos)
 
