@@ -137,6 +137,7 @@ Partial Class frmDAPNMF
                             i += 1
                         End If
                     Next
+                    ReDim Preserve _PosAllocationRecords(i - 1)
                 Case "03"
                     DisplayMessage("")
                     remDatabaseEventHandles()
@@ -398,6 +399,7 @@ Partial Class frmDAPNMF
                             i += 1
                         End If
                     Next
+                    ReDim Preserve _JobFunctionRecords(i - 1)
                 Case "03"
                     DisplayMessage("")
                     remDatabaseEventHandles()
