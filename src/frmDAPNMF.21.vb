@@ -58,7 +58,9 @@ Partial Public Class frmDAPNMF
             Mid$(strSendBuf, 39, iItemLen + iItemLen1) = strItemData & strItemData1
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, TELTANORSystem.TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _booPositionRecordUpdated = False
+            Return Nothing
         End Try
 
         'register delegate
@@ -201,7 +203,9 @@ Partial Public Class frmDAPNMF
             Mid$(strSendBuf, 39, iItemLen + iItemLen1) = strItemData & strItemData1
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, TELTANORSystem.TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _booPositionRecordUpdated = False
+            Return Nothing
         End Try
 
         'register delegate
@@ -312,7 +316,9 @@ Partial Public Class frmDAPNMF
             ' the rest of the key stays blank.
             Mid$(strSendBuf, 13, 6) = strKey
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, TELTANORSystem.TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _booRecordDeleted = False
+            Return Nothing
         End Try
 
         'register delegate
@@ -438,7 +444,7 @@ Partial Public Class frmDAPNMF
             Dim Itemdata As String = ""
             Dim i As Integer = 0
             ' There is no Nothing check here. If _AccountRecord is Nothing, UBound throws into the
-            ' empty Catch, and the header alone is sent in an otherwise blank buffer.
+            ' Catch, which reports the error and returns without sending anything.
             Dim iArrayUBound As Integer = UBound(_AccountRecord)
             For i = 0 To iArrayUBound
                 iTotalLen += iItemLen
@@ -461,7 +467,9 @@ Partial Public Class frmDAPNMF
             ' the 24th is cut off without an error.
             Mid$(strSendBuf, 39, iTotalLen) = Itemdata
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, TELTANORSystem.TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _booAccountRecordUpdated = False
+            Return Nothing
         End Try
 
         'register delegate
@@ -610,7 +618,9 @@ Partial Public Class frmDAPNMF
                 Mid$(strSendBuf, 39, iTotalLen) = Itemdata
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, TELTANORSystem.TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _booAccountRecordUpdated = False
+            Return Nothing
         End Try
 
         'register delegate
