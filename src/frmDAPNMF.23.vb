@@ -220,7 +220,7 @@ Partial Public Class frmDAPNMF
     Private Sub LoadEmployeeList(ByRef pstrData() As String)
 
         grdList.DataSource = Nothing
-        If pstrData Is Nothing OrElse (pstrData.Length = 0 AndAlso pstrData(0) = "") Then
+        If pstrData Is Nothing OrElse pstrData.Length = 0 OrElse (pstrData.Length = 1 AndAlso pstrData(0) = "") Then
             ComputeFTECalculations() 'Go graciously on if we have nothing
 
             Exit Sub
