@@ -102,13 +102,14 @@ Partial Public Class frmDAPNMF
         End Try
 
         Dim decTotalFTE As Decimal = 0
+        Dim blnTotalFTEValid As Boolean = True
 
         Try
             ' This is an exact match on the trimmed label text. Any other wording, including a
             ' difference in case, uses the job FTE alone.
             If lblEmpListMultiEnabled.Text.Trim = "FTE Multiplier Enabled: Yes" Then
-                ' If either text does not convert, the Catch blanks the total, but decTotalFTE
-                ' stays 0. Open is then shown as minus the assigned FTE.
+                ' If either text does not convert, the Catch blanks the total, and open is
+                ' blanked as well.
                 Dim decTotalWorkingHours As Decimal = CDec(qmbJobFTE.Text)
                 Dim decEmpListWorkingHours As Decimal = CDec(txtEmpListFTEMult.Text)
 
@@ -122,6 +123,7 @@ Partial Public Class frmDAPNMF
             Me.txtTotalFTE.ClipText = Math.Round(decTotalFTE, 4).ToString
         Catch ex As Exception
             Me.txtTotalFTE.ClipText = ""
+            blnTotalFTEValid = False
         End Try
 
         Try
@@ -132,7 +134,11 @@ Partial Public Class frmDAPNMF
         Try
             ' Open FTE can be negative when assigned exceeds total. Example: total 1.0 and
             ' assigned 1.25 show -0.25.
-            Me.txtOpenFTE.ClipText = Math.Round(decTotalFTE - decAssignedFTE, 4).ToString
+            If blnTotalFTEValid Then
+                Me.txtOpenFTE.ClipText = Math.Round(decTotalFTE - decAssignedFTE, 4).ToString
+            Else
+                Me.txtOpenFTE.ClipText = ""
+            End If
 
         Catch ex As Exception
             Me.txtOpenFTE.ClipText = ""
@@ -304,6 +310,9 @@ Partial Public Class frmDAPNMF
        Handles bgrScreenLoad.RunWorkerCompleted
 
         _backgroundworkerprocessing = False
+        If e.Error IsNot Nothing Then
+            DisplayMessage(e.Error.Message)
+        End If
 
     End Sub
 
