@@ -183,12 +183,13 @@ Partial Public Class frmDAPNMF
 
 
         dr = dtParent.NewRow()
+        dr("recnum") = _PosAllocationRecords.Length - 1
 
-        ppa = _PosAllocationRecords(_PosAllocationRecords.Length - 1)
+        ppa = New PERPAY.PC_POS_ALLOCATION("")
 
-        ' Only the string fields are reset here; numeric and date fields keep whatever the slot
-        ' already held.
+        ' A new record for the new slot, with its string fields reset.
         InitPosAllocationRecord(ppa)
+        _PosAllocationRecords(_PosAllocationRecords.Length - 1) = ppa
 
 
         dr("PcpaDiNo") = Format(jbf.JbfDist)
@@ -245,6 +246,7 @@ Partial Public Class frmDAPNMF
 
         dr = dtParent.NewRow()
 
+        dr("recnum") = 0
         dr("PcpaDiNo") = "007"
         dr("PcpaYrNo") = "2009"
         dr("PcpaFunctionName") = "Mastery of Sci-Fi Literature I"
