@@ -40,7 +40,7 @@ Partial Public Class frmDAPNMF
         With grdFunctions
             If _FunctionsTabIsEnabled AndAlso Mode <> DATA_FORM_MODE.NO_RECORDS_MODE AndAlso Not .Columns("Schedule") Is Nothing Then
                 Dim ScheduleColumn As Integer = .Columns("Schedule").Index
-                If e.ColumnIndex = ScheduleColumn Then
+                If e.ColumnIndex = ScheduleColumn AndAlso e.RowIndex >= 0 Then
                     Dim row As DataGridViewRow = .Rows(e.RowIndex)
                     Dim rowView As DataRowView = TryCast(row.DataBoundItem, DataRowView)
                     Dim recnum As Integer
@@ -216,7 +216,7 @@ Partial Public Class frmDAPNMF
 
         With grdFunctions
             Select Case e.ColumnIndex
-                Case .Columns("Schedule").Index
+                Case If(.Columns("Schedule") Is Nothing, -2, .Columns("Schedule").Index)
                     Dim recnum As String = Format(.GetCellValue(.Columns("recnum").Index, e.RowIndex))
                 Case .Columns("PcpaFunction").Index
                     If Not .GetCellValue(e.ColumnIndex, e.RowIndex) Is Nothing Then
@@ -240,8 +240,8 @@ Partial Public Class frmDAPNMF
                         .SetCellValue(.Columns("PcpaFunctionName").Index, e.RowIndex, functionName)
                     End If
                 Case .Columns("PcpaLocation").Index
-                    Dim recnum As String = .GetCellValue(.Columns("recnum").Index, e.RowIndex).ToString
-                    Dim Location As String = Trim(.GetCellValue(e.ColumnIndex, e.RowIndex).ToString)
+                    Dim recnum As String = Convert.ToString(.GetCellValue(.Columns("recnum").Index, e.RowIndex))
+                    Dim Location As String = Trim(Convert.ToString(.GetCellValue(e.ColumnIndex, e.RowIndex)))
                     ' A non-numeric location is reported and left as typed. A numeric one is
                     ' rewritten to a fixed length of 4, filled with '0'.
                     If Not IsNumeric(Location) Then
@@ -297,14 +297,16 @@ Partial Public Class frmDAPNMF
                 Case ScheduleColumnIndex
                     ' Nothing to summarize when there are no records, no nested grid yet, no child
                     ' rows, or an empty nested grid.
+                    Dim recnum As Integer
+                    Integer.TryParse(Convert.ToString(.Rows(e.RowIndex).Cells("recnum").Value), recnum)
                     If Mode = DATA_FORM_MODE.NO_RECORDS_MODE _
                        OrElse _lastPosAllocChildGrid Is Nothing _
-                       OrElse BSKids(e.RowIndex).Count = 0 _
+                       OrElse BSKids(recnum).Count = 0 _
                        OrElse _lastPosAllocChildGrid.Rows.Count = 0 Then
                     Else
                         ' The summary is rebuilt only when the nested grid is showing this row's
                         ' allocation.
-                        If _lastPosAllocChildGrid.Rows(0).Cells("recnum").Value.ToString = DirectCast(BSKids(e.RowIndex).Item(0), DataRowView)!recnum.ToString Then
+                        If _lastPosAllocChildGrid.Rows(0).Cells("recnum").Value.ToString = DirectCast(BSKids(recnum).Item(0), DataRowView)!recnum.ToString Then
                             Dim Row As DataGridViewRow = .Rows(e.RowIndex)
                             Dim PosAllocView As DataRowView = TryCast(Row.DataBoundItem, DataRowView)
                             If PosAllocView IsNot Nothing Then
@@ -324,16 +326,15 @@ Partial Public Class frmDAPNMF
                                         Selected = CBool(view.Table.Rows(j)("Selected"))
                                         Date.TryParse(view.Table.Rows(j)("Start").ToString, StartTime)
                                         Date.TryParse(view.Table.Rows(j)("End").ToString, EndTime)
-                                        ' A time whose hour is 0 counts as unset and is stored as
-                                        ' MinDate. For example, 00:45 becomes MinDate. A value
-                                        ' that fails to parse also lands here, because TryParse
-                                        ' yields Date.MinValue.
-                                        If StartTime.TimeOfDay.Hours > 0 Then
+                                        ' A time of exactly midnight counts as unset and is stored
+                                        ' as MinDate. A value that fails to parse also lands here,
+                                        ' because TryParse yields Date.MinValue.
+                                        If StartTime.TimeOfDay > TimeSpan.Zero Then
                                             view.Table.Rows(j)("Start") = StartTime
                                         Else
                                             view.Table.Rows(j)("Start") = MinDate
                                         End If
-                                        If EndTime.TimeOfDay.Hours > 0 Then
+                                        If EndTime.TimeOfDay > TimeSpan.Zero Then
                                             view.Table.Rows(j)("End") = EndTime
                                         Else
                                             view.Table.Rows(j)("End") = MinDate
