@@ -91,7 +91,7 @@ Partial Public Class frmDAPNMF
                         .DataSource = BSParent.DataSource
                         .DataMember = BSParent.DataMember
                     Catch ex As Exception
-
+                        DisplayMessage(ex.Message)
                     End Try
 
                 End With
@@ -277,16 +277,15 @@ Partial Public Class frmDAPNMF
                                     endTime = MinDate
                                 End If
 
-                                ' Times in the midnight hour (00:00 to 00:59) print as blanks,
-                                ' the same as a missing time. A 9:00 start prints as "9:00
+                                ' A missing time prints as blanks. A 9:00 start prints as "9:00
                                 ' AM", fixed to 8 characters.
-                                If IsValidDate(startTime) AndAlso startTime.TimeOfDay.Hours > 0 Then
+                                If IsValidDate(startTime) Then
                                     sStart = GetFixedLengthString(startTime.ToShortTimeString, 8, " "c, False)
                                 Else
                                     sStart = Space(8)
                                 End If
 
-                                If IsValidDate(endTime) AndAlso endTime.TimeOfDay.Hours > 0 Then
+                                If IsValidDate(endTime) Then
                                     sEnd = GetFixedLengthString(endTime.ToShortTimeString, 8, " "c, False)
                                 Else
                                     sEnd = Space(8)
@@ -316,12 +315,15 @@ Partial Public Class frmDAPNMF
                 End If
 
             Catch ex As Exception
+                DisplayMessage(ex.Message)
             End Try
 
             ' all we want to do here is to set the schedule on the parent record, so lets not continue to loop through all parent records if we dont have to
             If RowIndex <> -1 Then Exit For
 
         Next
+
+        g.Dispose()
 
     End Sub
 
@@ -351,8 +353,8 @@ Partial Public Class frmDAPNMF
                     ' CBool needs a Boolean-compatible value in each PcpaWork_Day column. A
                     ' null here throws out of this function, because there is no Catch.
                     booMon = CBool(dr("PcpaWork_Day1"))
-                    ' When TryParse fails it sets the time to DateTime.MinValue, whose hour is
-                    ' 0, so that day shows blank times. The reused variables never carry a
+                    ' When TryParse fails it sets the time to DateTime.MinValue, whose time is
+                    ' midnight, so that day shows blank times. The reused variables never carry a
                     ' value over from the previous day.
                     DateTime.TryParse(dr("PcpaWork_startTime1").ToString, startTime1)
                     DateTime.TryParse(dr("PcpaWork_endTime1").ToString, endTime1)
@@ -388,15 +390,15 @@ Partial Public Class frmDAPNMF
                     DateTime.TryParse(dr("PcpaWork_endTime7").ToString, endTime1)
             End Select
 
-            ' Unlike LoadChildGrid, these times are not range-checked with IsValidDate. Only
-            ' the hour test decides whether they are shown.
-            If startTime1.TimeOfDay.Hours > 0 Then
+            ' Unlike LoadChildGrid, these times are not range-checked with IsValidDate. A time of
+            ' exactly midnight, as an unset time reads, is not shown.
+            If startTime1.TimeOfDay > TimeSpan.Zero Then
                 sMonStart = GetFixedLengthString(startTime1.ToShortTimeString, 8, " "c, False)
             Else
                 sMonStart = Space(8)
             End If
 
-            If endTime1.TimeOfDay.Hours > 0 Then
+            If endTime1.TimeOfDay > TimeSpan.Zero Then
                 sMonEnd = GetFixedLengthString(endTime1.ToShortTimeString, 8, " "c, False)
             Else
                 sMonEnd = Space(8)
