@@ -110,7 +110,7 @@ Partial Public Class frmDAPNMF
                                     Case "Mon"
                                         p.PcpaWork_startTime1 = CInt(DateToHPTimeString(StartTime))
                                         p.PcpaWork_endTime1 = CInt(DateToHPTimeString(EndTime))
-                                        If CBool(R.Item("Selected")) = True Then
+                                        If p.PcpaWork_startTime1 > 0 And p.PcpaWork_endTime1 > 0 Then
                                             p.PcpaWork_day1 = "Y"
                                         End If
                                     Case "Tue"
@@ -473,6 +473,7 @@ Partial Public Class frmDAPNMF
             g.DrawRectangle(Pens.DeepPink, r)
         End If
 
+        g.Dispose()
         g = cboWorkCalendar.Parent.CreateGraphics
         If off Then
             g.Clear(Color.White)
@@ -485,9 +486,11 @@ Partial Public Class frmDAPNMF
             g.DrawRectangle(Pens.DeepPink, r)
         End If
 
+        g.Dispose()
         g = dtpPosStart.Parent.CreateGraphics
         If off Then
             g.Clear(Color.White)
+            g.Dispose()
             Exit Sub
         Else
             r = dtpPosStart.Bounds
@@ -496,6 +499,7 @@ Partial Public Class frmDAPNMF
             r.Width = r.Width + 6
             r.Height = r.Height + 6
             g.DrawRectangle(Pens.DeepPink, r)
+            g.Dispose()
             Exit Sub
         End If
 
