@@ -286,7 +286,9 @@ Partial Public Class frmDAPNMF
         Catch ex As Exception
         End Try
 
-        SaveSettings()
+        If Not _FormIsLoading Then
+            SaveSettings()
+        End If
 
         e.Cancel = False
     End Sub
