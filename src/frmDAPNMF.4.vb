@@ -355,6 +355,9 @@ Partial Public Class frmDAPNMF
                         End If
                         accountEditingControl.FormattedText = accountEditingControl.FormatAcct(ResolvedAcct)
                     Catch ex As Exception
+                        MessageBox.Show("The pseudo code could not be resolved to an account.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        _booDisplayedGridError = True
+                        GoTo Cleanup
                     End Try
                 End If
 
