@@ -235,7 +235,7 @@ Partial Public Class frmDAPNMF
         Dirty = True
     End Sub
 
-    Private Sub grdMain_BeforeColumSort(ByVal ColumnNumber As Integer, ByVal Cancel As Boolean) Handles grdMain.BeforeColumSort
+    Private Sub grdMain_BeforeColumSort(ByVal ColumnNumber As Integer, ByRef Cancel As Boolean) Handles grdMain.BeforeColumSort
         Cancel = True
     End Sub
 
@@ -334,8 +334,7 @@ Partial Public Class frmDAPNMF
         End If
 
         Try
-            ' The edit is committed before the formatted value is read and written back.
-            grdMain.EndEdit()
+            ' The formatted value is read from the editing control while the edit is still open.
 
             'fisrt thing we should do here is to get a value that has been formatted and put that value into the grid
             'this is required because of the properties we are giving to the TELTANORGridNetEditingControl underlying control

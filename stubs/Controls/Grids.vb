@@ -24,7 +24,7 @@ Namespace QSSSystem.GUI.Controls
         End Enum
 
         Public Event AfterColumnSort(ByVal sender As Object, ByVal e As EventArgs)
-        Public Event BeforeColumSort(ByVal ColumnNumber As Integer, ByVal Cancel As Boolean)
+        Public Event BeforeColumSort(ByVal ColumnNumber As Integer, ByRef Cancel As Boolean)
         Public Event Dirty(ByVal Reason As String)
         Public Event FetchCellValue(ByVal ColumnNumber As Integer)
         Public Event ValidateCell(ByVal Row As Integer, ByVal Column As Integer, ByVal Value As String, ByVal Cancel As Boolean)
@@ -382,10 +382,11 @@ Namespace QSSSystem.GUI.Controls
         End Sub
 
         Protected Overrides Sub OnColumnHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
+            Dim cancel As Boolean
             If e.ColumnIndex >= 0 AndAlso e.Button = MouseButtons.Left AndAlso Columns(e.ColumnIndex).SortMode = DataGridViewColumnSortMode.Automatic Then
-                RaiseEvent BeforeColumSort(e.ColumnIndex, False)
+                RaiseEvent BeforeColumSort(e.ColumnIndex, cancel)
             End If
-            MyBase.OnColumnHeaderMouseClick(e)
+            If Not cancel Then MyBase.OnColumnHeaderMouseClick(e)
             ' Mono raises no cell click for a header cell; the forms sort in their CellClick handler.
             If IsMono AndAlso e.Button = MouseButtons.Left Then RaiseEvent CellClick(Me, New DataGridViewCellEventArgs(e.ColumnIndex, -1))
         End Sub
