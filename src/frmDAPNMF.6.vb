@@ -52,11 +52,13 @@ Partial Public Class frmDAPNMF
                             If _op_factor_hours Then
                                 If Me.txtFTE.Text.Trim <> "" Then
                                     Dim fte As Double = 0.0
+                                    Dim fte_ok As Boolean = False
                                     Try
                                         ' Option Strict is Off, so this converts text to Double
                                         ' implicitly. Text that does not parse throws, which is
                                         ' caught, and fte stays 0.
                                         fte = Me.txtFTE.Text
+                                        fte_ok = True
                                     Catch ex As Exception
 
                                     End Try
@@ -70,10 +72,12 @@ Partial Public Class frmDAPNMF
                                     Catch ex As Exception
 
                                     End Try
-                                    ' If either FTE or the calendar hours failed to convert, that
-                                    ' factor stays 0 and the field is filled with 0 rather than
-                                    ' left blank.
-                                    Me.txtHoursDay.ClipText = fte * hours_per_day
+                                    ' If the FTE failed to convert, the field is left blank. If the
+                                    ' calendar hours failed to convert, that factor stays 0 and the
+                                    ' field is filled with 0 rather than left blank.
+                                    If fte_ok Then
+                                        Me.txtHoursDay.ClipText = fte * hours_per_day
+                                    End If
                                 Else
                                     Me.txtHoursDay.ClipText = wRowView("HoursYear").ToString
                                 End If
