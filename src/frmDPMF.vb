@@ -719,6 +719,7 @@ Partial Public Class frmDPMF
                 Return True
             End If
         Catch ex As Exception
+            Me.DisplayMessage("Save failed: " & ex.Message)
             Return False
         End Try
     End Function
