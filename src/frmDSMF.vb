@@ -601,6 +601,7 @@ Partial Public Class frmDSMF
                     ' 13 lines, iGrdRow keeps the next grid row so the following record carries on
                     ' from there.
                     For i = iGrdRow To qgrdDedSchedule.RowCount - 1
+                        iGrdRow = i + 1
                         If qgrdDedSchedule.Item(0, i).Value.ToString() <> "" Then
                             .MdsPayroll(iData) = qgrdDedSchedule.Item(0, i).Value.ToString().PadLeft(2, "0")
                             If qgrdDedSchedule.Item(1, i).Value.ToString() = "" Then

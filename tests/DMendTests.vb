@@ -1,4 +1,5 @@
-' Mends of issue 44 (part d): a DAPN position added with its FTE multiplier switched on keeps the switch (J59).
+' Mends of issue 44 (part d): a DAPN position added with its FTE multiplier switched on keeps the switch (J59), and
+' a deduction schedule stores each payroll line once when its grid has more lines than one record holds (J73).
 
 Partial Public Class PositionTests
 
@@ -29,6 +30,38 @@ Partial Public Class PositionTests
                    Assert.Equal("Position 000750 was deleted.", Answer("OK"))
                    CloseForm(f)
                End Sub)
+    End Sub
+
+End Class
+
+Partial Public Class ComplexFileTests
+
+    <Fact>
+    Public Sub J73_APayrollLineIsSavedOnceWhenTheGridHasMoreLinesThanARecord()
+        AddRecord("PYN", TELTANORClass.UserYear & "73", TELTANORClass.UserYear & "0073")
+        CloseLeftForms()
+        Click("DS")
+        Dim f As frmDSMF = Open(Of frmDSMF)(m.tsmAddNewDownloadDefinitionNoPreload)
+        ' Fourteen lines (two records of 13), the first with payroll 73, the others left blank.
+        h.Ui(Sub()
+                 f.txtFiscalYear.Text = TELTANORClass.UserYear : f.txtDeductionSchedule.Text = "77" : f.txtName.Text = "FOURTEEN LINES"
+                 For i As Integer = 1 To 14
+                     ProgramHarness.Raise(f.qcmdAddLine, "OnClick", EventArgs.Empty)
+                 Next
+                 f.qgrdDedSchedule.Item(0, 0).Value = "73"
+             End Sub)
+        Assert.Equal(14, h.Ui(Function() f.qgrdDedSchedule.RowCount))
+        Assert.Equal("Add complete.", Press(f, "tsbSave"))
+        Close(f)
+        ' The stored schedule: its two records of 13 lines hold payroll 73 once.
+        Dim stored() As String = File.ReadAllLines(Path.Combine(h.Store, "mf", "DS.txt")).Select(Function(l) l.Split(ControlChars.Tab)).Single(Function(p) p(2) = "00" & TELTANORClass.UserYear & "7701")
+        Dim size As Integer = TELTANORSystem.Databases.PERPAY.M_DED_SCHEDULE.GetSize("QDBN")
+        Dim payrolls() As String = Enumerable.Range(0, CInt(Math.Ceiling(stored(8).Length / size))) _
+            .Select(Function(i) TELTANORSystem.Databases.PERPAY.M_DED_SCHEDULE.FromString(stored(8).Substring(i * size).PadRight(size).Substring(0, size), "QDBN")) _
+            .SelectMany(Function(r) r.MdsPayroll).Where(Function(x) x IsNot Nothing AndAlso x.Trim <> "").ToArray()
+        Assert.Equal({"73"}, payrolls)
+        h.Ui(Function() GlobalServerCalls.CallForMasterfileRecord(New GlobalServerCalls.RecordCall With {
+            .MFID = "PYN", .District = "01", .FY = "", .MFKey = TELTANORClass.UserYear & "73"}, GlobalServerCalls.MFOption.MF_OPTION_DELETE))
     End Sub
 
 End Class
