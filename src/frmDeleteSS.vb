@@ -65,8 +65,9 @@ Partial Public Class frmDeleteSS
         Try
             Delete()
         Catch ex As Exception
-            'exception is thrown when user presses enter too many times
-            Dim temp As Object = ex
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -84,6 +85,7 @@ Partial Public Class frmDeleteSS
 
     Private Sub Delete()
         If _CallingServer Then Exit Sub
+        If qddScheduleModel.SelectedIndex < 0 Then Exit Sub
 
         ' Schedule is characters 1-2 and Model is characters 4-5 of the item text, so items must
         ' begin "SS?MM".
@@ -156,6 +158,8 @@ Partial Public Class frmDeleteSS
                 Catch ex As Exception
                     Dim temp As Object = ex
                 End Try
+                _RangeNo = qddRange.Text
+                _SchedModel = Schedule + "-" + Model
             Else
                 ClearRanges()
                 indx = qddScheduleModel.SelectedIndex
@@ -225,8 +229,8 @@ Empty:
             qddScheduleModel_SelectionChangeCommitted(Nothing, Nothing)
             Exit Sub
         Catch ex As Exception
-            'exception is thrown when user presses enter too many times
-
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' The flag is reset here only if this call set it, so an early exit while another call
             ' is running leaves that call's flag alone.
@@ -280,7 +284,7 @@ Empty:
 
             SizeMe()
 
-            ' The remembered range is selected only on the first load for the matching
+            ' The remembered range is selected only on the next load for the matching
             ' schedule-model, then forgotten, so later reloads default to index 0.
             If _RangeNo <> "" AndAlso _SchedModel = Schedule + "-" + Model Then
                 SelectItemByString(qddRange, _RangeNo, True, True, -1)
