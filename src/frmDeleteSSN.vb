@@ -66,7 +66,9 @@ Partial Public Class frmDeleteSSN
         Try
             Delete()
         Catch ex As Exception
-
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -83,6 +85,7 @@ Partial Public Class frmDeleteSSN
     Private Sub Delete()
         'Prevent Multiple Delete attempts
         If _CallingServer Then Exit Sub
+        If qddScheduleModel.SelectedIndex < 0 Then Exit Sub
         ' The text is read as "SS-MM...": characters 1-2 are the schedule and 4-5 the model, e.g.
         ' "01-02: Name" gives "01" and "02".
         Dim schedno As String = Strings.Left(qddScheduleModel.Text, 2)
@@ -132,6 +135,11 @@ Partial Public Class frmDeleteSSN
                 ' 0 is used.
                 qddRange.SelectedIndex = -1
                 qddRange.RemoveItem(selind)
+                If qddRange.Items.Count - 1 = 1 Then
+                    qlRangeCount.Text = "1 Range for " & schedno & "-" & model
+                Else
+                    qlRangeCount.Text = (qddRange.Items.Count - 1).ToString & " Ranges for " & schedno & "-" & model
+                End If
                 RaiseEvent Range_Deleted(schedno, model, range)
 
                 Try
@@ -164,6 +172,8 @@ Partial Public Class frmDeleteSSN
                 Catch ex As Exception
 
                 End Try
+                _CallingServer = False
+                qddScheduleModel_SelectionChangeCommitted(Nothing, Nothing)
             End If
 
         Else
@@ -182,6 +192,12 @@ Partial Public Class frmDeleteSSN
             GetRangeDefs()
         Else
             ClearRanges()
+        End If
+    End Sub
+    Private Sub qddScheduleModel_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles qddScheduleModel.DropDownClosed
+        If _ScheduleModelDroppedDown Then
+            _ScheduleModelDroppedDown = False
+            qddScheduleModel_SelectionChangeCommitted(Nothing, Nothing)
         End If
     End Sub
     Private Sub GetRangeDefs()
@@ -245,7 +261,7 @@ Partial Public Class frmDeleteSSN
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         ' Minus one for the "Delete Salary Schedule" entry, e.g. four items show "3 Ranges".
