@@ -95,6 +95,9 @@ Partial Public Class frmDeleteTT03
     Try
       Me.Delete()
     Catch ex As Exception
+      _CallingServer = False
+      RaiseEvent DeleteFailed(ex.Message)
+      MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
   End Sub
 
