@@ -86,7 +86,9 @@ Partial Public Class frmDeleteTT04
         Try
             Me.Delete()
         Catch ex As System.Exception
-
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
