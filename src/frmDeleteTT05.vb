@@ -14,6 +14,7 @@ Partial Public Class frmDeleteTT05
     Private _CallingServer As Boolean
     Private _Title As String = "Workers Compensation Table (TT05)"
     Private _ReloadingSiblings As Boolean
+    Private _ListedDi As String = ""
 
     ''' <summary>
     ''' Setting Di updates both the field and the visible district box.
@@ -25,6 +26,7 @@ Partial Public Class frmDeleteTT05
         Set(ByVal Value As String)
             _Di = Value
             qtbDiNo.Text = Value
+            _ListedDi = Value
         End Set
     End Property
     ''' <summary>
@@ -37,6 +39,7 @@ Partial Public Class frmDeleteTT05
         ' it.
         Dim d1 As TELTANORSystem.GUI.Controls.SharedClasses.TELTANORListItem = New TELTANORSystem.GUI.Controls.SharedClasses.TELTANORListItem("")
         qddSiblings.Items.Add(d1)
+        _ListedDi = qtbDiNo.Text
 
         For Each d1 In Siblings
             If Not (TELTANORSystem.TELTANORNetBase.CoreRoutines.BlankStringValue(d1.ToString)) Then
@@ -54,6 +57,7 @@ Partial Public Class frmDeleteTT05
         Dim d1 As TELTANORSystem.GUI.Controls.SharedClasses.TELTANORListItem = New TELTANORSystem.GUI.Controls.SharedClasses.TELTANORListItem("")
         qddSiblings.Items.Clear()
         qddSiblings.Items.Add(d1)
+        _ListedDi = qtbDiNo.Text
 
         Dim i As Integer
         Dim DNDate As Date
@@ -121,6 +125,9 @@ Partial Public Class frmDeleteTT05
         Try
             Delete()
         Catch ex As Exception
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -148,6 +155,10 @@ Partial Public Class frmDeleteTT05
         If _CallingServer Then Exit Sub
         If qddSiblings.Text = "" Then
             MessageBox.Show("An existing Tax Table must be selected")
+            Exit Sub
+        End If
+        If qtbDiNo.Text.Trim.PadLeft(2, "0"c) <> _ListedDi.Trim.PadLeft(2, "0"c) Then
+            MessageBox.Show("The listed records are not for District " & qtbDiNo.Text & ". Search again before deleting.")
             Exit Sub
         End If
         Dim DeletedItem As String = qddSiblings.Text
