@@ -131,7 +131,9 @@ Partial Public Class frmDeleteTT06
         Try
             Call Delete()
         Catch ex As Exception
-
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
