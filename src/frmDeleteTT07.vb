@@ -117,7 +117,9 @@ Partial Public Class frmDeleteTT07
         Try
             Delete()
         Catch ex As Exception
-
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
