@@ -88,7 +88,9 @@ Partial Public Class frmDeleteTT09
         Try
             Delete()
         Catch ex As Exception
-
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub mnuFile_Exit_Click(ByVal sender As System.Object, _
@@ -121,7 +123,7 @@ Partial Public Class frmDeleteTT09
             If MessageBox.Show("Delete " & siblingValue & "?", "Confirm Delete " & _Title, MessageBoxButtons.YesNo, _
                             MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
             ' This flag blocks a second delete while a server call is still running. It is cleared
-            ' only after the call returns normally.
+            ' when the call returns, or by the Catch in tsbDelete_Click when it throws.
             _CallingServer = True
             ' This relies on the "date : description" text built in LoadSiblings.
             Dim dte As Date = ParseDate(siblingValue)
