@@ -72,7 +72,9 @@ Partial Public Class frmDeleteTT10
         Try
             Delete()
         Catch ex As Exception
-
+            _CallingServer = False
+            RaiseEvent DeleteFailed(ex.Message)
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Delete", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
