@@ -91,7 +91,7 @@ Partial Public Class frmErrReport
                 For i = 0 To UBound(colArray)
                     ' Colons are stripped from the import labels before they are used as headers.
                     .Columns(i + 1).HeaderText = Replace(colArray(i).ColumnHeader.Trim(), ":", "")
-                    .Columns(i + 2).Width = 100
+                    .Columns(i + 1).Width = 100
                 Next
                 ' The last column always holds the comments, whatever the number of import
                 ' columns.
