@@ -891,14 +891,15 @@ Partial Public Class frmGMAPMF
                             End If
                         End If
 
-                        ' ensure that the group is not 0000 if objects are entered
-                        If .Item(_GRD_GROUP, row).Value IsNot Nothing AndAlso .Item(_GRD_GROUP, row).Value.ToString <> "" Then
-                            If .Item(_GRD_GROUP, row).Value.ToString.PadLeft(4, "0"c) = "0000" Then
-                                DisplayMessage("Group may not be zero.")
-                                .Focus()
-                                qgrdGMAP.CurrentCell = qgrdGMAP.Rows(row).Cells(_GRD_GROUP)
-                                Return False
-                            End If
+                    End If
+
+                    ' ensure that the group is not 0000 if objects are entered
+                    If .Item(_GRD_GROUP, row).Value IsNot Nothing AndAlso .Item(_GRD_GROUP, row).Value.ToString <> "" Then
+                        If .Item(_GRD_GROUP, row).Value.ToString.PadLeft(4, "0"c) = "0000" Then
+                            DisplayMessage("Group may not be zero.")
+                            .Focus()
+                            qgrdGMAP.CurrentCell = qgrdGMAP.Rows(row).Cells(_GRD_GROUP)
+                            Return False
                         End If
                     End If
 
@@ -1362,11 +1363,11 @@ Partial Public Class frmGMAPMF
                         strHoldIt = Mid(GlobalServerCalls._LastMFRecord, GlobalServerCalls._LastMFRecord.Length - 19)
                         ' that is in the form: audit ID (4), date yyyymmdd (8), time (8)
                         strAuditID = Mid(strHoldIt, 1, 4)
-                        strAuditDate = Date.ParseExact(Mid(strHoldIt, 5, 8), "yyyymmdd", CultureInfo.InvariantCulture)
+                        strAuditDate = Date.ParseExact(Mid(strHoldIt, 5, 8), "yyyyMMdd", CultureInfo.InvariantCulture)
                         strAuditTime = Mid(strHoldIt, 13, 8)
 
                         ' now take the rest of the string and parse it into the array
-                        strArr(0) = Mid(GlobalServerCalls._LastMFRecord, 1, GlobalServerCalls._LastMFRecord.Length - 19)
+                        strArr(0) = Mid(GlobalServerCalls._LastMFRecord, 1, GlobalServerCalls._LastMFRecord.Length - 20)
                         Dim strRet() As String
                         ' Splits the body into 66-character lines that use the same layout
                         ' SaveData writes.
@@ -1512,7 +1513,7 @@ Partial Public Class frmGMAPMF
                 txtCode.Text = Mid(EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow()).ToString, 1, 8)
 
 
-                CreateAuditInfo(strAuditID, strAuditDate, strAuditTime)
+                tslAudit.Text = CreateAuditInfo(strAuditID, strAuditDate, strAuditTime)
 
             End If
 
