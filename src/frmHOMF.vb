@@ -552,6 +552,7 @@ Partial Public Class frmHOMF
                 End If
             End If
             '  Do the update:
+            If IsNothing(Me._Hospital) Then Me._Hospital = New M_HOSPITAL
             With Me._Hospital
                 .Code = txtCode.Text
                 .NameAbbr = qtxtAbbr.Text
