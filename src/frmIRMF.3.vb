@@ -40,6 +40,7 @@ Partial Public Class frmIRMF
             End If
 
         Catch ex As Exception
+            DisplayMessage(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
             _FormLoading = False
@@ -73,6 +74,7 @@ Partial Public Class frmIRMF
             End If
 
         Catch ex As Exception
+            DisplayMessage(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
             _FormLoading = False
@@ -106,6 +108,7 @@ Partial Public Class frmIRMF
             End If
 
         Catch ex As Exception
+            DisplayMessage(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
             _FormLoading = False
@@ -386,6 +389,7 @@ Partial Public Class frmIRMF
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            DisplayMessage(ex.Message)
             Return False
         End Try
 
