@@ -310,7 +310,7 @@ Partial Public Class frmIRMF
             ' The drop-downs are loaded before SelectedValue is read on the next line.
             Call LoadDropDowns()
 
-            If cboGSUseMappingRules.SelectedValue.ToString = "Y" Then
+            If cboGSUseMappingRules.SelectedValue.ToString <> "Y" Then
                 qgrdGlobalSite.Enabled = False
                 Call LoadBlankGrid()
             Else
@@ -335,7 +335,7 @@ Partial Public Class frmIRMF
             cboGSUseMappingRules.Visible = True
             Call LoadDropDowns()
 
-            If cboGSUseMappingRules.SelectedValue.ToString = "Y" Then
+            If cboGSUseMappingRules.SelectedValue.ToString <> "Y" Then
                 qgrdGlobalSite.Enabled = False
                 Call LoadBlankGrid()
             Else
