@@ -172,6 +172,7 @@ Partial Public Class frmJCMF
         ' current record.
         If Not (Me.Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION AndAlso ModeAddNoPreload) Then
             GetComplicatedMasterFileRecord()
+            _SiblingValue = cboSiblings.SelectedValue
         End If
 
         EnableDisableFields()
@@ -225,6 +226,7 @@ Partial Public Class frmJCMF
     End Sub
 
     Dim _boofromDelete As Boolean = False
+    Private _SiblingValue As Object = Nothing
 
     Private Sub tsbDelete_Click(sender As Object, e As EventArgs) Handles tsbDelete.Click, mnuDelete.Click
         If Not Cursor = Cursors.WaitCursor Then
@@ -266,6 +268,7 @@ Partial Public Class frmJCMF
                 If VariantArrayElementValue.Trim <> "" Then
                     cboSiblings.SelectedValue = VariantArrayElementValue
                     GetComplicatedMasterFileRecord()
+                    _SiblingValue = cboSiblings.SelectedValue
                 End If
             Catch ex As Exception
             Finally
@@ -293,6 +296,7 @@ Partial Public Class frmJCMF
                 If VariantArrayElementValue.Trim <> "" Then
                     cboSiblings.SelectedValue = VariantArrayElementValue
                     GetComplicatedMasterFileRecord()
+                    _SiblingValue = cboSiblings.SelectedValue
                 End If
             Catch ex As Exception
             Finally
@@ -319,6 +323,7 @@ Partial Public Class frmJCMF
                 If VariantArrayElementValue.Trim <> "" Then
                     cboSiblings.SelectedValue = VariantArrayElementValue
                     GetComplicatedMasterFileRecord()
+                    _SiblingValue = cboSiblings.SelectedValue
                 End If
             Catch ex As Exception
             Finally
@@ -346,6 +351,7 @@ Partial Public Class frmJCMF
                 If VariantArrayElementValue.Trim <> "" Then
                     cboSiblings.SelectedValue = VariantArrayElementValue
                     GetComplicatedMasterFileRecord()
+                    _SiblingValue = cboSiblings.SelectedValue
                 End If
             Catch ex As Exception
             Finally
@@ -387,6 +393,8 @@ Partial Public Class frmJCMF
                     If _Dirty Then
                         Dim RetVal As MsgBoxResult = CType(MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle), MsgBoxResult)
                         If RetVal = MsgBoxResult.No Then
+                            ' The wait cursor is still set, so this change does not re-enter.
+                            If Not _SiblingValue Is Nothing Then cboSiblings.SelectedValue = _SiblingValue
                             Exit Sub
                         End If
                     End If
@@ -396,6 +404,7 @@ Partial Public Class frmJCMF
                 ' so First/Previous/Next/Last continue from this code.
                 EntryPoint._mainForm.GoToRowForCode(cboSiblings.SelectedValue.ToString, 0)
                 GetComplicatedMasterFileRecord()
+                _SiblingValue = cboSiblings.SelectedValue
 
             Catch ex As Exception
             Finally
