@@ -72,8 +72,8 @@ Partial Public Class frmJCMF
 
             With _JobCode
                 .Dist = UserDiNo()
-                ' A non-numeric code makes CInt throw. The Catch at the end turns that into a
-                ' False return with no message.
+                ' A non-numeric code makes CInt throw. The Catch at the end shows the error and
+                ' returns False.
                 .Code = CInt(txtCode.Text)
                 .NameAbbr = qtxtAbbr.Text
                 .Name = txtName.Text
@@ -296,7 +296,7 @@ Partial Public Class frmJCMF
                 .mstrmasterfileID = _MasterFile.SecurityID.PadRight(4, " "c)
                 .mstrDistrict = UserDiNo.PadLeft(2, "0")
                 .mstrFY = UserYear.PadLeft(2, "0")
-                .code = txtCode.Text.PadLeft(6, "0")
+                .code = Trim(txtCode.Text).PadLeft(6, "0")
                 .MFKey = .mstrDistrict + .code
                 .mstrRecordToSave = _JobCode.AsString(_MySocketProxy.ServerDataType)
                 ' On failure the method returns before the completion message, and Dirty stays as
@@ -318,6 +318,7 @@ Partial Public Class frmJCMF
             Dirty = False
             Return True
         Catch ex As Exception
+            DisplayStatusMessage(ex.Message)
             Return False
         End Try
     End Function
