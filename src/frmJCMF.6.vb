@@ -111,6 +111,7 @@ Partial Public Class frmJCMF
 
             'Get _JobCode
             _BonusCode = Nothing
+            _JobCode = Nothing
 
             'Call server for record
             With objRecCall
@@ -131,7 +132,7 @@ Partial Public Class frmJCMF
             End With
 
             ' Only "03" is treated as a returned record. Every other result, including "04", shows
-            ' the same message and leaves _JobCode as it was.
+            ' the same message and leaves _JobCode as Nothing.
             strResult = CallForMasterfileRecord(objRecCall, MFOption.MF_OPTION_GET, 0, 0)
             Select Case strResult
                 Case "03"
@@ -147,6 +148,7 @@ Partial Public Class frmJCMF
                             _JobCode.FromString(_LastMFRecord.Substring(0, M_JOB_CODE.GetSize(
                                                     _MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        DisplayStatusMessage("Record could not be read")
                     End Try
                 Case "04"
                     DisplayStatusMessage("Server did not respond")
