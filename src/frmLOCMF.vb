@@ -518,7 +518,10 @@ Partial Public Class frmLOCMF
                 End Try
                 .Contact = txtContactPerson.Text
                 .UseFlag = cmbType.SelectedValue.ToString
-                .Filler = cmbSelection.SelectedValue.ToString
+                ' With no item selected, the loaded removal option is kept.
+                If cmbSelection.SelectedValue IsNot Nothing Then
+                    .Filler = cmbSelection.SelectedValue.ToString
+                End If
                 ' An empty picker date is saved as Date.MinValue.
                 If isZeroDate(dtpLastAllowableUseDate.DateOnScreen) = False Then
                     .LastAllowableUseDate = dtpLastAllowableUseDate.DateOnScreen
@@ -534,9 +537,12 @@ Partial Public Class frmLOCMF
                 Dim strOrgLevelValue As String
                 Dim intOrgLevels As Integer
                 ' Only cmbOrglevel1 is read. All five org combos share the _OrgLevels source, and
-                ' so one list position, so its value stands for the whole selection. Slots above
-                ' the computed count keep whatever _LocationExt already held.
+                ' so one list position, so its value stands for the whole selection. Slots 0 to 4
+                ' above the computed count are set to spaces.
                 If cmbOrglevel1.SelectedValue IsNot Nothing Then
+                    For intCount As Integer = 0 To 4
+                        .LoeOrgLevel(intCount) = Space(4)
+                    Next
 
                     strOrgLevelValue = cmbOrglevel1.SelectedValue.ToString
                     ' The combined org level value is cut into 4-character slots, with the last
@@ -595,6 +601,7 @@ Partial Public Class frmLOCMF
             Dirty = False
             Return True
         Catch ex As Exception
+            DisplayMessage(ex.Message)
             Return False
         End Try
     End Function
@@ -605,8 +612,12 @@ Partial Public Class frmLOCMF
                 txtCode.Focus()
                 Return False
             End If
-            ' CInt throws on non-numeric text, and the Catch returns False without a message. For
-            ' example, code 9000 with district "00" passes, while any other district fails.
+            If Not IsNumeric(txtCode.Text) Then
+                DisplayMessage("Code must be numeric")
+                txtCode.Focus()
+                Return False
+            End If
+            ' For example, code 9000 with district "00" passes, while any other district fails.
             If CInt(txtCode.Text) >= 9000 AndAlso CInt(TELTANORClass.UserDiNo) <> 0 Then
                 DisplayMessage("Code numbers 9000 - 9999 may only be used by distring 00")
                 txtCode.Focus()
