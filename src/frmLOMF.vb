@@ -516,6 +516,7 @@ Partial Public Class frmLOMF
             Dirty = False
             Return True
         Catch ex As Exception
+            DisplayMessage("Unable to save the record: " & ex.Message)
             Return False
         End Try
     End Function
@@ -780,7 +781,7 @@ Partial Public Class frmLOMF
                         ' characters are parsed.
                         _LocOrg = _LocOrg.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_ORG_LEVEL.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
-                        ' Do nothing ...
+                        DisplayMessage("Unable to read the record returned by the server")
                     End Try
                 Case "04" 'error
                     DisplayMessage("Server did not respond")
