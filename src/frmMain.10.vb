@@ -210,7 +210,7 @@ Partial Public Class frmMain
                 tvMasterfiles_NodeClick(Nothing, tnmcea)
 
                 'resort the grid
-                If intSortColumn >= 0 And intSortColumn < qgrdMasterFileData.Columns.Count() - 1 Then
+                If intSortColumn >= 0 And intSortColumn < qgrdMasterFileData.Columns.Count() Then
                     Select Case enOldSortOrder
                         Case Windows.Forms.SortOrder.Ascending
                             enOldSortOrder = Windows.Forms.SortOrder.None
@@ -289,9 +289,9 @@ Partial Public Class frmMain
             ' With a current row, its columns 0, 1 and 2 prefill the copy form as code, original
             ' code and description. Otherwise the form gets only the security ID.
             If qgrdMasterFileData.Rows.Count > 0 AndAlso qgrdMasterFileData.CurrentRow IsNot Nothing Then
-                CurrentCode = qgrdMasterFileData.CurrentRow.Cells(0).Value.ToString()
-                DapOrigCode = qgrdMasterFileData.CurrentRow.Cells(1).Value.ToString()
-                DapOrigDescription = qgrdMasterFileData.CurrentRow.Cells(2).Value.ToString()
+                CurrentCode = Convert.ToString(qgrdMasterFileData.CurrentRow.Cells(0).Value)
+                DapOrigCode = Convert.ToString(qgrdMasterFileData.CurrentRow.Cells(1).Value)
+                DapOrigDescription = Convert.ToString(qgrdMasterFileData.CurrentRow.Cells(2).Value)
                 _frmCopyDAPN = New frmCopyDAPN(mcmCurrentMasterFile.SecurityID, CurrentCode, DapOrigCode, DapOrigDescription)
             Else
                 _frmCopyDAPN = New frmCopyDAPN(mcmCurrentMasterFile.SecurityID)
@@ -364,7 +364,7 @@ Partial Public Class frmMain
             If qgrdMasterFileData.RowCount <= 1 Then Return ""
             lngNewRowNumber = qgrdMasterFileData.RowIndex
             If lngNewRowNumber > 0 Then lngNewRowNumber -= 1
-            For lngCtr = lngNewRowNumber To -1 Step -1
+            For lngCtr = lngNewRowNumber To 0 Step -1
                 If qgrdMasterFileData.Rows(lngCtr).Visible Then
                     lngNewRowNumber = lngCtr
                     Exit For
@@ -383,7 +383,7 @@ Partial Public Class frmMain
             If qgrdMasterFileData.RowCount <= 1 Then Return ""
             lngNewRowNumber = qgrdMasterFileData.RowIndex
             If lngNewRowNumber < qgrdMasterFileData.RowCount - 1 Then lngNewRowNumber += 1
-            For lngCtr = lngNewRowNumber To qgrdMasterFileData.RowCount
+            For lngCtr = lngNewRowNumber To qgrdMasterFileData.RowCount - 1
                 If qgrdMasterFileData.Rows(lngCtr).Visible Then
                     lngNewRowNumber = lngCtr
                     Exit For
@@ -457,7 +457,7 @@ Partial Public Class frmMain
             strCurrentCode = mstrEditedCodes(lngCtr)
             With qgrdMasterFileData
                 ' Each code colours only the first row whose column 1 matches it.
-                For intCounter1 = 1 To .GetTotalRows - 2
+                For intCounter1 = 0 To .GetTotalRows - 1
                     If Not .GetCellValue(1, intCounter1) Is Nothing Then
                         If strCurrentCode = .GetCellValue(1, intCounter1).ToString Then
                             .ChangeARowsBackColor(intCounter1, ColorTranslator.FromOle(ROW_COLOR))
