@@ -25,7 +25,7 @@ Partial Public Class frmMain
 
             ' When there is no input, the grid is hidden and its old contents are not cleared. The
             ' status text changes only if it still shows the exact completion message.
-            If pstrData Is Nothing OrElse ((pstrData.Length = 0) AndAlso pstrData(0) = "") Then
+            If pstrData Is Nothing OrElse ((pstrData.Length = 0) OrElse (pstrData.Length = 1 AndAlso pstrData(0) = "")) Then
                 qgrdMasterFileData.Visible = False
                 If _SSManager.getStatusMessage = "Received all records. Notifying Delegate.." Then DisplayStatus("No records found")
                 Exit Sub
@@ -127,7 +127,7 @@ Partial Public Class frmMain
                     SortResultsGrid(CInt(SortColumn), _ColumnSortDirections(SortColumn)) 'resort if the masterfile combo changes and sorttype needs to reflect a previous sort
                 End If
 
-                If UBound(mstrGridData) > 0 AndAlso mstrGridData(0) IsNot Nothing Then
+                If UBound(mstrGridData) >= 0 AndAlso mstrGridData(0) IsNot Nothing Then
                     .GotoCell(0, conColumnForCode, False)
                 End If
 
@@ -141,7 +141,7 @@ Partial Public Class frmMain
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Error loading results: " & ex.Message, "VelriLia", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
