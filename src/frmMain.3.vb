@@ -251,7 +251,7 @@ Partial Public Class frmMain
     ''' Always cancels the grid's own sort. Header clicks are sorted through CellClick and
     ''' SortResultsGrid instead.
     ''' </summary>
-    Private Sub qgrdMasterFileData_BeforeColumSort(ColumnNumber As Integer, Cancel As Boolean) Handles qgrdMasterFileData.BeforeColumSort
+    Private Sub qgrdMasterFileData_BeforeColumSort(ColumnNumber As Integer, ByRef Cancel As Boolean) Handles qgrdMasterFileData.BeforeColumSort
         Cancel = True
     End Sub
 	
@@ -276,7 +276,7 @@ Partial Public Class frmMain
 				Case "X"
 					dgvcTemp.ValueType = Type.GetType("System.String")
 				Case "D"
-					dgvcTemp.ValueType = Type.GetType("System.Date")
+					dgvcTemp.ValueType = Type.GetType("System.DateTime")
 				Case "N"
 					dgvcTemp.ValueType = Type.GetType("System.Double")
 					Dim cellstyle As New DataGridViewCellStyle
@@ -401,6 +401,7 @@ Partial Public Class frmMain
 				End If
 		End Select
 		
+		grfPicture.Dispose()
 		Return sngWidth
 	End Function
 
@@ -468,6 +469,7 @@ Partial Public Class frmMain
                                     ' The dark square fills the 10 × 10 area at the cell's right
                                     ' edge before the normal header paint.
                                     e.Graphics.FillRectangle(myBrush, e.CellBounds.Right - 10, e.CellBounds.Top, 10, 10)
+                                    myBrush.Dispose()
                                     ' draw the rest of the column as usual
                                     e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
                                     ' draw the image on top of the natural display
@@ -496,7 +498,7 @@ Partial Public Class frmMain
         ctCurColumnData = GetColumnDataForColumn(ColumnNumber)
         qgrdGrid = qgrdMasterFileData
 
-        For lRowCtr = 1 To UBound(mstrGridData)
+        For lRowCtr = 0 To UBound(mstrGridData)
             With qgrdGrid
                 If ctCurColumnData.DataType <> "D" Then
                     ' Unlike LoadGridRows, non-date values are not trimmed here, and dates are
