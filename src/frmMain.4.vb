@@ -78,12 +78,11 @@ Partial Public Class frmMain
     End Sub
 	
 	''' <summary>
-	''' The enum's names are indexed by the action value. This depends on TreeViewAction values
-	''' running 0, 1, 2… in the same order that GetNames returns them.
+	''' The enum's name is looked up by the action value, whose values are not consecutive
+	''' (Collapse is 4, Expand is 8).
 	''' </summary>
 	Private Function GetActionName(ByVal Action As System.Windows.Forms.TreeViewAction) As String
-		Dim names As String() = [Enum].GetNames(GetType(System.Windows.Forms.TreeViewAction))
-		Return names(Action)
+		Return [Enum].GetName(GetType(System.Windows.Forms.TreeViewAction), Action)
 	End Function
 	
 	Private Sub tvMasterfiles_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvMasterfiles.AfterSelect
@@ -273,7 +272,7 @@ Partial Public Class frmMain
             End If
 
         Catch exc As Exception
-
+            DisplayStatus(exc.Message)
         Finally
             'View: Display user status.
             ShowHideSearchResults()
@@ -308,7 +307,7 @@ Partial Public Class frmMain
             ValidateChildren()
 
             'make sure user is allowed to use district 00
-            USERSEC_HRMSXXXX.MFID = mcmCurrentMasterFile.SecurityID.Trim
+            If Not mcmCurrentMasterFile Is Nothing Then USERSEC_HRMSXXXX.MFID = mcmCurrentMasterFile.SecurityID.Trim
             ' District zero is checked again at process time. When it is refused, the last
             ' recorded value is restored, the user is told, and processing stops.
             If qtbDiNo.Text = "00" Then
@@ -532,7 +531,7 @@ Partial Public Class frmMain
         ' validate any data entry
         ValidateChildren()
 
-        USERSEC_HRMSXXXX.MFID = mcmCurrentMasterFile.SecurityID.Trim
+        If Not mcmCurrentMasterFile Is Nothing Then USERSEC_HRMSXXXX.MFID = mcmCurrentMasterFile.SecurityID.Trim
         If qtbDiNo.Text = "00" Then
             If Not USERSEC_HRMSXXXX.usersecfound OrElse
                 Not USERSEC_HRMSXXXX.AllowDistrictZero AndAlso
