@@ -87,10 +87,10 @@ Partial Public Class frmMain
             ' If the window would run past the working area, it moves back to the near edge rather
             ' than shrinking. For example, with a 1920 wide area, Left 1500 and Width 800 give
             ' 2300, so Left becomes the area's Left.
-            If (intTestLeft + intTestWidth) > My.Computer.Screen.WorkingArea.Width Then
+            If (intTestLeft + intTestWidth) > My.Computer.Screen.WorkingArea.Right Then
                 intTestLeft = My.Computer.Screen.WorkingArea.Left
             End If
-            If (intTestTop + intTestHeight) > My.Computer.Screen.WorkingArea.Height Then
+            If (intTestTop + intTestHeight) > My.Computer.Screen.WorkingArea.Bottom Then
                 intTestTop = My.Computer.Screen.WorkingArea.Top
             End If
 
@@ -315,7 +315,7 @@ Partial Public Class frmMain
         'Internal Use - This will look for a file in C:\ and if found, load the initialization buttons.
 
         Dim fs As New Scripting.FileSystemObject
-        Dim tstream As Scripting.TextStream
+        Dim tstream As Scripting.TextStream = Nothing
         Dim lstrContents As String
 
         ' Any error here, such as an unreadable or empty file, jumps to the end and leaves the
@@ -328,6 +328,7 @@ Partial Public Class frmMain
             ' Only the first line is compared; anything after it is ignored.
             lstrContents = tstream.ReadLine()
             tstream.Close()
+            tstream = Nothing
 
             If lstrContents = "TELTANOR_INTERNAL_BUTTONS_INITIALIZE" Then
                 pnlHidden.Visible = True
@@ -338,6 +339,9 @@ Partial Public Class frmMain
         End If
 
 ExitNow:
+        If tstream IsNot Nothing Then
+            tstream.Close()
+        End If
 
     End Sub
 
