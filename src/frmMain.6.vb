@@ -236,6 +236,7 @@ Partial Public Class frmMain
                     Case Else
                         Dim dlgCustRpt As New frmSimpleReport(mcmCurrentMasterFile.SecurityID, mcmCurrentMasterFile.Name)
                         dlgCustRpt.ShowDialog(Me)
+                        dlgCustRpt.Dispose()
                 End Select
             Case 13
                 ' Toggles auto-select. The flag, the menu check state and the image are kept
@@ -268,7 +269,7 @@ Partial Public Class frmMain
                 CopyDAPN()
 
             Case Else 'a separator has been clicked
-                If Toolbar1.Items.Item(5).GetType Is GetType(ToolStripSeparator) Then
+                If Toolbar1.Items.Item(Index).GetType Is GetType(ToolStripSeparator) Then
                     Console.WriteLine("separator clicked")
                 Else
                     MsgBox("Not implemented yet", MsgBoxStyle.OkOnly, "TELTANOR")
@@ -377,6 +378,7 @@ Partial Public Class frmMain
                 ' record built above.
                 Dim SFMQuery As New frmSimpleQuery(GetAllSibilings, rd, FormMode)
                 SFMQuery.ShowDialog()
+                SFMQuery.Dispose()
             End If
 
         Catch ex As Exception
@@ -408,10 +410,9 @@ Partial Public Class frmMain
                     ' and "Alpha" give "AB" plus 28 spaces, then "Alpha" plus 25 spaces, 60
                     ' characters in all. PadRight never truncates, so a value longer than 30 makes
                     ' the entry longer.
-                    strKey = .GetCellValue(0, iCounter).ToString.PadRight(30, " "c)
-                    ' A Nothing cell throws on ToString. The Catch then returns the array with the
-                    ' remaining entries left as Nothing.
-                    strMFCode = .GetCellValue(1, iCounter).ToString.PadRight(30, " "c)
+                    strKey = Convert.ToString(.GetCellValue(0, iCounter)).PadRight(30, " "c)
+                    ' A Nothing cell is read as an empty string and so gives 30 spaces.
+                    strMFCode = Convert.ToString(.GetCellValue(1, iCounter)).PadRight(30, " "c)
                     arrItems(iCounter) = strKey + strMFCode
                 Next
 
