@@ -187,7 +187,7 @@ Partial Public Class frmMain
 					strCol1Data = GetFixedLengthString(.GetCellValue(col1, intRow).ToString, 30, " "c, True)
 					strCol2Data = GetFixedLengthString(.GetCellValue(col2, intRow).ToString, 30, " "c, True)
 					If (col3 >= 0 AndAlso col3 < .Columns.Count) Then
-						strCol3Data = GetFixedLengthString(.GetCellValue(col3, intRow).ToString, 30, " "c, True)
+						strCol3Data = GetFixedLengthString(Convert.ToString(.GetCellValue(col3, intRow)), 30, " "c, True)
 						arrCandidateSiblingsToReturn(intRow) = New String((strCol1Data & strCol2Data & strCol3Data).ToCharArray)
 					Else
 						arrCandidateSiblingsToReturn(intRow) = New String((strCol1Data & strCol2Data).ToCharArray)
