@@ -216,13 +216,22 @@ Partial Public Class frmMain
                 Else
                     If currentNode.ImageKey = FOLDER_CLOSED Then
                         For Each childNode In currentNode.Nodes
-                            ' Only root nodes and their direct children are examined here.
+                            ' Root nodes, their children and their grandchildren are examined here.
                             If childNode.ImageKey = FOLDER_CLOSED AndAlso
                                 childNode.GetNodeCount(False) = 0 Then
                                 currentNode = childNode
                                 boolUnusedNodes = True
                                 Exit For
                             End If
+                            For Each grandNode As TreeNode In childNode.Nodes
+                                If grandNode.ImageKey = FOLDER_CLOSED AndAlso
+                                    grandNode.GetNodeCount(False) = 0 Then
+                                    currentNode = grandNode
+                                    boolUnusedNodes = True
+                                    Exit For
+                                End If
+                            Next grandNode
+                            If boolUnusedNodes Then Exit For
                         Next childNode
                         If boolUnusedNodes Then Exit For
                     End If
@@ -324,7 +333,7 @@ Partial Public Class frmMain
         strKey = pndNode.Name
 
         ' loop through array and return correct item
-        For intCounter = 1 To UBound(mmfFiles)
+        For intCounter = 0 To UBound(mmfFiles)
             ' A node's Name is the Key it was created with in CreateNodes, so the key is compared
             ' directly.
             If mmfFiles(intCounter).Key = strKey Then
