@@ -15,7 +15,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Loads the picked master file into the grid and sets the label, filter and buttons from its
-    ''' security flags. Any exception is swallowed, and Finally always clears the status and resets
+    ''' security flags. Any exception is reported to the user, and Finally always clears the status and resets
     ''' the cursor.
     ''' </summary>
     Private Sub GetMasterFileData(ByVal Node As TreeNode)
@@ -195,6 +195,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "VelriLia", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             DisplayStatus("")
             Cursor = Cursors.Default
@@ -213,10 +214,10 @@ Partial Public Class frmMain
                 tsbAddNewNoPreload.Enabled = False
                 tsbChange.Enabled = False
                 ' With buttons disabled, the inspect toolbar button stays on when the file is
-                ' edited here and neither flag is "L". The inspect menu item is set off
+                ' edited here and neither flag is "L" or "X". The inspect menu item is set off
                 ' regardless. If mcmCurrentMasterFile is Nothing, this line throws and the empty
                 ' Catch leaves the items below unchanged.
-                tsbInspect.Enabled = mcmCurrentMasterFile.EditInHRM2 AndAlso mcmCurrentMasterFile.GlobalSecurityFlag <> "L" AndAlso mcmCurrentMasterFile.SecurityFlag <> "L"
+                tsbInspect.Enabled = mcmCurrentMasterFile.EditInHRM2 AndAlso mcmCurrentMasterFile.GlobalSecurityFlag <> "L" AndAlso mcmCurrentMasterFile.SecurityFlag <> "L" AndAlso mcmCurrentMasterFile.GlobalSecurityFlag <> "X" AndAlso mcmCurrentMasterFile.SecurityFlag <> "X"
                 tsmChange.Enabled = False
                 tsbDelete.Enabled = False
                 tsmDelete.Enabled = False
