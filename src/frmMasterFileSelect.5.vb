@@ -143,6 +143,8 @@ Partial Public Class frmMasterFileSelect
             ElseIf qlstbx4.Items.Item(0).ToString = " " Then
                 qlstbx4.Items.Remove(qlstbx4.Items.Item(0))
                 qlstbx4.Items.Add(fromCode)
+            ElseIf qlstbx5.Items.Count = 0 Then
+                ' Slots from here on were not seeded, so the code is dropped.
             ElseIf qlstbx5.Items.Item(0).ToString = " " Then
                 qlstbx5.Items.Remove(qlstbx5.Items.Item(0))
                 qlstbx5.Items.Add(fromCode)
