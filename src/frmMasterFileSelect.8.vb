@@ -142,8 +142,10 @@ Partial Public Class frmMasterFileSelect
         If strMFType = "d_pc_position" Then
             Select Case filterType
                 Case FilterTypeEnum.ByCode
-                    sFrom = CoreRoutines.GetFixedLengthString(sFrom, 6, "0"c, False)
-                    sTo = CoreRoutines.GetFixedLengthString(sTo, 6, "0"c, False)
+                    If textposition = TextPostionEnum.NormalRange Then
+                        sFrom = CoreRoutines.GetFixedLengthString(sFrom, 6, "0"c, False)
+                        sTo = CoreRoutines.GetFixedLengthString(sTo, 6, "0"c, False)
+                    End If
                 Case FilterTypeEnum.ByName
                 Case FilterTypeEnum.ByAbbr
             End Select
@@ -283,8 +285,10 @@ NextField:
         If strMFType = "d_dist_position" Then
             Select Case filterType
                 Case FilterTypeEnum.ByCode
-                    sFrom = CoreRoutines.GetFixedLengthString(sFrom, 6, "0"c, False)
-                    sTo = CoreRoutines.GetFixedLengthString(sTo, 6, "0"c, False)
+                    If textposition = TextPostionEnum.NormalRange Then
+                        sFrom = CoreRoutines.GetFixedLengthString(sFrom, 6, "0"c, False)
+                        sTo = CoreRoutines.GetFixedLengthString(sTo, 6, "0"c, False)
+                    End If
                 Case FilterTypeEnum.ByName
                 Case FilterTypeEnum.ByAbbr
             End Select
