@@ -705,6 +705,8 @@ Partial Public Class frmPAMF
                         ' before it is parsed.
                         _PAFCategory = _PAFCategory.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_PAF_CATEGORIES.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        _PAFCategory = Nothing
+                        DisplayMessage("Record could not be read")
                     End Try
                 Case "04" 'record not found
                     DisplayMessage("Server did not respond")
