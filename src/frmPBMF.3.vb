@@ -402,7 +402,7 @@ Partial Public Class frmPBMF
                     End If
 
                     ' Each of the 20 level combos must have a selection; a missing one makes
-                    ' ToString throw and Save returns False with no message.
+                    ' ToString throw and Save shows the error and returns False.
                     .MpbLevelBonusCode(I - 1) = CmbBonusCode.SelectedValue.ToString
 
                 Next I
@@ -484,6 +484,7 @@ Partial Public Class frmPBMF
             End With
 
         Catch ex As Exception
+            DisplayMessage(ex.Message)
             Return False
         End Try
 
