@@ -36,8 +36,8 @@ Partial Public Class frmPBMF
         End Try
 
         ' Any exception from here on, such as no type selected, a missing level control, or an
-        ' amount that CDbl cannot parse, makes Verify return False without putting a message on
-        ' the status strip.
+        ' amount that CDbl cannot parse, makes Verify return False and puts the exception's
+        ' message on the status strip.
         Try
             'Handle the conposite keys
             If txtFY.Text.Length < 2 Then
@@ -246,6 +246,7 @@ Partial Public Class frmPBMF
 
 
         Catch ex As Exception
+            DisplayMessage("Unable to verify entry: " & ex.Message)
             Verify = False
             Exit Function
         Finally
