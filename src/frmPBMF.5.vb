@@ -114,10 +114,10 @@ Partial Public Class frmPBMF
                         ' If parsing throws, _BonusCode keeps this blank instance.
                         _BonusCode = New M_PC_BONUS_CODE
                         ' The record is the first GetSize characters of the reply. A shorter reply
-                        ' throws, and the error is ignored.
+                        ' throws, and the user is told.
                         _BonusCode = _BonusCode.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_PC_BONUS_CODE.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     Catch ex As Exception
-
+                        DisplayMessage("The record returned by the server could not be read")
                     End Try
 
                 Case "04"
@@ -135,7 +135,7 @@ Partial Public Class frmPBMF
             End If
 
         Catch ex As Exception
-
+            DisplayMessage(ex.Message)
         End Try
 
         ' Runs even when the fetch or the fill failed.
@@ -502,8 +502,10 @@ Partial Public Class frmPBMF
         _BonusCodeDist = District
         _BonusCodeYear = Year
 
-        ' No timeout handler is attached here, so the loop ends only when a 12/26 reply arrives.
+        ' The loop ends when a 12/26 reply arrives or the server times out.
+        RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleBonusCodeTimeout
         AddHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessBonusCodeRecord
+        AddHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleBonusCodeTimeout
 
         _IsProcessing = True
 
@@ -519,10 +521,17 @@ Partial Public Class frmPBMF
         Return _PayBonusCode
 
     End Function
+
+    Private Shared Sub HandleBonusCodeTimeout(ByVal sender As Object)
+        RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessBonusCodeRecord
+        RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleBonusCodeTimeout
+        _IsProcessing = False
+    End Sub
     Private Shared Sub ProcessBonusCodeRecord(ByVal sender As Object, ByRef MH As MessageHeaderNET, ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
         ' Matches on command and option only, not on app, module or task.
         If MH.strCmd = "12" And MH.strOption = "26" Then
             RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessBonusCodeRecord
+            RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleBonusCodeTimeout
 
             Dim S() As String
 
