@@ -1404,7 +1404,7 @@ Partial Public Class frmPEMF
                 Else
                     .MFKey = ""
 
-                    .MFKey = Me.qcmbDistrict.SelectedValue.ToString & Me.qcmbRuleType.SelectedValue.ToString & Me.txtRuleID.Text
+                    .MFKey = Me.qcmbDistrict.SelectedValue.ToString & Me.qcmbRuleType.SelectedValue.ToString.PadRight(4, " "c) & Me.txtRuleID.Text
                 End If
 
                 .MFID = _MasterFile.SecurityID
@@ -1466,9 +1466,9 @@ Partial Public Class frmPEMF
         For i = lower To upper
             row = _EditRuleData.NewRow
             ' Field keeps its padding because codes are four characters wide; Verify trims it
-            ' before looking it up. The other columns are trimmed so the blank checks in Verify
-            ' and Save see "".
-            row(_GRD_FIELD_NAME) = Mid(strRecords(i), 1, 4)
+            ' before looking it up. A blank Field and the other columns are trimmed so the blank
+            ' checks in Verify and Save see "".
+            row(_GRD_FIELD_NAME) = IIf(Trim(Mid(strRecords(i), 1, 4)) = "", "", Mid(strRecords(i), 1, 4)).ToString
             row(_GRD_Q_NAME) = Trim(Mid(strRecords(i), 5, 2))
             row(_GRD_OP_NAME) = Trim(Mid(strRecords(i), 7, 2))
             row(_GRD_LOW1_NAME) = Trim(Mid(strRecords(i), 9, 10))
@@ -1721,6 +1721,7 @@ Partial Public Class frmPEMF
 
                 Dim drMyRow As DataRow
                 drMyRow = _PERulesFields.Rows.Find(Trim(qgrdPayrollEditRules.Rows(qgrdPayrollEditRules.CurrentCell.RowIndex).Cells(0).Value.ToString))
+                If drMyRow Is Nothing Then Exit Sub
                 Dim qTBC As TELTANORTextBoxEditingControl = TryCast(e.Control, TELTANORTextBoxEditingControl)
                 ' The limit depends on the Field chosen in the same row, so it is set each time an
                 ' editor opens.
