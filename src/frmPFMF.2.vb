@@ -332,6 +332,7 @@ Partial Public Class frmPFMF
             DisplayMessage("")
             SaveData()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, _MyTitle)
 
         Finally
             Me.Cursor = Cursors.Default
@@ -385,6 +386,8 @@ Partial Public Class frmPFMF
             SaveData()
             _boofromDelete = False 'Not really needed
         Catch ex As Exception
+            _boofromDelete = False
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, _MyTitle)
 
         Finally
             Me.Cursor = Cursors.Default
@@ -421,6 +424,7 @@ Partial Public Class frmPFMF
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, _MyTitle)
 
         Finally
             Me.Cursor = Cursors.Default
@@ -455,6 +459,7 @@ Partial Public Class frmPFMF
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, _MyTitle)
 
         Finally
             Me.Cursor = Cursors.Default
@@ -488,6 +493,7 @@ Partial Public Class frmPFMF
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, _MyTitle)
 
         Finally
             Me.Cursor = Cursors.Default
@@ -523,6 +529,7 @@ Partial Public Class frmPFMF
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, _MyTitle)
 
         Finally
             Me.Cursor = Cursors.Default
