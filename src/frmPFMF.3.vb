@@ -117,11 +117,12 @@ Partial Public Class frmPFMF
        Next
      End With
      tslAudit.Text = CreateAuditInfo(_PAFAction.AuditId, _PAFAction.AuditDate, _PAFAction.AuditTime)
-   Catch ex As Exception
-   Finally
      ' Cleared only after all fields are filled, because assigning combo values and text raises
-     ' the change handlers, which mark the form dirty. This runs even if filling fails part way.
+     ' the change handlers, which mark the form dirty. If filling fails part way it stays set.
      Dirty = False
+   Catch ex As Exception
+     MsgBox("The record could not be fully loaded: " & ex.Message, MsgBoxStyle.Exclamation, "TELTANOR")
+   Finally
      _FormLoading = False
    End Try
  End Sub
