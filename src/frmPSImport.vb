@@ -473,8 +473,11 @@ Partial Public Class frmPSImport
             If Me.Mode = QSSEnumerations.DATA_FORM_MODE.ADMS_ADD_MODE OrElse Me.Mode = QSSEnumerations.DATA_FORM_MODE.ADMS_EDIT_MODE Then
                 'confirm that data should be abandoned
                 If Me.Dirty Then
-                    MsgBox("The data on the form has been changed." & vbCrLf &
-                          "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle)
+                    If MsgBox("The data on the form has been changed." & vbCrLf &
+                          "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle) = MsgBoxResult.Yes Then
+                        LoadBlankGrid()
+                        Me.Dirty = False
+                    End If
                 End If
             End If
         Catch ex As Exception
@@ -485,7 +488,7 @@ Partial Public Class frmPSImport
 
     Private Sub SaveSettings()
         Try
-            QSSNetBase.SaveCustomSettings.SaveGridSettings(qgrdPayrolls, True, True, True, "qgrdPaySchedulePayrolls")
+            QSSNetBase.SaveCustomSettings.SaveGridSettings(qgrdPayrolls, True, True, True, "qgrdPayScheduleImport")
             QSSNetBase.SaveCustomSettings.SaveFormSettings(Me, "")
         Catch ex As Exception
         End Try
@@ -507,6 +510,7 @@ Partial Public Class frmPSImport
             ' _LoadLocationDT. With no location selected, ToString throws and Save returns False
             ' without closing.
             RaiseEvent ReturnData(_PayScheduleGridDT, Me.qcmbInsertLocation.SelectedValue.ToString)
+            Me.Dirty = False
             ' Close runs after the event, so ReturnData handlers run while this form is still
             ' open.
             Me.Close()
@@ -919,6 +923,9 @@ Partial Public Class frmPSImport
         Dim dv As New DataView(_Siblings, Nothing, "Key ASC", DataViewRowState.CurrentRows)
         _Siblings = dv.ToTable
         _Siblings.AcceptChanges()
+        qcmbPaySchedules.DataSource = _Siblings
+        qcmbPaySchedules.ValueMember = "Key"
+        qcmbPaySchedules.DisplayMember = "Description"
     End Sub
 #End Region
 End Class
