@@ -439,17 +439,17 @@ Partial Public Class frmPSMF
 							If qgrdPayrolls.Item(6, rowCount).Value.ToString = "" Then
 								.MpsPayHours(count) = 0.0
 							Else
-								.MpsPayHours(count) = CInt(qgrdPayrolls.Item(6, rowCount).Value.ToString())
+								.MpsPayHours(count) = CDbl(qgrdPayrolls.Item(6, rowCount).Value.ToString())
 							End If
 							If qgrdPayrolls.Item(5, rowCount).Value.ToString = "" Then
 								.MpsPayDays(count) = 0.0
 							Else
-								.MpsPayDays(count) = CInt(qgrdPayrolls.Item(5, rowCount).Value.ToString())
+								.MpsPayDays(count) = CDbl(qgrdPayrolls.Item(5, rowCount).Value.ToString())
 							End If
 							If qgrdPayrolls.Item(7, rowCount).Value.ToString = "" Then
 								.MpsPayWeeks(count) = 0.0
 							Else
-								.MpsPayWeeks(count) = CInt(qgrdPayrolls.Item(7, rowCount).Value.ToString())
+								.MpsPayWeeks(count) = CDbl(qgrdPayrolls.Item(7, rowCount).Value.ToString())
 							End If
 							.MpsUserField(count) = qgrdPayrolls.Item(8, rowCount).Value.ToString()
 						Else
@@ -517,6 +517,7 @@ Partial Public Class frmPSMF
 			Return True
 		Catch except As Exception
 			Me.Cursor = Cursors.Default
+			_IComplicatedMasterFile_DisplayMessage("Save failed: " & except.Message)
 			Return False
 		End Try
 	End Function
