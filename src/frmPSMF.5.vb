@@ -105,7 +105,7 @@ Partial Public Class frmPSMF
 
             End With
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         Finally
             ' Runs in Finally, so the form leaves loading state even if filling the fields throws.
             Dirty = False
@@ -285,6 +285,7 @@ Partial Public Class frmPSMF
         ' from the other schedules. Results come back through ReturnData.
         _importform = New frmPSImport(txtFY.Text, _Siblings.Copy)
         _importform.ShowDialog()
+        _importform.Dispose()
 
     End Sub
 
