@@ -553,7 +553,7 @@ Partial Public Class frmPYNMF
                     ' The check runs before the row is used, so a new record starts only when an
                     ' eleventh non-blank schedule arrives. Rows with a blank schedule cell are
                     ' skipped and not counted.
-                    If intPayScheduleCount = _GRD_PAY_CODE9 Then     'reset counter after 10 recores
+                    If intPayScheduleCount = _GRD_PAY_CODE9 AndAlso qgrdPaySchedules.Item(0, intRowCount).Value.ToString <> "" Then     'reset counter after 10 recores
 
                         intPayScheduleCount = 0
                         intColumnCount = 0
@@ -608,7 +608,7 @@ Partial Public Class frmPYNMF
                 For intRowCount As Integer = 0 To (Me.qgrdDeferredPaySchedule.RowCount - 1)
                     ' Same packing as the regular schedules: ten per record, pay codes at schedule
                     ' index × 10 + (column − 2).
-                    If intPayScheduleCount = _GRD_PAY_CODE9 Then     'reset counter after 10 recores
+                    If intPayScheduleCount = _GRD_PAY_CODE9 AndAlso qgrdDeferredPaySchedule.Item(0, intRowCount).Value.ToString <> "" Then     'reset counter after 10 recores
 
                         intPayScheduleCount = 0
                         intColumnCount = 0
@@ -616,6 +616,7 @@ Partial Public Class frmPYNMF
           
                         intRecordNumberToUse += 1
                         With _DefPayName(intRecordNumberToUse)
+                            .SeqNo = intRecordNumberToUse.ToString.PadLeft(2, "0"c)
                             .Paynam = txtPayrollName.Text
                             .Yr = txtFY.Text.PadLeft(2, "0"c)
                             ReDim .Ps(_GRD_PAY_CODE9)
