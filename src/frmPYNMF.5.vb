@@ -43,7 +43,7 @@ Partial Public Class frmPYNMF
                             ' DataRowCollection.Find needs a primary key on _PayCodeDataTable.
                             ' Without one it throws, and the Catch below turns that into a silent
                             ' failure.
-                            If _PayCodeDataTable.Rows.Find(qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString) Is Nothing Then
+                            If _PayCodeDataTable.Rows.Find(Trim(qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString)) Is Nothing Then
                                 _IComplicatedMasterFile_DisplayMessage("Invalid Pay Code: " & qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString)
                                 tabctrlSchedules.SelectedIndex = 0
                                 qgrdPaySchedules.Focus()
@@ -93,7 +93,7 @@ Partial Public Class frmPYNMF
                             ' This flag is set only when a named deferred row has a non-blank
                             ' code. The regular flag is set as soon as a row has a name.
                             booDefPayScheduleEntered = True
-                            If _PayCodeDataTable.Rows.Find(qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString) Is Nothing Then
+                            If _PayCodeDataTable.Rows.Find(Trim(qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString)) Is Nothing Then
                                 _IComplicatedMasterFile_DisplayMessage("Invalid Pay Code: " & qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString)
                                 tabctrlSchedules.SelectedIndex = 1
                                 qgrdDeferredPaySchedule.Focus()
