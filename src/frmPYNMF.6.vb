@@ -212,7 +212,7 @@ Partial Public Class frmPYNMF
             ' The cell is painted in full first, then the icon is drawn on top. Handled stops the
             ' grid from painting over it again.
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
-            Dim icon1 As Icon = Icon.FromHandle(TELTANORSystem.TELTANORNetBase.TELTANORGlobal.GetTELTANORIcon("icoPROPS16").ToBitmap.GetHicon)
+            Dim icon1 As Icon = TELTANORSystem.TELTANORNetBase.TELTANORGlobal.GetTELTANORIcon("icoPROPS16")
             e.Graphics.DrawIcon(icon1, e.CellBounds.Left + 3, e.CellBounds.Top + 3)
             e.Handled = True
         End If
