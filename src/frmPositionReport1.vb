@@ -295,6 +295,9 @@ Partial Friend Class frmPositionReport1
     ''' and to a message box.
     ''' </summary>
     Private Sub ProcessReport()
+        If _IsProcessing Then
+            Exit Sub
+        End If
         If Not ValidData() Then
             Exit Sub
         End If
@@ -396,7 +399,8 @@ Partial Friend Class frmPositionReport1
             Mid(SendString, 116, 20) = Me.txtOrg2.Text.PadRight(20, " ")                             'ORG LEVEL 2
             Mid(SendString, 136, 20) = Me.txtOrg3.Text.PadRight(20, " ")                             'ORG LEVEL 3
         Catch ex As Exception
-
+            _CreateReportMessage = ex.Message
+            Return SearchData
         End Try
         Call DisplayStatus("Registering Callback Delegate..")
         'Register the delegate and the timeout event handler.
@@ -475,6 +479,7 @@ Partial Friend Class frmPositionReport1
 
                     Case Else
                         Call DisplayStatus("Unknown error ocurred..")
+                        _CreateReportMessage = "Unknown error ocurred.."
                         ' Remove event handlers
                         Call Me.remDatabaseEventHandles()
                         _IsProcessing = False
@@ -616,6 +621,7 @@ Partial Friend Class frmPositionReport1
     Private Sub HandleTimeout(ByVal sender As Object)
         Call remDatabaseEventHandles()
         _IsProcessing = False
+        _CreateReportMessage = "Server timed out"
         DisplayStatus("Server timed out")
         Try
             'Close the progress bar
