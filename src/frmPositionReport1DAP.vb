@@ -369,6 +369,7 @@ Partial Friend Class frmPositionReport1DAP
 
 
     Private Sub ProcessReport()
+        If _IsProcessing Then Exit Sub
         ' The report is requested only after validation passes. The result message is shown both
         ' in the status bar and in a dialog.
         If ValidData() = True Then
@@ -500,7 +501,8 @@ Partial Friend Class frmPositionReport1DAP
 
         Catch exc As Exception
             'Just in case someone enters something really whacky.
-            Exit Try
+            _CreateReportMessage = exc.Message
+            Return strTemp
         End Try
 
         DisplayStatus("Registering Callback Delegate..")
@@ -604,6 +606,7 @@ Partial Friend Class frmPositionReport1DAP
                     ' user sees the failure dialog.
                     Case Else
                         DisplayStatus("Unknown error ocurred..")
+                        _CreateReportMessage = "Unknown error ocurred.."
                         'Reset Paramters. Another request was fetched back before this request was completed.
                         Call remDatabaseEventHandles()
                         _IsProcessing = False
@@ -635,7 +638,8 @@ Partial Friend Class frmPositionReport1DAP
     Private Sub HandleTimeout(ByVal sender As System.Object)
         'First clean them up..
         Call remDatabaseEventHandles()
-        ' This ends the wait loop in LaunchPositionReport. _CreateReportMessage is left as it was.
+        ' This ends the wait loop in LaunchPositionReport and sets the message shown on failure.
+        _CreateReportMessage = "Server timed out"
         _IsProcessing = False
         DisplayStatus("Server timed out")
         ' The progress window may not be open, so any error closing it is ignored.
