@@ -216,6 +216,7 @@ Partial Friend Class frmPositionReport2
     End Sub
 
     Private Sub ProcessReport()
+        If _IsProcessing Then Exit Sub
 
         ' validate
         If Not ValidData() Then
@@ -295,6 +296,7 @@ Partial Friend Class frmPositionReport2
 
         ' create/launch the report
         booReportCreated = False
+        _CreateReportMessage = ""
 
         Dim strParameters As String = ""
 
@@ -332,6 +334,8 @@ Partial Friend Class frmPositionReport2
             Mid(strParameters, 116, 20) = txtOrg2.Text.PadRight(20, " ")
             Mid(strParameters, 136, 20) = txtOrg3.Text.PadRight(20, " ")
         Catch ex
+            _CreateReportMessage = ex.Message
+            Return strOutput
         End Try
 
 
@@ -356,9 +360,9 @@ Partial Friend Class frmPositionReport2
 
         DisplayStatus("Query sent waiting for server..")
 
-        ' This blocks the caller while still pumping messages. The form, and a second Submit
-        ' click, stay live during the wait. _IsProcessing is Shared, so it is common to every open
-        ' instance of this form.
+        ' This blocks the caller while still pumping messages. The form stays live during the
+        ' wait; a second Submit is ignored by ProcessReport. _IsProcessing is Shared, so it is
+        ' common to every open instance of this form.
         While _IsProcessing
             Application.DoEvents() ' let it process events. we must wait until we hear back form the server.
         End While
@@ -399,10 +403,9 @@ Partial Friend Class frmPositionReport2
                         _CreateReportMessage = strInfo
                         remDatabaseEventHandles()
                         _IsProcessing = False
-                    ' Any other status ends the wait without setting _CreateReportMessage. The
-                    ' failure box then shows whatever the message was last set to.
                     Case Else
                         DisplayStatus("Unknown error ocurred..")
+                        _CreateReportMessage = "Unknown error ocurred.."
                         remDatabaseEventHandles()
                         _IsProcessing = False
                 End Select
@@ -527,6 +530,7 @@ Partial Friend Class frmPositionReport2
 
         remDatabaseEventHandles()
         _IsProcessing = False
+        _CreateReportMessage = "Server timed out"
         DisplayStatus("Server timed out")
         Try
             TELTANORGlobal.CloseProgress()
