@@ -219,6 +219,7 @@ Partial Friend Class frmPositionReport2DAP
 
     End Sub
     Private Sub ProcessReport()
+        If _IsProcessing Then Exit Sub
 
         If ValidData() Then
             LaunchPositionReport()
@@ -272,11 +273,12 @@ Partial Friend Class frmPositionReport2DAP
         _SCB.SuppressStatus = False
         ' This is reset on each submit so an earlier success cannot be reported for this request.
         booReportCreated = False
+        _CreateReportMessage = ""
 
 
         strBuff = ""
-        ' If any selected value is Nothing, the exception is swallowed here. The fields after it
-        ' stay as spaces and the record is still sent.
+        ' If any selected value is Nothing, ToString throws here; nothing is sent and the error
+        ' becomes the failure message.
         Try
             ' The record is always 60 characters. Each Mid$ assignment overwrites characters in
             ' place and never changes the length, so any position not written stays a space.
@@ -295,7 +297,8 @@ Partial Friend Class frmPositionReport2DAP
             Mid$(strBuff, 60, 1) = cboSSN.SelectedValue.ToString              'SSN Masking
 
         Catch e As Exception
-
+            _CreateReportMessage = e.Message
+            Return strArgsOut
         End Try
 
         DisplayStatus("Registering Callback Delegate..")
@@ -339,8 +342,7 @@ Partial Friend Class frmPositionReport2DAP
             Dim strStatus As String = MH.strStatus
 
             ' Statuses 01 and 02 mean keep waiting. 03 means success and 04 means failure with the
-            ' server's text. Any other status leaves _CreateReportMessage as it was, so the
-            ' failure box shows whatever message it last held.
+            ' server's text. Any other status is a failure with its own message.
             Select Case strStatus
                 Case "01"
                     _IsProcessing = True
@@ -365,6 +367,7 @@ Partial Friend Class frmPositionReport2DAP
                     _IsProcessing = False
                 Case Else
                     DisplayStatus("Unknown error ocurred..")
+                    _CreateReportMessage = "Unknown error ocurred.."
                     remDatabaseEventHandles()
                     _IsProcessing = False
             End Select
@@ -387,6 +390,7 @@ Partial Friend Class frmPositionReport2DAP
 
         ' A timeout ends the wait with booReportCreated still False, so ProcessReport shows the
         ' failure box.
+        _CreateReportMessage = "Server timed out"
         _IsProcessing = False
 
         DisplayStatus("Server timed out")
