@@ -151,6 +151,7 @@ Partial Friend Class frmPositionReport3
     End Sub
 
     Private Sub ProcessReport()
+        If _IsProcessing Then Exit Sub
 
         If ValidData() Then
 
@@ -270,7 +271,8 @@ Partial Friend Class frmPositionReport3
             Mid(ServerQueryCommand, 58, 2) = cboYear.SelectedValue.ToString
 
         Catch ex As Exception
-
+            _CreateReportMessage = ex.Message
+            Return strArray
         End Try
 
         DisplayStatus("Registering Callback Delegate..")
@@ -361,6 +363,7 @@ Partial Friend Class frmPositionReport3
 
             Case Else
                 DisplayStatus("Unknown error ocurred..")
+                _CreateReportMessage = "Unknown error ocurred.."
                 remDatabaseEventHandles()
                 _IsProcessing = False
                 Exit Sub
@@ -394,6 +397,7 @@ Partial Friend Class frmPositionReport3
         remDatabaseEventHandles()
         _IsProcessing = False
         DisplayStatus("Server timed out")
+        _CreateReportMessage = "Server timed out"
         Try
             CloseProgress()
         Catch ex As Exception
