@@ -134,6 +134,7 @@ Partial Friend Class frmPositionReport3DAP
 	End Sub
 	
 	Private Sub ProcessReport()
+		If _IsProcessing Then Exit Sub
 		If ValidData() = True Then
 			LaunchPositionReport()
 			If booReportCreated Then
@@ -209,6 +210,7 @@ Partial Friend Class frmPositionReport3DAP
 		' This is reset on every send so an earlier success is not shown for a later failed
 		' request.
 		booReportCreated = False
+		_CreateReportMessage = ""
 
 		Dim strSpacedText As String = ""
 		Dim sinfo As TELTANORDataStructures.ServerCommandInfo
@@ -234,6 +236,8 @@ Partial Friend Class frmPositionReport3DAP
 			Mid(strSpacedText, 48, 8) = getMMDDYYYYDateNoFormatFromDate(CDate(dtpPositionDateEnd.DateOnScreen))
 			Mid(strSpacedText, 58, 2) = cboYear.SelectedValue.ToString
 		Catch ex As Exception
+			_CreateReportMessage = ex.Message
+			Return arrResults
 		End Try
 
 		DisplayStatus("Registering Callback Delegate..")
@@ -302,11 +306,11 @@ Partial Friend Class frmPositionReport3DAP
                         remDatabaseEventHandles()
                         _IsProcessing = False
                         Exit Sub
-                    ' An unknown status leaves _CreateReportMessage at its earlier value and
-                    ' booReportCreated False. ProcessReport therefore reports a failure with that
-                    ' text.
+                    ' An unknown status leaves booReportCreated False, so ProcessReport reports
+                    ' a failure with this text.
                     Case Else
                         DisplayStatus("Unknown error ocurred..")
+                        _CreateReportMessage = "Unknown error ocurred.."
                         remDatabaseEventHandles()
                         _IsProcessing = False
                         Exit Sub
@@ -328,12 +332,13 @@ Partial Friend Class frmPositionReport3DAP
     End Sub
 
     ''' <summary>
-    ''' A timeout does not set a message. booReportCreated stays False from the reset in
-    ''' LaunchPositionReport.
+    ''' booReportCreated stays False from the reset in LaunchPositionReport, so the timeout is
+    ''' reported as the failure.
     ''' </summary>
     Private Sub HandleTimeout(ByVal sender As Object)
 		remDatabaseEventHandles()
 		_IsProcessing = False
+		_CreateReportMessage = "Server timed out"
 		DisplayStatus("Server timed out")
 
 		Try
