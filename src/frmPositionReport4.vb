@@ -129,6 +129,7 @@ Partial Friend Class frmPositionReport4 : Inherits System.Windows.Forms.Form
 
 
     Private Sub ProcessReport()
+        If _IsProcessing Then Exit Sub
         If ValidData() Then
             LaunchPositionReport()
             If booReportCreated Then
@@ -198,7 +199,8 @@ Partial Friend Class frmPositionReport4 : Inherits System.Windows.Forms.Form
             ' by Mid.
             Mid(strCommand, 37, 2) = Me.cboYear.SelectedValue.ToString
         Catch ex As Exception
-
+            _CreateReportMessage = ex.Message
+            Return msg
         End Try
 
         Call DisplayStatus("Registering Callback Delegate..")
@@ -283,6 +285,7 @@ Partial Friend Class frmPositionReport4 : Inherits System.Windows.Forms.Form
                     Case Else
 
                         Call DisplayStatus("Unknown error ocurred..")
+                        _CreateReportMessage = "Unknown error ocurred.."
                         remDatabaseEventHandles()
                         _IsProcessing = False
                         Exit Sub
@@ -312,6 +315,7 @@ Partial Friend Class frmPositionReport4 : Inherits System.Windows.Forms.Form
 
         remDatabaseEventHandles()
         ' This ends the wait loop in LaunchPositionReport. booReportCreated stays False.
+        _CreateReportMessage = "Server timed out"
         _IsProcessing = False
         Call DisplayStatus("Server timed out")
 
