@@ -136,6 +136,8 @@ Partial Friend Class frmPositionReport4DAP
 
     Private Sub ProcessReport()
 
+        If _IsProcessing Then Exit Sub
+
         If ValidData() Then
             LaunchPositionReport()
             ' Set by the reply handler while the wait loop ran.
@@ -194,11 +196,12 @@ Partial Friend Class frmPositionReport4DAP
 
         'Flag reset
         booReportCreated = False
+        _CreateReportMessage = ""
 
 
         Dim strSendString As String = ""
-        ' A missing selection makes ToString throw here. The remaining fields then stay blank and
-        ' the record is still sent.
+        ' A missing selection makes ToString throw here; nothing is sent and the error becomes
+        ' the failure message.
         Try
             ' The request is a fixed 59-character record. Mid assignment overwrites in place and
             ' never lengthens a string, so the spaces must exist first; columns 37-57 stay blank.
@@ -213,7 +216,8 @@ Partial Friend Class frmPositionReport4DAP
             ' Year takes columns 58-59; Mid keeps only its first two characters.
             Mid(strSendString, 58, 2) = cboYear.SelectedValue.ToString
         Catch exc As Exception
-
+            _CreateReportMessage = exc.Message
+            Return strReturn
         End Try
 
         DisplayStatus("Registering Callback Delegate..")
@@ -286,6 +290,7 @@ Partial Friend Class frmPositionReport4DAP
                         _IsProcessing = False
                     Case Else
                         DisplayStatus("Unknown error ocurred..")
+                        _CreateReportMessage = "Unknown error ocurred.."
                         remDatabaseEventHandles()
                         _IsProcessing = False
                 End Select
@@ -315,6 +320,7 @@ Partial Friend Class frmPositionReport4DAP
         remDatabaseEventHandles()
         _IsProcessing = False
         DisplayStatus("Server timed out")
+        _CreateReportMessage = "Server timed out"
         Try
             CloseProgress()
         Catch ex As Exception
