@@ -147,6 +147,7 @@ Partial Friend Class frmPositionReport5
     End Sub
 
     Private Sub ProcessReport()
+        If _IsProcessing Then Exit Sub
 
         If ValidData() Then
             LaunchPositionReport()
@@ -236,6 +237,7 @@ Partial Friend Class frmPositionReport5
         ' The flag is reset here, so a failed or timed-out request never reports an earlier
         ' success.
         booReportCreated = False
+        _CreateReportMessage = ""
 
         Dim strData As String = ""
 
@@ -258,7 +260,8 @@ Partial Friend Class frmPositionReport5
             ' Only two characters are written, so the year value must stay two characters wide.
             Mid$(strData, 58, 2) = cboYear.SelectedValue.ToString()
         Catch ex As Exception
-
+            _CreateReportMessage = ex.Message
+            Return vntArray
         End Try
 
         DisplayStatus("Registering Callback Delegate..")
@@ -351,6 +354,7 @@ Partial Friend Class frmPositionReport5
                     Case Else ' unknown error condition
 
                         DisplayStatus("Unknown error ocurred..")
+                        _CreateReportMessage = "Unknown error ocurred.."
 
                         ' remove callback and free up window resource
                         remDatabaseEventHandles()
@@ -389,6 +393,7 @@ Partial Friend Class frmPositionReport5
 
         remDatabaseEventHandles()
 
+        _CreateReportMessage = "Server timed out"
         _IsProcessing = False
 
         DisplayStatus("Server timed out")
