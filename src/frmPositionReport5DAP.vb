@@ -115,6 +115,7 @@ Partial Friend Class frmPositionReport5DAP
     End Sub
 
     Private Sub ProcessReport()
+        If _IsProcessing Then Exit Sub
         ' Validate information on screen...
         If ValidData() = False Then
             Exit Sub
@@ -235,6 +236,8 @@ Partial Friend Class frmPositionReport5DAP
             Mid(strInfo, 58, 2) = cboYear.SelectedValue.ToString
 
         Catch ex As Exception
+            _CreateReportMessage = ex.Message
+            Exit Function
         End Try
 
         ' Set up and send report query...
@@ -311,6 +314,7 @@ Partial Friend Class frmPositionReport5DAP
                         Else
                             ' Unknown reply...
                             DisplayStatus("Unknown error ocurred..")
+                            _CreateReportMessage = "Unknown error ocurred.."
                             remDatabaseEventHandles()
                             _IsProcessing = False
                         End If
@@ -344,6 +348,7 @@ Partial Friend Class frmPositionReport5DAP
 
         ' Indicate user has timed out. Keep status message up for the user to read.
         DisplayStatus("Server timed out")
+        _CreateReportMessage = "Server timed out"
         Try
             TELTANORGlobal.CloseProgress()
         Catch ex As Exception
