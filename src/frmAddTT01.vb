@@ -37,8 +37,8 @@ Partial Public Class frmAddTT01
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table"
             ' With no preselected table, the effective date defaults to the login software date.
-            ' The software date is fetched first if it is still zero.
-            If isZeroDate(GlobalServerCalls.GlobalSoftwareDate) Then GlobalServerCalls.GetSoftwareDateForLogonFY()
+            ' The login software date is fetched first if it is still zero.
+            If isZeroDate(GlobalServerCalls.GlobalLoginSoftwareDate) Then GlobalServerCalls.GetSoftwareDateForLogonFY()
             qdpEffDate.Value = GlobalServerCalls.GlobalLoginSoftwareDate
         End If
         SetSiblingsLabel()

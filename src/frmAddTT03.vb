@@ -61,8 +61,8 @@ Partial Public Class frmAddTT03
             Me.qdpEffDate.Value = ParseDate(SelectedItem)
         Else
             Me.qckAddFrom.Text = "Use current values from selected Tax Table"
-            ' The software date is fetched only when it is still zero.
-            If isZeroDate(GlobalSoftwareDate) Then _
+            ' The login software date is fetched only when it is still zero.
+            If isZeroDate(GlobalLoginSoftwareDate) Then _
                GetSoftwareDateForLogonFY()
             Me.qdpEffDate.Value = GlobalLoginSoftwareDate
         End If
@@ -174,7 +174,7 @@ Partial Public Class frmAddTT03
             Me.qckAddFrom.Text = "Use current values from selected Tax Table"
             Me.qckAddFrom.Checked = False
 
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             Me.qdpEffDate.Value = GlobalLoginSoftwareDate
 
         Else

@@ -49,9 +49,9 @@ Partial Public Class frmAddTT07
             qdpEffDate.Value = ParseDate(SelectedItem)
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table"
-            ' GlobalSoftwareDate is loaded when it is still zero, before GlobalLoginSoftwareDate
+            ' GlobalLoginSoftwareDate is loaded when it is still zero, before it
             ' is read.
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             qdpEffDate.Value = GlobalLoginSoftwareDate
         End If
         SetSiblingsLabel()
@@ -171,7 +171,7 @@ Partial Public Class frmAddTT07
         If qddSiblings.Text = "" Then
             qckAddFrom.Text = "Use current values from selected Tax Table"
             qckAddFrom.Checked = False
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             qdpEffDate.Value = GlobalLoginSoftwareDate
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table" & vbCrLf & qddSiblings.Text

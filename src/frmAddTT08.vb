@@ -47,7 +47,7 @@ Partial Public Class frmAddTT08
             qdpEffDate.Value = ParseDate(SelectedItem)
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table"
-            If isZeroDate(GlobalServerCalls.GlobalSoftwareDate) Then
+            If isZeroDate(GlobalServerCalls.GlobalLoginSoftwareDate) Then
                 Call GlobalServerCalls.GetSoftwareDateForLogonFY()
             End If
             qdpEffDate.Value = GlobalServerCalls.GlobalLoginSoftwareDate
@@ -160,8 +160,8 @@ Partial Public Class frmAddTT08
         If qddSiblings.Text = "" Then
             qckAddFrom.Text = "Use current values from selected Tax Table"
             qckAddFrom.Checked = False
-            ' The software date is fetched first if it is still zero.
-            If isZeroDate(GlobalServerCalls.GlobalSoftwareDate) Then
+            ' The login software date is fetched first if it is still zero.
+            If isZeroDate(GlobalServerCalls.GlobalLoginSoftwareDate) Then
                 Call GlobalServerCalls.GetSoftwareDateForLogonFY()
             End If
             qdpEffDate.Value = GlobalServerCalls.GlobalLoginSoftwareDate

@@ -43,9 +43,9 @@ Partial Public Class frmAddTT09
             qdpEffDate.Value = ParseDate(SelectedItem)
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table"
-            ' Loads the software date when it is still zero, before GlobalLoginSoftwareDate is
+            ' Loads the login software date when it is still zero, before it is
             ' read.
-            If isZeroDate(GlobalSoftwareDate) Then
+            If isZeroDate(GlobalLoginSoftwareDate) Then
                 GetSoftwareDateForLogonFY()
             End If
             qdpEffDate.Value = GlobalLoginSoftwareDate
@@ -149,7 +149,7 @@ Partial Public Class frmAddTT09
         If qddSiblings.Text = "" Then
             qckAddFrom.Text = "Use current values from selected Tax Table"
             Me.qckAddFrom.Checked = False
-            If isZeroDate(GlobalSoftwareDate) Then
+            If isZeroDate(GlobalLoginSoftwareDate) Then
                 GetSoftwareDateForLogonFY()
             End If
             qdpEffDate.Value = GlobalLoginSoftwareDate

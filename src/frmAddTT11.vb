@@ -53,7 +53,7 @@ Partial Public Class frmAddTT11
         Else
             qckAddFrom.Text = "Use current values from selected Tax Table"
             ' Loads the global software date only when it is still zero.
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             qdpEffDate.Value = GlobalLoginSoftwareDate
 
         End If
@@ -218,7 +218,7 @@ Partial Public Class frmAddTT11
             qckAddFrom.Text = "Use current values from selected Tax Table"
             qckAddFrom.Checked = False
 
-            If isZeroDate(GlobalSoftwareDate) Then GetSoftwareDateForLogonFY()
+            If isZeroDate(GlobalLoginSoftwareDate) Then GetSoftwareDateForLogonFY()
             qdpEffDate.Value = GlobalLoginSoftwareDate
 
         Else

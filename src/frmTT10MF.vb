@@ -650,7 +650,7 @@ Partial Public Class frmTT10MF
             With qdp
                 ' The login software date is fetched the first time it is needed. It is placed in
                 ' the picker before ClearDate is called.
-                If isZeroDate(GlobalSoftwareDate) Then
+                If isZeroDate(GlobalLoginSoftwareDate) Then
                     GetSoftwareDateForLogonFY()
                 End If
                 .Value = GlobalLoginSoftwareDate
