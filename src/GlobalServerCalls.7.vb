@@ -316,6 +316,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         ElseIf Update = True Then
             STR_I_EMPLOYEEID = "02"
         Else
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForCaliforniaStateTaxTable_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             CallForCaliforniaStateTaxTable_UpdateAdd = "CallForCaliforniaStateTaxTable_UpdateAdd: incorrect calling convention - must be Add or Update"
             Exit Function
         End If
@@ -702,6 +705,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         ElseIf Update = True Then
             STR_I_EMPLOYEEID = "02"
         Else
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForFICATable_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             CallForFICATable_UpdateAdd = "CallForFICATable_UpdateAdd: incorrect calling convention - must be Add or Update"
             Exit Function
         End If

@@ -140,6 +140,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             strtransition = "02"
         Else
             ' Returns before anything is sent.
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXSUI05Table_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForTXSUI05Table_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
@@ -347,6 +350,9 @@ Partial Public NotInheritable Class GlobalServerCalls
         ElseIf Update = True Then
             strtransition = "02"
         Else
+            RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXSDI05Table_UpdateAdd
+            RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
+            _IsProcessing = False
             Return "CallForTXSDI05Table_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 

@@ -755,9 +755,8 @@ Partial Public Class frmBMCLMF
                         ' Each entry in the returned record is 34 characters wide, and only its
                         ' first 4 characters, the vol-ded code, are kept. For example, a
                         ' 68-character record gives two rows, with codes read from positions 1 and
-                        ' 35. CInt rounds rather than truncates, so the row count comes from the
-                        ' rounded quotient.
-                        For i = 0 To CInt(GlobalServerCalls._LastMFRecord.Length / 34) - 1
+                        ' 35. A shorter last entry still gives a row.
+                        For i = 0 To CInt(Math.Ceiling(GlobalServerCalls._LastMFRecord.Length / 34)) - 1
                             Dim ldrRowToAdd As DataRow
                             ldrRowToAdd = _DEDClassListGrid.NewRow
                             ldrRowToAdd.Item(_GRD_VOLDED) = Mid(GlobalServerCalls._LastMFRecord, (i * 34) + 1, 4)

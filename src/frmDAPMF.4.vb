@@ -211,10 +211,10 @@ Partial Public Class frmDAPMF
         SetUpAccountDataEntry(internalAcctControl, _MyDistRecord)
         internalAcctControl.AllowQuestionMark = False
 
-        ' The cached district record belongs to another year, so fetch the record for this
-        ' form's year. If it is not found, _MyDistrictFound stays False and the account
-        ' control keeps the setup from the cached record.
-        If CurrentDistRecord.YrNo <> _CurrentYear2Digits Then
+        ' When the cached district record is not the user's or belongs to another year, fetch
+        ' the record for this form's year. If it is not found, _MyDistrictFound stays False and
+        ' the account control keeps the setup from the cached record.
+        If Not _booDistrictFound OrElse CurrentDistRecord.YrNo <> _CurrentYear2Digits Then
             Dim MsgString As String
             _MyDistRecord = getDistrict(CurrentDistrict, _CurrentYear2Digits)
             If _MyDistRecord.GlDiNo <> CurrentDistrict OrElse _MyDistRecord.YrNo <> _CurrentYear2Digits Then
