@@ -500,7 +500,8 @@ Partial Public Class frmCBMF
 
             'it's all ok if we got here
             Return True
-        Catch
+        Catch ex As Exception
+            DisplayMessage("Unable to save: " & ex.Message)
             Return False
         End Try
     End Function
@@ -511,7 +512,7 @@ Partial Public Class frmCBMF
 
         strValidData = mCredMasters.AsString(_MySocketProxy.ServerDataType)
 
-        For intCounter As Integer = 0 To 95
+        For intCounter As Integer = 0 To UBound(mCredExpDesc)
             ' An entry that cannot be read is skipped, and the rest of the record is still built.
             Try
                 If Not mCredExpDesc(intCounter).CdedDesc Is Nothing Then
@@ -690,8 +691,8 @@ Partial Public Class frmCBMF
     Private Sub ClearScreen()
         Dim tControl As Control
         Try
-            ' Only top-level controls are visited. txtComments sits inside grpLongPV and keeps its
-            ' text, and the lock box is left unchanged.
+            ' Only top-level controls are visited. txtComments sits inside grpLongPV, so it and the
+            ' lock box are cleared after the loop.
             For Each tControl In Me.Controls
                 Select Case TypeName(tControl)
                     Case "TELTANORTextBox"
@@ -705,6 +706,8 @@ Partial Public Class frmCBMF
                         End Try
                 End Select
             Next
+            txtComments.Text = ""
+            qchkLock.Checked = False
         Catch
         End Try
     End Sub
@@ -1001,11 +1004,8 @@ Partial Public Class frmCBMF
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Only these three boxes mark the form dirty. Editing the description or the lock box does
-    ''' not.
-    ''' </summary>
-    Private Sub qtxtLevel1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, qtxtAbbr.TextChanged
+    Private Sub qtxtLevel1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, qtxtAbbr.TextChanged, _
+                txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True
     End Sub
 

@@ -305,24 +305,22 @@ Partial Public Class frmDAPNMF
                 cboTest5.SelectedValue = .ReqTest(4)
                 cboTest6.SelectedValue = .ReqTest(5)
 
-                ' A zero score leaves the textbox as it was instead of clearing it. A score of
-                ' 85 shows as "0085".
-                If .ReqTestScore(0) <> 0 Then txtTest1.Text = .ReqTestScore(0).ToString.PadLeft(4, "0"c)
-                If .ReqTestScore(1) <> 0 Then txtTest2.Text = .ReqTestScore(1).ToString.PadLeft(4, "0"c)
-                If .ReqTestScore(2) <> 0 Then txtTest3.Text = .ReqTestScore(2).ToString.PadLeft(4, "0"c)
-                If .ReqTestScore(3) <> 0 Then txtTest4.Text = .ReqTestScore(3).ToString.PadLeft(4, "0"c)
-                If .ReqTestScore(4) <> 0 Then txtTest5.Text = .ReqTestScore(4).ToString.PadLeft(4, "0"c)
-                If .ReqTestScore(5) <> 0 Then txtTest6.Text = .ReqTestScore(5).ToString.PadLeft(4, "0"c)
+                ' A zero score clears the textbox. A score of 85 shows as "0085".
+                txtTest1.Text = If(.ReqTestScore(0) <> 0, .ReqTestScore(0).ToString.PadLeft(4, "0"c), "")
+                txtTest2.Text = If(.ReqTestScore(1) <> 0, .ReqTestScore(1).ToString.PadLeft(4, "0"c), "")
+                txtTest3.Text = If(.ReqTestScore(2) <> 0, .ReqTestScore(2).ToString.PadLeft(4, "0"c), "")
+                txtTest4.Text = If(.ReqTestScore(3) <> 0, .ReqTestScore(3).ToString.PadLeft(4, "0"c), "")
+                txtTest5.Text = If(.ReqTestScore(4) <> 0, .ReqTestScore(4).ToString.PadLeft(4, "0"c), "")
+                txtTest6.Text = If(.ReqTestScore(5) <> 0, .ReqTestScore(5).ToString.PadLeft(4, "0"c), "")
 
                 cboExpRequired1.SelectedValue = .ReqEx(0)
                 cboExpRequired2.SelectedValue = .ReqEx(1)
                 cboExpRequired3.SelectedValue = .ReqEx(2)
 
-                ' Years are padded to two digits, so 5 shows as "05". Zero leaves the box
-                ' unchanged.
-                If .ReqExpYears(0) <> 0 Then txtYears1.Text = .ReqExpYears(0).ToString.PadLeft(2, "0"c)
-                If .ReqExpYears(1) <> 0 Then txtYears2.Text = .ReqExpYears(1).ToString.PadLeft(2, "0"c)
-                If .ReqExpYears(2) <> 0 Then txtYears3.Text = .ReqExpYears(2).ToString.PadLeft(2, "0"c)
+                ' Years are padded to two digits, so 5 shows as "05". Zero clears the box.
+                txtYears1.Text = If(.ReqExpYears(0) <> 0, .ReqExpYears(0).ToString.PadLeft(2, "0"c), "")
+                txtYears2.Text = If(.ReqExpYears(1) <> 0, .ReqExpYears(1).ToString.PadLeft(2, "0"c), "")
+                txtYears3.Text = If(.ReqExpYears(2) <> 0, .ReqExpYears(2).ToString.PadLeft(2, "0"c), "")
 
                 cboExperience1.SelectedValue = .ReqExperience(0)
                 cboExperience2.SelectedValue = .ReqExperience(1)
