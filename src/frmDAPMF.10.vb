@@ -385,6 +385,7 @@ Partial Public Class frmDAPMF
                 TELTANORSystem.TELTANORNetBase.GLLookupWrapper.ShowLookUp(Nothing)
                 ' Only one watcher runs at a time. A second launch while it is busy reuses the
                 ' running poll.
+                BackgroundWorker2.WorkerSupportsCancellation = True
                 If Not BackgroundWorker2.IsBusy Then
                     BackgroundWorker2.RunWorkerAsync()
                 End If
@@ -400,15 +401,20 @@ Partial Public Class frmDAPMF
         Try
             Dim accountText As String = ""
             ' This runs on a worker thread and checks for the returned account every 100 ms. The
-            ' loop ends only when the lookup reports a non-blank account.
-            Do While accountText.Trim.Length <= 0
+            ' loop ends when the lookup reports a non-blank account or a cancel request (sent when
+            ' the form closes) comes.
+            Do While accountText.Trim.Length <= 0 AndAlso Not BackgroundWorker2.CancellationPending
                 accountText = TELTANORSystem.TELTANORNetBase.GLLookupWrapper.AccountReturned
                 Thread.Sleep(100)
             Loop
-            UpdateAccountClass(accountText)
+            If accountText.Trim.Length > 0 Then UpdateAccountClass(accountText)
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub StopAccountLookupPoll(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If BackgroundWorker2.IsBusy AndAlso BackgroundWorker2.WorkerSupportsCancellation Then BackgroundWorker2.CancelAsync()
     End Sub
 
     Private Sub UpdateAccountClass(ByVal clipText As String)

@@ -919,7 +919,6 @@ Partial Public Class frmDAPMF
                 tempPositions.PerDiem = 0 '8
                 tempPositions.SplitFlag = "" '1
 
-                tempPositions.Rfu2 = "" '3
                 Try
                     ' Only the insert branch sets SupDiNo, always to UserDiNo. As in update, a
                     ' blank or non-integer position number gives SupPos 0.

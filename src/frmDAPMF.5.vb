@@ -184,7 +184,7 @@ Partial Public Class frmDAPMF
                                                                                                 GridAccount)
                                     ' The resolved account replaces the pseudo code, so the object
                                     ' check below validates the real account. If resolving throws,
-                                    ' the pseudo code is checked instead.
+                                    ' the user is told and the cell is not accepted.
                                     GridAccount = newvalue
                                     '18266
                                     If ACEC Is Nothing = False Then
@@ -193,8 +193,9 @@ Partial Public Class frmDAPMF
                                     ACEC.FormattedText = ACEC.FormatAcct(newvalue)
 
                                 Catch ex As Exception
-                                    'do nothing
-
+                                    MessageBox.Show("The pseudo code could not be resolved to an account.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                    _booDisplayedGridError = True
+                                    GoTo ExitSub
                                 End Try
 
                             End If
