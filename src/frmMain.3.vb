@@ -171,12 +171,12 @@ Partial Public Class frmMain
 	Private Sub frmMain_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 		Try
 			' A district number missing from _DistrictsDictionary makes the lookup throw. The
-			' second attempt uses the same lookup, so the last fallback shows the number with "NO
+			' second attempt shows the user's district name, and the last the number with "NO
 			' NAME".
 			SetupFormCaption(Me, "HR Code Maintenance #2", TELTANORClass.UserDiNo & " - " & CType(_DistrictsDictionary(TELTANORClass.UserDiNo), DISTRICT).Name, "TELTANOR/OASIS")
 		Catch exp As Exception
 			Try
-				SetupFormCaption(Me, "HR Code Maintenance #2", CType(_DistrictsDictionary(TELTANORClass.UserDiNo), DISTRICT).Name & " - " & TELTANORClass.UserDiName, "TELTANOR/OASIS")
+				SetupFormCaption(Me, "HR Code Maintenance #2", TELTANORClass.UserDiNo & " - " & TELTANORClass.UserDiName, "TELTANOR/OASIS")
 			Catch exp2 As Exception
 				SetupFormCaption(Me, "HR Code Maintenance #2", TELTANORClass.UserDiNo & " - NO NAME", "TELTANOR/OASIS")
 			End Try
