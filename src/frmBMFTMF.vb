@@ -574,7 +574,7 @@ Partial Public Class frmBMFTMF
                     qtxtAllocation1.Text = .BftBuNo
                     qtxtAllocation2.Text = .BftAllocOpt
                     qtxtAllocation3.Text = .BftAllocExt
-                    CreateAuditInfo(.BftAuditId, .BftAuditDate, .BftAuditTime)
+                    tslAudit.Text = CreateAuditInfo(.BftAuditId, .BftAuditDate, .BftAuditTime)
                 End If
                 qtxtLevel.Text = .BftLevel
                 qtxtPlan.Text = .BftPlan

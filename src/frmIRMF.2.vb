@@ -586,7 +586,7 @@ Partial Public Class frmIRMF
                     SetDropDowns(xx)
                 End If
             Catch ex As Exception
-
+                DisplayMessage(ex.Message)
             Finally
                 'Put the cursor back to a default state
                 Me.Cursor = Cursors.Default

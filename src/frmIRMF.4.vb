@@ -464,12 +464,12 @@ Partial Public Class frmIRMF
                         'make sure that the data sent from the server was what was expected.
                         _IntRules = New TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES
                         ' Only the first GetSize characters for the server data type are parsed.
-                        ' If the reply is shorter, Substring throws and the Catch leaves _IntRules
-                        ' as the empty instance created above. That instance is not Nothing, so
-                        ' Setdata still runs.
+                        ' If the reply is shorter, Substring throws; the Catch says so and clears
+                        ' _IntRules.
                         _IntRules = _IntRules.FromString(GlobalServerCalls._LastMFRecord.Substring(0, TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     Catch ex As Exception
-
+                        _IntRules = Nothing
+                        DisplayMessage("Record could not be read")
                     End Try
                 Case "04"
                     DisplayMessage("Server did not respond")
@@ -483,7 +483,7 @@ Partial Public Class frmIRMF
             End If
 
         Catch ex As Exception
-
+            DisplayMessage(ex.Message)
         End Try
 
         ' Runs even when the load fails or throws, so the toolbar and menus always match the
