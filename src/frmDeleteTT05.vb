@@ -353,10 +353,11 @@ Partial Public Class frmDeleteTT05
 
         If IsNumeric(txt) Then
             txt = txt.PadLeft(2, "0"c)
-            If CInt(txt) <= 0 Then
+            Dim d As Double = Math.Round(CDbl(txt))
+            If d <= 0 Then
                 DisplayMessage("Invalid district")
                 Return False
-            ElseIf CInt(txt) > 999 Then
+            ElseIf d > 999 Then
                 DisplayMessage("Invalid district")
                 Return False
             Else
