@@ -220,11 +220,7 @@ Partial Public Class frmBPRMF
         BuildDataTables()
 
         ' The benefit name key needs the two-character year before the record load fills it.
-        If _mainForm.FiscalYear.Length = 4 Then
-            txtFY.Text = Mid(_mainForm.FiscalYear, 3, 2)
-        Else
-            txtFY.Text = _mainForm.FiscalYear
-        End If
+        SetFiscalYear()
         GetBenifitCtlData()
         LoadHardCodedDropDowns()
 
@@ -1239,18 +1235,23 @@ Partial Public Class frmBPRMF
         End Try
     End Sub
     ''' <summary>
+    ''' Puts the fiscal year into txtFY. A four-character fiscal year keeps only its third and
+    ''' fourth characters, because txtFY holds at most two characters and VerifyData requires two.
+    ''' </summary>
+    Private Sub SetFiscalYear()
+        If _mainForm.FiscalYear.Length = 4 Then
+            txtFY.Text = Mid(_mainForm.FiscalYear, 3, 2)
+        Else
+            txtFY.Text = _mainForm.FiscalYear
+        End If
+    End Sub
+    ''' <summary>
     ''' Loads the record for the current key, or the copy key when copying, into _RateTable and
     ''' rebinds the grid. Outside copy mode, a found record sets update mode and "04" sets add mode.
     ''' </summary>
     Public Sub GetComplicatedMasterFileRecord() Implements _IComplicatedMasterFile.GetComplicatedMasterFileRecord
         Try
-            ' A four-character fiscal year keeps only its third and fourth characters, because
-            ' txtFY holds at most two characters and VerifyData requires two.
-            If _mainForm.FiscalYear.Length = 4 Then
-                txtFY.Text = Mid(_mainForm.FiscalYear, 3, 2)
-            Else
-                txtFY.Text = _mainForm.FiscalYear
-            End If
+            SetFiscalYear()
 
             Dim rsTempDateCall As GlobalServerCalls.RecordCall = New GlobalServerCalls.RecordCall
             _RateRecord = New PERPAY.RATE
