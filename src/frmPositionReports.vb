@@ -48,12 +48,14 @@ Partial Public Class frmPositionReports
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             Dim rpt As New frmPositionReport1DAP()
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -64,12 +66,14 @@ Partial Public Class frmPositionReports
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             Dim rpt As New frmPositionReport2DAP()
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -80,12 +84,14 @@ Partial Public Class frmPositionReports
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             Dim rpt As New frmPositionReport3DAP()
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -96,12 +102,14 @@ Partial Public Class frmPositionReports
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             Dim rpt As New frmPositionReport4DAP()
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -112,12 +120,14 @@ Partial Public Class frmPositionReports
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             Dim rpt As New frmPositionReport5DAP()
             Try
                 rpt.Show()
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
