@@ -598,7 +598,7 @@ Partial Public Class frmREMF
                 ' back into the same combos.
                 ReDim .Sd(7)
                 ' A combo with no selection has SelectedValue Nothing, and ToString on it throws.
-                ' The outer Catch then returns False and no message is shown.
+                ' The outer Catch then returns False and shows a message.
                 .Sd(0) = qcmbStatDed1.SelectedValue.ToString
                 .Sd(1) = qcmbStatDed2.SelectedValue.ToString
                 .Sd(2) = qcmbStatDed3.SelectedValue.ToString
@@ -660,6 +660,7 @@ Partial Public Class frmREMF
 
         Catch
             ' A terrible error occured
+            DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
@@ -707,7 +708,8 @@ Partial Public Class frmREMF
             End If
 
         Catch
-            ' Any exception, such as no RS being selected, fails validation.
+            ' Any exception, such as no RS being selected, fails validation with the RS message.
+            DisplayMessage("RS is required")
             Return Not Not False
         End Try
 
