@@ -307,7 +307,7 @@ Partial Friend Class frmReport
                         Dim li As TELTANORListItem
                         li = qddCustomList2.SelectedItem
                         If li Is Nothing Then
-                            strSent &= "  "
+                            strSent &= qddCustomList2.ListItemTag(0).ToString
                         Else
                             strSent &= li.ListItemTag.ToString
                         End If
@@ -319,6 +319,11 @@ Partial Friend Class frmReport
                     End If
 
                 Catch ex As Exception
+                    Call DisplayStatus(ex.Message)
+                    MessageBox.Show(ex.Message,
+                                    "Report Failed",
+                                    MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Exit Sub
                 End Try
                 If EntryPoint._mainForm.DidServerRespond() = False Then
                     Call DisplayStatus("Server did not respond")
