@@ -49,7 +49,8 @@ Partial Friend Class frmRptWC
             Cursor = Cursors.WaitCursor
             ProcessReport()
         Catch ex As Exception
-
+            DisplayStatus(ex.Message)
+            MessageBox.Show(ex.Message, "Report Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             Cursor = Cursors.Default
         End Try
