@@ -533,8 +533,8 @@ Partial Public Class frmSDMF
                             .MsdStaDedCode(intTemp) = strCodes((index) * 10 + intTemp).ToUpper
                             .MsdStaDedName(intTemp) = strDesc((index) * 10 + intTemp)
                             ' The ref goes through CInt, so it must be numeric, and the padding
-                            ' does not change its value. A non-numeric ref throws, and the outer
-                            ' Catch returns False with no message.
+                            ' does not change its value. VerifyData rejects a non-numeric ref
+                            ' with a message before this point.
                             .MsdStaDedRefNo(intTemp) = CInt(strRef((index) * 10 + intTemp).PadLeft(4, "0"c))
 
                         Else
@@ -606,6 +606,7 @@ Partial Public Class frmSDMF
             Dim index As Integer
             Dim intIndex2 As Integer
             Dim inArrayIndex As Integer = 0
+            Dim intCellRow(30), intCellCol(30) As Integer
             ' ReDim clears the arrays on every verify, so nothing from an earlier pass survives.
             ' It makes 31 slots, and 0 to 29 are used.
             ReDim strCodes(30)
@@ -632,9 +633,16 @@ Partial Public Class frmSDMF
                                 qgrdStatDeds.CurrentCell = .Item(intIndex2 * 3 + 2, index)
                                 Return False
                             End If
+                            If Not IsNumeric(Trim(.Item(intIndex2 * 3 + 2, index).Value.ToString)) Then
+                                DisplayMessage("Ref must be numeric")
+                                qgrdStatDeds.CurrentCell = .Item(intIndex2 * 3 + 2, index)
+                                Return False
+                            End If
                             strCodes(inArrayIndex) = .Item(intIndex2 * 3, index).Value.ToString
                             strDesc(inArrayIndex) = .Item(intIndex2 * 3 + 1, index).Value.ToString
                             strRef(inArrayIndex) = .Item(intIndex2 * 3 + 2, index).Value.ToString
+                            intCellRow(inArrayIndex) = index
+                            intCellCol(inArrayIndex) = intIndex2 * 3
                             inArrayIndex = inArrayIndex + 1
                         End If
                     End With
@@ -642,22 +650,19 @@ Partial Public Class frmSDMF
 
             Next
             Dim intNext As Integer
-            ' Compares each non-blank code with every later one, 0 to 29. The earlier code is
-            ' trimmed and the later one is taken as entered. The comparison is plain string
-            ' equality, because upper-casing happens only in SaveData.
+            ' Compares each non-blank code with every later one, 0 to 29. Both codes are
+            ' trimmed and compared in upper case, the way SaveData stores them.
             For index = 0 To 28
                 For intNext = index + 1 To 29
                     If Trim(strCodes(index)) <> "" Then
-                        If Trim(strCodes(index)) = strCodes(intNext) Then
+                        If UCase(Trim(strCodes(index))) = UCase(Trim(strCodes(intNext))) Then
                             DisplayMessage("Duplicate codes are not allowed")
                             Dim intRow As Integer
                             Dim intColumn As Integer
-                            ' Maps the packed index back to a grid cell, taking three entries per
-                            ' row in row-major order. For intNext = 4 this gives row Floor(5 / 3)
-                            ' = 1 and column ((5 Mod 3) - 1) * 3 = 3, the Code cell of the second
-                            ' set.
-                            intRow = CInt(Math.Floor((intNext + 1) / 3))
-                            intColumn = (((intNext + 1) Mod 3) - 1) * 3
+                            ' Maps the packed index back to the grid cell it was read from, using
+                            ' the row and Code column recorded while packing.
+                            intRow = intCellRow(intNext)
+                            intColumn = intCellCol(intNext)
                             Me.qgrdStatDeds.GotoCell(intRow, intColumn, True)
                             Return False
                         End If
@@ -677,7 +682,7 @@ Partial Public Class frmSDMF
         Try
             Dim ctlTemp As Control
             ' Only direct children of the form are visited. The grid is none of the three types,
-            ' so its contents are kept.
+            ' so it is blanked after the loop.
             For Each ctlTemp In Me.Controls
                 Select Case TypeName(ctlTemp)
                     Case "TELTANORTextBox"
@@ -723,6 +728,7 @@ Partial Public Class frmSDMF
 
                 End Select
             Next
+            LoadBlankGrid()
         Catch ex As Exception
         End Try
     End Sub
