@@ -1109,9 +1109,9 @@ Partial Public Class frmSPMF
                     mnuLast.Enabled = Not _mainForm.OnLastRow()
                     tsbLast.Enabled = Not _mainForm.OnLastRow()
 
-                    'Disable the key controls
+                    'Disable the key control
                     txtName.Enabled = False
-                    qtxtDesc.Enabled = False
+                    qtxtDesc.Enabled = True
 
                 Case TELTANOREnumerations.DATA_FORM_MODE.DATA_ACCESS_READ_ONLY
 
