@@ -63,8 +63,8 @@ Partial Friend Class frmSSNReport
     ''' <summary>
     ''' LoadFY runs when the list is still empty and asks for schedules for the selected year, so
     ''' MFID must be set before this property. Setting this before Load also makes Load skip LoadFY.
-    ''' Picking an item in code does not raise SelectionChangeCommitted, so the schedule list is not
-    ''' reloaded here.
+    ''' Picking an item in code does not raise SelectionChangeCommitted, so the schedule list is
+    ''' reloaded here when that picks another year than the one loaded.
     ''' </summary>
     Public WriteOnly Property FY4 As String
         Set(value As String)
@@ -74,7 +74,9 @@ Partial Friend Class frmSSNReport
                 LoadFY()
             End If
             'Set it
+            Dim loadedYear As String = qddSSYear.Text
             SelectItemByString(qddSSYear, value, True, True, -1)
+            If qddSSYear.Text <> loadedYear Then GetSSByYear(Strings.Right(qddSSYear.Text, 2))
         End Set
     End Property
     Public Property UseSortOption As Boolean
@@ -213,6 +215,8 @@ Partial Friend Class frmSSNReport
                         If (QLI Is Nothing) OrElse (BlankStringValue(QLI.ToString)) Then
                             If _MFID <> "SS  " Then
                                 SearchForData &= "  " 'Default for All
+                            Else
+                                SearchForData &= "00" 'Default for Total SS
                             End If
                         Else
                             'Copy Forward OData Value
@@ -237,10 +241,11 @@ Partial Friend Class frmSSNReport
                         strReply = SendReport(_MFID, qtbReportTitle.Text.Trim(), "", SearchForData)
                     End If
                 Catch ex As Exception
-
+                    DisplayStatus(ex.Message)
+                    System.Windows.Forms.MessageBox.Show(ex.Message, "Report Failed", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
+                    Exit Sub
                 End Try
-                ' An exception while sending is swallowed and leaves strReply empty, so only the
-                ' responded/not-responded status is reported then.
+                ' An exception while building or sending is shown to the user and ends the submit.
                 If Not _mainForm.DidServerRespond() Then
                     DisplayStatus("Server did not respond")
                 Else
@@ -393,7 +398,7 @@ Partial Friend Class frmSSNReport
             ' The box only grows, never shrinks, with a 20-pixel margin for the drop arrow.
             If RowSize + 20 > qddSiblings.Width Then qddSiblings.Width = RowSize + 20
             StillInit = "s"
-            If (.Items.Count = 1) Then StillInit = ""
+            If (.Items.Count = 2) Then StillInit = ""
             ' The minus one leaves out the blank "all" entry added on reload.
             qlSiblings.Text = (.Items.Count - 1).ToString & " Schedule" & StillInit
         End With
