@@ -69,7 +69,9 @@ Partial Friend Class frmSSReport
             Me._UseFY = True
             Me._FY4 = value
             If Me.qddSSYear.Items.Count = 0 Then LoadFY()
+            Dim loadedYear As String = Me.qddSSYear.Text
             SelectItemByString(Me.qddSSYear, value, True, True, -1)
+            If Me.qddSSYear.Text <> loadedYear Then GetSSByYear(Strings.Right(Me.qddSSYear.Text, 2))
         End Set
     End Property
     Public Property UseSortOption As Boolean
@@ -196,8 +198,7 @@ Partial Friend Class frmSSReport
         Select Case pintIndex
             Case COOL_PROCESS
                 ' The flag is cleared before the call, so DidServerRespond below reports on this
-                ' request only. An exception from SendReport leaves responseCode empty and falls
-                ' through to that check.
+                ' request only. An exception while building or sending is shown and ends the submit.
                 EntryPoint._MySocketProxy.ResetServerRespondFlag(False)
 
                 Try
@@ -233,7 +234,9 @@ Partial Friend Class frmSSReport
 
                 Catch ex As Exception
 
-                    'do nothing
+                    DisplayStatus(ex.Message)
+                    MessageBox.Show(ex.Message, "Report Failed", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Exit Sub
 
                 End Try
 
@@ -395,7 +398,7 @@ Partial Friend Class frmSSReport
             End If
 
             Dim pluralChar As String = "s"
-            If .Items.Count = 1 Then
+            If .Items.Count - 1 = 1 Then
                 pluralChar = ""
             End If
 
