@@ -433,6 +433,7 @@ Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
             Dirty = False
             Return True
         Catch ex As Exception
+            DisplayMessage("The record could not be saved: " & ex.Message)
             Return False
         End Try
 
