@@ -651,12 +651,14 @@ Partial Friend Class frmSimpleReport
     End Sub
     Public Sub mnuOptionsSendReport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSubmit.Click, tsbSubmit.Click
       ' The same busy guard applies here: a repeated Ctrl+S or toolbar click during LaunchReport
-      ' does nothing. Any exception from the send is swallowed, and the cursor is always reset.
+      ' does nothing. Any exception from the send is shown to the user, and the cursor is always reset.
       If Me.Cursor = Cursors.WaitCursor Then Exit Sub
       Try
         Me.Cursor = Cursors.WaitCursor
         LaunchReport()
       Catch ex As Exception
+        DisplayStatus("Report was not submitted: " & ex.Message)
+        MessageBox.Show("Report was not submitted: " & ex.Message, "Report Failed", MessageBoxButtons.OK, MessageBoxIcon.Warning)
       Finally
         Me.Cursor = Cursors.Default
       End Try
@@ -693,11 +695,11 @@ Partial Friend Class frmSimpleReport
         Case "BMFT"
           ' The type list starts with a blank row, so an untouched combo sends " ".
           classstr = cboType.SelectedValue.ToString
+          ft = "04"
           ' A zero date skips the rest of this case, so stdt stays empty and no date follows
           ' classstr.
           If isZeroDate(dtpStartDateCutoff.DateOnScreen) Then Exit Select
           stdt = getMMDDYYYYDateNoFormatFromDate(dtpStartDateCutoff.DateOnScreen)
-          ft = "04"
         Case "BMPL", "BMCA"
           classstr = cboActiveRecords.SelectedValue.ToString
           ' A zero date leaves stdt empty here as well.
