@@ -83,8 +83,8 @@ Partial Public Class frmTT01MF
         stuff.AppendLine("Txfit00NraFlag = " & txfit00.Txfit00NraFlag)
         stuff.AppendLine("Txfit00NraWageAdj = " & txfit00.Txfit00NraWageAdj.ToString())
         stuff.AppendLine("Txfit00NraSupRate = " & txfit00.Txfit00NraSupRate.ToString())
-        stuff.AppendLine("Txfit00NraTaxBase = " & txfit00.Txfit00NraTaxBase.ToString())
-        stuff.AppendLine("Txfit00NraTaxPct = " & txfit00.Txfit00NraTaxPct.ToString())
+        stuff.AppendLine("Txfit00NraTaxBase = " & If(txfit00.Txfit00NraTaxBase Is Nothing, "", String.Join(", ", txfit00.Txfit00NraTaxBase)))
+        stuff.AppendLine("Txfit00NraTaxPct = " & If(txfit00.Txfit00NraTaxPct Is Nothing, "", String.Join(", ", txfit00.Txfit00NraTaxPct)))
         If txfit00.Txfit00NraNotOver IsNot Nothing Then
             For i As Integer = 0 To txfit00.Txfit00NraNotOver.Length - 1
                 stuff.AppendLine("Txfit00NraNotOver(" & i.ToString() & ") = " & txfit00.Txfit00NraNotOver(i).ToString())
