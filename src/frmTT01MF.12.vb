@@ -6,7 +6,7 @@ Partial Public Class frmTT01MF
 
     ''' <summary>
     ''' Builds one TXFIT00 record from the screen. A conversion error stops filling at that field.
-    ''' The later fields keep what InitTT01Structure gave them, and the record is still returned.
+    ''' The error is passed on to the caller, and no partly filled record is returned.
     ''' </summary>
     Private Function FillFederalTaxTable() As PERPAY.TXFIT00
         Dim TT01Rec As PERPAY.TXFIT00
@@ -414,11 +414,11 @@ Partial Public Class frmTT01MF
                     End If
                 Next
             Catch e As Exception
-
+                Throw
             End Try
         End With
 
-        ' Returned even when filling stopped part way through.
+        ' Returned only when every field was filled.
         Return TT01Rec
 
     End Function
