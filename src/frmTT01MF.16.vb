@@ -95,6 +95,7 @@ Partial Public Class frmTT01MF
             .MFID = Me.MasterFile.SecurityID
             .LoadSiblings(Me.qddSiblings.Items, Me.qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
