@@ -84,9 +84,9 @@ Partial Public Class frmTT01MF
 
         msWorkString = New Text.StringBuilder
         msWorkString.Append(qmbTxfit00EicAMax_Over.Text.PadLeft(9, " "c))
-        ' PadLeft never shortens, so this five-character marker is appended unchanged instead of
-        ' filling the 11-wide upper-bound column used in the row above.
-        msWorkString.Append("- - -".PadLeft(4, " "c))
+        ' This five-character marker is padded to fill the 11-wide upper-bound column used in the
+        ' row above.
+        msWorkString.Append("- - -".PadLeft(11, " "c))
         msWorkString.Append(qmbTxfit00EicAMaxAmt_Also.Text.PadLeft(14, " "c))
         ' The phase-out row reads as the amount, less the given percentage of wages above the
         ' figure printed at the end of the line.
@@ -131,7 +131,7 @@ Partial Public Class frmTT01MF
 
         msWorkString = New Text.StringBuilder
         msWorkString.Append(qmbTxfit00EicBMax_Over.Text.PadLeft(9, " "c))
-        msWorkString.Append("- - -".PadLeft(4, " "c))
+        msWorkString.Append("- - -".PadLeft(11, " "c))
         msWorkString.Append(qmbTxfit00EicBMaxAmt_Also.Text.PadLeft(14, " "c))
         msWorkString.Append("  less")
         msWorkString.Append(qmbTxfit00EicBMaxPct.Text.PadLeft(6, " "c))
@@ -191,6 +191,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
@@ -338,6 +339,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
@@ -479,6 +481,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
@@ -619,6 +622,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
@@ -759,6 +763,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
@@ -897,6 +902,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
@@ -1036,6 +1042,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
@@ -1176,6 +1183,7 @@ Partial Public Class frmTT01MF
         msDetailString.AppendLine
 
         msTemp = "Over-   But not over-                           of excess over-"
+        msWorkString.Append(msTemp)
         msDetailString.AppendLine(msWorkString.ToString)
 
         msWorkString = New Text.StringBuilder
