@@ -136,15 +136,15 @@ Partial Public Class frmTT01MF
         For qiRow = 0 To qg.RowCount - 1
             drRow = dt.NewRow()
 
-            ' If one cell fails to copy, the rest of that row is skipped. The row is still added,
-            ' and its unfilled cells keep the "" default.
-            Try
-                For qiCol = 0 To qg.ColumnCount - 1
+            ' If one cell fails to copy, that cell keeps the "" default and the rest of the row
+            ' is still copied. The row is still added.
+            For qiCol = 0 To qg.ColumnCount - 1
+                Try
                     drRow(qiCol) = qg.Rows(qiRow).Cells(qiCol).Value
-                Next
-            Catch ex As Exception
+                Catch ex As Exception
 
-            End Try
+                End Try
+            Next
 
             dt.Rows.Add(drRow)
         Next
@@ -525,6 +525,8 @@ Partial Public Class frmTT01MF
                     CType(WitholdHOHNew.Controls(drNewRow("FieldName").ToString), TELTANORMoneyTextBoxControl).Text = drNewRow("FieldValue").ToString
                 ElseIf WitholdHOHOld.Controls.ContainsKey(drNewRow("FieldName").ToString) Then
                     CType(WitholdHOHOld.Controls(drNewRow("FieldName").ToString), TELTANORMoneyTextBoxControl).Text = drNewRow("FieldValue").ToString
+                ElseIf GroupBox7.Controls.ContainsKey(drNewRow("FieldName").ToString) Then
+                    CType(GroupBox7.Controls(drNewRow("FieldName").ToString), TELTANORMoneyTextBoxControl).Text = drNewRow("FieldValue").ToString
                 Else
                     ' Apart from the flag check box, entries in GroupBox6 are money text boxes.
                     If GroupBox6.Controls.ContainsKey(drNewRow("FieldName").ToString) Then
