@@ -222,13 +222,13 @@ Partial Public Class frmTT01MF
     End Sub
 
     Public Function Verify(Optional ByRef msg As String = "") As Boolean Implements _IComplicatedMasterFile.Verify
-        Dim blnNotVerified As Boolean
+        Dim blnNotVerified As Boolean = Not VerifyTaxTable("ALL", msg)
 
-        If Not blnNotVerified Then
+        If blnNotVerified Then
             MessageBox.Show(msg)
         End If
         Me.DisplayMessage(Replace(msg, vbCrLf, ".  "))
-        Return blnNotVerified
+        Return Not blnNotVerified
 
     End Function
 
