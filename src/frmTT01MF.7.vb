@@ -198,7 +198,8 @@ Partial Public Class frmTT01MF
 			End If
 
 		Catch ex As Exception
-
+			_IgnoreQddSiblingsChange = False
+			System.Windows.Forms.MessageBox.Show(ex.Message, Me.Title, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
 		End Try
 
 
