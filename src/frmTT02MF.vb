@@ -425,11 +425,14 @@ Partial Public Class frmTT02MF
             ' While this is set, sibling selections are ignored and the add-mode wait in
             ' LoadSiblings keeps looping.
             _GettingTT03Tables = True
-            Dim tx As TXSIT03 = GlobalServerCalls.CallForTXSIT03Table(effDate)
-            ' The txsit03 setter fills the screen. It clears the screen instead when the returned
-            ' date is missing or zero.
-            txsit03 = tx
-            _GettingTT03Tables = False
+            Try
+                Dim tx As TXSIT03 = GlobalServerCalls.CallForTXSIT03Table(effDate)
+                ' The txsit03 setter fills the screen. It clears the screen instead when the returned
+                ' date is missing or zero.
+                txsit03 = tx
+            Finally
+                _GettingTT03Tables = False
+            End Try
         End If
     End Sub
 
@@ -459,6 +462,9 @@ Partial Public Class frmTT02MF
         If rt = "03" Then
             DisplayMessage("Save Succeeded!")
             MessageBox.Show("Save Succeeded!", "UpdateTXSIT03Table")
+            ' Only a successful save makes these values the loaded record for the screen and later
+            ' dirty checks.
+            Me.txsit03 = txsit03Local
             _SaveSuceeded = True
         ElseIf rt = "04" Then
             DisplayMessage(Replace(GlobalServerCalls._LastErrorInfo, vbCrLf, ""))
@@ -466,9 +472,6 @@ Partial Public Class frmTT02MF
             _SaveSuceeded = False
 
         End If
-        ' Runs whatever the return code, so the screen and later dirty checks use the values just
-        ' sent.
-        Me.txsit03 = txsit03Local
     End Sub
 
     Private Function FillTXSIT03Table() As TXSIT03
@@ -581,6 +584,8 @@ Partial Public Class frmTT02MF
                 _SaveSuceeded = False
             End If
         Catch ex As Exception
+            DisplayMessage(Replace(ex.Message, vbCrLf, ""))
+            MessageBox.Show(ex.Message, "Add failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
@@ -728,7 +733,7 @@ Partial Public Class frmTT02MF
                 If Not qddSiblings.Text.StartsWith(FormatTELTANORDate(txsit03.Txsit03EffDate) & " : ") Then
                     SelectItemByString(qddSiblings, FormatTELTANORDate(txsit03.Txsit03EffDate) & " : ", True, True, -1)
                 End If
-                If qddSiblings.Text.StartsWith(CStr(txsit03.Txsit03EffDate) & " : ") Then
+                If qddSiblings.Text.StartsWith(FormatTELTANORDate(txsit03.Txsit03EffDate) & " : ") Then
                     LoadTXSIT03Tables()
                 End If
             Else
@@ -923,7 +928,7 @@ Partial Public Class frmTT02MF
             i = 93 - sb3.ToString.Length - "TELTANOR/OASIS".Length
             spc = spc.PadRight(i, " "c)
             sb3.Append(spc)
-            sb3.Append("HSS/OASIS")
+            sb3.Append("TELTANOR/OASIS")
             i = 0
             spc = ""
 
@@ -1111,6 +1116,9 @@ Partial Public Class frmTT02MF
             End If
 
         Catch ex As Exception
+            _SaveSuceeded = False
+            DisplayMessage(Replace(ex.Message, vbCrLf, ""))
+            MessageBox.Show(ex.Message, "Save failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
@@ -1130,6 +1138,9 @@ Partial Public Class frmTT02MF
     Private Sub TextValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qtbComment.TextChanged, qmbA1.TextChanged, qmbA2.TextChanged, qmbA3.TextChanged, qmbA4.TextChanged, qmbA5.TextChanged, qmbA6.TextChanged, qmbA7.TextChanged, qmbA8.TextChanged, qmbA9.TextChanged, qmbA10.TextChanged
         'Set dirty based on compare with hidden fields (ignore masks the compare)
         CheckDirties()
+        If Dirty Then
+            _SaveSuceeded = False
+        End If
     End Sub
 
 #Region "Delete Record"
@@ -1144,6 +1155,7 @@ Partial Public Class frmTT02MF
             .MFID = MasterFile.SecurityID
             .LoadSiblings(Me.qddSiblings.Items, Me.qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
