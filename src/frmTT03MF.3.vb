@@ -103,6 +103,7 @@ Partial Public Class frmTT03MF
         ' This is the same on-screen date the record was filled from, so the duplicate check and
         ' the save use one date.
         Dim odt As Date = MyTT03Record.TxficaEffDate
+        _SaveSuceeded = False
         If IsDate(odt) AndAlso Not isZeroDate(odt) Then
             StrDate = getCCYYMMDDStringFromDate(odt)
         Else
