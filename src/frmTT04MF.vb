@@ -310,8 +310,8 @@ Partial Public Class frmTT04MF
 
                     If Dirty Then
 
-                        ' Once any save has succeeded, _SaveSuceeded stays True until a later save
-                        ' fails, and this prompt is skipped.
+                        ' After a successful save this prompt is skipped, until a later edit marks the
+                        ' form dirty again.
                         If Not _SaveSuceeded Then
                             ' Yes means go back and save. The property exits and the mode stays as
                             ' it was.
@@ -558,6 +558,10 @@ Partial Public Class frmTT04MF
         If vret = "03" Then
             DisplayMessage("Save Succeeded!")
             MessageBox.Show("Save Succeeded!", "UpdateTXSIT03Table")
+
+            ' The property setter refills the screen from the entered values, and CheckDirties
+            ' then compares against them.
+            txazret = newTXAZRET
             _SaveSuceeded = True
 
         ElseIf vret = "04" Then
@@ -566,10 +570,6 @@ Partial Public Class frmTT04MF
             _SaveSuceeded = False
 
         End If
-
-        ' This runs after every reply, success or not. The property setter refills the screen from
-        ' the entered values, and CheckDirties then compares against them.
-        txazret = newTXAZRET
 
     End Sub
 
@@ -634,7 +634,6 @@ Partial Public Class frmTT04MF
                 ' This must be set before the switch to Inspect below. Add mode always counts as
                 ' dirty, so the Mode setter would otherwise ask about unsaved changes.
                 _SaveSuceeded = True
-                Mode = DATA_FORM_MODE.Inspect_Mode
 
 
                 Dim strSecondLine As String
@@ -657,6 +656,8 @@ Partial Public Class frmTT04MF
                 ' or clear the screen that was just saved.
                 _txazret = NewArizonaRetirementTable
 
+                Mode = DATA_FORM_MODE.Inspect_Mode
+
                 ' This tells the main form about the new entry, identified by its formatted
                 ' effective date.
                 EntryPoint._mainForm.MFAdded(MasterFile.Key, FormatTELTANORDate(NewArizonaRetirementTable.TxazretEffDate), 0)
@@ -669,7 +670,9 @@ Partial Public Class frmTT04MF
 
 
         Catch ex As Exception
-
+            DisplayMessage(Replace(ex.Message, vbCrLf, ""))
+            MessageBox.Show(ex.Message, "Add failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            _SaveSuceeded = False
         End Try
     End Sub
 
@@ -821,7 +824,7 @@ Partial Public Class frmTT04MF
                     SelectItemByString(Me.qddSiblings, FormatTELTANORDate(txazret.TxazretEffDate) & " : ", True, True, -1)
                 End If
 
-                If Me.qddSiblings.Text.StartsWith(CStr(txazret.TxazretEffDate) & " : ") Then
+                If Me.qddSiblings.Text.StartsWith(FormatTELTANORDate(txazret.TxazretEffDate) & " : ") Then
                     LoadTXAZRETTables()
                 End If
             Else
@@ -1154,6 +1157,9 @@ Partial Public Class frmTT04MF
 
     Private Sub TextValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qtbComment.TextChanged, qmbACR.TextChanged, qmbEmployeeDisability.TextChanged, qmbEmployeeRate.TextChanged, qmbEmployerDisability.TextChanged, qmbEmployerRate.TextChanged
         CheckDirties()
+        If Dirty Then
+            _SaveSuceeded = False
+        End If
 
     End Sub
 
@@ -1170,6 +1176,7 @@ Partial Public Class frmTT04MF
             .MFID = MasterFile.SecurityID
             .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
