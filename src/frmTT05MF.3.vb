@@ -242,7 +242,7 @@ Partial Public Class frmTT05MF
                 ' Sibling entries take the form "<formatted date> : <trimmed comment>".
                 ' SetFormMode finds an entry by its "<formatted date> : " prefix, so the two must
                 ' stay in step.
-                Dim strSib As String = FormatTELTANORDate(cdCode.TxwcmpEffDate) & " : " & cdCode.TxwcmpComment.Trim
+                Dim strSib As String = FormatTELTANORDate(cdCode.TxwcmpEffDate) & " : " & Strings.Trim(cdCode.TxwcmpComment)
                 Dim o As New TELTANORListItem(strSib)
                 qddSiblings.AddItem(o)
                 SetSiblingsLabel()
@@ -256,7 +256,8 @@ Partial Public Class frmTT05MF
                 _SaveSuceeded = False
             End If
         Catch ex As Exception
-
+            DisplayMessage(Replace(ex.Message, vbNewLine, ""))
+            MessageBox.Show(ex.Message, "Add failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
