@@ -299,6 +299,8 @@ Partial Public Class frmAddTT05
             End If
         Next
         _ReloadingSiblings = True
+        ' The list now holds this district's tables, so a table copied from it is read there.
+        _OriginalDistrict = IIf(Len(qtbDiNo.Text) = 0, QSSClass.UserDiNo, qtbDiNo.Text).ToString
         LoadSiblings(siblingsarray, "")
         _ReloadingSiblings = False
     End Sub

@@ -407,9 +407,9 @@ Partial Public Class frmTT05MF
                 Exit Sub
             End If
             dtTest = CDate(sTest)
-            ' The source table is read from the district chosen in the dialog, with the user's
+            ' The source table is read from the district it was listed under, with the user's
             ' district and year.
-            txwcmptable = GlobalServerCalls.CallForTXWCMPTable(TELTANORClass.UserDiNo, TELTANORClass.UserYear, District, getCCYYMMDDStringFromDate(dtTest))
+            txwcmptable = GlobalServerCalls.CallForTXWCMPTable(TELTANORClass.UserDiNo, TELTANORClass.UserYear, _frmAddTT05.OriginalDistrict, getCCYYMMDDStringFromDate(dtTest))
             txwcmp = txwcmptable
             ' Only the date and comment are replaced, so the copy keeps the source's six rates,
             ' max amounts and cap flags.
@@ -646,7 +646,7 @@ Partial Public Class frmTT05MF
             myTitle = "WCMP (/Medicare) Table"
             ' For the 22-character subtitle: 46.5 - 11 = 35.5, which CInt rounds to 36.
             x = CInt((46.5 - (myTitle.Length / 2)))
-            sbHold.AppendLine(Space(x))
+            sbHold.Append(Space(x))
             sbHold.AppendLine(myTitle)
             sbHeader.AppendLine(sbHold.ToString())
             sbHeader.AppendLine()
