@@ -66,6 +66,7 @@ Partial Public Class frmTT06MF
                     qmbTxsit05NotOver27.ClipText = "0"
                     qmbTxsit05NotOver28.ClipText = "0"
                     qmbTxsit05NotOver29.ClipText = "0"
+                    qmbTxsit05TaxBase21.ClipText = "0"
                     qmbTxsit05TaxBase22.ClipText = "0"
                     qmbTxsit05TaxBase23.ClipText = "0"
                     qmbTxsit05TaxBase24.ClipText = "0"
