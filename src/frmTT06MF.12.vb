@@ -147,7 +147,7 @@ Partial Public Class frmTT06MF
         ' The percent sign is appended as literal text after the 5-character field, so the
         ' printout always shows one "%" after whatever the box holds.
         s.Append(CType(Me.qmbTxsit05TaxPct0, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver0, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over0, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         ' The last field is 9 wide to match the amount fields on page 1, which keeps dollar
         ' amounts the same width across pages.
         s.Append(CType(Me.qmbTxsit05TaxBase0, TextBox).Text.PadLeft(9, " "c))
@@ -157,7 +157,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over1, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver1, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct1, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver1, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over1, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase1, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -165,7 +165,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over2, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver2, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct2, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver2, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over2, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase2, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -173,7 +173,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over3, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver3, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct3, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver3, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over3, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase3, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -181,7 +181,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over4, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver4, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct4, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver4, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over4, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase4, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -189,7 +189,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over5, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver5, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct5, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver5, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over5, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase5, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -197,7 +197,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over6, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver6, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct6, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver6, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over6, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase6, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -205,7 +205,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over7, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver7, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct7, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver7, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over7, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase7, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -213,7 +213,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over8, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver8, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct8, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver8, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over8, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase8, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -221,7 +221,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over9, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver9, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct9, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver9, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over9, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase9, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -258,7 +258,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over10, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver10, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct10, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver10, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over10, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase10, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -266,7 +266,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over11, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver11, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct11, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver11, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over11, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase11, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -274,7 +274,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over12, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver12, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct12, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver12, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over12, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase12, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -282,7 +282,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over13, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver13, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct13, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver13, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over13, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase13, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -290,7 +290,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over14, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver14, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct14, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver14, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over14, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase14, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -298,7 +298,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over15, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver15, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct15, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver15, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over15, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase15, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -306,7 +306,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over16, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver16, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct16, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver16, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over16, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase16, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -314,7 +314,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over17, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver17, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct17, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver17, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over17, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase17, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -322,7 +322,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over18, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver18, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct18, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver18, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over18, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase18, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -330,7 +330,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over19, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver19, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct19, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver19, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over19, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase19, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -365,7 +365,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over20, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver20, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct20, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver20, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over20, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase20, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -373,7 +373,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over21, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver21, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct21, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver21, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over21, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase21, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -381,7 +381,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over22, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver22, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct22, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver22, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over22, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase22, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -389,7 +389,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over23, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver23, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct23, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver23, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over23, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase23, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -397,7 +397,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over24, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver24, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct24, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver24, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over24, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase24, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -405,7 +405,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over25, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver25, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct25, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver25, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over25, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase25, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -413,7 +413,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over26, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver26, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct26, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver26, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over26, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase26, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -421,7 +421,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over27, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver27, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct27, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver27, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over27, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase27, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -429,7 +429,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over28, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver28, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct28, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver28, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over28, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase28, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
@@ -437,7 +437,7 @@ Partial Public Class frmTT06MF
         s.Append(sIndent) : s.Append(CType(Me.qmbTxsit05Over29, TextBox).Text.PadLeft(7, " "c)) : s.Append("  ")
         s.Append(CType(Me.qmbTxsit05NotOver29, TextBox).Text.PadLeft(7, " "c)) : s.Append("       ")
         s.Append(CType(Me.qmbTxsit05TaxPct29, TextBox).Text.PadLeft(5, " "c)) : s.Append("%   ")
-        s.Append(CType(Me.qmbTxsit05NotOver29, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
+        s.Append(CType(Me.qmbTxsit05Over29, TextBox).Text.PadLeft(7, " "c)) : s.Append(" +  ")
         s.Append(CType(Me.qmbTxsit05TaxBase29, TextBox).Text.PadLeft(9, " "c))
         sMsg.AppendLine(s.ToString)
         s = New Text.StringBuilder
