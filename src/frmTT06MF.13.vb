@@ -134,7 +134,11 @@ Partial Public Class frmTT06MF
             ' column default "".
             Try
                 For i = 0 To qg.ColumnCount - 1
-                    drNewRow(i) = qg.Rows(iRow).Cells(i).Value
+                    If i = 1 AndAlso IsNumeric(qg.Rows(iRow).Cells(i).Value) Then
+                        drNewRow(i) = CDec(qg.Rows(iRow).Cells(i).Value).ToString("N")
+                    Else
+                        drNewRow(i) = qg.Rows(iRow).Cells(i).Value
+                    End If
                 Next
             Catch ex As Exception
 
@@ -359,7 +363,12 @@ Partial Public Class frmTT06MF
         Dim newt = New DataTable("dtXMLDatatable")
         newt.Columns.Add("FieldName")
         newt.Columns.Add("FieldValue")
-        newt.ReadXml(csSaveFileTo)
+        Try
+            newt.ReadXml(csSaveFileTo)
+        Catch ex As Exception
+            MessageBox.Show("The selected file could not be read.")
+            Exit Sub
+        End Try
         ' Rows are matched against the controls in the order of this If chain, and the first match
         ' wins. Names with no matching control are ignored. A row whose value cannot be set is
         ' skipped without stopping the others.
