@@ -17,8 +17,8 @@ Partial Public Class frmTT06MF
     ''' the record object itself, so this call changes the loaded record.
     ''' </summary>
     Private Sub LoadCaliforniaStateTaxTables()
-        ' If any assignment throws, the fields after it keep their previous contents and nothing
-        ' is reported to the user.
+        ' If any assignment throws, the fields after it keep their previous contents and the
+        ' error is shown to the user.
         Try
             ' The dump runs before the ReDim lines, so it shows the arrays exactly as stored. A
             ' Nothing array is left out of the dump instead of appearing as 31 defaults. Because
@@ -219,6 +219,7 @@ Partial Public Class frmTT06MF
             qmbTxsit05TaxPct29.ClipText = (txsit05.Txsit05TaxPct(29) * 100).ToString()
 
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(Me, ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
 
     End Sub
