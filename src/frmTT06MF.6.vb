@@ -20,21 +20,20 @@ Partial Public Class frmTT06MF
 
 	Private Function FillCaliforniaStateTaxTable() As TXSIT05
 
-		' Builds one TXSIT05 record from the screen fields. It always returns a record, even when
-		' a field fails to convert, so the return value alone cannot show whether the record is
-		' complete or partial.
+		' Builds one TXSIT05 record from the screen fields. When a field fails to convert, the
+		' exception is passed on to the caller and no partial record is returned.
 		Dim temp As New TXSIT05
 		' Whatever InitTT06Structure sets stays in any field this method does not reach, which
 		' includes every field after a conversion failure.
 		InitTT06Structure(temp)
 
-		' Any text CDec rejects throws inside this block, and the empty Catch stops filling at
+		' Any text CDec rejects throws inside this block, and the Catch passes it on, stopping at
 		' that field. Fields are assigned top to bottom, so a rejected entry in an Over box leaves
 		' all of NotOver, TaxBase and TaxPct at their initialized values.
 		Try
 
 			' Each control is cast to TextBox; a control of another type raises
-			' InvalidCastException, which the Catch also absorbs.
+			' InvalidCastException, which the Catch also passes on.
 			temp.Txsit05Comment = CType(qtbTxsit05Comment, TextBox).Text
 			temp.Txsit05EffDate = qdpTxsit05EffDate.Value
 			' Entered as a percent and stored as a fraction: "6.6" gives 0.066. The multiply
@@ -184,10 +183,10 @@ Partial Public Class frmTT06MF
 			temp.Txsit05TaxPct(29) = CDbl(CDec("0" & CType(qmbTxsit05TaxPct29, TextBox).Text) / 100)
 
 		Catch ex As Exception
-
+			Throw
 		End Try
 
-		' Reached even after a caught exception; see the note above the Try.
+		' Reached only when every field converted; see the note above the Try.
 		Return temp
 
 	End Function
