@@ -53,6 +53,7 @@ Partial Public Class frmTT06MF
                     qmbTxsit05NotOver7.ClipText = "0"
                     qmbTxsit05NotOver8.ClipText = "0"
                     qmbTxsit05NotOver9.ClipText = "0"
+                    qmbTxsit05TaxBase1.ClipText = "0"
                     qmbTxsit05TaxBase2.ClipText = "0"
                     qmbTxsit05TaxBase3.ClipText = "0"
                     qmbTxsit05TaxBase4.ClipText = "0"
