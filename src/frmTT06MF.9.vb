@@ -107,6 +107,7 @@ Partial Public Class frmTT06MF
                     qmbTxsit05NotOver18.ClipText = "0"
                     qmbTxsit05NotOver19.ClipText = "0"
 
+                    qmbTxsit05TaxBase11.ClipText = "0"
                     qmbTxsit05TaxBase12.ClipText = "0"
                     qmbTxsit05TaxBase13.ClipText = "0"
                     qmbTxsit05TaxBase14.ClipText = "0"
