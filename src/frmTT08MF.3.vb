@@ -123,9 +123,9 @@ Partial Public Class frmTT08MF
          MessageBox.Show(_LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
          _SaveSuceeded = False
       End If
-      ' This runs whatever the result. It reloads the screen through the property setter from the
-      ' values just built, not from the server copy.
-      Me.txcapers = CAPERSTable
+      ' This runs unless the server returned the failure code. It reloads the screen through the
+      ' property setter from the values just built, not from the server copy.
+      If sRet <> "04" Then Me.txcapers = CAPERSTable
    End Sub
 
    Private Sub AddCAPERSTable()
