@@ -416,6 +416,7 @@ qmbTxcapersNewSurvBen.TextChanged
 
             .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
 
         End With
     End Sub
