@@ -181,6 +181,7 @@ Partial Public Class frmTT09MF
         Dim uc As New ucPVInstaprint
         Dim dt As New DataTable
         Dim f As New Font("Courier New", 8)
+        AddHandler uc.Disposed, Sub(s As Object, ev As EventArgs) f.Dispose()
 
         uc.grdPVInstaprint.ClearGrid()
         BuildBindPVINSPTable(uc.grdPVInstaprint, qg, dt)
@@ -215,7 +216,6 @@ Partial Public Class frmTT09MF
         Dim dictRowHeights As New Dictionary(Of Integer, Integer)
         Dim dictRowColors As New Dictionary(Of Integer, System.Drawing.Color)
         Dim dictRowFonts As New Dictionary(Of Integer, Font)
-        Dim fend As New Font("Courier New", 8, FontStyle.Bold)
         ' Rows.Count - 1 is the blank row added above. Drawing it 3 pixels high in black turns it
         ' into a closing rule under the table. It must stay the last row added before this line.
         dictRowHeights(uc.grdPVInstaprint.Rows.Count - 1) = 3
