@@ -104,6 +104,7 @@ Partial Public Class frmTT10MF
                 If TableExists Then
                     Mode = DATA_FORM_MODE.ChangeMode
                 Else
+                    Mode = DATA_FORM_MODE.AddMode
                     AddTT10()
                 End If
         End Select
@@ -139,12 +140,12 @@ Partial Public Class frmTT10MF
             _AddedOnLoad = False
 
             ' The prompt appears only when leaving a working mode for ZeroMode. _SaveSuceeded
-            ' suppresses it after a successful save, because in Add mode CheckDirties always
+            ' suppresses it after a successful save in Add mode, because there CheckDirties always
             ' reports dirty.
             If (Not _Mode = DATA_FORM_MODE.ZeroMode) AndAlso _
                value = DATA_FORM_MODE.ZeroMode Then
                 CheckDirties()
-                If Dirty AndAlso Not _SaveSuceeded Then
+                If Dirty AndAlso Not (_SaveSuceeded AndAlso _Mode = DATA_FORM_MODE.AddMode) Then
                     Dim MsgResult As DialogResult
                     MsgResult = MessageBox.Show("The data on this form has been changed." & vbNewLine &
                                                 "Do you wish to return and save your changes?",
@@ -160,6 +161,7 @@ Partial Public Class frmTT10MF
             ' _Mode must be stored before SetFormMode, because EnableControls and LoadCARSTables
             ' read the current mode.
             _Mode = value
+            If value <> DATA_FORM_MODE.ZeroMode Then _SaveSuceeded = False
 
             SetFormMode(value)
         End Set
@@ -359,9 +361,9 @@ Partial Public Class frmTT10MF
             MessageBox.Show(_LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _SaveSuceeded = False
         End If 'If strReturn = "03" Then
-        ' The screen is reloaded from the submitted values whatever the return code, and the
+        ' The screen is reloaded from the submitted values only when the save succeeded, and the
         ' TextBox1 trace is rebuilt.
-        txcars = newTT10
+        If strReturn = "03" Then txcars = newTT10
 
     End Sub
 
@@ -1259,8 +1261,8 @@ Partial Public Class frmTT10MF
 
         ' Both lists are filled on load. The highlighted entry follows each payroll picker's date
         ' at that moment.
-        btnPERS.PerformClick()
-        btnSTRS.PerformClick()
+        btnPERS_Click(btnPERS, EventArgs.Empty)
+        btnSTRS_Click(btnSTRS, EventArgs.Empty)
     End Sub
     Private Sub frmTT10MF_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         If _FormIsClosing Then Exit Sub
