@@ -220,18 +220,19 @@ Partial Public Class frmTT11MF
             ' Reset so LoadSiblings opens the add dialog again the next time the form enters add
             ' mode.
             _AddedOnLoad = False
-            ' Leaving add or change mode for inspect asks about unsaved changes, unless the last
-            ' save succeeded. Answering Yes exits and keeps the current mode so the user can save.
+            ' Leaving add or change mode for inspect asks about unsaved changes, unless an add
+            ' just succeeded. Answering Yes exits and keeps the current mode so the user can save.
             If _Mode <> DATA_FORM_MODE.InspectMode AndAlso datamode = DATA_FORM_MODE.InspectMode Then
                 'in change mode, so check to see if there are any dirty values
                 CheckDirties()
-                If Dirty AndAlso Not _SaveSuceeded Then
+                If Dirty AndAlso Not (_SaveSuceeded AndAlso _Mode = DATA_FORM_MODE.AddMode) Then
                     If MessageBox.Show("The data on this form has been changed." & ControlChars.NewLine & "Do you wish to return and save your changes?", "Confirm Cancel Changes", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         Exit Property
                     End If
                 End If
             End If
             _Mode = datamode
+            If datamode <> DATA_FORM_MODE.InspectMode Then _SaveSuceeded = False
             SetFormMode(datamode)
         End Set
     End Property
@@ -930,6 +931,7 @@ Partial Public Class frmTT11MF
             .MFID = MasterFile.SecurityID
             .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
@@ -1048,7 +1050,7 @@ Partial Public Class frmTT11MF
             stitle = "SDI05 (/Medicare) Table"
             ' Centers the 23-character subtitle in 93 columns: 46.5 - 11.5 = 35.
             pad = CInt(46.5 - (stitle.Length / 2))
-            s.AppendLine(Space(pad))
+            s.Append(Space(pad))
             s.AppendLine(stitle)
             o.AppendLine(s.ToString)
             o.AppendLine()
