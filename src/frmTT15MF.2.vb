@@ -112,23 +112,26 @@ Partial Public Class frmTT15MF
             If pblnReload Then
                 .Clear()
             End If
-            ' The dictionary sorts dates ascending, so a date is only listed once; Add throws on a
-            ' repeated date, and this loop is outside the Try.
-            Dim SortedDictionary As New SortedDictionary(Of Date, String)
+            ' The dictionary sorts dates ascending; names that share a date are kept together
+            ' under that date, and this loop is outside the Try.
+            Dim SortedDictionary As New SortedDictionary(Of Date, List(Of String))
 
             For i = 0 To UBound(arrSiblings)
                 ' Entries whose first 30 characters are not a date are skipped.
                 If IsDate(Trim(Mid(arrSiblings(i), 1, 30))) Then
-                    SortedDictionary.Add(CDate(Trim(Mid(arrSiblings(i), 1, 30))), Trim(Mid(arrSiblings(i), 31)))
+                    Dim dteKey As Date = CDate(Trim(Mid(arrSiblings(i), 1, 30)))
+                    If Not SortedDictionary.ContainsKey(dteKey) Then SortedDictionary.Add(dteKey, New List(Of String))
+                    SortedDictionary(dteKey).Add(Trim(Mid(arrSiblings(i), 31)))
                 End If
             Next
 
             For Each key In SortedDictionary.Keys
-                Dim tmp = SortedDictionary.Item(key)
-                lstiTmp = New SharedClasses.TELTANORListItem(FormatTELTANORDate(key) & " : " & tmp.ToString())
-                ' Inserting each item at index 0 reverses the ascending order, so the newest
-                ' effective date ends up first.
-                .Items.Insert(0, lstiTmp)
+                For Each tmp In SortedDictionary.Item(key)
+                    lstiTmp = New SharedClasses.TELTANORListItem(FormatTELTANORDate(key) & " : " & tmp.ToString())
+                    ' Inserting each item at index 0 reverses the ascending order, so the newest
+                    ' effective date ends up first.
+                    .Items.Insert(0, lstiTmp)
+                Next
             Next
 
             SetSiblingsLabel()
