@@ -310,6 +310,7 @@ Partial Public Class frmTT15MF
 
         Me.tsbChange.Enabled = False
         Me.tsbAdd.Enabled = False
+        Me.tsbDelete.Enabled = False
 
         Me.tsbInspect.Enabled = True
         Me.tsbSaveandStay.Enabled = True
