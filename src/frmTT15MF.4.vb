@@ -266,24 +266,29 @@ Partial Public Class frmTT15MF
                 Next
 
                 .Txsit4505SegValid = qtxtPage4Valid.Text
-                ' These boxes are converted without the "0" prefix. Empty or non-numeric text
-                ' throws here, and the catch returns the structure with this field and every later
-                ' one left as they were after construction.
-                .Txsit4505SWhBase = CDbl(qtxtPage4SingleBaseAllowance.Text)
-                .Txsit4505SBaseTax = CDbl(qtxtPage4SingleBaseTax.Text) / 100
-                .Txsit4505SCrFactor = CDbl(qtxtPage4SingleCreditFactor.Text) / 100
-                .Txsit4505SCrWageBase = CDbl(qtxtPage4SingleCreditWage.Text)
-                .Txsit4505SWh = CDbl(qtxtPage4SingleWithholding.Text)
-                .Txsit4505MWhBase = CDbl(qtxtPage4MarriedBaseAllowance.Text)
-                .Txsit4505MBaseTax = CDbl(qtxtPage4MarriedBaseTax.Text) / 100
-                .Txsit4505MCrFactor = CDbl(qtxtPage4MarriedCreditFactor.Text) / 100
-                .Txsit4505MCrWageBase = CDbl(qtxtPage4MarriedCreditWage.Text)
-                .Txsit4505MWh = CDbl(qtxtPage4MarriedWithholding.Text)
+                ' An empty box reads as zero, and non-numeric text keeps the loaded value for
+                ' that field only.
+                .Txsit4505SWhBase = Page4Value(qtxtPage4SingleBaseAllowance.Text, txsit45.Txsit4505SWhBase)
+                .Txsit4505SBaseTax = Page4Value(qtxtPage4SingleBaseTax.Text, txsit45.Txsit4505SBaseTax * 100) / 100
+                .Txsit4505SCrFactor = Page4Value(qtxtPage4SingleCreditFactor.Text, txsit45.Txsit4505SCrFactor * 100) / 100
+                .Txsit4505SCrWageBase = Page4Value(qtxtPage4SingleCreditWage.Text, txsit45.Txsit4505SCrWageBase)
+                .Txsit4505SWh = Page4Value(qtxtPage4SingleWithholding.Text, txsit45.Txsit4505SWh)
+                .Txsit4505MWhBase = Page4Value(qtxtPage4MarriedBaseAllowance.Text, txsit45.Txsit4505MWhBase)
+                .Txsit4505MBaseTax = Page4Value(qtxtPage4MarriedBaseTax.Text, txsit45.Txsit4505MBaseTax * 100) / 100
+                .Txsit4505MCrFactor = Page4Value(qtxtPage4MarriedCreditFactor.Text, txsit45.Txsit4505MCrFactor * 100) / 100
+                .Txsit4505MCrWageBase = Page4Value(qtxtPage4MarriedCreditWage.Text, txsit45.Txsit4505MCrWageBase)
+                .Txsit4505MWh = Page4Value(qtxtPage4MarriedWithholding.Text, txsit45.Txsit4505MWh)
             End With
         Catch ex As Exception
 
         End Try
         Return tempTxsit45
+    End Function
+
+    Private Function Page4Value(ByVal text As String, ByVal current As Double) As Double
+        If String.IsNullOrWhiteSpace(text) Then Return 0
+        If IsNumeric(text) Then Return CDbl(text)
+        Return current
     End Function
 
     ''' <summary>
