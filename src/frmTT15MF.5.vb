@@ -188,6 +188,7 @@ Partial Public Class frmTT15MF
     Private Sub SaveandReturn_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles mnuOptions_SaveAndReturn.Click, tsbSaveandReturn.Click
         ' This runs validation and the save through the Save and Stay handler. The form closes
         ' only when the save flag shows success.
+        _SaveSuceeded = False
         tsbSaveandStay.PerformClick()
         If _SaveSuceeded = True Then
             Close()
@@ -264,6 +265,7 @@ Partial Public Class frmTT15MF
                 LoadRecord()
 
             Catch ex As Exception       'Error handler
+                MessageBox.Show(ex.Message, _MyTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Finally
                 Me.Cursor = Cursors.Default    ' Reset the cursor to the default for all controls.
@@ -296,6 +298,7 @@ Partial Public Class frmTT15MF
                 LoadRecord()
 
             Catch ex As Exception       'Error handler
+                MessageBox.Show(ex.Message, _MyTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Finally
                 Me.Cursor = Cursors.Default    ' Reset the cursor to the default for all controls.
@@ -328,6 +331,7 @@ Partial Public Class frmTT15MF
                 LoadRecord()
 
             Catch ex As Exception       'Error handler
+                MessageBox.Show(ex.Message, _MyTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Finally
                 Me.Cursor = Cursors.Default    ' Reset the cursor to the default for all controls.
@@ -360,6 +364,7 @@ Partial Public Class frmTT15MF
                 LoadRecord()
 
             Catch ex As Exception       'Error handler
+                MessageBox.Show(ex.Message, _MyTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Finally
                 Me.Cursor = Cursors.Default    ' Reset the cursor to the default for all controls.
