@@ -424,7 +424,7 @@ Partial Public Class frmTT15MF
             _strbReportLine.Append(_sTab & qgrdSingle.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & "  ")
             _strbReportLine.Append(qgrdSingle.Item(1, _iIndex).Value.ToString.PadLeft(7, " ") & "       ")
             _strbReportLine.Append(qgrdSingle.Item(3, _iIndex).Value.ToString.PadLeft(5, " ") & "%   ")
-            _strbReportLine.Append(qgrdSingle.Item(1, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
+            _strbReportLine.Append(qgrdSingle.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
             _strbReportLine.Append(qgrdSingle.Item(2, _iIndex).Value.ToString.PadLeft(9, " "))
             _strbDetailLines.AppendLine(_strbReportLine.ToString)
             _strbReportLine = New Text.StringBuilder
@@ -459,7 +459,7 @@ Partial Public Class frmTT15MF
             _strbReportLine.Append(_sTab & qgrdMarried.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & "  ")
             _strbReportLine.Append(qgrdMarried.Item(1, _iIndex).Value.ToString.PadLeft(7, " ") & "       ")
             _strbReportLine.Append(qgrdMarried.Item(3, _iIndex).Value.ToString.PadLeft(5, " ") & "%   ")
-            _strbReportLine.Append(qgrdMarried.Item(1, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
+            _strbReportLine.Append(qgrdMarried.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
             _strbReportLine.Append(qgrdMarried.Item(2, _iIndex).Value.ToString.PadLeft(9, " "))
             _strbDetailLines.AppendLine(_strbReportLine.ToString)
             _strbReportLine = New Text.StringBuilder
