@@ -32,7 +32,7 @@ Partial Public Class frmTT15MF
             ' and the row is still added.
             Try
                 For I As Integer = 0 To qg.ColumnCount - 1
-                    GridRow(I) = qg.Rows(x).Cells(I).Value
+                    GridRow(I) = If(qg.Rows(x).Cells(I).Value, DBNull.Value)
                 Next
             Catch ex As Exception
 
