@@ -587,6 +587,7 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
             Catch ex As Exception
             End Try
 
+            _SaveSuceeded = False
             ' _boofromDelete is set only around SaveData in tsbDelete_Click. Delete therefore runs
             ' through this same path but skips the add or update.
             If _boofromDelete = False Then
@@ -618,15 +619,17 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
             End If
 
             If _SaveSuceeded = True Then
-                Select Case Mode
-                    Case DATA_FORM_MODE.DATA_UPDATE_MODE
-                        EntryPoint._mainForm.MFChanged(Me.MasterFile.Key)
-                        Me.Activate()
-                    Case DATA_FORM_MODE.DATA_ADD_MODE
-                        EntryPoint._mainForm.MFAdded(Me.MasterFile.Key, "", 1)
-                        Me.Activate()
-                    Case Else
-                End Select
+                If _boofromDelete = False Then
+                    Select Case Mode
+                        Case DATA_FORM_MODE.DATA_UPDATE_MODE
+                            EntryPoint._mainForm.MFChanged(Me.MasterFile.Key)
+                            Me.Activate()
+                        Case DATA_FORM_MODE.DATA_ADD_MODE
+                            EntryPoint._mainForm.MFAdded(Me.MasterFile.Key, "", 1)
+                            Me.Activate()
+                        Case Else
+                    End Select
+                End If
                 ' The dirty flag is cleared only after a success.
                 Dirty = False
             End If
@@ -1144,7 +1147,8 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
     End Sub
 #End Region
 #Region " DATA ENTRY EVENTS "
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub qtxtLevel1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescription.TextChanged, qgFTE.CellValueChanged
+        If _FormLoading OrElse _GettingTT16Tables Then Exit Sub
         Dirty = True
     End Sub
 
@@ -1261,6 +1265,7 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
             ' the screen.
             TXUTRET = GlobalServerCalls.CallForUtahRetirementTable(UserDiNo, UserYear, str)
             _GettingTT16Tables = False
+            Dirty = False
         End If
     End Sub
     Private Function DoesTT16Exist(EffDate As Date) As Boolean
