@@ -312,6 +312,7 @@ Partial Public Class frmTT23MF
             castrhRecs = GlobalServerCalls.CallForTXCASTRHTable("00", TELTANORSystem.TELTANORNetBase.TELTANORClass.UserYear, ed)
             TXCASTRH = castrhRecs
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             ' The flag is cleared even when the call throws, so the wait loop in LoadSiblings
             ' always ends.
