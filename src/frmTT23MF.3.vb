@@ -173,7 +173,7 @@ Partial Public Class frmTT23MF
 
 #Region "Display Data on Form -- Screens Code"
     ''' <summary>
-    ''' This rebuilds the grid from the current record. Any error ends the load without a message.
+    ''' This rebuilds the grid from the current record. Any error ends the load with a message.
     ''' </summary>
     Private Sub LoadCASTRHTables()
         Dim bYes As Boolean = False
@@ -257,6 +257,8 @@ Partial Public Class frmTT23MF
             ' four columns keep their earlier visibility.
             qgDetails.Columns("TxcastrhRfuRate4").Visible = bYes
         Catch ex As Exception
+            DisplayMessage("The tax table could not be fully loaded.  " & Replace(ex.Message, vbCrLf, ".  "))
+            MessageBox.Show("The tax table could not be fully loaded." & vbCrLf & ex.Message, "Load Tax Table", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
