@@ -225,9 +225,11 @@ Partial Public Class frmTT23MF
                 End If
             Next
         Catch ex As Exception
-            ' do nothing
+            ' a value that cannot be compared counts as a change
+            Dirty = True
+            Exit Sub
         End Try
-        ' Reached only when every compared field matched or a comparison threw.
+        ' Reached only when every compared field matched.
         Dirty = False
     End Sub
 
