@@ -622,6 +622,11 @@ Partial Public Class frmVDMF
 
             Select Case Mode
                 Case DATA_FORM_MODE.ADD_MODE
+                    For Each ctl As Control In Me.Controls
+                        ctl.Enabled = True
+                    Next
+                    Me.mnuSave.Enabled = True
+                    Me.tsbSave.Enabled = True
                     ' A new record has no audit trail. Delete and navigation are off until it is
                     ' saved.
                     Me.tslAudit.Visible = False
@@ -640,6 +645,13 @@ Partial Public Class frmVDMF
                     Me.txtCode.Enabled = True
 
                 Case DATA_FORM_MODE.EDIT_MODE
+                    For Each ctl As Control In Me.Controls
+                        ctl.Enabled = True
+                    Next
+                    Me.mnuSave.Enabled = True
+                    Me.tsbSave.Enabled = True
+                    Me.mnuDelete.Enabled = True
+                    Me.tsbDelete.Enabled = True
                     Me.mnuClear.Enabled = False
                     Me.tsbClear.Enabled = False
                     ' Navigation buttons follow the main form's position: at the first row, First
