@@ -183,6 +183,7 @@ Partial Public Class frmVDMF
     End Sub
     Public Sub GetComplicatedMasterFileRecord() Implements _IComplicatedMasterFile.GetComplicatedMasterFileRecord
         Dim strRetCode As String
+        Dim blnRecordLoaded As Boolean = False
 
         Try
             Dim cmfCall As New GlobalServerCalls.RecordCall
@@ -219,6 +220,7 @@ Partial Public Class frmVDMF
                         _MySocketProxy.ServerDataType)
 
                     _GlobalSubj = Mid(GlobalServerCalls._LastMFRecord, PERPAY.VOL_DEDS.GetSize(_MySocketProxy.ServerDataType) + 1, 2)
+                    blnRecordLoaded = True
 
 
                 Catch ex As Exception
@@ -233,8 +235,8 @@ Partial Public Class frmVDMF
                 _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End If
 
-            ' Setdata runs only when the record has a No.
-            If IsNothing(_VolDed.No) = False Then Setdata(Nothing)
+            ' Setdata runs only when this fetch loaded a record and the record has a No.
+            If blnRecordLoaded AndAlso IsNothing(_VolDed.No) = False Then Setdata(Nothing)
         Catch ex As Exception
 
         End Try
