@@ -514,6 +514,7 @@ Partial Public Class frmVFMF
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            _IComplicatedMasterFile_DisplayMessage(ex.Message)
             Return False
         End Try
     End Function
@@ -544,8 +545,8 @@ Partial Public Class frmVFMF
                 Return False
             End If
 
-            ' CInt throws on non-numeric text such as "1A"; the Catch below then returns False
-            ' with no message shown. A numeric value under 10, e.g. "5", gets the message instead.
+            ' CInt throws on non-numeric text such as "1A"; the Catch below then shows the range
+            ' message and returns False. A numeric value under 10, e.g. "5", gets the same message.
             If CInt(txtCode.Text) < 10 Then
                 _IComplicatedMasterFile_DisplayMessage("Code value should be from 10 to 99")
                 txtCode.Focus()
@@ -554,6 +555,8 @@ Partial Public Class frmVFMF
 
             Return True
         Catch
+            _IComplicatedMasterFile_DisplayMessage("Code value should be from 10 to 99")
+            txtCode.Focus()
             Return False
         End Try
     End Function
