@@ -254,14 +254,16 @@ Partial Public Class frmVFMF
 
             lstrOut = GlobalServerCalls.CallForMasterfileRecord(lrcCall, GlobalServerCalls.MFOption.MF_OPTION_GET, 0, 0)
 
+            _VolDedFreq = Nothing
+
             ' Only "03" carries a record. "04" and every other reply show the same message.
             Select Case lstrOut
 
                 Case "03"
                     Try
                         ' The reply is cut to the record size for the server's data type before
-                        ' parsing. If parsing fails, _VolDedFreq keeps the previously loaded
-                        ' record.
+                        ' parsing. If parsing fails, _VolDedFreq stays Nothing and no record is
+                        ' loaded.
                         _VolDedFreq = _VolDedFreq.FromString(GlobalServerCalls._LastMFRecord.Substring(0, VOLDED_FREQ.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     Catch ex As Exception
 
@@ -277,7 +279,7 @@ Partial Public Class frmVFMF
 
             ' The screen is refreshed only when a frequency code was parsed; otherwise the fields
             ' keep what they showed before.
-            If Not IsNothing(_VolDedFreq.Freq) Then
+            If _VolDedFreq IsNot Nothing AndAlso Not IsNothing(_VolDedFreq.Freq) Then
                 Setdata(Nothing)
 
             End If
