@@ -540,6 +540,7 @@ Partial Public Class frmVRCMF
             Me.Cursor = Cursors.Default
             Return True
         Catch ex As Exception
+            DisplayMessage("Save failed: " & ex.Message)
             Me.Cursor = Cursors.Default
             Return False
         End Try
@@ -798,13 +799,14 @@ Partial Public Class frmVRCMF
                 .RC_AdditionalData = ""
             End With
             strReturnData = GlobalServerCalls.CallForMasterfileRecord(lclRecordCall, GlobalServerCalls.MFOption.MF_OPTION_GET, 0, 0)
+            _Relationship = New TELTANORSystem.Databases.GLDSYS.VENDOR_RELATIONSHIP
 
             ' Only "03" carries a record. It is cut to the record size for the server's data type
             ' before parsing.
             Select Case strReturnData
                 Case "03"
                     Try
-                        ' If parsing fails, _Relationship keeps the record loaded before it.
+                        ' If parsing fails, _Relationship stays an empty record.
                         _Relationship = _Relationship.FromString(GlobalServerCalls._LastMFRecord.Substring(0, TELTANORSystem.Databases.GLDSYS.VENDOR_RELATIONSHIP.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     Catch
                     End Try
@@ -814,10 +816,8 @@ Partial Public Class frmVRCMF
                     DisplayMessage("Server did not respond")
             End Select
 
-            ' When no code was loaded, the screen fields are left as they were.
-            If IsNothing(_Relationship.Code) = False Then
-                Setdata(Nothing)
-            End If
+            ' When no record was loaded, the screen fields are filled from the empty record.
+            Setdata(Nothing)
 
         Catch
         End Try
