@@ -210,6 +210,7 @@ Partial Public Class frmWCMF
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, _MyTitle)
         End Try
     End Sub
 
@@ -358,6 +359,7 @@ Partial Public Class frmWCMF
             Dim frmPrint As New frmWCPrintForm(_Calendar, _WorkCalendar.Year, RowData)
             ' Modal, so the calendar cannot be edited while the print form is open.
             frmPrint.ShowDialog()
+            frmPrint.Dispose()
 
         Catch ex As Exception
         Finally
