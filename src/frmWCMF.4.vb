@@ -82,6 +82,7 @@ Partial Public Class frmWCMF
                 AddHandler myForm.ApplyDataInvolked, AddressOf ApplyChangesToDataset
                 myForm.ShowDialog()
                 RemoveHandler myForm.ApplyDataInvolked, AddressOf ApplyChangesToDataset
+                myForm.Dispose()
                 ' Set whenever the dialog closes without an exception, whether or not anything was
                 ' applied.
                 Dirty = True
@@ -529,7 +530,8 @@ Partial Public Class frmWCMF
 
     Private Function ValidateDates() As Boolean
 
-        ' These branches are exclusive: once one condition holds, the later ones are not checked.
+        ' The start date and the end date are checked separately; within each pair, once one
+        ' condition holds, the other is not checked.
         ' A contract start before the calendar start is accepted only when that date is coded 'H'.
         If DateDiff("d", dtpContractFrom.DateOnScreen, dtpCalendarFrom.DateOnScreen) > 0 Then
             If getCodeByDate(dtpContractFrom.DateOnScreen) <> "H" Then
@@ -537,7 +539,8 @@ Partial Public Class frmWCMF
             End If
         ElseIf DateDiff("d", dtpContractFrom.DateOnScreen, dtpCalendarTo.DateOnScreen) < 0 Then
             Return False
-        ElseIf DateDiff("d", dtpContractTo.DateOnScreen, dtpCalendarTo.DateOnScreen) < 0 Then
+        End If
+        If DateDiff("d", dtpContractTo.DateOnScreen, dtpCalendarTo.DateOnScreen) < 0 Then
             ' A contract end after the calendar end is accepted only when that date is coded 'H'.
             If getCodeByDate(dtpContractTo.DateOnScreen) <> "H" Then
                 Return False
