@@ -113,9 +113,9 @@ Partial Public Class frmWCMFChanges
                     Count += 1
                     grdMain.AddRow()
                     ' The first argument is the column position, following the order the columns
-                    ' are added in FormatMainGrid. A FullDate that CDate cannot convert throws,
-                    ' which ends the loop; rows already added stay in the grid.
-                    grdMain.SetCellValue(0, Count, getMMDDYYYYDateFromDate(CDate(mrow("FullDate"))))
+                    ' are added in FormatMainGrid. A FullDate that is not a valid date shows as a
+                    ' blank cell, and the loop goes on with the remaining rows.
+                    grdMain.SetCellValue(0, Count, If(IsDate(mrow("FullDate")), getMMDDYYYYDateFromDate(CDate(mrow("FullDate"))), ""))
                     grdMain.SetCellValue(1, Count, mrow("DayOfWeek"))
                     grdMain.SetCellValue(2, Count, GetDayName(mrow("OriginalRecordValue").ToString))
                     grdMain.SetCellValue(3, Count, GetDayName(mrow("RecordValue").ToString))
