@@ -124,7 +124,9 @@ Partial Public Class frmWCPrintForm
                 ' The height runs to the bottom of uctlJune, the last control in the flow, plus a
                 ' 100 px margin. At the designed layout that is 717 + 320 + 100 = 1137. The width
                 ' follows the current form width.
+                If formImage IsNot Nothing Then formImage.Dispose()
                 formImage = New Bitmap(Me.Width, uctlJune.Location.Y + uctlJune.Height + 100, flowGraphic)
+                flowGraphic.Dispose()
                 .DrawToBitmap(formImage, New Rectangle(Point.Empty, formImage.Size))
                 e.Graphics.DrawImage(formImage, 0, 0, e.PageBounds.Width, e.PageBounds.Height)
                 e.HasMorePages = False
@@ -204,6 +206,7 @@ Partial Public Class frmWCPrintForm
             Dim rectdest As New Rectangle(40, 350, printableAreaHeight - 75, 600)
             'draw the scaled image to the printed page within the defining rectangle
             e.Graphics.DrawImage(bkImage, rectdest, rectsrc, GraphicsUnit.Pixel)
+            bkImage.Dispose()
 
 
             Dim bgImage As String
@@ -424,8 +427,8 @@ Partial Public Class frmWCPrintForm
     ''' <summary>
     ''' Converts a two-digit fiscal year and a month number to the first day of that month. July to
     ''' December belong to the previous calendar year and January to June to the fiscal year itself.
-    ''' For example, FY "24" with month 8 gives "08/01/" plus getFullYear("23"), and month 3 gives
-    ''' "03/01/" plus getFullYear("24"). FY "00" wraps to "99" for July to December. If the
+    ''' For example, FY "24" with month 8 gives 1 August of getFullYear("23"), and month 3 gives
+    ''' 1 March of getFullYear("24"). FY "00" wraps to "99" for July to December. If the
     ''' conversion throws, the Date default value is returned.
     ''' </summary>
     Private Function StartDate(holdYear As String, Month As Integer) As Date
@@ -441,7 +444,7 @@ Partial Public Class frmWCPrintForm
                     tmpYear = (CInt(holdYear) - 1).ToString.PadLeft(2, "0"c)
                 End If
             End If
-            tmpDate = CDate(Month.ToString.PadLeft(2, "0"c) & "/01/" & getFullYear(tmpYear))
+            tmpDate = New Date(CInt(getFullYear(tmpYear)), Month, 1)
         Catch ex As Exception
         End Try
         Return tmpDate
@@ -475,7 +478,7 @@ Partial Public Class frmWCPrintForm
         Me.tsmClose.Image = TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap
 
         Me.tsmPrintScreen.Image = TELTANORGlobal.GetTELTANORIcon("icoPRINT24").ToBitmap
-        Me.tsmPrintScreen.Image = TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap
+        Me.tsmPrintPreview.Image = TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap
     End Sub
 
 
@@ -574,11 +577,14 @@ Partial Public Class frmWCPrintForm
 
                 ' Captures the printing panel into formImage before Print, because
                 ' _formPrinter_PrintPage only reads the shared image.
+                If formImage IsNot Nothing Then formImage.Dispose()
                 formImage = New Bitmap(Me.Width, uctlJune.Location.Y + uctlJune.Height + 100, flowGraphic)
+                flowGraphic.Dispose()
                 .DrawToBitmap(formImage, New Rectangle(Point.Empty, formImage.Size))
                 _formPrinter.Print()
             End With
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Shared Sub _formPrinter_PrintPage(ByVal sender As Object, _
@@ -603,8 +609,14 @@ Partial Public Class frmWCPrintForm
             ' gives 1020 - 30 = 990.
             If formImage.Height > (pr.Height - 30) Then H = (pr.Height - 30) Else H = formImage.Height
 
+            ' Both sizes then shrink by the same factor so the image keeps its proportions.
+            Dim fitScale As Single = Math.Min(W / formImage.Width, H / formImage.Height)
+            W = formImage.Width * fitScale
+            H = formImage.Height * fitScale
+
             Dim newDestinationRect As New RectangleF(L, T, W, H)
             e.Graphics.DrawImage(formImage, newDestinationRect)
+            rptFont.Dispose()
         Catch ex As Exception
             ' Print errors are logged here rather than lost, since no caller sees exceptions
             ' raised inside the PrintPage event.
