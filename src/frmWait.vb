@@ -59,7 +59,9 @@ Partial Public Class frmWait
 
         ' Style 1 is FontStyle.Bold. Size 14 is in world units, pixels by default. The text is
         ' centred both ways in picMessage.
-        GraphPath.AddString(_waitMessage, Me.Font.FontFamily, 1, 14, picMessage.ClientRectangle, StringFormat)
+        If Not String.IsNullOrEmpty(_waitMessage) Then
+            GraphPath.AddString(_waitMessage, Me.Font.FontFamily, 1, 14, picMessage.ClientRectangle, StringFormat)
+        End If
 
         'Run the message loop first, thereby ensuring that the screen is completely updated
         'before drawing the message.
@@ -67,6 +69,10 @@ Partial Public Class frmWait
 
         'You have to fill the path and not draw it
         e.Graphics.FillPath(SolidBrush, GraphPath)
+
+        GraphPath.Dispose()
+        StringFormat.Dispose()
+        SolidBrush.Dispose()
 
     End Sub
 
@@ -84,14 +90,18 @@ Partial Public Class frmWait
         Call LoadGif()
     End Sub
 
+    Private picAnimated As PictureBox
+
     ''' <summary>
-    ''' Each completed run adds one more PictureBox over picIcon, and none is removed here. It takes
-    ''' picIcon's image and location but not its size.
+    ''' The first completed run adds one PictureBox over picIcon; later runs keep it. It takes
+    ''' picIcon's image, location and size.
     ''' </summary>
     Private Sub LoadGif()
-        Dim picAnimated As New PictureBox
+        If picAnimated IsNot Nothing Then Return
+        picAnimated = New PictureBox
         picAnimated.Image = Me.picIcon.Image
         picAnimated.Location = Me.picIcon.Location
+        picAnimated.Size = Me.picIcon.Size
         Me.Controls.Add(picAnimated)
         picAnimated.BringToFront()
     End Sub
@@ -101,9 +111,9 @@ Partial Public Class frmWait
     ' Description:    Starts loading the animated icon once the form is shown
     '-----------------------------------------------------------------------------------------------------
     Private Sub frmWait_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
-        If Me.Visible = True Then
-            ' RunWorkerAsync throws InvalidOperationException if the worker is still busy, e.g.
-            ' hidden and shown again quickly.
+        If Me.Visible = True AndAlso Not BW.IsBusy Then
+            ' Skipped while the worker is still busy, e.g. hidden and shown again quickly; its
+            ' pending completion still loads the icon.
             BW.RunWorkerAsync()
         End If
     End Sub
