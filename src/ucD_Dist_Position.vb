@@ -78,7 +78,7 @@ Partial Public Class ucD_Dist_Position
     '                 enabled so user can browse. 
     ' --------------------------------------------------------------------------
     <ComponentModel.Category("Custom"), _
-     ComponentModel.DefaultValueAttribute(True), _
+     ComponentModel.DefaultValueAttribute(False), _
      ComponentModel.Browsable(True)> _
      Public Property AllowReadonlyBrowsing() As Boolean
         Get
@@ -214,6 +214,7 @@ Partial Public Class ucD_Dist_Position
             ' -----------------------------------------------------------------------
             ' lets loop thru the collection looking for a match on our PositionID
             ' -----------------------------------------------------------------------
+            _PosShort = Nothing
             Dim i As Integer
             ' The loop stops at the first record whose Code equals the number, so a duplicate code
             ' resolves to the earliest record in the list.
@@ -234,8 +235,8 @@ Partial Public Class ucD_Dist_Position
                     Exit For
                 End If
             Next
-            ' _PosShort keeps the last match across calls, so comparing its Code with the current
-            ' number is what tells a fresh match from a stale one left by an earlier lookup.
+            ' _PosShort is cleared before the loop, so it holds a match only when the current
+            ' number was found in the loaded list.
             If _PosShort Is Nothing OrElse _PosShort.Code <> ckGivenPosN Then
                 ' -----------------------------------------------------------------------
                 ' we could not locate the position so clear the textboxes
@@ -318,6 +319,7 @@ Partial Public Class ucD_Dist_Position
         ' The dialog blocks until closed. SetupData, ReturnData and WhatsMyMode arrive as events
         ' while it is open. Each click creates a new form and replaces the previous reference.
         _selectform.ShowDialog()
+        _selectform.Dispose()
     End Sub
 #End Region
 
