@@ -181,6 +181,8 @@ Partial Public Class ucD_PC_Position
         RaiseEvent WhatIsTheCurrentDistrictAndYear(mydi, myyr)
         _selectform = New frmMasterFileSelect("useevents", "D_PC_Position", True, mydi, myyr, Editable, False)
         _selectform.ShowDialog()
+        _selectform.Dispose()
+        _selectform = Nothing
     End Sub
     Private Sub ucD_PC_Position_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Button1.Text = ""
