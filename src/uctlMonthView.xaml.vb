@@ -235,9 +235,7 @@ Public Class uctlMonthView
         End Get
         Set(ByVal value As DaysDefinition())
             Try
-                ' Before the first build the field is Nothing and the assignment is dropped. A new
-                ' array only replaces one that already exists.
-                If _DaysDefinitions Is Nothing Then Return
+                ' The new array is kept even when it is assigned before the first build.
                 _DaysDefinitions = value
             Catch ex As Exception
             End Try
@@ -331,9 +329,9 @@ Public Class uctlMonthView
         '!Populating our masterpanel!
 
         Dim DaysInMonth As Integer = sysCal.GetDaysInMonth(Me.DisplayStartDate.Year, DisplayStartDate.Month)
-        ' Sunday is 0 and Saturday is 6. The offset is the weekday of DisplayStartDate itself, so
-        ' day 1 lands in its true column only when DisplayStartDate is the first of the month.
-        Dim FirstDayOfMonth As Integer = CInt(System.Enum.ToObject(GetType(System.DayOfWeek), DisplayStartDate.DayOfWeek))
+        ' Sunday is 0 and Saturday is 6. The offset is the weekday of the first of the displayed
+        ' month, so day 1 lands in its true column whatever day DisplayStartDate is.
+        Dim FirstDayOfMonth As Integer = CInt(System.Enum.ToObject(GetType(System.DayOfWeek), New Date(DisplayStartDate.Year, DisplayStartDate.Month, 1).DayOfWeek))
         Dim week As Integer = 0
         Dim currentWeek As New uctlWeekOfDaysControl
 
@@ -714,10 +712,9 @@ Public Class uctlMonthView
         Dim NumDaysPerWeek As Integer = 7
         ' These are the blank cells after the last day, up to Saturday. A month ending on a Friday
         ' (5) gets 7 - 6 = 1; a month ending on a Saturday gets 0.
-        Dim NumTrailingDays As Integer = NumDaysPerWeek - (CInt(System.Enum.ToObject(GetType(System.DayOfWeek), Me.DisplayStartDate.AddDays(DaysInMonth - 1).DayOfWeek)) + 1)
-        ' When DisplayStartDate is the first, the leading blanks, the days and the trailing blanks
-        ' fill whole weeks. A 31-day month that starts on a Wednesday ends on a Friday, giving (31
-        ' + 3 + 1) / 7 = 5 rows.
+        Dim NumTrailingDays As Integer = NumDaysPerWeek - (CInt(System.Enum.ToObject(GetType(System.DayOfWeek), New Date(Me.DisplayStartDate.Year, Me.DisplayStartDate.Month, DaysInMonth).DayOfWeek)) + 1)
+        ' The leading blanks, the days and the trailing blanks fill whole weeks. A 31-day month
+        ' that starts on a Wednesday ends on a Friday, giving (31 + 3 + 1) / 7 = 5 rows.
         Dim countOfRows As Integer = (DaysInMonth + OffSetDays + NumTrailingDays) / 7
 
         For i As Integer = 1 To countOfRows
@@ -751,8 +748,8 @@ Public Class uctlMonthView
     ''' <remarks></remarks>
     Public Sub GoToMonth(ByVal NewDate As Date)
         Dim e As New MonthChangedEventArgs()
-        ' The date is used as given, and its weekday becomes the column of day 1, so the grid
-        ' lines up when this is the first of the month.
+        ' The date is used as given. The grid is laid out from the first of its month, so any
+        ' day of the month lines up.
         Me.DisplayStartDate = NewDate
         e.NewDisplayStartDate = Me.DisplayStartDate
         BuildCalendarUI()
@@ -805,6 +802,7 @@ Public Class uctlMonthView
                     Dim currentDate As Date = e.CurrentDate
                     Dim firstDayPassed As Boolean = True
                     Dim originalCode As String = ""
+                    Dim blockEnded As Boolean = False
                     ' Walks from the clicked weekday through Saturday, one date per pass. A
                     ' Wednesday click covers Wednesday to Saturday. The weekend test below leaves
                     ' the Saturday row alone, so Wednesday to Friday change.
@@ -815,14 +813,14 @@ Public Class uctlMonthView
                         'Change all the days forward until we hit a day that has a different code.
                         For Each dr As DataRow In calendarUpdate
                             ' The first matched row fixes the code being replaced. A later day
-                            ' with another code only leaves this inner loop, so that day is
-                            ' skipped and the walk goes on to the next date.
+                            ' with another code ends the walk, so no later date is changed.
                             If firstDayPassed = True Then
                                 originalCode = dr("RecordValue").ToString
                                 firstDayPassed = False
                             Else
                                 'If the currently selected row is not the original, this is a new block
                                 If dr("RecordValue").ToString <> originalCode Then
+                                    blockEnded = True
                                     Exit For
                                 End If
                             End If
@@ -852,6 +850,8 @@ Public Class uctlMonthView
                             End If
 
                         Next
+
+                        If blockEnded Then Exit For
 
                         currentDate = currentDate.AddDays(1)
 
@@ -931,9 +931,9 @@ SkipMe:
     ''' subtracts one day
     ''' </remarks>
     Private Function EndOfMonth(ByVal d As Date, ByVal m As Integer) As Date
-        ' Adds a month, then steps back by the day number. For 15 March: 15 April less 15 days is
-        ' 31 March.
-        Return d.AddMonths(m + 1).AddDays(-d.Day)
+        ' Goes to the first of the month, adds a month, then steps back one day. For 15 March: 1
+        ' April less 1 day is 31 March.
+        Return d.AddDays(1 - d.Day).AddMonths(m + 1).AddDays(-1)
     End Function
 
     ''' <summary>
@@ -984,8 +984,7 @@ SkipMe:
         Catch ex As Exception
 
         End Try
-        ' If SettingValue throws, strColor keeps the previous entry's colour rather than this
-        ' entry's default. Only the first entry falls back to the literal start value.
+        ' If SettingValue throws, each entry falls back to its own default colour.
         clr = ColorTranslator.FromHtml(strColor)
         _DaysDefinitions(0).Brush = ColorToWPFBrush(clr)
 
@@ -997,6 +996,7 @@ SkipMe:
         Try
             strColor = QSSXDSProxy.SettingValue("GENERAL", "WC_COLORS_1", "#FF008000")
         Catch ex As Exception
+            strColor = "#FF008000"
 
         End Try
         clr = ColorTranslator.FromHtml(strColor)
@@ -1010,6 +1010,7 @@ SkipMe:
         Try
             strColor = QSSXDSProxy.SettingValue("GENERAL", "WC_COLORS_2", "#FFFF8080")
         Catch ex As Exception
+            strColor = "#FFFF8080"
 
         End Try
         clr = ColorTranslator.FromHtml(strColor)
@@ -1023,6 +1024,7 @@ SkipMe:
         Try
             strColor = QSSXDSProxy.SettingValue("GENERAL", "WC_COLORS_3", "#FFFFC080")
         Catch ex As Exception
+            strColor = "#FFFFC080"
 
         End Try
         clr = ColorTranslator.FromHtml(strColor)
@@ -1036,6 +1038,7 @@ SkipMe:
         Try
             strColor = QSSXDSProxy.SettingValue("GENERAL", "WC_COLORS_4", "#FFFFC0C0")
         Catch ex As Exception
+            strColor = "#FFFFC0C0"
 
         End Try
         clr = ColorTranslator.FromHtml(strColor)
@@ -1050,6 +1053,7 @@ SkipMe:
         Try
             strColor = QSSXDSProxy.SettingValue("GENERAL", "WC_COLORS_5", "#FF00FF40")
         Catch ex As Exception
+            strColor = "#FF00FF40"
 
         End Try
         clr = ColorTranslator.FromHtml(strColor)
@@ -1063,6 +1067,7 @@ SkipMe:
         Try
             strColor = QSSXDSProxy.SettingValue("GENERAL", "WC_COLORS_6", "#FFFF80C0")
         Catch ex As Exception
+            strColor = "#FFFF80C0"
 
         End Try
         clr = ColorTranslator.FromHtml(strColor)
