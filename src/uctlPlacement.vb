@@ -898,7 +898,7 @@ Partial Public Class uctlPlacement
         ' This replaces the step array that GetStepAmounts(stepNo) reads. Amount lookups after
         ' validation use this response.
         _SalaryScheduleSteps = stepRecord.GetDataFromDB()
-        If _SalaryScheduleSteps(0).Valid = "N" Then
+        If _SalaryScheduleSteps IsNot Nothing AndAlso _SalaryScheduleSteps.Length > 0 AndAlso _SalaryScheduleSteps(0).Valid = "N" Then
             Return False
         Else
             Return True
