@@ -388,6 +388,8 @@ Partial Public Class frmTT01MF
         If sSuccessCode = "03" Then
             DisplayMessage("Save Succeeded!")
             MessageBox.Show("Save Succeeded!", "UpdateFederalTaxTable")
+            ' Only a successful save makes these values the loaded record.
+            txfit00 = thistxfit00
             _SaveSuceeded = True
         ElseIf sSuccessCode = "04" Then
             ' The status line gets the error with its line breaks removed. The message box shows
@@ -398,8 +400,6 @@ Partial Public Class frmTT01MF
             _SaveSuceeded = False
         End If
 
-        ' txfit00 takes the submitted values even when the save failed.
-        txfit00 = thistxfit00
         ' Dirty is cleared only on success, so a failed save still prompts about unsaved changes.
         If _SaveSuceeded Then Dirty = False     'To get rid of the prompt again
 
