@@ -85,15 +85,15 @@ Partial Public Class frmTT03MF
             Case "03"
                 DisplayMessage("Save Succeeded!")
                 MessageBox.Show("Save Succeeded!", "UpdateFICATable")
+                ' Only a successful save reloads the screen from the record just sent. What shows
+                ' afterwards is the typed values after the percent to fraction round trip.
+                txfica = MyTT03Record
                 _SaveSuceeded = True
             Case "04"
                 DisplayMessage(Replace(_LastErrorInfo, vbCrLf, ""))
                 MessageBox.Show(_LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 _SaveSuceeded = False
         End Select
-        ' The screen is reloaded from the record just sent, whether or not the server accepted it.
-        ' What shows afterwards is the typed values after the percent to fraction round trip.
-        txfica = MyTT03Record
     End Sub
 
     Private Sub AddFICATable()
