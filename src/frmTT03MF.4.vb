@@ -492,6 +492,7 @@ Partial Public Class frmTT03MF
             .MFID = MasterFile.SecurityID
             .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
 
     End Sub
