@@ -331,6 +331,9 @@ Partial Public Class frmTT03MF
         ' freshly loaded table from being marked dirty.
         If _GettingTT03Tables Then Exit Sub
         CheckDirties()
+        If Dirty Then
+            _SaveSuceeded = False
+        End If
 
     End Sub
 
