@@ -458,6 +458,7 @@ Partial Public Class frmTT05MF
             .LoadSiblings(Me.qddSiblings.Items, Me.qddSiblings.Text)
 
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 

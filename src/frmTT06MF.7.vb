@@ -332,6 +332,7 @@ Partial Public Class frmTT06MF
             .MFID = MasterFile.SecurityID
             .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 

@@ -929,6 +929,7 @@ Partial Public Class frmTT07MF
             .MFID = MasterFile.SecurityID
             .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 

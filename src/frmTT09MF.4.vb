@@ -452,6 +452,7 @@ Partial Public Class frmTT09MF
             .MFID = MasterFile.SecurityID
             .LoadSiblings(qddSiblings.Items, qddSiblings.Text)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 
