@@ -198,9 +198,9 @@ Partial Public Class frmTT05MF
             MessageBox.Show(_LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _SaveSuceeded = False
         End If
-        ' The controls are reloaded from the record that was sent, whether or not the save
-        ' succeeded.
-        txwcmp = cdCode
+        ' The controls are reloaded from the record that was sent, unless the server returned
+        ' the failure code.
+        If GetTable <> "04" Then txwcmp = cdCode
     End Sub
 
     Private Sub AddWCMPTable()

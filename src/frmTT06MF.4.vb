@@ -395,9 +395,9 @@ Partial Public Class frmTT06MF
             MessageBox.Show(_LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _SaveSuceeded = False
         End If
-        ' The screen's record takes the values just entered whether or not the save worked, so a
-        ' later redraw shows what was typed.
-        txsit05 = TT06
+        ' The screen's record takes the values just entered unless the server returned the failure
+        ' code.
+        If sResult <> "04" Then txsit05 = TT06
 
     End Sub
     Private Sub AddCaliforniaStateTaxTable()

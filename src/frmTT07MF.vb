@@ -375,8 +375,9 @@ Partial Public Class frmTT07MF
             MessageBox.Show(GlobalServerCalls._LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _SaveSuceeded = False
         End If
-        ' The screen is reloaded from the values that were sent, whatever the outcome.
-        txsui05 = sui05tbl
+        ' The screen is reloaded from the values that were sent, unless the server returned the
+        ' failure code.
+        If rtn <> "04" Then txsui05 = sui05tbl
     End Sub
 
     Private Sub AddSUI05Table()

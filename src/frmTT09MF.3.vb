@@ -143,9 +143,9 @@ Partial Public Class frmTT09MF
             MessageBox.Show(GlobalServerCalls._LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _SaveSuceeded = False
         End If
-        ' Going through the property reloads the screen from the record just submitted, whatever
-        ' the server answered.
-        txcastrs = castrs
+        ' Going through the property reloads the screen from the record just submitted, unless
+        ' the server returned the failure code.
+        If result <> "04" Then txcastrs = castrs
     End Sub
 
     Private Sub AddCASTRSTable()
