@@ -1049,7 +1049,7 @@ Partial Public Class frmTT07MF
             stitle = "SUI05 Table"
             ' Centers the 23-character subtitle in 93 columns: 46.5 - 11.5 = 35.
             pad = CInt(46.5 - (stitle.Length / 2))
-            s.AppendLine(Space(pad))
+            s.Append(Space(pad))
             s.AppendLine(stitle)
             o.AppendLine(s.ToString)
             o.AppendLine()
