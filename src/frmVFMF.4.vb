@@ -61,10 +61,15 @@ Partial Public Class frmVFMF
     Private Sub EnableDisableFields()
         Try
             With Me
-                ' Each mode sets only some controls; the rest keep whatever state they had last.
+                ' Entry and edit enable the controls again that view mode disables.
                 ' First/Previous follow OnFirstRow, and Next/Last follow OnLastRow.
                 Select Case Mode
                     Case DATA_FORM_MODE.ENTRY_MODE
+                        For Each c As Control In .Controls
+                            c.Enabled = True
+                        Next
+                        .mnuSave.Enabled = True
+                        .tsbSave.Enabled = True
                         .tslAudit.Visible = False
                         .mnuDelete.Enabled = False
                         .tsbDelete.Enabled = False
@@ -81,6 +86,13 @@ Partial Public Class frmVFMF
                         .txtCode.Enabled = True
 
                     Case DATA_FORM_MODE.EDIT_MODE
+                        For Each c As Control In .Controls
+                            c.Enabled = True
+                        Next
+                        .mnuSave.Enabled = True
+                        .tsbSave.Enabled = True
+                        .mnuDelete.Enabled = True
+                        .tsbDelete.Enabled = True
                         .mnuClear.Enabled = False
                         .tsbClear.Enabled = False
                         .mnuFirst.Enabled = Not EntryPoint._mainForm.OnFirstRow()

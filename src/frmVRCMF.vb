@@ -623,6 +623,11 @@ Partial Public Class frmVRCMF
             ' is the record key. In ADD, navigation and delete are off.
             Select Case Mode
                 Case TELTANOREnumerations.DATA_FORM_MODE.DATA_FORM_MODE_ADD
+                    For Each cntrl As Control In Me.Controls
+                        cntrl.Enabled = True
+                    Next
+                    mnuSave.Enabled = True
+                    tsbSave.Enabled = True
                     tslAudit.Visible = False
                     mnuDelete.Enabled = False
                     tsbDelete.Enabled = False
@@ -639,6 +644,13 @@ Partial Public Class frmVRCMF
                     txtCode.Enabled = True
 
                 Case TELTANOREnumerations.DATA_FORM_MODE.DATA_FORM_MODE_EDIT
+                    For Each cntrl As Control In Me.Controls
+                        cntrl.Enabled = True
+                    Next
+                    mnuSave.Enabled = True
+                    tsbSave.Enabled = True
+                    mnuDelete.Enabled = True
+                    tsbDelete.Enabled = True
                     mnuClear.Enabled = False
                     tsbClear.Enabled = False
                     mnuFirst.Enabled = Not EntryPoint._mainForm.OnFirstRow
