@@ -352,8 +352,8 @@ Partial Public Class frmVDMF
                     Return False
                 End If
             End If
-            ' If a combo has no selection, SelectedValue.ToString throws, and Save returns False
-            ' with no message.
+            ' If a combo has no selection, SelectedValue.ToString throws, and Save shows the error
+            ' and returns False.
             With _VolDed
                 .Group = cmbBenefitMappyingGroup.SelectedValue.ToString
                 .Ident = cmbVLDOverrideRule.SelectedValue.ToString
@@ -428,6 +428,7 @@ Partial Public Class frmVDMF
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            _IComplicatedMasterFile_DisplayMessage(ex.Message)
             Return False
 
         End Try
