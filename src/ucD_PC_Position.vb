@@ -132,6 +132,7 @@ Partial Public Class ucD_PC_Position
             End If
 
             'see if we can find it in the array
+            _PosShort = Nothing
             For i As Integer = 0 To _Positions.Length - 1
                 If suppos = _Positions(i).Code Then
                     _PosShort = New PosShort
@@ -142,8 +143,8 @@ Partial Public Class ucD_PC_Position
                 End If
             Next
 
-            ' _PosShort keeps the last match across calls, so the code check stops an earlier
-            ' match from being shown for a number that was not found.
+            ' _PosShort is cleared before the loop, so it holds a match only when the current
+            ' number was found in the loaded list.
             If _PosShort Is Nothing OrElse _PosShort.Code <> suppos Then
                 txtSupPositionName.Clear()
                 txtSupPositionAbbr.Clear()
