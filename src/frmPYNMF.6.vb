@@ -449,6 +449,7 @@ Partial Public Class frmPYNMF
                             Dim dtCode As System.Data.DataTable = dvCode.ToTable()
                             .CurrDataTable = dtCode
                             .ShowDialog()
+                            .Dispose()
                         End With
                 End Select
             Case 1
@@ -465,6 +466,7 @@ Partial Public Class frmPYNMF
                             Dim dtCode As System.Data.DataTable = dvCode.ToTable()
                             .CurrDataTable = dtCode
                             .ShowDialog()
+                            .Dispose()
                         End With
                 End Select
         End Select
@@ -490,6 +492,7 @@ Partial Public Class frmPYNMF
                                 Dim dtCode As System.Data.DataTable = dvCode.ToTable()
                                 .CurrDataTable = dtCode
                                 .ShowDialog()
+                                .Dispose()
                             End With
                     End Select
                 Case 1
@@ -506,6 +509,7 @@ Partial Public Class frmPYNMF
                                 Dim dtCode As System.Data.DataTable = dvCode.ToTable()
                                 .CurrDataTable = dtCode
                                 .ShowDialog()
+                                .Dispose()
                             End With
                     End Select
             End Select
