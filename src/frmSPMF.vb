@@ -896,6 +896,7 @@ Partial Public Class frmSPMF
             Me.Cursor = Cursors.Default
             Return True
         Catch ex As Exception
+            DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
