@@ -37,6 +37,7 @@ Partial Public Class frmMain
                 ' ShowDialog is modal. The dialog's Deleted and DeleteFailed events are handled
                 ' while this call is still blocked, before DeleteMF returns.
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "SSN" Then
             frmDeleteNewSalarySchedule = New frmDeleteSSN
@@ -46,6 +47,7 @@ Partial Public Class frmMain
                 .MFID = mcmCurrentMasterFile.SecurityID
                 .ScheduleModels(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow()).ToString, "") = GetAllSiblings(1, 2, -1)
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT01" Then
             frmDeleteFederalTaxTable = New frmDeleteTT01
@@ -59,6 +61,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT02" Then
             frmDeleteArizonaTaxTable = New frmDeleteTT02
@@ -70,6 +73,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT03" Then
             frmDeleteFicaTable = New frmDeleteTT03
@@ -81,6 +85,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT04" Then
             frmDeleteArizonaRetirementTable = New frmDeleteTT04
@@ -92,6 +97,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT05" Then
             frmDeleteWcmpTable = New frmDeleteTT05
@@ -103,6 +109,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT06" Then
             frmDeleteSitTable = New frmDeleteTT06
@@ -114,6 +121,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT07" Then
             frmDeleteCalSUITable = New frmDeleteTT07
@@ -125,6 +133,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT11" Then
             frmDeleteCalSDITable = New frmDeleteTT11
@@ -136,6 +145,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT08" Then
             frmDeleteCAPERSTable = New frmDeleteTT08
@@ -147,6 +157,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT09" Then
             frmDeleteCASTRSTable = New frmDeleteTT09
@@ -158,6 +169,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT10" Then
             frmDeleteCARSTable = New frmDeleteTT10
@@ -169,6 +181,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "TT15" OrElse Trim(mcmCurrentMasterFile.SecurityID) = "TT16" Then
             ' TT15 and TT16 have no delete dialog: the table of the selected row (column 0 = effective
@@ -199,6 +212,7 @@ Partial Public Class frmMain
                     .LoadSiblings(GetAllSiblings(0, 1, -1), qgrdMasterFileData.GetCellValue(0, qgrdMasterFileData.GetCurrentRow()).ToString)
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         ElseIf Trim(mcmCurrentMasterFile.SecurityID) = "DAP" Then
             DisplayStatus("Delete is not available for this master file from the main form")
