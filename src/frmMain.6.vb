@@ -180,21 +180,21 @@ Partial Public Class frmMain
                             Dim wf As New frmRptWC
                             wf.ShowDialog()
                         Catch ex As Exception
-                            'do nothing
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Report requested")
                         End Try
                     Case "DAP"
                         Try
                             Dim wf As New frmPositionReports(False)
                             wf.ShowDialog()
                         Catch ex As Exception
-                            'do nothing
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Report requested")
                         End Try
                     Case "DAPN"
                         Try
                             Dim wf As New frmPositionReports(True)
                             wf.ShowDialog()
                         Catch ex As Exception
-                            'do nothing
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Report requested")
                         End Try
                     ' "SS" and "SSN" open the same report and differ only in the MFID passed. The
                     ' fiscal year is taken from the filter combo's text.
@@ -207,7 +207,7 @@ Partial Public Class frmMain
                             wf.UseSortOption = False
                             wf.ShowDialog(Me)
                         Catch ex As Exception
-                            'do nothing
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Report requested")
                         End Try
                         wf = Nothing
                     Case "SSN" 'FY2
@@ -219,7 +219,7 @@ Partial Public Class frmMain
                             wf.UseSortOption = False
                             wf.ShowDialog(Me)
                         Catch ex As Exception
-                            'do nothing
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Report requested")
                         End Try
                         wf = Nothing
 
