@@ -934,6 +934,7 @@ Partial Public Class frmTT10MF
             sibs(0) = txcars.TxcarsComment.PadRight(30)
             .LoadSiblings(sibs, txcars.TxcarsComment)
             .ShowDialog()
+            .Dispose()
         End With
         Me.Focus()
 
