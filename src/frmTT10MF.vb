@@ -847,6 +847,7 @@ Partial Public Class frmTT10MF
     Private Sub SaveAndReturn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSaveandReturn.Click, mnuOptions_SaveAndReturn.Click
         ' PerformClick runs the save at once, so _SaveSuceeded already holds the result when it is
         ' tested.
+        _SaveSuceeded = False
         Me.tsbSaveandStay.PerformClick()
         If _SaveSuceeded Then
             ' The form stays open when the save fails or fails validation.
