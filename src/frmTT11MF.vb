@@ -377,8 +377,8 @@ Partial Public Class frmTT11MF
             MessageBox.Show(GlobalServerCalls._LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _SaveSuceeded = False
         End If
-        ' The screen is reloaded from the values that were sent, whatever the outcome.
-        txsdi05 = sdi05tbl
+        ' The screen is reloaded from the values that were sent only when the save succeeded.
+        If rtn = "03" Then txsdi05 = sdi05tbl
     End Sub
 
     Private Sub AddSDI05Table()
