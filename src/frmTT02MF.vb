@@ -1094,6 +1094,7 @@ Partial Public Class frmTT02MF
         Try
             ' PerformClick raises Click only while tsbSaveandStay is enabled, and EnableControls
             ' enables both save buttons together. The form closes only when that save succeeded.
+            _SaveSuceeded = False
             tsbSaveandStay.PerformClick()
             If _SaveSuceeded Then
                 Me.Close()

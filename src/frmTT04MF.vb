@@ -1116,6 +1116,7 @@ Partial Public Class frmTT04MF
         Try
             ' PerformClick runs the save synchronously, and the form closes only if _SaveSuceeded
             ' is True afterwards. PerformClick does nothing while the button is disabled.
+            _SaveSuceeded = False
             tsbSaveandStay.PerformClick()
 
             If _SaveSuceeded Then

@@ -289,6 +289,7 @@ Partial Public Class frmTT05MF
         Try
             ' Saving goes through the save-and-stay button, and _SaveSuceeded decides whether the
             ' form closes.
+            _SaveSuceeded = False
             tsbSaveandStay.PerformClick()
             If _SaveSuceeded Then
                 Me.Close()

@@ -113,6 +113,7 @@ Partial Public Class frmTT06MF
 
         ' Both save paths share the Save-and-Stay handler. The form closes only when the save flag
         ' reports success.
+        _SaveSuceeded = False
         Me.tsbSaveandStay.PerformClick()
 
 

@@ -805,6 +805,7 @@ Partial Public Class frmTT07MF
         ' PerformClick runs SaveAndStay_Click synchronously, and only while tsbSaveandStay is
         ' enabled, which is in add or change mode. The form closes only after a save reported
         ' success.
+        _SaveSuceeded = False
         Me.tsbSaveandStay.PerformClick()
         If _SaveSuceeded Then Me.Close()
     End Sub

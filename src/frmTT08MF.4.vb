@@ -260,6 +260,7 @@ Partial Public Class frmTT08MF
     End Sub
 
     Private Sub SaveAndStay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSaveandStay.Click, mnuOptions_SaveAndStay.Click
+        _SaveSuceeded = False
         If Mode = DATA_FORM_MODE.ChangeRecordMode Then
             UpdateCAPERSTable()
             If _SaveSuceeded Then

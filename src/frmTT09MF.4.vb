@@ -293,6 +293,7 @@ Partial Public Class frmTT09MF
     End Sub
 
     Private Sub SaveAndStay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSaveandStay.Click, mnuOptions_SaveAndStay.Click
+        _SaveSuceeded = False
         If Mode = DATA_FORM_MODE.ChangeRecMode Then
             UpdateCASTRSTable()
             If _SaveSuceeded Then
