@@ -568,6 +568,7 @@ Partial Public Class frmAFMF
                 Return True
             End With
         Catch ex As Exception
+            Me._IComplicatedMasterFile_DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
