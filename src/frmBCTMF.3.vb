@@ -281,6 +281,7 @@ Partial Public Class frmBCTMF
             Me.Cursor = Cursors.Default
             Return True
         Catch ex As Exception
+            DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
