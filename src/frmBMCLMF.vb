@@ -503,6 +503,7 @@ Partial Public Class frmBMCLMF
             Me.Cursor = Cursors.Default
             Return True
         Catch ex As Exception
+            DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
