@@ -965,6 +965,7 @@ Partial Public Class frmBMFTMF
             Return True
 
         Catch ex As Exception
+            DisplayMessage("The record was not saved.")
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Return False
         End Try
