@@ -632,6 +632,7 @@ Partial Public Class frmBMPAMF
                 Return True
             End If
         Catch ex As Exception
+            DisplayMessage("The record was not saved.")
             Me.Cursor = Windows.Forms.Cursors.Default
             Return False
         End Try
