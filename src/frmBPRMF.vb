@@ -928,6 +928,7 @@ Partial Public Class frmBPRMF
             Return True
 
         Catch ex As Exception
+            DisplayMessage("The record was not saved.")
             Return False
 
         End Try
