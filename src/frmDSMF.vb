@@ -858,6 +858,7 @@ Partial Public Class frmDSMF
             Cursor = Cursors.Default
             Return True
         Catch Ex As Exception
+            DisplayMessage("The record was not saved.")
             Cursor = Cursors.Default
             Return False
         End Try
