@@ -808,6 +808,7 @@ Partial Public Class frmGMAPMF
 
 
         Catch
+            DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
 
