@@ -563,6 +563,7 @@ Partial Public Class frmPDMF
             Me.Cursor = Cursors.Default
             Return True
         Catch ex As Exception
+            Me.DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
