@@ -892,6 +892,7 @@ Partial Public Class frmPEMF
 
         Catch ex As Exception
 
+            DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
 
