@@ -726,6 +726,7 @@ Partial Public Class frmPYNMF
         Catch ex As Exception
             ' Any exception raised while packing or saving ends up here and is reported as a
             ' failed save.
+            _IComplicatedMasterFile_DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             ' Return the 'Save Failed' flag
 
