@@ -594,6 +594,7 @@ Partial Public Class frmSDMF
             Return True
 
         Catch ex As Exception
+            Call DisplayMessage("The record was not saved.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
