@@ -396,7 +396,7 @@ Partial Public Class frmPAMF
 
             ' In update or delete mode this is the record last loaded by
             ' GetComplicatedMasterFileRecord. If nothing was loaded it is Nothing, the outer Catch
-            ' takes over, and Save returns False with no message.
+            ' takes over, and Save shows a message and returns False.
             With _PAFCategory
                 .DiNo = UserDiNo
                 .NameAbbr = qtxtAbbr.Text
@@ -455,6 +455,7 @@ Partial Public Class frmPAMF
             End If
 
         Catch
+            DisplayMessage("The record was not saved.")
             Return False
         End Try
         Return True
