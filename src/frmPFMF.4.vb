@@ -117,6 +117,7 @@ Partial Public Class frmPFMF
             Return True
 
         Catch ex As Exception
+            DisplayMessage("The record was not saved.")
             Return False
         End Try
     End Function
