@@ -516,6 +516,7 @@ Partial Public Class frmPSImport
             Me.Close()
             Return True
         Catch ex As Exception
+            DisplayMessage("The data was not returned.")
             Me.Cursor = Cursors.Default
             Return False
         End Try
