@@ -842,6 +842,9 @@ Partial Public Class frmTT07MF
     Private Sub TextValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qmbTxsui05GrossMax.TextChanged, qmbTxsui05Rate.TextChanged, qtbTxsui05Comment.TextChanged
         ' Every edit recomputes Dirty, which also updates the title.
         CheckDirties()
+        If Dirty Then
+            _SaveSuceeded = False
+        End If
     End Sub
 
     Private Sub AddTT07()

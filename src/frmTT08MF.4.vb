@@ -310,6 +310,9 @@ qmbTxcapersNewSurvBen.TextChanged
         ' until loading finishes.
         If Not _GettingTT08Tables Then
             CheckDirties()
+            If Dirty Then
+                _SaveSuceeded = False
+            End If
         End If
     End Sub
 

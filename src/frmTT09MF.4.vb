@@ -348,7 +348,12 @@ Partial Public Class frmTT09MF
 
         ' Loading a table fills these boxes from code and raises TextChanged. Skipping the check
         ' then keeps a fresh load from being marked dirty.
-        If Not _GettingTT09Tables Then CheckDirties()
+        If Not _GettingTT09Tables Then
+            CheckDirties()
+            If Dirty Then
+                _SaveSuceeded = False
+            End If
+        End If
     End Sub
 #End Region
 
