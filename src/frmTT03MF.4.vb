@@ -718,7 +718,7 @@ Partial Public Class frmTT03MF
             strSubLine = New StringBuilder
             strSubTitle = "FICA (OASDI/Medicare) Table"
             iintTotalStringLength = 93 / 2 - strSubTitle.Length / 2
-            strSubLine.AppendLine(Space(iintTotalStringLength))
+            strSubLine.Append(Space(iintTotalStringLength))
             strSubLine.AppendLine(strSubTitle)
             strLine.AppendLine(strSubLine.ToString)
             strLine.AppendLine()
