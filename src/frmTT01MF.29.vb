@@ -501,8 +501,12 @@ Partial Public Class frmTT01MF
         ' infer one from the XML.
         dtGridData.Columns.Add("FieldName")
         dtGridData.Columns.Add("FieldValue")
-        ' Errors opening or parsing the file are not caught in this method.
-        dtGridData.ReadXml(sFileName)
+        Try
+            dtGridData.ReadXml(sFileName)
+        Catch ex As Exception
+            MessageBox.Show("The selected file could not be read.")
+            Exit Sub
+        End Try
         ' The group boxes are searched in this order, and the first one holding the name wins.
         ' Names found in none of the searched boxes are ignored.
         For Each drNewRow In dtGridData.Rows
