@@ -80,8 +80,12 @@ Public Class SimpleTests
         h.Ui(Sub()
                  Dim owner As Object = dialog.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
                  Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
-                 CType(field("fileNameComboBox"), ComboBox).Text = file
-                 CType(field("openSaveButton"), Button).PerformClick()
+                 ' The folder first, as a user does: Mono opens the dialog in the folder it used last, and refuses any
+                 ' name while that folder is gone.
+                 For Each typed As String In {Path.GetDirectoryName(file), file}
+                     CType(field("fileNameComboBox"), ComboBox).Text = typed
+                     CType(field("openSaveButton"), Button).PerformClick()
+                 Next
              End Sub)
     End Sub
 

@@ -161,8 +161,11 @@ Public Class TaxTableTests
                       Return shown IsNot Nothing AndAlso shown.Visible
                   End Function)
         h.Ui(Sub()
-                 CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), ComboBox).Text = file
-                 CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
+                 ' The folder first, as in SimpleTests.ChooseFile.
+                 For Each typed As String In {Path.GetDirectoryName(file), file}
+                     CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), ComboBox).Text = typed
+                     CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
+                 Next
              End Sub)
         GoOn()
     End Sub
