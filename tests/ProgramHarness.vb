@@ -113,6 +113,18 @@ Public Class ProgramHarness
         Loop
     End Function
 
+    ''' <summary>Types the file into Mono's file dialog and presses its Open or Save button, the file's folder first, as a
+    ''' user does: the dialog opens in the folder it used last, and refuses any name while that folder is gone.</summary>
+    Public Sub TypeFileName(dialog As FileDialog, file As String)
+        Ui(Sub()
+               Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+               For Each typed As String In {Path.GetDirectoryName(file), file}
+                   CType(field("fileNameComboBox"), ComboBox).Text = typed
+                   CType(field("openSaveButton"), Button).PerformClick()
+               Next
+           End Sub)
+    End Sub
+
     Public Function OpenForm(Of T As Form)(Optional seconds As Double = 10) As T
         Dim found As T = Nothing
         WaitFor(Function()

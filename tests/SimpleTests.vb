@@ -77,16 +77,7 @@ Public Class SimpleTests
                                   dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
                                   Return dialog IsNot Nothing
                               End Function, 10))
-        h.Ui(Sub()
-                 Dim owner As Object = dialog.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
-                 Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
-                 ' The folder first, as a user does: Mono opens the dialog in the folder it used last, and refuses any
-                 ' name while that folder is gone.
-                 For Each typed As String In {Path.GetDirectoryName(file), file}
-                     CType(field("fileNameComboBox"), ComboBox).Text = typed
-                     CType(field("openSaveButton"), Button).PerformClick()
-                 Next
-             End Sub)
+        h.TypeFileName(CType(dialog.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), FileDialog), file)
     End Sub
 
     ''' <summary>The last request the server logged in reports.txt.</summary>

@@ -160,13 +160,7 @@ Public Class TaxTableTests
                       shown = CType(GetType(CommonDialog).GetField("form", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Form)
                       Return shown IsNot Nothing AndAlso shown.Visible
                   End Function)
-        h.Ui(Sub()
-                 ' The folder first, as in SimpleTests.ChooseFile.
-                 For Each typed As String In {Path.GetDirectoryName(file), file}
-                     CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), ComboBox).Text = typed
-                     CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
-                 Next
-             End Sub)
+        h.TypeFileName(dialog, file)
         GoOn()
     End Sub
     ''' <summary>A tax-table record as the program writes one (every amount present), of the date and description.</summary>
