@@ -1,6 +1,6 @@
 ' Mends of issue 46, part tt1023: the faults a run shows, driven through frmMain as the user drives the forms.
 
-Partial Public Class TaxTable2Tests
+Partial Public Class CaliforniaAndUtahTaxTableTests
 
     <Fact>
     Public Sub J49_EditsAfterASaveAreAskedAboutOnInspect()

@@ -3,7 +3,7 @@
 ' its Add and Delete dialogs.
 
 <Collection("Program")>
-Public Class TaxTable2Tests
+Public Class CaliforniaAndUtahTaxTableTests
 
     Private ReadOnly h As ProgramHarness
     Private ReadOnly m As frmMain
