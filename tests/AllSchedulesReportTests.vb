@@ -1,4 +1,4 @@
-' Mends of issue 46, part reports: a report request a run shows, driven through frmMain as the user drives it.
+' A report request a run shows, driven through frmMain as the user drives it.
 
 Partial Public Class SalaryScheduleTests
 

@@ -1,4 +1,4 @@
-' A board date typed into an empty cell of a saved year (issue 41 item 2, J88 BD) marks the form changed, so that its
+' A board date typed into an empty cell of a saved year (J88 BD) marks the form changed, so that its
 ' Exit asks before the date is lost; a new year's first date typed before its year is taken too.
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' Payroll tax tables, part 2 (issue 11): TT07-TT23 (jobs J46-J53), driven through frmMain as the user drives it: the
+' Payroll tax tables TT07-TT23 (jobs J46-J53), driven through frmMain as the user drives it: the
 ' file's node, then Add New / Inspect / Change / Delete from the main window, then the tax-table form's own toolbar and
 ' its Add and Delete dialogs.
 

@@ -1,4 +1,4 @@
-' Mends of issue 46 (part vw): a voluntary-deduction form opened with Inspect and then used by Change edits the
+' A voluntary-deduction form opened with Inspect and then used by Change edits the
 ' record it moves to (J77).
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' The forms' Close key (issue 28): after a save that refreshes frmMain's list, the keyboard stays with the form, and F12
+' The forms' Close key: after a save that refreshes frmMain's list, the keyboard stays with the form, and F12
 ' closes that form only.
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' Complex masterfiles part 2, absence and district files (issue 15: J89 hospitals, J90 district profiles, J96 accrual
+' Complex masterfiles, absence and district files (J89 hospitals, J90 district profiles, J96 accrual
 ' rules, J98 absence indices, J100 absence interface rules), driven from frmMain as the user drives them.
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' Benefit masterfiles (issue 15, jobs J101-J103, J105-J108), driven from frmMain as the user drives them: the file's
+' Benefit masterfiles (jobs J101-J103, J105-J108), driven from frmMain as the user drives them: the file's
 ' node, Add New / Change, the form's own buttons and First/Previous/Next/Last through frmMain's list.
 ' Each test works on codes of its own.
 

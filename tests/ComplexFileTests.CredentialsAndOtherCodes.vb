@@ -1,4 +1,4 @@
-' Complex masterfiles part 2 (issue 15, jobs J88-J109): credential, absence, benefit and other code files, driven from
+' Complex masterfiles (jobs J88-J109): credential, absence, benefit and other code files, driven from
 ' frmMain as the user drives them (the file's node, then Add New / Change / Inspect), then the form's own buttons: add two
 ' records, list them, change one, move First/Previous/Next/Last through frmMain, delete one, and the form's own check.
 ' Each test works on codes of its own.

@@ -1,4 +1,4 @@
-' Complex masterfiles part 1, deduction files (issue 14): statutory deductions SD (J74), retirement edits RE (J76),
+' Complex masterfiles, deduction files: statutory deductions SD (J74), retirement edits RE (J76),
 ' voluntary deductions VD (J77) and position bonus codes PB (J81), driven from frmMain as in ComplexFileTests.vb.
 
 Imports TELTANORSystem.Databases.PERPAY

@@ -1,4 +1,4 @@
-' Complex masterfiles part 1, organisation and ledger files (issue 14): GL mapping GMAP (J80), organisation levels LO
+' Complex masterfiles, organisation and ledger files: GL mapping GMAP (J80), organisation levels LO
 ' (J84), data dictionary PD (J87), and the organisation level of a location LOC (J83, whose job test is in
 ' ComplexFileTests.vb). Driven from frmMain as the user drives them; each test works on codes of its own.
 

@@ -1,4 +1,4 @@
-' Complex masterfiles, pay files (issue 14, jobs J69-J72): pay schedules with their import, pay names with the pay-code
+' Complex masterfiles, pay files (jobs J69-J72): pay schedules with their import, pay names with the pay-code
 ' picker, payroll edit rules. Driven from frmMain as the user drives them; each test works on codes of its own.
 
 Partial Public Class ComplexFileTests

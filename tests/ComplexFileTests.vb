@@ -1,4 +1,4 @@
-' Complex masterfiles part 1 (issue 14, jobs J69-J87): pay, deduction, job and organisation files, driven from frmMain
+' Complex masterfiles (jobs J69-J87): pay, deduction, job and organisation files, driven from frmMain
 ' as the user drives them (the file's node, then Add New / Change / Inspect), then the form's own buttons: add two
 ' records, list them, change one, move First/Previous/Next/Last through frmMain, delete one, and the form's own check.
 ' Each test works on codes of its own.

@@ -1,4 +1,4 @@
-' What the jobs rest on in the controls (issue 4), seen through the program's own forms: a tax table's money boxes as the
+' What the jobs rest on in the controls, seen through the program's own forms: a tax table's money boxes as the
 ' form fills them from a record (Text, FormattedValue and UnformattedValue in step, within MinAmount/MaxAmount and the
 ' decimals) and Editable (no input in Inspect, BackColorOnUnEditable shown). frmMain's header sort: MainWindowTests J16.
 

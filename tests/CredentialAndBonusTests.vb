@@ -1,4 +1,4 @@
-' Issue 20, items 2 and 3: credential expanded descriptions (J92-J95) read back as saved under both server data types,
+' Credential expanded descriptions (J92-J95) read back as saved under both server data types,
 ' and a position-control position (J59) opened in a year with no position bonus codes.
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' A grid's drop-down cells used with the mouse and the keys (issue 26, item 3): the keys of an open list stay in its
+' A grid's drop-down cells used with the mouse and the keys: the keys of an open list stay in its
 ' cell, and an empty cell opens on no item and stays empty.
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' Slips in the program's own forms (issue 22, items 1, 2, 3 and 7): the tax-table form's own Add (TT03 saves, TT06
+' Slips in the program's own forms: the tax-table form's own Add (TT03 saves, TT06
 ' imports), the FICA Instaprint's +MEDICARE lines, the fiscal year of an added pay name. Driven through frmMain and the
 ' forms' own buttons with the helpers of TaxTableTests and ComplexFileTests.
 

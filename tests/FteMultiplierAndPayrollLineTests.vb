@@ -1,4 +1,4 @@
-' Mends of issue 44 (part d): a DAPN position added with its FTE multiplier switched on keeps the switch (J59), and
+' A DAPN position added with its FTE multiplier switched on keeps the switch (J59), and
 ' a deduction schedule stores each payroll line once when its grid has more lines than one record holds (J73).
 
 Partial Public Class PositionTests

@@ -1,4 +1,4 @@
-' A date picked from a grid date cell's calendar (issue 35, item 1): today's date picked in an empty cell fills it (J69).
+' A date picked from a grid date cell's calendar: today's date picked in an empty cell fills it (J69).
 
 Partial Public Class ComplexFileTests
 

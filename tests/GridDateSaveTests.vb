@@ -1,5 +1,5 @@
-' A date typed into a grid date cell and saved at once with F9, the cell not left, is the date saved (issue 38, item 1:
-' J69 PS): in an empty Paid cell of a new schedule, then in a filled Start cell of the saved one opened with Change.
+' A date typed into a grid date cell and saved at once with F9, the cell not left, is the date saved
+' (J69 PS): in an empty Paid cell of a new schedule, then in a filled Start cell of the saved one opened with Change.
 
 Partial Public Class ComplexFileTests
 

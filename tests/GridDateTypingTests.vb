@@ -1,5 +1,5 @@
 ' A date typed into a grid date cell after one click, as the program asks for it (M/D/YY, M/D/YYYY, MMDDYY, MMDDYYYY),
-' is the cell's date (issue 35, item 1: J69 PS).
+' is the cell's date (J69 PS).
 
 Partial Public Class ComplexFileTests
 

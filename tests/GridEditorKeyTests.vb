@@ -1,4 +1,4 @@
-' Keys after one click into a grid cell (issue 35, item 2): the keys the cell's editor wants stay in the cell, as .NET's
+' Keys after one click into a grid cell: the keys the cell's editor wants stay in the cell, as .NET's
 ' focused editor keeps them; another moves the grid once.
 
 Partial Public Class ComplexFileTests

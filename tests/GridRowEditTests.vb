@@ -1,5 +1,5 @@
-' A bound grid's row edited as a whole while the user is on it (issue 26): a saved deduction schedule changed after its grid
-' was refilled, which shows who changed it and when (issue 27: the stand-in server's audit stamp).
+' A bound grid's row edited as a whole while the user is on it: a saved deduction schedule changed after its grid
+' was refilled, which shows who changed it and when (the stand-in server's audit stamp).
 
 Partial Public Class ComplexFileTests
 
@@ -16,7 +16,7 @@ Partial Public Class ComplexFileTests
         Click("DS")
         SelectRow("A1")
         f = Open(Of frmDSMF)(m.tsmChange)
-        ' The stand-in server stamped the saved record with who changed it and when (issue 27, item 2).
+        ' The stand-in server stamped the saved record with who changed it and when.
         Assert.Matches("^JDOE-" & Date.Today.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "-\d\d:\d\d:\d\d$", h.Ui(Function() f.tslAudit.Text))
         ' The user is in the grid, then clicks the Name box and changes the name.
         h.Ui(Sub()

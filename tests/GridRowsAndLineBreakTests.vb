@@ -1,7 +1,7 @@
-' The grid shows every row of its refilled table (issue 26, item 4: J60 DAPN allocations) and a line break typed in a
-' multi-line text box is the carriage return and line feed Windows' box writes (issue 27, item 4: J92-J95 descriptions).
+' The grid shows every row of its refilled table (J60 DAPN allocations) and a line break typed in a
+' multi-line text box is the carriage return and line feed Windows' box writes (J92-J95 descriptions).
 ' The allocation grid keeps the columns the program hid and named when its tab is first shown, and allocations added
-' without dates are stored alike, the blank editor of row 1's Start cell as a cell never edited (issue 32, items 2, 3).
+' without dates are stored alike, the blank editor of row 1's Start cell as a cell never edited.
 
 Partial Public Class PositionTests
 

@@ -1,4 +1,4 @@
-' A grid's cell being edited when the user saves, and typed into after a save (issue 26, items 5 and 6): Save from the
+' A grid's cell being edited when the user saves, and typed into after a save: Save from the
 ' toolbar takes the pick or the typing not yet left (J71), a bucket cell typed into after a save (J96).
 
 Partial Public Class ComplexFileTests

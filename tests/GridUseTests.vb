@@ -1,4 +1,4 @@
-' The forms' grids used as the user uses them (issue 21): a pick from a drop-down cell's list, Tab through a grid and
+' The forms' grids used as the user uses them: a pick from a drop-down cell's list, Tab through a grid and
 ' out of its last column, a tick in a check box cell and a click on another cell.
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' Issue 27, items 1 and 3: a complex form opened with Inspect is view-only under the name its form gives that mode,
+' A complex form opened with Inspect is view-only under the name its form gives that mode,
 ' Change still edits, and the form's status strip words the mode as the main window does.
 
 Partial Public Class ComplexFileTests

@@ -1,5 +1,5 @@
-' A job code's Add New No Preload opens empty, also after a first add was saved and the list shows it (issue 28,
-' item 5: J82 JC kept the listed code's EEO codes, and a 3 typed in EEO(1) was stored as "13").
+' A job code's Add New No Preload opens empty, also after a first add was saved and the list shows it
+' (J82 JC kept the listed code's EEO codes, and a 3 typed in EEO(1) was stored as "13").
 
 Partial Public Class ComplexFileTests
 

@@ -1,4 +1,4 @@
-' Issue 44, part c: a credential description of 96 lines keeps its last line (J92 CA, J94 CV, J95 CW), and
+' A credential description of 96 lines keeps its last line (J92 CA, J94 CV, J95 CW), and
 ' positions picked from the list keep the year listed when another year is picked without Refresh (J28, frmDAPNList).
 
 Partial Public Class ComplexFileTests

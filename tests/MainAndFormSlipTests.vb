@@ -1,4 +1,4 @@
-' Slips in the program's own code (issue 22, items 4-6 and 8), each job driven as the user drives it: the reason a code
+' Slips in the program's own code, each job driven as the user drives it: the reason a code
 ' range is refused stays in the main window's status line (J13), Retrieve Data keeps expired caps hidden (J18), View
 ' Changes names every day code frmWCMF sets (J67), and a saved *SC data-dictionary record can be saved again (J87).
 

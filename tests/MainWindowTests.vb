@@ -1,4 +1,4 @@
-' The start and the main window (issue 8, jobs J1-J22), driven through frmMain as the user drives it: menu items,
+' The start and the main window (jobs J1-J22), driven through frmMain as the user drives it: menu items,
 ' toolbar buttons, clicks on tree nodes and grid headers, the filter boxes. All tests share one running program
 ' (ProgramHarness), so each works on masterfiles of its own.
 

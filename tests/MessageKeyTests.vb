@@ -1,4 +1,4 @@
-' Return on a form's save message (issue 28, item 2): the key goes down on the message box and comes up where the
+' Return on a form's save message: the key goes down on the message box and comes up where the
 ' keyboard is once the box has gone, which the list's refresh after the save leaves with the form.
 
 Partial Public Class TaxTableTests

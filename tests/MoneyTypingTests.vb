@@ -1,4 +1,4 @@
-' A point typed in a money cell's editor that already shows one (issue 32, item 1): the digits typed next are decimals.
+' A point typed in a money cell's editor that already shows one: the digits typed next are decimals.
 
 Partial Public Class ComplexFileTests
 

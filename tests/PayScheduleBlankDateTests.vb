@@ -1,4 +1,4 @@
-' A pay schedule line with a blank date (issue 35 item 3, J69): the save is refused with the program's own message.
+' A pay schedule line with a blank date (J69): the save is refused with the program's own message.
 
 Partial Public Class ComplexFileTests
 

@@ -1,4 +1,4 @@
-' Tests of the checked mends of part g (issue 44): a pay schedule line keeps the fractional hours typed into it (J69).
+' A pay schedule line keeps the fractional hours typed into it (J69).
 
 Partial Public Class ComplexFileTests
 

@@ -1,4 +1,4 @@
-' Picks and entries in grids and pick lists the user's way (issue 21 items 4-6): a tick in the pay-schedule import's
+' Picks and entries in grids and pick lists the user's way: a tick in the pay-schedule import's
 ' Import box (J70), the filter boxes of the position pick list (J63).
 
 Partial Public Class ComplexFileTests

@@ -1,5 +1,5 @@
 ' Dates typed in a DAP account line as the Account Distribution tab asks, five and seven digits with a one-digit month
-' (MDDYY, MDDYYYY), are the line's dates (issue 38, item 2: J58 DAP).
+' (MDDYY, MDDYYYY), are the line's dates (J58 DAP).
 
 Partial Public Class PositionTests
 

@@ -1,5 +1,5 @@
 ' A date typed into a saved DAP account line after one click into its cell marks the position changed at the first
-' key, so F9 saves it at once, the cell not left (issue 41, item 1: J58 DAP).
+' key, so F9 saves it at once, the cell not left (J58 DAP).
 
 Partial Public Class PositionTests
 

@@ -1,4 +1,4 @@
-' Copies of positions to another year (issue 13, job J28: frmCopyDAPN with frmDAPNList) and the position reports
+' Copies of positions to another year (job J28: frmCopyDAPN with frmDAPNList) and the position reports
 ' (J30-J34: frmPositionReports, then frmPositionReport1-5 for DAPN and frmPositionReport1DAP-5DAP for DAP), driven
 ' from frmMain as the user drives them: the file's node, then Copy (New) District Authorized Positions or Create
 ' Report. The positions they work on are stored through the program's own masterfile call, under numbers of their

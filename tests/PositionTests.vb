@@ -1,4 +1,4 @@
-' District authorized positions DAP and position-control positions DAPN (issue 13, jobs J28, J30-J34, J58-J64),
+' District authorized positions DAP and position-control positions DAPN (jobs J28, J30-J34, J58-J64),
 ' driven from frmMain as the user drives them (node, then Inspect/Change/Add), through the stand-in server.
 ' The reference lists a position needs (job codes and categories, locations, work calendars, experience
 ' levels, tests) are added once through the program's own masterfile call, under codes of their own (9xxx).

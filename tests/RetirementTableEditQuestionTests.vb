@@ -1,4 +1,4 @@
-' Mends of issue 46, part tt1023: the faults a run shows, driven through frmMain as the user drives the forms.
+' The faults a run shows, driven through frmMain as the user drives the forms.
 
 Partial Public Class CaliforniaAndUtahTaxTableTests
 

@@ -1,4 +1,4 @@
-' Issue 44, part e: the gravest faults of the delete dialogs that a run shows, each through frmMain's Delete.
+' The gravest faults of the delete dialogs that a run shows, each through frmMain's Delete.
 
 Imports TELTANORSystem.Databases.PERPAY
 

@@ -1,4 +1,4 @@
-' Salary schedules SS and SSN (issue 12, jobs J25, J27, J35, J56, J57), driven through frmMain as the user drives
+' Salary schedules SS and SSN (jobs J25, J27, J35, J56, J57), driven through frmMain as the user drives
 ' them: the file's node, then Add New / Change / Delete / Copy Salary Schedules / Create Report, then the forms' own
 ' buttons and dialogs. Each test works on schedule numbers of its own; the copies on years of their own.
 

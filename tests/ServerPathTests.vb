@@ -1,4 +1,4 @@
-' The server path of the masterfile records (issues 5 and 6): a record a form saves comes back field for field when the
+' The server path of the masterfile records: a record a form saves comes back field for field when the
 ' form reads it again, and a record added through the program's own server call (GlobalServerCalls.CallForMasterfileRecord,
 ' 05.04) comes back from its get (05.01) and from the list (04.01).
 

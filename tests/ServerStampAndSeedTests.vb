@@ -1,5 +1,5 @@
-' What the stand-in server holds for a site (issue 27, items 5, 6): the number of the year a copy with the odometer goes
-' to, the leave group the absence files work on. (Its audit stamp, item 2, is checked in tests/GridRowEditTests.vb.)
+' What the stand-in server holds for a site: the number of the year a copy with the odometer goes
+' to, the leave group the absence files work on. (Its audit stamp is checked in tests/GridRowEditTests.vb.)
 
 Partial Public Class ComplexFileTests
 

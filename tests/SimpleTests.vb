@@ -1,4 +1,4 @@
-' Simple masterfiles (issue 9, jobs J23, J24, J37), driven as the user drives them: select the file's node, then
+' Simple masterfiles (jobs J23, J24, J37), driven as the user drives them: select the file's node, then
 ' frmMain's own Inspect/Change/Add New menu items open frmSimpleQuery; its toolbar saves, clears, moves, deletes and
 ' imports; Create Report opens frmSimpleReport. All tests share one running program (ProgramHarness); each works on
 ' masterfiles of its own (PT, IE, JB, PC, PA).

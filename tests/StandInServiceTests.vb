@@ -1,4 +1,4 @@
-' What the stand-ins serve jobs with (issue 20): the status window's connections (J9), the GL account check of an
+' What the stand-ins serve jobs with: the status window's connections (J9), the GL account check of an
 ' account line (J58/J59), the benefit names of an original salary schedule (J56).
 
 Partial Public Class ComplexFileTests

@@ -1,4 +1,4 @@
-' Issue 46, statutory deductions SD (J74): the form's duplicate check and its Clear in add mode.
+' Statutory deductions SD (J74): the form's duplicate check and its Clear in add mode.
 
 Partial Public Class ComplexFileTests
 

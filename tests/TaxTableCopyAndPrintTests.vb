@@ -1,4 +1,4 @@
-' Tests of the checked mends of part tt0509 (issue 46): a workers' compensation table copied into another district
+' A workers' compensation table copied into another district
 ' keeps the source's rates (J43); the InstaPrint of a California bracket table shows each bracket's lower bound under
 ' "Of amount over" (J44, J55).
 

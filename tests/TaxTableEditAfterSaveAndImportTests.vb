@@ -1,4 +1,4 @@
-' Issue 46, part tt0104: edits made after a successful save are not dropped unasked on Inspect (J40, J42), and an
+' Edits made after a successful save are not dropped unasked on Inspect (J40, J42), and an
 ' imported federal table keeps the nonresident wage adjustments it was exported with (J39).
 
 Partial Public Class TaxTableTests

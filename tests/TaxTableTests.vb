@@ -1,4 +1,4 @@
-' Payroll tax tables, part 1 (issue 10): TT01-TT06 and what every tax table shares (jobs J26, J36, J38-J45, J54, J55),
+' Payroll tax tables TT01-TT06 and what every tax table shares (jobs J26, J36, J38-J45, J54, J55),
 ' driven through frmMain as the user drives it: the file's node, then Add New / Inspect / Change / Delete / Create
 ' Report from the main window, then the tax-table form's own toolbar and its Add and Delete dialogs.
 

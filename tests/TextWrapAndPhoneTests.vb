@@ -1,4 +1,4 @@
-' Issue 28, items 3 and 4: a description line whose 61st character is a space reads back unshifted (J93 CB), and phone
+' A description line whose 61st character is a space reads back unshifted (J93 CB), and phone
 ' numbers typed into the masked boxes are stored and shown again (J83 LOC, J89 HO).
 
 Partial Public Class ComplexFileTests

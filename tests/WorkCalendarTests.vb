@@ -1,4 +1,4 @@
-' The work calendar (issue 16): the work-calendar report (J29) from frmMain, and the mass-change settings (J66) saved
+' The work calendar: the work-calendar report (J29) from frmMain, and the mass-change settings (J66) saved
 ' on the server and applied again. frmWCMF itself hosts the WPF calendar, which Mono cannot load, so J66 drives
 ' frmMassChange as frmWCMF's Mass Change menu does (mnuMassChange_Click, ProcessMassChange).
 
