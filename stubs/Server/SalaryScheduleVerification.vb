@@ -1,4 +1,4 @@
-' Stands in for the vendor's application server: the checks the complex masterfile forms of part 2 (credential,
+' Stands in for the vendor's application server: the checks the complex masterfile forms (credential,
 ' absence, benefit and other code files) ask for, computed from the stored records. Not the vendor's code.
 
 Namespace TELTANORSystem.StandIn
