@@ -50,7 +50,7 @@ Namespace TELTANORSystem.TELTANORNetBase
 
     ''' <summary>Module-level helpers and types of TELTANORSystem.TELTANORNetBase (reachable unqualified where
     ''' TELTANORNetBase is imported).</summary>
-    Public Module zz_SomeModule
+    Public Module NetBaseHelpers
 
         ''' <summary>Status strip modes of the NetBase family.</summary>
         Public Enum TELTANORStatusStripMode
