@@ -555,7 +555,6 @@ Partial Public Class frmCopySalarySchedule
     ''' copying by schedule, since the other options do not use it.
     ''' </summary>
     Private Sub CheckSelectGrid()
-        '* Issue 17391
         '* if the last cell edited is the current cell we need to validate 
         '* that cell when the user selects print/save or preview.
 

@@ -8,7 +8,7 @@ Partial Public Class frmMasterFileSelect
 
     Private Sub Form_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Dim iiMode As TELTANOREnumerations.DATA_FORM_MODE
-        'TFS13829 Default filter/sort state to off
+        'Default filter/sort state to off
         tslFilterState.Text = ""
 
         SetUpStatusStrips()
@@ -93,7 +93,7 @@ Partial Public Class frmMasterFileSelect
                 Me.Text = "Sort Sequence Selection"
             Case "field mnemonics"
                 Me.Text = "Field Mnemonics"
-            'TFS#13694 Add a Columns selection style
+            'Add a Columns selection style
             Case "columns"
                 Me.Text = "Columns"
         End Select
@@ -170,7 +170,7 @@ Partial Public Class frmMasterFileSelect
                 PopulateWorkCalendar()
             Case "field mnemonics"
                 PopulateFieldMnemonics()
-            'TFS#13694 Add a Columns selection style
+            'Add a Columns selection style
             Case "columns"
                 PopulateColumns()
         End Select
@@ -179,12 +179,12 @@ Partial Public Class frmMasterFileSelect
         SortByCode()
         ' No filter is applied at load, so there is nothing to turn off yet.
         tsbFilterOff.Enabled = False
-        'TFS#13685 Force a resize operation to cause the GUI to be laid out properly.
+        'Force a resize operation to cause the GUI to be laid out properly.
         Form_Resize(Nothing, New System.EventArgs())
     End Sub
 
 
-    'TFS#13685 New routine to handle resizing the GUI
+    'New routine to handle resizing the GUI
     Private Sub Form_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Also called directly from Form_Load with Nothing as sender, so neither argument may be
         ' used here.
@@ -193,7 +193,7 @@ Partial Public Class frmMasterFileSelect
 
         ' Only horizontal placement changes; tops and heights of the list boxes stay as designed.
         iLeft = qlstBxFrom.Left
-        'TFS#13717 Put space between listboxes and between one of the listboxes and the Add button.
+        'Put space between listboxes and between one of the listboxes and the Add button.
         If (qlblColHeading2.Visible) Then
             ' The 50 covers the two 10-pixel gaps around the buttons plus 30 spare before the
             ' heading. Example: heading Left 700, btnAdd.Width 80, iLeft 12 gives (700 - 130 - 12)

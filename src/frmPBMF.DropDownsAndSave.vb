@@ -342,7 +342,6 @@ Partial Public Class frmPBMF
                 Else
                     .MpbLoadPayType = ""
                 End If
-                'TFS 9292
                 If qcmbDefaultBonus.Text.Contains("##") Then
                     .MpbDefPayBonusCode = qcmbDefaultBonus.Text.ToUpper
                 Else

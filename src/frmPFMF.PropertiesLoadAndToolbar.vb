@@ -153,7 +153,6 @@ Partial Public Class frmPFMF
         LoadHardCodedDropDowns()
         LoadMasterFiles()
 
-        '31985
         If _Mode = TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE Then
             ' In add mode with preload, an existing record is loaded as the starting point, so the
             ' label reads "Using Code:". With ModeAddNoPreload set, the record fetch is skipped
@@ -273,7 +272,7 @@ Partial Public Class frmPFMF
 
         'Note that if the user is authorized to use a free text field on the PAF, we will list it here
         If UserSecurityManager.USERSEC_GUIPAFCO.FreeText = True Then
-            'Purpose:  Note this was also hardcoded in monitor 97109. (this needs to report, haven't reported) Ideally this should
+            'Purpose:  Ideally this should
             'come off of M_PAF_CODES
             dr = _PAFDictionary.NewRow
             dr.Item("Value") = "$FREETEXT"
