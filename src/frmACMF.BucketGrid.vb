@@ -27,36 +27,36 @@ Partial Public Class frmACMF
       .GlobalMoneyTextBox.AllowNegativeNumbers = False
 
       .Columns.Add(New TELTANORTextBoxColumn)
-      .Columns(0).Name = _GRD_BUCKET_NAME
-      .Columns(0).HeaderText = "Bucket"
-      .Columns(0).Visible = True
-      .Columns(0).Width = 150
-      .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
-      .Columns(0).ReadOnly = True
+      .Columns(_GRD_BUCKET).Name = _GRD_BUCKET_NAME
+      .Columns(_GRD_BUCKET).HeaderText = "Bucket"
+      .Columns(_GRD_BUCKET).Visible = True
+      .Columns(_GRD_BUCKET).Width = 150
+      .Columns(_GRD_BUCKET).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_BUCKET).ReadOnly = True
 
       .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-      .Columns(1).Name = _GRD_ACCR_RATE_NAME
-      .Columns(1).HeaderText = "Accr Rate"
-      .Columns(1).Visible = True
-      .Columns(1).Width = 64
-      .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-      .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_ACCR_RATE).Name = _GRD_ACCR_RATE_NAME
+      .Columns(_GRD_ACCR_RATE).HeaderText = "Accr Rate"
+      .Columns(_GRD_ACCR_RATE).Visible = True
+      .Columns(_GRD_ACCR_RATE).Width = 64
+      .Columns(_GRD_ACCR_RATE).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+      .Columns(_GRD_ACCR_RATE).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-      .Columns(2).Name = _GRD_CARRY_OVER_NAME
-      .Columns(2).HeaderText = "Carry Over"
-      .Columns(2).Visible = True
-      .Columns(2).Width = 64
-      .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-      .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_CARRY_OVER).Name = _GRD_CARRY_OVER_NAME
+      .Columns(_GRD_CARRY_OVER).HeaderText = "Carry Over"
+      .Columns(_GRD_CARRY_OVER).Visible = True
+      .Columns(_GRD_CARRY_OVER).Width = 64
+      .Columns(_GRD_CARRY_OVER).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+      .Columns(_GRD_CARRY_OVER).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-      .Columns(3).Name = _GRD_MAX_ACCR_NAME
-      .Columns(3).HeaderText = "Mac Accr"
-      .Columns(3).Visible = True
-      .Columns(3).Width = 64
-      .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-      .Columns(3).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_MAX_ACCR).Name = _GRD_MAX_ACCR_NAME
+      .Columns(_GRD_MAX_ACCR).HeaderText = "Mac Accr"
+      .Columns(_GRD_MAX_ACCR).Visible = True
+      .Columns(_GRD_MAX_ACCR).Width = 64
+      .Columns(_GRD_MAX_ACCR).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+      .Columns(_GRD_MAX_ACCR).SortMode = DataGridViewColumnSortMode.NotSortable
 
       ' Each combo column takes its items from a lookup table with Description and Value fields. A
       ' bound cell whose value is missing from that table's Value column makes the grid raise
@@ -66,68 +66,68 @@ Partial Public Class frmACMF
       gridColumn_CalcFTE.DisplayMember = "Description"
       gridColumn_CalcFTE.ValueMember = "Value"
       .Columns.Add(gridColumn_CalcFTE)
-      .Columns(4).Name = _GRD_CALC_FTE_NAME
-      .Columns(4).HeaderText = "Calc FTE"
-      .Columns(4).ReadOnly = False
-      .Columns(4).Visible = True
-      .Columns(4).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-      .Columns(4).SortMode = DataGridViewColumnSortMode.NotSortable
-      .Columns(4).Width = 45
+      .Columns(_GRD_CALC_FTE).Name = _GRD_CALC_FTE_NAME
+      .Columns(_GRD_CALC_FTE).HeaderText = "Calc FTE"
+      .Columns(_GRD_CALC_FTE).ReadOnly = False
+      .Columns(_GRD_CALC_FTE).Visible = True
+      .Columns(_GRD_CALC_FTE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+      .Columns(_GRD_CALC_FTE).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_CALC_FTE).Width = 45
 
       Dim gridColumn_FTECode As New DataGridViewComboBoxColumn
       gridColumn_FTECode.DataSource = _FTECode
       gridColumn_FTECode.DisplayMember = "Description"
       gridColumn_FTECode.ValueMember = "Value"
       .Columns.Add(gridColumn_FTECode)
-      .Columns(5).Name = _GRD_FTE_CODE_NAME
-      .Columns(5).HeaderText = "FTE Code"
-      .Columns(5).ReadOnly = False
-      .Columns(5).Visible = True
-      .Columns(5).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-      .Columns(5).SortMode = DataGridViewColumnSortMode.NotSortable
-      .Columns(5).Width = 45
+      .Columns(_GRD_FTE_CODE).Name = _GRD_FTE_CODE_NAME
+      .Columns(_GRD_FTE_CODE).HeaderText = "FTE Code"
+      .Columns(_GRD_FTE_CODE).ReadOnly = False
+      .Columns(_GRD_FTE_CODE).Visible = True
+      .Columns(_GRD_FTE_CODE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+      .Columns(_GRD_FTE_CODE).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_FTE_CODE).Width = 45
 
       .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-      .Columns(6).Name = _GRD_PROB_VALUE_NAME
-      .Columns(6).HeaderText = "Prob Value"
-      .Columns(6).Visible = True
-      .Columns(6).Width = 64
-      .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-      .Columns(6).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_PROB_VALUE).Name = _GRD_PROB_VALUE_NAME
+      .Columns(_GRD_PROB_VALUE).HeaderText = "Prob Value"
+      .Columns(_GRD_PROB_VALUE).Visible = True
+      .Columns(_GRD_PROB_VALUE).Width = 64
+      .Columns(_GRD_PROB_VALUE).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+      .Columns(_GRD_PROB_VALUE).SortMode = DataGridViewColumnSortMode.NotSortable
 
       Dim gridColumn_RollCode As New DataGridViewComboBoxColumn
       gridColumn_RollCode.DataSource = _RollCode
       gridColumn_RollCode.DisplayMember = "Description"
       gridColumn_RollCode.ValueMember = "Value"
       .Columns.Add(gridColumn_RollCode)
-      .Columns(7).Name = _GRD_ROLL_CODE_NAME
-      .Columns(7).HeaderText = "Roll Code"
-      .Columns(7).ReadOnly = False
-      .Columns(7).Visible = True
-      .Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-      .Columns(7).SortMode = DataGridViewColumnSortMode.NotSortable
-      .Columns(7).Width = 45
+      .Columns(_GRD_ROLL_CODE).Name = _GRD_ROLL_CODE_NAME
+      .Columns(_GRD_ROLL_CODE).HeaderText = "Roll Code"
+      .Columns(_GRD_ROLL_CODE).ReadOnly = False
+      .Columns(_GRD_ROLL_CODE).Visible = True
+      .Columns(_GRD_ROLL_CODE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+      .Columns(_GRD_ROLL_CODE).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_ROLL_CODE).Width = 45
 
       Dim gridColumn_ResetRule As New DataGridViewComboBoxColumn
       gridColumn_ResetRule.DataSource = _ResetRule
       gridColumn_ResetRule.DisplayMember = "Description"
       gridColumn_ResetRule.ValueMember = "Value"
       .Columns.Add(gridColumn_ResetRule)
-      .Columns(8).Name = _GRD_RESET_RULE_NAME
-      .Columns(8).HeaderText = "Reset Rule"
-      .Columns(8).ReadOnly = False
-      .Columns(8).Visible = True
-      .Columns(8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-      .Columns(8).SortMode = DataGridViewColumnSortMode.NotSortable
-      .Columns(8).Width = 45
+      .Columns(_GRD_RESET_RULE).Name = _GRD_RESET_RULE_NAME
+      .Columns(_GRD_RESET_RULE).HeaderText = "Reset Rule"
+      .Columns(_GRD_RESET_RULE).ReadOnly = False
+      .Columns(_GRD_RESET_RULE).Visible = True
+      .Columns(_GRD_RESET_RULE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+      .Columns(_GRD_RESET_RULE).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_RESET_RULE).Width = 45
 
       .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-      .Columns(9).Name = _GRD_RESET_VAL_NAME
-      .Columns(9).HeaderText = "Reset Value"
-      .Columns(9).Visible = True
-      .Columns(9).Width = 58
-      .Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-      .Columns(9).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_RESET_VAL).Name = _GRD_RESET_VAL_NAME
+      .Columns(_GRD_RESET_VAL).HeaderText = "Reset Value"
+      .Columns(_GRD_RESET_VAL).Visible = True
+      .Columns(_GRD_RESET_VAL).Width = 58
+      .Columns(_GRD_RESET_VAL).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+      .Columns(_GRD_RESET_VAL).SortMode = DataGridViewColumnSortMode.NotSortable
 
       ' Month columns are later looked up by name, so the names must stay unique even where the
       ' header letters repeat.
@@ -174,11 +174,11 @@ Partial Public Class frmACMF
       .Columns(_GRD_D).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
-      .Columns(16).Name = _GRD_J2_NAME
-      .Columns(16).HeaderText = "J"
-      .Columns(16).Visible = True
-      .Columns(16).Width = _GRD_J3
-      .Columns(16).SortMode = DataGridViewColumnSortMode.NotSortable
+      .Columns(_GRD_J2).Name = _GRD_J2_NAME
+      .Columns(_GRD_J2).HeaderText = "J"
+      .Columns(_GRD_J2).Visible = True
+      .Columns(_GRD_J2).Width = _GRD_J3
+      .Columns(_GRD_J2).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_F).Name = "F"

@@ -38,12 +38,12 @@ Partial Public Class frmACMF
 
 						' A carry-over needs a maximum accrual and may not exceed it. For example,
 						' carry-over 10 with maximum 8 fails, while 8 with 8 passes.
-						If .Item(2, intRow).Value.ToString <> "" AndAlso _
-							(.Item(3, intRow).Value.ToString = "" OrElse _
-							 CDbl(.Item(2, intRow).Value.ToString) > CDbl(.Item(3, intRow).Value.ToString)) Then
+						If .Item(_GRD_CARRY_OVER, intRow).Value.ToString <> "" AndAlso _
+							(.Item(_GRD_MAX_ACCR, intRow).Value.ToString = "" OrElse _
+							 CDbl(.Item(_GRD_CARRY_OVER, intRow).Value.ToString) > CDbl(.Item(_GRD_MAX_ACCR, intRow).Value.ToString)) Then
 
 							DisplayMessage("Carry Over amount must be less than or equal to Maximum Accrual")
-							.GotoCell(intRow, 2, True)
+							.GotoCell(intRow, _GRD_CARRY_OVER, True)
 							Verify = False
 							Exit Function
 
@@ -53,12 +53,12 @@ Partial Public Class frmACMF
 						' matter because of ToUpper.
 						If .Item(_GRD_WORK_CAL, intRow).Value.ToString <> "" Then
 
-							Select Case .Item(4, intRow).Value.ToString.ToUpper
+							Select Case .Item(_GRD_CALC_FTE, intRow).Value.ToString.ToUpper
 
 								Case "HA", "AP", "HW"
 								Case Else
 									DisplayMessage("Calc FTE must be AP, HA, or HW when used with work calendar.")
-									.GotoCell(intRow, 4, True)
+									.GotoCell(intRow, _GRD_CALC_FTE, True)
 									Verify = False
 									Exit Function
 
@@ -69,25 +69,25 @@ Partial Public Class frmACMF
 						' Padding to two characters lets Mid read both positions of a blank or
 						' one-character reset rule. Only rules starting with B or E name a target
 						' bucket.
-						Select Case Mid(.Item(8, intRow).Value.ToString.PadRight(2, " "c), 1, 1)
+						Select Case Mid(.Item(_GRD_RESET_RULE, intRow).Value.ToString.PadRight(2, " "c), 1, 1)
 
 							Case "B", "E"
 								' A non-numeric second character is not checked further.
-								If IsNumeric(Mid(.Item(8, intRow).Value.ToString.PadRight(2, " "c), 2, 1)) Then
+								If IsNumeric(Mid(.Item(_GRD_RESET_RULE, intRow).Value.ToString.PadRight(2, " "c), 2, 1)) Then
 									' The digit names a bucket from 1 to 9, and 0 stands for
 									' bucket 10. AndAlso binds tighter than OrElse, so this reads
 									' digit = row + 1, or digit 0 on row 9. For example, "B3" on
 									' row 2 or "E0" on row 9 points at its own bucket.
-									If CInt(Mid(.Item(8, intRow).Value.ToString.PadRight(2, " "c), 2, 1)) = intRow + 1 _
-											OrElse CInt(Mid(.Item(8, intRow).Value.ToString.PadRight(2, " "c), 2, 1)) = 0 _
+									If CInt(Mid(.Item(_GRD_RESET_RULE, intRow).Value.ToString.PadRight(2, " "c), 2, 1)) = intRow + 1 _
+											OrElse CInt(Mid(.Item(_GRD_RESET_RULE, intRow).Value.ToString.PadRight(2, " "c), 2, 1)) = 0 _
 											AndAlso intRow = 9 Then
 
 										DisplayMessage("The second character of the Reset Rule cannot be the same as the bucket number.")
-										.GotoCell(intRow, 8, True)
+										.GotoCell(intRow, _GRD_RESET_RULE, True)
 										Verify = False
 										Exit Function
 									Else
-										intNext = CInt(Mid(.Item(8, intRow).Value.ToString.PadRight(2, " "c), 2, 1))
+										intNext = CInt(Mid(.Item(_GRD_RESET_RULE, intRow).Value.ToString.PadRight(2, " "c), 2, 1))
 
 										' Converts the bucket digit to a row index: "B0" gives row
 										' 9 and "B4" gives row 3.
@@ -98,9 +98,9 @@ Partial Public Class frmACMF
 										End If
 										' A read-only key cell marks a bucket row that is not in
 										' use, so the reset rule may not point at it.
-										If .Item(0, intNext).ReadOnly Then
+										If .Item(_GRD_BUCKET, intNext).ReadOnly Then
 											DisplayMessage("Bucket number " & CStr(intNext + 1) & " does not exist.")
-											.GotoCell(intRow, 8, True)
+											.GotoCell(intRow, _GRD_RESET_RULE, True)
 											Verify = False
 											Exit Function
 										End If
@@ -175,9 +175,9 @@ Partial Public Class frmACMF
 									Exit Function
 								End If
 
-								' Column 7 must be filled for YD, but focus still goes to the days
+								' The roll code must be filled for YD, but focus still goes to the days
 								' cell.
-								If .Item(7, intRow).Value.ToString = "" Then
+								If .Item(_GRD_ROLL_CODE, intRow).Value.ToString = "" Then
 									DisplayMessage("Roll Code Required for 'YD' Work Calendar.")
 									.GotoCell(intRow, _GRD_WORK_CAL2, True)
 									Verify = False

@@ -185,8 +185,8 @@ Partial Public Class frmACMF
           'The monthly indicator is a single character and is kept as entered.
           lobjNumbersOnly = CType(DirectCast(sender, TELTANORGridNET).EditingControl, TELTANORTextBoxEditingControl)
           qgrdACBuckets.SetCellValue(e.ColumnIndex, e.RowIndex, lobjNumbersOnly.Text)
-        ' Column 24 is the third work calendar column and is handled together with _GRD_WORK_CAL2.
-        Case _GRD_WORK_CAL2, 24
+        ' The third work calendar column is handled together with _GRD_WORK_CAL2.
+        Case _GRD_WORK_CAL2, _GRD_WORK_CAL3
           lobjNumbersOnly = CType(DirectCast(sender, TELTANORGridNET).EditingControl, TELTANORTextBoxEditingControl)
           qgrdACBuckets.SetCellValue(e.ColumnIndex, e.RowIndex, lobjNumbersOnly.Text.PadLeft(2, "0"c))
 
@@ -218,11 +218,11 @@ Partial Public Class frmACMF
 
   Private Sub qgrdACBuckets_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdACBuckets.EditingControlShowing
 
-    ' Select Case uses the first matching case. Columns 4, 5, 7, 8 and _GRD_WORK_CAL get no extra
-    ' setup.
+    ' Select Case uses the first matching case. The Calc FTE, FTE code, roll code, reset rule
+    ' and _GRD_WORK_CAL columns get no extra setup.
     Select Case qgrdACBuckets.CurrentCell.ColumnIndex
 
-      Case 1, 6, 9
+      Case _GRD_ACCR_RATE, _GRD_PROB_VALUE, _GRD_RESET_VAL
         With TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
           .DisplayZeroWhenEmpty = True
           .DisplayDollarSign = False
@@ -234,7 +234,7 @@ Partial Public Class frmACMF
           .MaxLength = 6
         End With
 
-      Case 2, 3
+      Case _GRD_CARRY_OVER, _GRD_MAX_ACCR
 
         With TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
           .DisplayZeroWhenEmpty = True
@@ -246,14 +246,14 @@ Partial Public Class frmACMF
           .AllowNegativeNumbers = False
           .MaxLength = 7
         End With
-      Case _GRD_WORK_CAL2, 24
+      Case _GRD_WORK_CAL2, _GRD_WORK_CAL3
         Dim lobjNumsOnly As New TELTANORTextBox
         lobjNumsOnly = TryCast(e.Control, TELTANORTextBox)
         With lobjNumsOnly
           .MaxLength = 2
           .ContentSpec = TELTANOREnumerations.TELTANORTextSpec.Numbers_only
         End With
-      Case 4, 5, 7, 8, _GRD_WORK_CAL
+      Case _GRD_CALC_FTE, _GRD_FTE_CODE, _GRD_ROLL_CODE, _GRD_RESET_RULE, _GRD_WORK_CAL
 
       Case _GRD_J To _GRD_J3
         Dim lobjAll As New TELTANORTextBox
@@ -278,7 +278,7 @@ Partial Public Class frmACMF
 
     'Complete the postion value.
     Select Case lintCol
-      Case 1, 2, 3, 6, 9
+      Case _GRD_ACCR_RATE, _GRD_CARRY_OVER, _GRD_MAX_ACCR, _GRD_PROB_VALUE, _GRD_RESET_VAL
         If qgrdACBuckets.Item(lintCol, lintRow).Value.ToString <> "" Then
           lintValue = CDbl(qgrdACBuckets.Item(lintCol, lintRow).Value)
           ' N2 uses the current culture's group separator, so 1234.5 becomes "1,234.50" in en-US
@@ -307,9 +307,9 @@ Partial Public Class frmACMF
             qgrdACBuckets.Item(_GRD_WORK_CAL3_NAME, lintRow).Value = ""
         End Select
 
-      Case 4, 5, 7, 8
+      Case _GRD_CALC_FTE, _GRD_FTE_CODE, _GRD_ROLL_CODE, _GRD_RESET_RULE
 
-      Case _GRD_WORK_CAL2, 24
+      Case _GRD_WORK_CAL2, _GRD_WORK_CAL3
         If qgrdACBuckets.Item(lintCol, lintRow).Value.ToString <> "" Then
           qgrdACBuckets.Item(lintCol, lintRow).Value = qgrdACBuckets.Item(lintCol, lintRow).Value.ToString.PadLeft(2, "0"c)
         End If
