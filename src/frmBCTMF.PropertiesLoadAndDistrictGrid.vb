@@ -189,20 +189,20 @@ Partial Public Class frmBCTMF
             .GlobalMoneyTextBox.AllowNegativeNumbers = False
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORTextBoxColumn)
-            .Columns(0).Name = _GRD_DIST_NUM_NAME
-            .Columns(0).HeaderText = _GRD_DIST_NUM_NAME
-            .Columns(0).Visible = True
-            .Columns(0).Width = 50
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(0).ReadOnly = True
+            .Columns(_GRD_DIST_NUM).Name = _GRD_DIST_NUM_NAME
+            .Columns(_GRD_DIST_NUM).HeaderText = _GRD_DIST_NUM_NAME
+            .Columns(_GRD_DIST_NUM).Visible = True
+            .Columns(_GRD_DIST_NUM).Width = 50
+            .Columns(_GRD_DIST_NUM).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_DIST_NUM).ReadOnly = True
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORTextBoxColumn)
-            .Columns(1).Name = _GRD_DIST_NAME_NAME
-            .Columns(1).HeaderText = _GRD_DIST_NAME_NAME
-            .Columns(1).Visible = True
-            .Columns(1).Width = 250
-            .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(1).ReadOnly = True
+            .Columns(_GRD_DIST_NAME).Name = _GRD_DIST_NAME_NAME
+            .Columns(_GRD_DIST_NAME).HeaderText = _GRD_DIST_NAME_NAME
+            .Columns(_GRD_DIST_NAME).Visible = True
+            .Columns(_GRD_DIST_NAME).Width = 250
+            .Columns(_GRD_DIST_NAME).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_DIST_NAME).ReadOnly = True
 
             ' Cells store the mask's "Value" and show its "Description"; this is the only editable
             ' column.
@@ -211,13 +211,13 @@ Partial Public Class frmBCTMF
             cboMaskColumn.DisplayMember = "Description"
             cboMaskColumn.ValueMember = "Value"
             .Columns.Add(cboMaskColumn)
-            .Columns(2).Name = _GRD_DIST_MASK_NAME
-            .Columns(2).HeaderText = _GRD_DIST_MASK_NAME
-            .Columns(2).ReadOnly = False
-            .Columns(2).Visible = True
-            .Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(2).Width = 45
+            .Columns(_GRD_DIST_MASK).Name = _GRD_DIST_MASK_NAME
+            .Columns(_GRD_DIST_MASK).HeaderText = _GRD_DIST_MASK_NAME
+            .Columns(_GRD_DIST_MASK).ReadOnly = False
+            .Columns(_GRD_DIST_MASK).Visible = True
+            .Columns(_GRD_DIST_MASK).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_DIST_MASK).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_DIST_MASK).Width = 45
 
             ' DataPropertyName is set by column name after binding, so the column names must match
             ' the _Districts column names.
@@ -236,7 +236,7 @@ Partial Public Class frmBCTMF
         For intRow As Integer = 0 To qgrdDistricts.RowCount - 1
             ' Column 2 is the mask column as built in BuildGrid. Moving that column breaks this
             ' reset.
-            qgrdDistricts(2, intRow).Value = "0"
+            qgrdDistricts(_GRD_DIST_MASK, intRow).Value = "0"
         Next
     End Sub
 

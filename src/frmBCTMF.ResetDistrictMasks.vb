@@ -36,15 +36,15 @@ Partial Public Class frmBCTMF
         With _BenefitCtl(0)
             ' Clearing first leaves rows with no matching district disallowed.
             For i = 0 To qgrdDistricts.RowCount - 1
-                qgrdDistricts(2, i).Value = "0"
+                qgrdDistricts(_GRD_DIST_MASK, i).Value = "0"
             Next
             For index = 1 To 99
                 For i = 0 To qgrdDistricts.RowCount - 1
                     ' Both sides are padded to two digits so a cell of "7" matches district
                     ' 07; codes outside 1 to 99 never match and keep "0".
-                    If qgrdDistricts(0, i).Value.ToString.PadLeft(2, "0"c) = index.ToString.PadLeft(2, "0"c) Then
+                    If qgrdDistricts(_GRD_DIST_NUM, i).Value.ToString.PadLeft(2, "0"c) = index.ToString.PadLeft(2, "0"c) Then
                         ' DiSig is zero-based, so district 12 reads DiSig(11).
-                        qgrdDistricts(2, i).Value = .DiSig(index - 1)
+                        qgrdDistricts(_GRD_DIST_MASK, i).Value = .DiSig(index - 1)
                     End If
                 Next
             Next

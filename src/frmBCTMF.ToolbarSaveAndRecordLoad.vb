@@ -225,8 +225,8 @@ Partial Public Class frmBCTMF
                     ' stored, and both records get the same masks.
                     For intIndex2 = 0 To (qgrdDistricts.RowCount - 1)
                         For intIndex3 = 1 To 99
-                            If qgrdDistricts.Item(0, intIndex2).Value.ToString.PadLeft(2, "0") = intIndex3.ToString.PadLeft(2, "0") Then
-                                .DiSig(intIndex3 - 1) = qgrdDistricts.Item(2, intIndex2).Value.ToString
+                            If qgrdDistricts.Item(_GRD_DIST_NUM, intIndex2).Value.ToString.PadLeft(2, "0") = intIndex3.ToString.PadLeft(2, "0") Then
+                                .DiSig(intIndex3 - 1) = qgrdDistricts.Item(_GRD_DIST_MASK, intIndex2).Value.ToString
                             End If
                         Next
                     Next
@@ -585,8 +585,8 @@ Partial Public Class frmBCTMF
                 tslAudit.Text = CreateAuditInfo(.AuditId, .AuditDate, .AuditTime)
                 For intIndex = 1 To 99
                     For intIndex2 = 0 To (qgrdDistricts.RowCount - 1)
-                        If qgrdDistricts.Item(0, intIndex2).Value.ToString.PadLeft(2, "0") = intIndex.ToString.PadLeft(2, "0") Then
-                            qgrdDistricts.Item(2, intIndex2).Value = .DiSig(intIndex - 1)
+                        If qgrdDistricts.Item(_GRD_DIST_NUM, intIndex2).Value.ToString.PadLeft(2, "0") = intIndex.ToString.PadLeft(2, "0") Then
+                            qgrdDistricts.Item(_GRD_DIST_MASK, intIndex2).Value = .DiSig(intIndex - 1)
                         End If
                     Next
                 Next
@@ -649,7 +649,7 @@ Partial Public Class frmBCTMF
         For intIndex2 = 0 To (qgrdDistricts.RowCount - 1)
             ' Each assignment raises CellValueChanged, so a change-all marks the form dirty. A
             ' value must be selected in cboChangeAll first.
-            qgrdDistricts.Item(2, intIndex2).Value = cboChangeAll.SelectedValue.ToString
+            qgrdDistricts.Item(_GRD_DIST_MASK, intIndex2).Value = cboChangeAll.SelectedValue.ToString
         Next
     End Sub
 
