@@ -28,12 +28,12 @@ Partial Public Class frmIRMF
         ' before moving to row i + 1.
         For i = 0 To 3
             With qgrdGlobalSite
-                If .Item(0, i).Value IsNot Nothing Then
-                    If Trim(.Item(0, i).Value.ToString) <> "" Then
-                        If .Item(1, i).Value IsNot Nothing Then
-                            If Trim(.Item(1, i).Value.ToString) <> "" Then
-                                If .Item(2, i).Value IsNot Nothing Then
-                                    If Trim(.Item(2, i).Value.ToString) <> "" Then
+                If .Item(_GRD_FROM_HOURS, i).Value IsNot Nothing Then
+                    If Trim(.Item(_GRD_FROM_HOURS, i).Value.ToString) <> "" Then
+                        If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                            If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
+                                If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                                    If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                                         blnOne = True
                                         ' Exit For leaves the whole row loop, not just this grid,
                                         ' so once any complete row is found the remaining rows of
@@ -59,16 +59,16 @@ Partial Public Class frmIRMF
                         Else
                             ' The first cell is only spaces, so the row must be entirely blank. A
                             ' value in either of the other two cells is a partial row.
-                            If .Item(1, i).Value IsNot Nothing Then
-                                If Trim(.Item(1, i).Value.ToString) <> "" Then
+                            If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                                If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
                                     DisplayMessage("All fields on a row must be entered.")
                                     .Focus()
                                     Return False
                                 End If
                             End If
 
-                            If .Item(2, i).Value IsNot Nothing Then
-                                If Trim(.Item(2, i).Value.ToString) <> "" Then
+                            If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                                If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                                     DisplayMessage("All fields on a row must be entered.")
                                     .Focus()
                                     Return False
@@ -77,16 +77,16 @@ Partial Public Class frmIRMF
 
                         End If
                     Else
-                        If .Item(1, i).Value IsNot Nothing Then
-                            If Trim(.Item(1, i).Value.ToString) <> "" Then
+                        If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                            If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
                                 DisplayMessage("All fields on a row must be entered.")
                                 .Focus()
                                 Return False
                             End If
                         End If
 
-                        If .Item(2, i).Value IsNot Nothing Then
-                            If Trim(.Item(2, i).Value.ToString) <> "" Then
+                        If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                            If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                                 DisplayMessage("All fields on a row must be entered.")
                                 .Focus()
                                 Return False
@@ -97,16 +97,16 @@ Partial Public Class frmIRMF
                 Else
                     ' The first cell is Nothing. The row is accepted only if the other two cells
                     ' are also blank.
-                    If .Item(1, i).Value IsNot Nothing Then
-                        If Trim(.Item(1, i).Value.ToString) <> "" Then
+                    If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                        If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
                             DisplayMessage("All fields on a row must be entered.")
                             .Focus()
                             Return False
                         End If
                     End If
 
-                    If .Item(2, i).Value IsNot Nothing Then
-                        If Trim(.Item(2, i).Value.ToString) <> "" Then
+                    If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                        If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                             DisplayMessage("All fields on a row must be entered.")
                             .Focus()
                             Return False
@@ -118,12 +118,12 @@ Partial Public Class frmIRMF
 
             ' Same three-cell rule as the global site grid, applied to row i of the days grid.
             With qgrdDays
-                If .Item(0, i).Value IsNot Nothing Then
-                    If Trim(.Item(0, i).Value.ToString) <> "" Then
-                        If .Item(1, i).Value IsNot Nothing Then
-                            If Trim(.Item(1, i).Value.ToString) <> "" Then
-                                If .Item(2, i).Value IsNot Nothing Then
-                                    If Trim(.Item(2, i).Value.ToString) <> "" Then
+                If .Item(_GRD_FROM_HOURS, i).Value IsNot Nothing Then
+                    If Trim(.Item(_GRD_FROM_HOURS, i).Value.ToString) <> "" Then
+                        If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                            If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
+                                If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                                    If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                                         blnOne = True
                                         Exit For
                                     Else
@@ -142,16 +142,16 @@ Partial Public Class frmIRMF
                                 Return False
                             End If
                         Else
-                            If .Item(1, i).Value IsNot Nothing Then
-                                If Trim(.Item(1, i).Value.ToString) <> "" Then
+                            If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                                If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
                                     DisplayMessage("All fields on a row must be entered.")
                                     .Focus()
                                     Return False
                                 End If
                             End If
 
-                            If .Item(2, i).Value IsNot Nothing Then
-                                If Trim(.Item(2, i).Value.ToString) <> "" Then
+                            If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                                If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                                     DisplayMessage("All fields on a row must be entered.")
                                     .Focus()
                                     Return False
@@ -160,16 +160,16 @@ Partial Public Class frmIRMF
 
                         End If
                     Else
-                        If .Item(1, i).Value IsNot Nothing Then
-                            If Trim(.Item(1, i).Value.ToString) <> "" Then
+                        If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                            If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
                                 DisplayMessage("All fields on a row must be entered.")
                                 .Focus()
                                 Return False
                             End If
                         End If
 
-                        If .Item(2, i).Value IsNot Nothing Then
-                            If Trim(.Item(2, i).Value.ToString) <> "" Then
+                        If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                            If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                                 DisplayMessage("All fields on a row must be entered.")
                                 .Focus()
                                 Return False
@@ -178,16 +178,16 @@ Partial Public Class frmIRMF
 
                     End If
                 Else
-                    If .Item(1, i).Value IsNot Nothing Then
-                        If Trim(.Item(1, i).Value.ToString) <> "" Then
+                    If .Item(_GRD_TO_HOURS, i).Value IsNot Nothing Then
+                        If Trim(.Item(_GRD_TO_HOURS, i).Value.ToString) <> "" Then
                             DisplayMessage("All fields on a row must be entered.")
                             .Focus()
                             Return False
                         End If
                     End If
 
-                    If .Item(2, i).Value IsNot Nothing Then
-                        If Trim(.Item(2, i).Value.ToString) <> "" Then
+                    If .Item(_GRD_ABS_HOURS, i).Value IsNot Nothing Then
+                        If Trim(.Item(_GRD_ABS_HOURS, i).Value.ToString) <> "" Then
                             DisplayMessage("All fields on a row must be entered.")
                             .Focus()
                             Return False

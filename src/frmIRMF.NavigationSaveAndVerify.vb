@@ -413,24 +413,24 @@ Partial Public Class frmIRMF
                 '2. Mapping Rules
                 For intRow As Integer = 0 To 3
                     'check to see if something is in the row
-                    If qgrdGlobalSite.Item(0, intRow).Value IsNot Nothing AndAlso Trim(qgrdGlobalSite.Item(0, intRow).Value.ToString) <> "" Then
+                    If qgrdGlobalSite.Item(_GRD_FROM_HOURS, intRow).Value IsNot Nothing AndAlso Trim(qgrdGlobalSite.Item(_GRD_FROM_HOURS, intRow).Value.ToString) <> "" Then
                         'get value for grid
                         intCounter += 1
 
-                        arrFromHrs(intCounter) = CDbl(qgrdGlobalSite.Item(0, intRow).Value.ToString)
-                        arrToHrs(intCounter) = CDbl(qgrdGlobalSite.Item(1, intRow).Value.ToString)
-                        arrAbsence(intCounter) = CDbl(qgrdGlobalSite.Item(2, intRow).Value.ToString)
+                        arrFromHrs(intCounter) = CDbl(qgrdGlobalSite.Item(_GRD_FROM_HOURS, intRow).Value.ToString)
+                        arrToHrs(intCounter) = CDbl(qgrdGlobalSite.Item(_GRD_TO_HOURS, intRow).Value.ToString)
+                        arrAbsence(intCounter) = CDbl(qgrdGlobalSite.Item(_GRD_ABS_HOURS, intRow).Value.ToString)
                     End If
 
 
                     'check to see if something is in the row
-                    If qgrdDays.Item(0, intRow).Value IsNot Nothing AndAlso Trim(qgrdDays.Item(0, intRow).Value.ToString) <> "" Then
+                    If qgrdDays.Item(_GRD_FROM_HOURS, intRow).Value IsNot Nothing AndAlso Trim(qgrdDays.Item(_GRD_FROM_HOURS, intRow).Value.ToString) <> "" Then
                         'get value for grid
                         intDayCounter += 1
 
-                        arrFromHrs(intDayCounter) = CDbl(qgrdDays.Item(0, intRow).Value.ToString)
-                        arrToHrs(intDayCounter) = CDbl(qgrdDays.Item(1, intRow).Value.ToString)
-                        arrAbsence(intDayCounter) = CDbl(qgrdDays.Item(2, intRow).Value.ToString)
+                        arrFromHrs(intDayCounter) = CDbl(qgrdDays.Item(_GRD_FROM_HOURS, intRow).Value.ToString)
+                        arrToHrs(intDayCounter) = CDbl(qgrdDays.Item(_GRD_TO_HOURS, intRow).Value.ToString)
+                        arrAbsence(intDayCounter) = CDbl(qgrdDays.Item(_GRD_ABS_HOURS, intRow).Value.ToString)
                     End If
                 Next
 

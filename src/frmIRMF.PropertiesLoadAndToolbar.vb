@@ -233,27 +233,27 @@ Partial Public Class frmIRMF
             .GlobalMoneyTextBox.UnformattedLength = 15
             .GlobalMoneyTextBox.AllowNegativeNumbers = False
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(0).Name = "FromHours1"
-            .Columns(0).HeaderText = "From Hours"
-            .Columns(0).Visible = True
-            .Columns(0).Width = 100
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_FROM_HOURS).Name = "FromHours1"
+            .Columns(_GRD_FROM_HOURS).HeaderText = "From Hours"
+            .Columns(_GRD_FROM_HOURS).Visible = True
+            .Columns(_GRD_FROM_HOURS).Width = 100
+            .Columns(_GRD_FROM_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
 
             'Add an unbound, undefined column for the table
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(1).Name = "ToHours1"
-            .Columns(1).HeaderText = "To Hours"
-            .Columns(1).Visible = True
-            .Columns(1).Width = 100
-            .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_TO_HOURS).Name = "ToHours1"
+            .Columns(_GRD_TO_HOURS).HeaderText = "To Hours"
+            .Columns(_GRD_TO_HOURS).Visible = True
+            .Columns(_GRD_TO_HOURS).Width = 100
+            .Columns(_GRD_TO_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
 
             'Add an unbound, undefined column for the table
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(2).Name = "AbsenceHours1"
-            .Columns(2).HeaderText = "Absence Hours"
-            .Columns(2).Visible = True
-            .Columns(2).Width = 100
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_ABS_HOURS).Name = "AbsenceHours1"
+            .Columns(_GRD_ABS_HOURS).HeaderText = "Absence Hours"
+            .Columns(_GRD_ABS_HOURS).Visible = True
+            .Columns(_GRD_ABS_HOURS).Width = 100
+            .Columns(_GRD_ABS_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
 
             ' DataPropertyName is set after DataSource. The grid columns then show the table
             ' columns named From, To and Hours.
@@ -278,29 +278,29 @@ Partial Public Class frmIRMF
             .GlobalMoneyTextBox.UnformattedLength = 15
             .GlobalMoneyTextBox.AllowNegativeNumbers = False
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(0).Name = "FromHours1"
-            .Columns(0).HeaderText = "From Hours"
-            .Columns(0).Visible = True
-            .Columns(0).Width = 100
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_FROM_HOURS).Name = "FromHours1"
+            .Columns(_GRD_FROM_HOURS).HeaderText = "From Hours"
+            .Columns(_GRD_FROM_HOURS).Visible = True
+            .Columns(_GRD_FROM_HOURS).Width = 100
+            .Columns(_GRD_FROM_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
 
             'Add an unbound, undefined column for the table
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(1).Name = "ToHours1"
-            .Columns(1).HeaderText = "To Hours"
-            .Columns(1).Visible = True
-            .Columns(1).Width = 100
-            .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_TO_HOURS).Name = "ToHours1"
+            .Columns(_GRD_TO_HOURS).HeaderText = "To Hours"
+            .Columns(_GRD_TO_HOURS).Visible = True
+            .Columns(_GRD_TO_HOURS).Width = 100
+            .Columns(_GRD_TO_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
 
             'Add an unbound, undefined column for the table
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
             ' The days grid reuses the hours grid's column names. Only the header text says
             ' "Days".
-            .Columns(2).Name = "AbsenceHours1"
-            .Columns(2).HeaderText = "Absence Days"
-            .Columns(2).Visible = True
-            .Columns(2).Width = 100
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_ABS_HOURS).Name = "AbsenceHours1"
+            .Columns(_GRD_ABS_HOURS).HeaderText = "Absence Days"
+            .Columns(_GRD_ABS_HOURS).Visible = True
+            .Columns(_GRD_ABS_HOURS).Width = 100
+            .Columns(_GRD_ABS_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
 
             .DataSource = _FromToDays
             .Columns("FromHours1").DataPropertyName = "From"

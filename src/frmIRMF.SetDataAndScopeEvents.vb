@@ -84,85 +84,85 @@ Partial Public Class frmIRMF
                 ' get two decimals, e.g. 7.5 shows as "7.50". Column 0 is from-hours, column 1 is
                 ' to-hours and column 2 is absence hours; rows 0 to 3 are the four ranges.
                 If .DaiFromHrs11 <> 0 Then
-                    qgrdGlobalSite.Item(0, 0).Value = .DaiFromHrs11.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_FROM_HOURS, 0).Value = .DaiFromHrs11.ToString("N2")
                 End If
                 If .DaiToHrs11 <> 0 Then
-                    qgrdGlobalSite.Item(1, 0).Value = .DaiToHrs11.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_TO_HOURS, 0).Value = .DaiToHrs11.ToString("N2")
                 End If
                 If .DaiAbsHrs1 <> 0 Then
-                    qgrdGlobalSite.Item(2, 0).Value = .DaiAbsHrs1.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_ABS_HOURS, 0).Value = .DaiAbsHrs1.ToString("N2")
                 End If
 
                 If .DaiFromHrs12 <> 0 Then
-                    qgrdGlobalSite.Item(0, 1).Value = .DaiFromHrs12.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_FROM_HOURS, 1).Value = .DaiFromHrs12.ToString("N2")
                 End If
                 If .DaiToHrs12 <> 0 Then
-                    qgrdGlobalSite.Item(1, 1).Value = .DaiToHrs12.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_TO_HOURS, 1).Value = .DaiToHrs12.ToString("N2")
                 End If
                 If .DaiAbsHrs2 <> 0 Then
-                    qgrdGlobalSite.Item(2, 1).Value = .DaiAbsHrs2.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_ABS_HOURS, 1).Value = .DaiAbsHrs2.ToString("N2")
                 End If
 
                 If .DaiFromHrs13 <> 0 Then
-                    qgrdGlobalSite.Item(0, 2).Value = .DaiFromHrs13.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_FROM_HOURS, 2).Value = .DaiFromHrs13.ToString("N2")
                 End If
                 If .DaiToHrs13 <> 0 Then
-                    qgrdGlobalSite.Item(1, 2).Value = .DaiToHrs13.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_TO_HOURS, 2).Value = .DaiToHrs13.ToString("N2")
                 End If
                 If .DaiAbsHrs3 <> 0 Then
-                    qgrdGlobalSite.Item(2, 2).Value = .DaiAbsHrs3.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_ABS_HOURS, 2).Value = .DaiAbsHrs3.ToString("N2")
                 End If
 
                 If .DaiFromHrs14 <> 0 Then
-                    qgrdGlobalSite.Item(0, 3).Value = .DaiFromHrs14.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_FROM_HOURS, 3).Value = .DaiFromHrs14.ToString("N2")
                 End If
                 If .DaiToHrs14 <> 0 Then
-                    qgrdGlobalSite.Item(1, 3).Value = .DaiToHrs14.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_TO_HOURS, 3).Value = .DaiToHrs14.ToString("N2")
                 End If
                 If .DaiAbsHrs4 <> 0 Then
-                    qgrdGlobalSite.Item(2, 3).Value = .DaiAbsHrs4.ToString("N2")
+                    qgrdGlobalSite.Item(_GRD_ABS_HOURS, 3).Value = .DaiAbsHrs4.ToString("N2")
                 End If
 
                 ' The days grid uses the same layout, but column 2 holds absence days instead of
                 ' hours.
                 If .DaiFromHrs21 <> 0 Then
-                    qgrdDays.Item(0, 0).Value = .DaiFromHrs21.ToString("N2")
+                    qgrdDays.Item(_GRD_FROM_HOURS, 0).Value = .DaiFromHrs21.ToString("N2")
                 End If
                 If .DaiToHrs21 <> 0 Then
-                    qgrdDays.Item(1, 0).Value = .DaiToHrs21.ToString("N2")
+                    qgrdDays.Item(_GRD_TO_HOURS, 0).Value = .DaiToHrs21.ToString("N2")
                 End If
                 If .DaiAbsDays1 <> 0 Then
-                    qgrdDays.Item(2, 0).Value = .DaiAbsDays1.ToString("N2")
+                    qgrdDays.Item(_GRD_ABS_HOURS, 0).Value = .DaiAbsDays1.ToString("N2")
                 End If
 
                 If .DaiFromHrs22 <> 0 Then
-                    qgrdDays.Item(0, 1).Value = .DaiFromHrs22.ToString("N2")
+                    qgrdDays.Item(_GRD_FROM_HOURS, 1).Value = .DaiFromHrs22.ToString("N2")
                 End If
                 If .DaiToHrs22 <> 0 Then
-                    qgrdDays.Item(1, 1).Value = .DaiToHrs22.ToString("N2")
+                    qgrdDays.Item(_GRD_TO_HOURS, 1).Value = .DaiToHrs22.ToString("N2")
                 End If
                 If .DaiAbsDays2 <> 0 Then
-                    qgrdDays.Item(2, 1).Value = .DaiAbsDays2.ToString("N2")
+                    qgrdDays.Item(_GRD_ABS_HOURS, 1).Value = .DaiAbsDays2.ToString("N2")
                 End If
 
                 If .DaiFromHrs23 <> 0 Then
-                    qgrdDays.Item(0, 2).Value = .DaiFromHrs23.ToString("N2")
+                    qgrdDays.Item(_GRD_FROM_HOURS, 2).Value = .DaiFromHrs23.ToString("N2")
                 End If
                 If .DaiToHrs23 <> 0 Then
-                    qgrdDays.Item(1, 2).Value = .DaiToHrs23.ToString("N2")
+                    qgrdDays.Item(_GRD_TO_HOURS, 2).Value = .DaiToHrs23.ToString("N2")
                 End If
                 If .DaiAbsDays3 <> 0 Then
-                    qgrdDays.Item(2, 2).Value = .DaiAbsDays3.ToString("N2")
+                    qgrdDays.Item(_GRD_ABS_HOURS, 2).Value = .DaiAbsDays3.ToString("N2")
                 End If
 
                 If .DaiFromHrs24 <> 0 Then
-                    qgrdDays.Item(0, 3).Value = .DaiFromHrs24.ToString("N2")
+                    qgrdDays.Item(_GRD_FROM_HOURS, 3).Value = .DaiFromHrs24.ToString("N2")
                 End If
                 If .DaiToHrs24 <> 0 Then
-                    qgrdDays.Item(1, 3).Value = .DaiToHrs24.ToString("N2")
+                    qgrdDays.Item(_GRD_TO_HOURS, 3).Value = .DaiToHrs24.ToString("N2")
                 End If
                 If .DaiAbsDays4 <> 0 Then
-                    qgrdDays.Item(2, 3).Value = .DaiAbsDays4.ToString("N2")
+                    qgrdDays.Item(_GRD_ABS_HOURS, 3).Value = .DaiAbsDays4.ToString("N2")
                 End If
 
                 tslAudit.Text = CreateAuditInfo(.DaiAuditId, .DaiAuditDate, .DaiAuditTime)
