@@ -23,7 +23,7 @@ Partial Public Class frmACMF
       .GlobalMoneyTextBox.DisplayCommas = True
       .GlobalMoneyTextBox.MoneyPrecision = 4
       .GlobalMoneyTextBox.GridReturnUnformatted = False
-      .GlobalMoneyTextBox.UnformattedLength = _GRD_D
+      .GlobalMoneyTextBox.UnformattedLength = 15
       .GlobalMoneyTextBox.AllowNegativeNumbers = False
 
       .Columns.Add(New TELTANORTextBoxColumn)
@@ -135,84 +135,84 @@ Partial Public Class frmACMF
       .Columns(_GRD_J).Name = "J"
       .Columns(_GRD_J).HeaderText = "J"
       .Columns(_GRD_J).Visible = True
-      .Columns(_GRD_J).Width = _GRD_J3
+      .Columns(_GRD_J).Width = 21
       .Columns(_GRD_J).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_A).Name = "A"
       .Columns(_GRD_A).HeaderText = "A"
       .Columns(_GRD_A).Visible = True
-      .Columns(_GRD_A).Width = _GRD_J3
+      .Columns(_GRD_A).Width = 21
       .Columns(_GRD_A).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_S).Name = "S"
       .Columns(_GRD_S).HeaderText = "S"
       .Columns(_GRD_S).Visible = True
-      .Columns(_GRD_S).Width = _GRD_J3
+      .Columns(_GRD_S).Width = 21
       .Columns(_GRD_S).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_O).Name = "O"
       .Columns(_GRD_O).HeaderText = "O"
       .Columns(_GRD_O).Visible = True
-      .Columns(_GRD_O).Width = _GRD_J3
+      .Columns(_GRD_O).Width = 21
       .Columns(_GRD_O).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_N).Name = "N"
       .Columns(_GRD_N).HeaderText = "N"
       .Columns(_GRD_N).Visible = True
-      .Columns(_GRD_N).Width = _GRD_J3
+      .Columns(_GRD_N).Width = 21
       .Columns(_GRD_N).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_D).Name = "D"
       .Columns(_GRD_D).HeaderText = "D"
       .Columns(_GRD_D).Visible = True
-      .Columns(_GRD_D).Width = _GRD_J3
+      .Columns(_GRD_D).Width = 21
       .Columns(_GRD_D).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_J2).Name = _GRD_J2_NAME
       .Columns(_GRD_J2).HeaderText = "J"
       .Columns(_GRD_J2).Visible = True
-      .Columns(_GRD_J2).Width = _GRD_J3
+      .Columns(_GRD_J2).Width = 21
       .Columns(_GRD_J2).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_F).Name = "F"
       .Columns(_GRD_F).HeaderText = "F"
       .Columns(_GRD_F).Visible = True
-      .Columns(_GRD_F).Width = _GRD_J3
+      .Columns(_GRD_F).Width = 21
       .Columns(_GRD_F).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_M).Name = "M"
       .Columns(_GRD_M).HeaderText = "M"
       .Columns(_GRD_M).Visible = True
-      .Columns(_GRD_M).Width = _GRD_J3
+      .Columns(_GRD_M).Width = 21
       .Columns(_GRD_M).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_A2).Name = _GRD_A2_NAME
       .Columns(_GRD_A2).HeaderText = "A"
       .Columns(_GRD_A2).Visible = True
-      .Columns(_GRD_A2).Width = _GRD_J3
+      .Columns(_GRD_A2).Width = 21
       .Columns(_GRD_A2).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_M2).Name = _GRD_M2_NAME
       .Columns(_GRD_M2).HeaderText = "M"
       .Columns(_GRD_M2).Visible = True
-      .Columns(_GRD_M2).Width = _GRD_J3
+      .Columns(_GRD_M2).Width = 21
       .Columns(_GRD_M2).SortMode = DataGridViewColumnSortMode.NotSortable
 
       .Columns.Add(New TELTANORTextBoxColumn)
       .Columns(_GRD_J3).Name = _GRD_J3_NAME
       .Columns(_GRD_J3).HeaderText = "J"
       .Columns(_GRD_J3).Visible = True
-      .Columns(_GRD_J3).Width = _GRD_J3
+      .Columns(_GRD_J3).Width = 21
       .Columns(_GRD_J3).SortMode = DataGridViewColumnSortMode.NotSortable
 
       Dim gridColumn_WorkCalendar As New DataGridViewComboBoxColumn

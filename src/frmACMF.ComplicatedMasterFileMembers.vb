@@ -558,9 +558,9 @@ Partial Public Class frmACMF
 					Try
 
 						Dim iSize As Integer = M_ABT_AC_RULES.GetSize(EntryPoint._MySocketProxy.ServerDataType)
-						' QDBI records are parsed over a length shortened by _GRD_M2.
+						' QDBI records are parsed over a length shortened by 20.
 						If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
-							iSize = iSize - _GRD_M2
+							iSize = iSize - 20
 						End If
 
 						_ACRules = Nothing
@@ -624,7 +624,7 @@ Partial Public Class frmACMF
 
 					Dim iSize As Integer = M_ABT_AC_RULES.GetSize(EntryPoint._MySocketProxy.ServerDataType)
 					If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
-						iSize = iSize - _GRD_M2
+						iSize = iSize - 20
 					End If
 
 					objRecord = objRecord.FromString(GlobalServerCalls._LastMFRecord.Substring(0, iSize), EntryPoint._MySocketProxy.ServerDataType)

@@ -174,9 +174,9 @@ Partial Public Class frmACMF
             dr.Item("Description") = ""
             .Rows.Add(dr)
 
-            ' Overflow targets are bucket numbers 01 to _GRD_J, padded to two characters (3
+            ' Overflow targets are bucket numbers 01 to 10, padded to two characters (3
             ' becomes "03"), after a blank row for no overflow.
-            For i = 1 To _GRD_J
+            For i = 1 To 10
                 dr = .NewRow
                 dr.Item("Value") = i.ToString.PadLeft(2, "0")
                 dr.Item("Description") = i.ToString.PadLeft(2, "0")
@@ -557,24 +557,24 @@ Partial Public Class frmACMF
             With _ACRules
                 ' ReDim takes an upper bound, so these arrays have 11 slots (0 to 10). The loop
                 ' below only fills 0 to 9.
-                ReDim .AcrRate(_GRD_A - 1)
-                ReDim .AcrCarryover(_GRD_A - 1)
-                ReDim .AcrMax(_GRD_A - 1)
-                ReDim .AcrCalcFte(_GRD_A - 1)
-                ReDim .AcrFteCode(_GRD_A - 1)
-                ReDim .AcrProbVal(_GRD_A - 1)
-                ReDim .AcrRollCode(_GRD_A - 1)
-                ReDim .AcrResRule(_GRD_A - 1)
-                ReDim .AcrResVal(_GRD_A - 1)
-                ' AcrMoInd holds twelve monthly flags per bucket, flattened as bucket * _GRD_S +
+                ReDim .AcrRate(10)
+                ReDim .AcrCarryover(10)
+                ReDim .AcrMax(10)
+                ReDim .AcrCalcFte(10)
+                ReDim .AcrFteCode(10)
+                ReDim .AcrProbVal(10)
+                ReDim .AcrRollCode(10)
+                ReDim .AcrResRule(10)
+                ReDim .AcrResVal(10)
+                ' AcrMoInd holds twelve monthly flags per bucket, flattened as bucket * 12 +
                 ' month offset; bucket 3, offset 5 lands at 41. Bucket 9 uses 108 to 119, inside
                 ' the upper bound of 120.
-                ReDim .AcrMoInd(_GRD_J * _GRD_S)
-                ReDim .AcrWorkCal(_GRD_A - 1)
+                ReDim .AcrMoInd(120)
+                ReDim .AcrWorkCal(10)
                 ' Each bucket takes two work-day slots, at r * 2 and r * 2 + 1. Bucket 9 uses 18
                 ' and 19, inside the upper bound of 20.
-                ReDim .AcrWorkDay(_GRD_J3 - 1)
-                ReDim .AcrOverflow(_GRD_A - 1)
+                ReDim .AcrWorkDay(20)
+                ReDim .AcrOverflow(10)
 
                 .AcrLvg = CType(cboLeaveGroups.SelectedValue, String)
                 .AcrSy = CType(cboServiceYears.SelectedValue, String)
@@ -596,22 +596,22 @@ Partial Public Class frmACMF
                     .AcrRollCode(r) = qgrdACBuckets(_GRD_ROLL_CODE_NAME, r).Value.ToString
                     .AcrResRule(r) = qgrdACBuckets(_GRD_RESET_RULE_NAME, r).Value.ToString
                     .AcrResVal(r) = CDbl(qgrdACBuckets(_GRD_RESET_VAL_NAME, r).Value.ToString)
-                    For z As Integer = 0 To _GRD_A
+                    For z As Integer = 0 To 11
                         ' The offsets 0 to 11 follow the grid's month columns in the order BuildDT
                         ' adds them (J through J3). Reordering either side saves the flags under
                         ' the wrong months.
-                        .AcrMoInd((r * _GRD_S) + 0) = CStr(qgrdACBuckets.Item("J", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 1) = CStr(qgrdACBuckets.Item("A", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 2) = CStr(qgrdACBuckets.Item("S", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 3) = CStr(qgrdACBuckets.Item("O", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 4) = CStr(qgrdACBuckets.Item("N", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 5) = CStr(qgrdACBuckets.Item("D", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 6) = CStr(qgrdACBuckets.Item(_GRD_J2_NAME, r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 7) = CStr(qgrdACBuckets.Item("F", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 8) = CStr(qgrdACBuckets.Item("M", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + 9) = CStr(qgrdACBuckets.Item(_GRD_A2_NAME, r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + _GRD_J) = CStr(qgrdACBuckets.Item(_GRD_M2_NAME, r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * _GRD_S) + _GRD_A) = CStr(qgrdACBuckets.Item(_GRD_J3_NAME, r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 0) = CStr(qgrdACBuckets.Item("J", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 1) = CStr(qgrdACBuckets.Item("A", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 2) = CStr(qgrdACBuckets.Item("S", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 3) = CStr(qgrdACBuckets.Item("O", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 4) = CStr(qgrdACBuckets.Item("N", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 5) = CStr(qgrdACBuckets.Item("D", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 6) = CStr(qgrdACBuckets.Item(_GRD_J2_NAME, r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 7) = CStr(qgrdACBuckets.Item("F", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 8) = CStr(qgrdACBuckets.Item("M", r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 9) = CStr(qgrdACBuckets.Item(_GRD_A2_NAME, r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 10) = CStr(qgrdACBuckets.Item(_GRD_M2_NAME, r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 11) = CStr(qgrdACBuckets.Item(_GRD_J3_NAME, r).Value.ToString.ToUpper)
                     Next z
                     .AcrWorkCal(r) = qgrdACBuckets(_GRD_WORK_CAL_NAME, r).Value.ToString
                     ' PadLeft before CInt turns an empty cell into "00", so a blank work day saves

@@ -59,20 +59,20 @@ Partial Public Class frmACMF
 
               ' AcrMoInd holds 12 indicators per bucket at bucket * 12 + offset. For example, row
               ' 2 uses entries 24 to 35, with offset 0 going to J and offset 11 going to J3.
-              For lintIndex2 = 0 To _GRD_A
-                .Item("J", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 0).ToString
-                .Item("A", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 1).ToString
-                .Item("S", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 2).ToString
-                .Item("O", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 3).ToString
-                .Item("N", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 4).ToString
-                .Item("D", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 5).ToString
-                .Item(_GRD_J2_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 6).ToString
+              For lintIndex2 = 0 To 11
+                .Item("J", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 0).ToString
+                .Item("A", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 1).ToString
+                .Item("S", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 2).ToString
+                .Item("O", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 3).ToString
+                .Item("N", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 4).ToString
+                .Item("D", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 5).ToString
+                .Item(_GRD_J2_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 6).ToString
 
-                .Item("F", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 7).ToString
-                .Item("M", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 8).ToString
-                .Item(_GRD_A2_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + 9).ToString
-                .Item(_GRD_M2_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + _GRD_J).ToString
-                .Item(_GRD_J3_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * _GRD_S) + _GRD_A).ToString
+                .Item("F", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 7).ToString
+                .Item("M", lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 8).ToString
+                .Item(_GRD_A2_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 9).ToString
+                .Item(_GRD_M2_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 10).ToString
+                .Item(_GRD_J3_NAME, lintIndex).Value = _ACRules.AcrMoInd((lintIndex * 12) + 11).ToString
               Next
 
               .Item(_GRD_WORK_CAL_NAME, lintIndex).Value = _ACRules.AcrWorkCal(lintIndex).ToString
@@ -354,9 +354,9 @@ Partial Public Class frmACMF
             lintLength = PERPAY.M_ABT_LV_GROUP.GetSize(EntryPoint._MySocketProxy.ServerDataType)
 
             If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
-              ' For QDBI servers the record read is 22 characters (_GRD_WORK_CAL) shorter than
+              ' For QDBI servers the record read is 22 characters shorter than
               ' GetSize reports.
-              lintLength -= _GRD_WORK_CAL
+              lintLength -= 22
             End If
 
             _LeaveGroupRec = New PERPAY.M_ABT_LV_GROUP
@@ -406,7 +406,7 @@ Partial Public Class frmACMF
       _ServiceYears2.Rows.Add(lrowNewData)
 
       'Now go through bucket
-      For lintY = 1 To _GRD_S ' 12
+      For lintY = 1 To 12
         'Look if there is data
         If Trim(_LeaveGroupRec.LvgSyCode(lintY - 1)) <> Nothing Then
 
@@ -415,7 +415,7 @@ Partial Public Class frmACMF
             ' load 
             lintZ = CInt(Mid(_LeaveGroupRec.LvgSyCode(lintY - 1), 2, 1)) 'Gets the # for the consecutive years
             ' The digit after "#" is the band width, and 0 means 10.
-            If lintZ = 0 Then lintZ = _GRD_J ' 10
+            If lintZ = 0 Then lintZ = 10
 
             ' For example, From 1, To 20 and "#5" give 1-5, 6-10, 11-15 and 16-20. The count is
             ' rounded up, so a 13-year span with width 5 gives three bands, and the last band ends
