@@ -600,18 +600,18 @@ Partial Public Class frmACMF
                         ' The offsets 0 to 11 follow the grid's month columns in the order BuildDT
                         ' adds them (J through J3). Reordering either side saves the flags under
                         ' the wrong months.
-                        .AcrMoInd((r * 12) + 0) = CStr(qgrdACBuckets.Item("J", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 1) = CStr(qgrdACBuckets.Item("A", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 2) = CStr(qgrdACBuckets.Item("S", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 3) = CStr(qgrdACBuckets.Item("O", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 4) = CStr(qgrdACBuckets.Item("N", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 5) = CStr(qgrdACBuckets.Item("D", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 6) = CStr(qgrdACBuckets.Item(_GRD_J2_NAME, r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 7) = CStr(qgrdACBuckets.Item("F", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 8) = CStr(qgrdACBuckets.Item("M", r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 9) = CStr(qgrdACBuckets.Item(_GRD_A2_NAME, r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 10) = CStr(qgrdACBuckets.Item(_GRD_M2_NAME, r).Value.ToString.ToUpper)
-                        .AcrMoInd((r * 12) + 11) = CStr(qgrdACBuckets.Item(_GRD_J3_NAME, r).Value.ToString.ToUpper)
+                        .AcrMoInd((r * 12) + 0) = qgrdACBuckets.Item("J", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 1) = qgrdACBuckets.Item("A", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 2) = qgrdACBuckets.Item("S", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 3) = qgrdACBuckets.Item("O", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 4) = qgrdACBuckets.Item("N", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 5) = qgrdACBuckets.Item("D", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 6) = qgrdACBuckets.Item(_GRD_J2_NAME, r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 7) = qgrdACBuckets.Item("F", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 8) = qgrdACBuckets.Item("M", r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 9) = qgrdACBuckets.Item(_GRD_A2_NAME, r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 10) = qgrdACBuckets.Item(_GRD_M2_NAME, r).Value.ToString.ToUpper
+                        .AcrMoInd((r * 12) + 11) = qgrdACBuckets.Item(_GRD_J3_NAME, r).Value.ToString.ToUpper
                     Next z
                     .AcrWorkCal(r) = qgrdACBuckets(_GRD_WORK_CAL_NAME, r).Value.ToString
                     ' PadLeft before CInt turns an empty cell into "00", so a blank work day saves

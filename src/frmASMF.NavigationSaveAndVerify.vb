@@ -175,9 +175,9 @@ Partial Public Class frmASMF
 				End If
 
 				'' navigate to selected record
-				EntryPoint._mainForm.GoToRowForCode(CStr(cboSiblings.SelectedValue.ToString), 0)
+				EntryPoint._mainForm.GoToRowForCode(cboSiblings.SelectedValue.ToString, 0)
 
-				SetDropDowns(CStr(cboSiblings.SelectedValue.ToString()))
+				SetDropDowns(cboSiblings.SelectedValue.ToString())
 
 			End If
 
@@ -658,49 +658,49 @@ Partial Public Class frmASMF
 		Me.Icon = TELTANORGlobal.GetTELTANORIcon("icoQSSPERSONNEL24")
 
 		'' save option
-		mnuSave.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap, System.Drawing.Image)
-		tsbSave.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap, System.Drawing.Image)
+		mnuSave.Image = TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap
+		tsbSave.Image = TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap
 		tsbSave.ToolTipText = "Save" & " - " & "[" & "F9" & "]"
 
 		'' exit option
-		mnuExit.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap, System.Drawing.Image)
+		mnuExit.Image = TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap
 		tsbExit.ToolTipText = "Close/Cancel" & " - " & "[" & "F12" & "]"
-		tsbExit.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap, System.Drawing.Image)
+		tsbExit.Image = TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap
 
 		'' clear option
-		mnuClear.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap, System.Drawing.Image)
+		mnuClear.Image = TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap
 		tsbClear.ToolTipText = "Clear Data" & " - " & "[" & "Shift" & " + " & "F1" & "]"
-		tsbClear.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap, System.Drawing.Image)
+		tsbClear.Image = TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap
 
 		'' delete option
-		mnuDelete.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap, System.Drawing.Image)
+		mnuDelete.Image = TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap
 		tsbDelete.ToolTipText = "Delete Record" & " - " & "[" & "Ctrl" & " + " & "F8" & "]"
-		tsbDelete.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap, System.Drawing.Image)
+		tsbDelete.Image = TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap
 
 		'' first option
-		mnuFirst.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap, System.Drawing.Image)
+		mnuFirst.Image = TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap
 		tsbFirst.ToolTipText = "First" & " - " & "[" & "Shift" & " + " & "F5" & "]"
-		tsbFirst.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap, System.Drawing.Image)
+		tsbFirst.Image = TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap
 
 		'' next option
-		mnuNext.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap, System.Drawing.Image)
+		mnuNext.Image = TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap
 		tsbNext.ToolTipText = "Next" & " - " & "[" & "F5" & "]"
-		tsbNext.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap, System.Drawing.Image)
+		tsbNext.Image = TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap
 
 		'' previous option
-		mnuPrevious.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap, System.Drawing.Image)
+		mnuPrevious.Image = TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap
 		tsbPrevious.ToolTipText = "Previous" & " - " & "[" & "F6" & "]"
-		tsbPrevious.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap, System.Drawing.Image)
+		tsbPrevious.Image = TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap
 
 		'' last option
-		mnuLast.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap, System.Drawing.Image)
+		mnuLast.Image = TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap
 		tsbLast.ToolTipText = "Last" & " - " & "[" & "Shift" & " + " & "F6" & "]"
-		tsbLast.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap, System.Drawing.Image)
+		tsbLast.Image = TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap
 
 		'' print screen option
-		mnuPrintScreen.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap, System.Drawing.Image)
+		mnuPrintScreen.Image = TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap
 		tsbPrintScreen.ToolTipText = "Print Screen" & " [" & "F11" & "]"
-		tsbPrintScreen.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap, System.Drawing.Image)
+		tsbPrintScreen.Image = TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap
 
 	End Sub
 

@@ -102,14 +102,14 @@ Partial Public Class frmCRMF
     Private Sub SaveSettings()
         Try
             ' Settings failures are swallowed so they never stop the form from opening or closing.
-            SaveCustomSettings.SaveFormSettings(CType(Me, Form), "")
+            SaveCustomSettings.SaveFormSettings(Me, "")
         Catch lException As Exception
         End Try
     End Sub
 
     Private Sub LoadSettings()
         Try
-            SaveCustomSettings.LoadFormSettings(CType(Me, Form), 890, 700, "")
+            SaveCustomSettings.LoadFormSettings(Me, 890, 700, "")
         Catch lException As Exception
         End Try
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class frmCRMF
             ' The first six reply elements are skipped. In each remaining element, characters 2-3
             ' are the code and up to 30 characters from position 4 are the text. For example,
             ' "X01Teaching" gives Value "01" and Description "01 - Teaching".
-            For x = 6 To CInt(UBound(lstrDDArray))
+            For x = 6 To UBound(lstrDDArray)
                 lDataRow = .NewRow
                 lDataRow("Value") = Mid(lstrDDArray(x), 2, 2)
                 lDataRow("Description") = Mid(lstrDDArray(x), 2, 2) & " - " & Mid(lstrDDArray(x), 4, 30)
@@ -174,7 +174,7 @@ Partial Public Class frmCRMF
 
         Dim x As Integer
         With _CertType
-            For x = 6 To CInt(UBound(lstrDDArray))
+            For x = 6 To UBound(lstrDDArray)
                 lDataRow = .NewRow
                 lDataRow("Value") = Mid(lstrDDArray(x), 2, 2)
                 lDataRow("Description") = Mid(lstrDDArray(x), 2, 2) & " - " & Mid(lstrDDArray(x), 4, 30)
@@ -452,42 +452,42 @@ Partial Public Class frmCRMF
     End Sub 'SetFormMode
 
     Private Sub SetUpStatusStrips()
-        _SSManager = New TELTANORStatusStripManager(CType(Me, Form))
+        _SSManager = New TELTANORStatusStripManager(Me)
         _SSManager.SetUpStatusStrips(True, True, True, False, True, True, True, True, True, TELTANOREnumerations.TELTANORStatusStripMode.Normal, Mode)
         ssStatus.BringToFront()
-        SetupFormCaption(CType(Me, Form), _MyTitle,
+        SetupFormCaption(Me, _MyTitle,
                          TELTANORClass.UserDiNo & " - " & CurrentDistRecord.Name, "TELTANOR/OASIS")
     End Sub
 
     Private Sub SetupIcons()
         Icon = TELTANORGlobal.GetTELTANORIcon("icoQSSPERSONNEL24")
-        mnuSave.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap, Image)
-        tsbSave.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap, Image)
+        mnuSave.Image = TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap
+        tsbSave.Image = TELTANORGlobal.GetTELTANORIcon("icoDISJ24").ToBitmap
         tsbSave.ToolTipText = "Save - [F9]"
-        mnuExit.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap, Image)
+        mnuExit.Image = TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap
         tsbExit.ToolTipText = "Close/Cancel - [F12]"
-        tsbExit.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap, Image)
-        mnuClear.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap, Image)
+        tsbExit.Image = TELTANORGlobal.GetTELTANORIcon("icoEXITS24").ToBitmap
+        mnuClear.Image = TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap
         tsbClear.ToolTipText = "Clear Data - [Shift + F1]"
-        tsbClear.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap, Image)
-        mnuDelete.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap, Image)
+        tsbClear.Image = TELTANORGlobal.GetTELTANORIcon("icoERASE24").ToBitmap
+        mnuDelete.Image = TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap
         tsbDelete.ToolTipText = "Delete Record - [Ctrl + F8]"
-        tsbDelete.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap, Image)
-        mnuFirst.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap, Image)
+        tsbDelete.Image = TELTANORGlobal.GetTELTANORIcon("icoDELETE24").ToBitmap
+        mnuFirst.Image = TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap
         tsbFirst.ToolTipText = "First - [Shift + F5]"
-        tsbFirst.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap, Image)
-        mnuNext.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap, Image)
+        tsbFirst.Image = TELTANORGlobal.GetTELTANORIcon("icoSTART24").ToBitmap
+        mnuNext.Image = TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap
         tsbNext.ToolTipText = "Next - [F5]"
-        tsbNext.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap, Image)
-        mnuPrevious.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap, Image)
+        tsbNext.Image = TELTANORGlobal.GetTELTANORIcon("icoNEXT24").ToBitmap
+        mnuPrevious.Image = TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap
         tsbPrevious.ToolTipText = "Previous - [F6]"
-        tsbPrevious.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap, Image)
-        mnuLast.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap, Image)
+        tsbPrevious.Image = TELTANORGlobal.GetTELTANORIcon("icoPREVIOUS24").ToBitmap
+        mnuLast.Image = TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap
         tsbLast.ToolTipText = "Last - [Shift + F6]"
-        tsbLast.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap, Image)
-        mnuPrintScreen.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap, Image)
+        tsbLast.Image = TELTANORGlobal.GetTELTANORIcon("icoLAST24").ToBitmap
+        mnuPrintScreen.Image = TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap
         tsbPrintScreen.ToolTipText = "Print Screen [F11]"
-        tsbPrintScreen.Image = CType(TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap, Image)
+        tsbPrintScreen.Image = TELTANORGlobal.GetTELTANORIcon("icoPRINTSCREEN24").ToBitmap
     End Sub
 
     Friend Function CreateAuditInfo(ByVal strID As String, ByVal strDate As Date, ByVal strTime As Integer) As String

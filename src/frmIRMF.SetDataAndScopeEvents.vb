@@ -35,7 +35,7 @@ Partial Public Class frmIRMF
                         End If
                         ' The external site number is shown as four digits, e.g. 7 becomes "0007".
                         ' PadLeft never shortens, so a longer value is shown whole.
-                        qtxtExtSiteNum.Text = .DaiSiteNoExt.ToString.PadLeft(4, CType("0", Char))
+                        qtxtExtSiteNum.Text = .DaiSiteNoExt.ToString.PadLeft(4, "0"c)
                         qchkSiteDemo.Checked = CBool(IIf(.DaiLoadSiteFlag = "Y", True, False))
                         cboGSDownloadEmpDemoData.SelectedValue = .DaiLoadEmpFlag
                         cboGSIgnoreEmpWorkDay.SelectedValue = .DaiIgnoreMaxFlag
@@ -205,7 +205,7 @@ Partial Public Class frmIRMF
             Dim controlName As String = "txtCode" & nFilterCount.ToString
             If Me.Controls.ContainsKey(controlName) Then
                 txtControl = CType(Me.Controls(controlName), TELTANORTextBox)
-                strCode &= CStr(txtControl.Text.PadRight(4, CType(" ", Char)))
+                strCode &= txtControl.Text.PadRight(4, " "c)
             End If
         Next nFilterCount
 
@@ -369,8 +369,8 @@ Partial Public Class frmIRMF
         Dim nColIndex As Integer
         Dim oCell As DataGridViewCell
 
-        nRowIndex = CInt(e.RowIndex)
-        nColIndex = CInt(e.ColumnIndex)
+        nRowIndex = e.RowIndex
+        nColIndex = e.ColumnIndex
         oCell = qgrdGlobalSite.Rows(nRowIndex).Cells(nColIndex)
 
         Try
@@ -390,7 +390,7 @@ Partial Public Class frmIRMF
                         qgrdGlobalSite.SetCellValue(e.ColumnIndex, e.RowIndex, "")
                     End Try
                 Else
-                    qgrdGlobalSite.SetCellValue(e.ColumnIndex, e.RowIndex, CType("", [String]))
+                    qgrdGlobalSite.SetCellValue(e.ColumnIndex, e.RowIndex, "")
                 End If
             End If
 
@@ -409,8 +409,8 @@ Partial Public Class frmIRMF
         Dim nColIndex As Integer
         Dim oCell As DataGridViewCell
 
-        nRowIndex = CInt(e.RowIndex)
-        nColIndex = CInt(e.ColumnIndex)
+        nRowIndex = e.RowIndex
+        nColIndex = e.ColumnIndex
         oCell = qgrdDays.Rows(nRowIndex).Cells(nColIndex)
 
         Dim strTempValue As [String]
@@ -429,7 +429,7 @@ Partial Public Class frmIRMF
                         qgrdDays.SetCellValue(e.ColumnIndex, e.RowIndex, "")
                     End Try
                 Else
-                    qgrdDays.SetCellValue(e.ColumnIndex, e.RowIndex, CType("", [String]))
+                    qgrdDays.SetCellValue(e.ColumnIndex, e.RowIndex, "")
                 End If
             End If
 

@@ -136,7 +136,7 @@ Partial Public Class frmJCMF
             ' without a prompt.
             If Mode = DATA_FORM_MODE.MODE_ADD OrElse Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION Then
                 If _Dirty Then
-                    Dim RetVal As MsgBoxResult = CType(MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle), MsgBoxResult)
+                    Dim RetVal As MsgBoxResult = MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle)
                     If RetVal = MsgBoxResult.No Then
                         e.Cancel = True
                     End If
@@ -252,7 +252,7 @@ Partial Public Class frmJCMF
                 ' form moves on without asking.
                 If Me.Mode = DATA_FORM_MODE.MODE_ADD OrElse Me.Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION Then
                     If _Dirty Then
-                        Dim RetVal As MsgBoxResult = CType(MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle), MsgBoxResult)
+                        Dim RetVal As MsgBoxResult = MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle)
                         If RetVal = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -285,7 +285,7 @@ Partial Public Class frmJCMF
                 Cursor = Cursors.WaitCursor
                 If Me.Mode = DATA_FORM_MODE.MODE_ADD OrElse Me.Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION Then
                     If _Dirty Then
-                        Dim RetVal As MsgBoxResult = CType(MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle), MsgBoxResult)
+                        Dim RetVal As MsgBoxResult = MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle)
                         If RetVal = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -312,7 +312,7 @@ Partial Public Class frmJCMF
                 Cursor = Cursors.WaitCursor
                 If Me.Mode = DATA_FORM_MODE.MODE_ADD OrElse Me.Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION Then
                     If _Dirty Then
-                        Dim RetVal As MsgBoxResult = CType(MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle), MsgBoxResult)
+                        Dim RetVal As MsgBoxResult = MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle)
                         If RetVal = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -340,7 +340,7 @@ Partial Public Class frmJCMF
                 Cursor = Cursors.WaitCursor
                 If Me.Mode = DATA_FORM_MODE.MODE_ADD OrElse Me.Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION Then
                     If _Dirty Then
-                        Dim RetVal As MsgBoxResult = CType(MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle), MsgBoxResult)
+                        Dim RetVal As MsgBoxResult = MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle)
                         If RetVal = MsgBoxResult.No Then
                             Exit Sub
                         End If
@@ -391,7 +391,7 @@ Partial Public Class frmJCMF
                 If Me.Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION AndAlso ModeAddNoPreload Then Exit Sub
                 If Me.Mode = DATA_FORM_MODE.MODE_ADD OrElse Me.Mode = DATA_FORM_MODE.MODE_ERROR_CORRECTION Then
                     If _Dirty Then
-                        Dim RetVal As MsgBoxResult = CType(MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle), MsgBoxResult)
+                        Dim RetVal As MsgBoxResult = MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle)
                         If RetVal = MsgBoxResult.No Then
                             ' The wait cursor is still set, so this change does not re-enter.
                             If Not _SiblingValue Is Nothing Then cboSiblings.SelectedValue = _SiblingValue

@@ -82,9 +82,9 @@ Partial Public Class frmJCMF
                 .Category = CInt(cmbJobCat.SelectedValue)
 
                 ' A checked box is stored as "R" and an unchecked one as "O".
-                .ReqCr(0) = CStr(CType(IIf(qchkCredRequired1.Checked = True, "R", "O"), String))
-                .ReqCr(1) = CStr(CType(IIf(qchkCredRequired2.Checked = True, "R", "O"), String))
-                .ReqCr(2) = CStr(CType(IIf(qchkCredRequired3.Checked = True, "R", "O"), String))
+                .ReqCr(0) = CType(IIf(qchkCredRequired1.Checked = True, "R", "O"), String)
+                .ReqCr(1) = CType(IIf(qchkCredRequired2.Checked = True, "R", "O"), String)
+                .ReqCr(2) = CType(IIf(qchkCredRequired3.Checked = True, "R", "O"), String)
 
                 ' When nothing is selected, the slot holds an empty string rather than Nothing.
                 If qcmbCodeCred1.SelectedValue Is Nothing Then
@@ -103,9 +103,9 @@ Partial Public Class frmJCMF
                     .ReqCredential(2) = qcmbCodeCred3.SelectedValue.ToString
                 End If
 
-                .ReqDt(0) = CStr(CType(IIf(qchkEduRequired1.Checked = True, "R", "O"), String))
-                .ReqDt(1) = CStr(CType(IIf(qchkEduRequired2.Checked = True, "R", "O"), String))
-                .ReqDt(2) = CStr(CType(IIf(qchkEduRequired3.Checked = True, "R", "O"), String))
+                .ReqDt(0) = CType(IIf(qchkEduRequired1.Checked = True, "R", "O"), String)
+                .ReqDt(1) = CType(IIf(qchkEduRequired2.Checked = True, "R", "O"), String)
+                .ReqDt(2) = CType(IIf(qchkEduRequired3.Checked = True, "R", "O"), String)
 
                 If qcmbEduDegree1.SelectedValue Is Nothing Then
                     .ReqDegree(0) = ""
@@ -141,12 +141,12 @@ Partial Public Class frmJCMF
                     .ReqProgGrad(2) = 0
                 End If
 
-                .ReqSu(0) = CStr(CType(IIf(qchkSubRequired1.Checked = True, "R", "O"), String))
-                .ReqSu(1) = CStr(CType(IIf(qchkSubRequired2.Checked = True, "R", "O"), String))
-                .ReqSu(2) = CStr(CType(IIf(qchkSubRequired3.Checked = True, "R", "O"), String))
-                .ReqSu(3) = CStr(CType(IIf(qchkSubRequired4.Checked = True, "R", "O"), String))
-                .ReqSu(4) = CStr(CType(IIf(qchkSubRequired5.Checked = True, "R", "O"), String))
-                .ReqSu(5) = CStr(CType(IIf(qchkSubRequired6.Checked = True, "R", "O"), String))
+                .ReqSu(0) = CType(IIf(qchkSubRequired1.Checked = True, "R", "O"), String)
+                .ReqSu(1) = CType(IIf(qchkSubRequired2.Checked = True, "R", "O"), String)
+                .ReqSu(2) = CType(IIf(qchkSubRequired3.Checked = True, "R", "O"), String)
+                .ReqSu(3) = CType(IIf(qchkSubRequired4.Checked = True, "R", "O"), String)
+                .ReqSu(4) = CType(IIf(qchkSubRequired5.Checked = True, "R", "O"), String)
+                .ReqSu(5) = CType(IIf(qchkSubRequired6.Checked = True, "R", "O"), String)
 
                 If Not qcmbCodeSub1.SelectedValue Is Nothing AndAlso IsNumeric(qcmbCodeSub1.SelectedValue.ToString) Then
                     .ReqSubject(0) = CInt(qcmbCodeSub1.SelectedValue.ToString)
@@ -179,9 +179,9 @@ Partial Public Class frmJCMF
                     .ReqSubject(5) = 0
                 End If
 
-                .ReqSk(0) = CStr(CType(IIf(qchkSKillRequired1.Checked = True, "R", "O"), String))
-                .ReqSk(1) = CStr(CType(IIf(qchkSKillRequired2.Checked = True, "R", "O"), String))
-                .ReqSk(2) = CStr(CType(IIf(qchkSKillRequired3.Checked = True, "R", "O"), String))
+                .ReqSk(0) = CType(IIf(qchkSKillRequired1.Checked = True, "R", "O"), String)
+                .ReqSk(1) = CType(IIf(qchkSKillRequired2.Checked = True, "R", "O"), String)
+                .ReqSk(2) = CType(IIf(qchkSKillRequired3.Checked = True, "R", "O"), String)
 
                 If qcmbCodeSkill1.SelectedValue Is Nothing Then
                     .ReqSkill(0) = ""
@@ -199,12 +199,12 @@ Partial Public Class frmJCMF
                     .ReqSkill(2) = qcmbCodeSkill3.SelectedValue.ToString
                 End If
 
-                .ReqTs(0) = CStr(CType(IIf(qchkTIRequired1.Checked = True, "R", "O"), String))
-                .ReqTs(1) = CStr(CType(IIf(qchkTIRequired2.Checked = True, "R", "O"), String))
-                .ReqTs(2) = CStr(CType(IIf(qchkTIRequired3.Checked = True, "R", "O"), String))
-                .ReqTs(3) = CStr(CType(IIf(qchkTIRequired4.Checked = True, "R", "O"), String))
-                .ReqTs(4) = CStr(CType(IIf(qchkTIRequired5.Checked = True, "R", "O"), String))
-                .ReqTs(5) = CStr(CType(IIf(qchkTIRequired6.Checked = True, "R", "O"), String))
+                .ReqTs(0) = CType(IIf(qchkTIRequired1.Checked = True, "R", "O"), String)
+                .ReqTs(1) = CType(IIf(qchkTIRequired2.Checked = True, "R", "O"), String)
+                .ReqTs(2) = CType(IIf(qchkTIRequired3.Checked = True, "R", "O"), String)
+                .ReqTs(3) = CType(IIf(qchkTIRequired4.Checked = True, "R", "O"), String)
+                .ReqTs(4) = CType(IIf(qchkTIRequired5.Checked = True, "R", "O"), String)
+                .ReqTs(5) = CType(IIf(qchkTIRequired6.Checked = True, "R", "O"), String)
 
                 If qcmbCodeTI1.SelectedValue Is Nothing Then
                     .ReqTest(0) = ""
@@ -237,9 +237,9 @@ Partial Public Class frmJCMF
                     .ReqTest(5) = qcmbCodeTI6.SelectedValue.ToString
                 End If
 
-                .ReqEx(0) = CStr(CType(IIf(qchkExpRequired1.Checked = True, "R", "O"), String))
-                .ReqEx(1) = CStr(CType(IIf(qchkExpRequired2.Checked = True, "R", "O"), String))
-                .ReqEx(2) = CStr(CType(IIf(qchkExpRequired3.Checked = True, "R", "O"), String))
+                .ReqEx(0) = CType(IIf(qchkExpRequired1.Checked = True, "R", "O"), String)
+                .ReqEx(1) = CType(IIf(qchkExpRequired2.Checked = True, "R", "O"), String)
+                .ReqEx(2) = CType(IIf(qchkExpRequired3.Checked = True, "R", "O"), String)
 
                 If qcmbCodeExp1.SelectedValue Is Nothing Then
                     .ReqExperience(0) = ""

@@ -32,7 +32,7 @@ Partial Public Class frmPFMF
        ' An empty array has UBound -1 and adds no rows. A Nothing array throws into the outer
        ' catch, and Finally still clears the loading flag.
        For i = 0 To UBound(pstrSibs)
-         Dim strVal As String = CType(pstrSibs(i), String)
+         Dim strVal As String = pstrSibs(i)
          drwNew = .NewRow
          ' Each entry is fixed width: characters 1 to 30 are the key and 31 to 60 the
          ' description, both right-trimmed. A key "A1" padded to 30 followed by "Leave" gives key
@@ -242,7 +242,7 @@ Partial Public Class frmPFMF
        With CType(Me.Controls.Item(strCtrlName), TELTANORTextBox)
          ' Each part is padded to at least 4 characters but never cut, so "AB" becomes "AB  " and
          ' a 5-character part stays 5 long. Names with no matching control add nothing.
-         GetCurrentCode &= .Text.PadRight(4, CType(" ", Char))
+         GetCurrentCode &= .Text.PadRight(4, " "c)
        End With
      End If
    Next
