@@ -491,12 +491,10 @@ Partial Public Class frmCRMF
     End Sub
 
     Friend Function CreateAuditInfo(ByVal strID As String, ByVal strDate As Date, ByVal strTime As Integer) As String
-        Dim strout As String = ""
         Try
             ' Produces ID-date-time with the ID trimmed and the time zero-padded to 8 digits
             ' before formatting (930 becomes "00000930"). Any failure returns "".
-            strout = strID.Trim() & "-" & getMMDDYYYYDateFromDate(strDate) & "-" & GetTimeFormatted(CStr(strTime).PadLeft(8, "0"c))
-            Return strout
+            Return strID.Trim() & "-" & getMMDDYYYYDateFromDate(strDate) & "-" & GetTimeFormatted(CStr(strTime).PadLeft(8, "0"c))
         Catch lException As Exception
             Return ""
         End Try
