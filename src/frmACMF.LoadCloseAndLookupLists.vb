@@ -12,7 +12,7 @@ Partial Public Class frmACMF
 #End Region
 
 #Region "kitworks"
-	Private Sub frmIRMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+	Private Sub frmACMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 		If Me.Dirty Then
 			'changes were made; warn them
 			If Me.Mode = TELTANOREnumerations.DATA_FORM_MODE.CHANGE_MODE OrElse Me.Mode = TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE Then
@@ -25,7 +25,7 @@ Partial Public Class frmACMF
 		Me.SaveSettings()
 	End Sub
 
-	Private Sub frmIRMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+	Private Sub frmACMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		' LoadMasterFiles adds rows to the three tables, so they must exist before it runs.
 		BuildDT()
 		LoadMasterFiles()

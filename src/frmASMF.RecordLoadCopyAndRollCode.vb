@@ -285,7 +285,7 @@ Partial Public Class frmASMF
 
 #Region " Event Processing "
 
-    Private Sub cboServiceYearsCopy_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCopyFrom.SelectedValueChanged
+    Private Sub cboCopyFrom_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCopyFrom.SelectedValueChanged
         ' Load If Option Changed
         If cboCopyFrom.SelectedValue.ToString <> "" Then
             ' While the data source is being bound and ValueMember is not yet set, SelectedValue

@@ -118,7 +118,7 @@ Partial Public Class frmBCTMF
     ''' Only edit and add modes ask before closing; answering No cancels the close. SaveSettings
     ''' still runs when the close is cancelled.
     ''' </summary>
-    Private Sub frmIRMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBCTMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Dirty Then
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.vbModeEdit OrElse Mode = TELTANOREnumerations.DATA_FORM_MODE.vbModeAdd Then
                 If Dirty AndAlso MsgBox("The data on the form has been changed." & vbCrLf & "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle) = MsgBoxResult.No Then
@@ -129,7 +129,7 @@ Partial Public Class frmBCTMF
         SaveSettings()
     End Sub
 
-    Private Sub frmIRMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmBCTMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Order matters: _Districts is filled before BuildGrid binds it, and the grid must be
         ' bound before SetDropDowns or LoadBlankGrid walk its rows.
         BuildDT()

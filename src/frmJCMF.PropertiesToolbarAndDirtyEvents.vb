@@ -438,7 +438,7 @@ Partial Public Class frmJCMF
     ''' <summary>
     ''' Ticking or clearing any "required" box marks the form as changed.
     ''' </summary>
-    Private Sub qchkProrate_CheckedChanged(sender As Object, e As EventArgs) _
+    Private Sub RequiredCheckBox_CheckedChanged(sender As Object, e As EventArgs) _
         Handles qchkEduRequired2.CheckedChanged, qchkEduRequired3.CheckedChanged, qchkEduRequired1.CheckedChanged, qchkCredRequired2.CheckedChanged, qchkCredRequired3.CheckedChanged, qchkCredRequired1.CheckedChanged, qchkSKillRequired2.CheckedChanged, qchkSKillRequired3.CheckedChanged, qchkSKillRequired1.CheckedChanged, qchkSubRequired6.CheckedChanged, qchkSubRequired5.CheckedChanged, qchkSubRequired4.CheckedChanged, qchkSubRequired2.CheckedChanged, qchkSubRequired3.CheckedChanged, qchkSubRequired1.CheckedChanged, qchkExpRequired2.CheckedChanged, qchkExpRequired3.CheckedChanged, qchkExpRequired1.CheckedChanged, qchkTIRequired6.CheckedChanged, qchkTIRequired5.CheckedChanged, qchkTIRequired4.CheckedChanged, qchkTIRequired2.CheckedChanged, qchkTIRequired3.CheckedChanged, qchkTIRequired1.CheckedChanged
         Dirty = True
     End Sub

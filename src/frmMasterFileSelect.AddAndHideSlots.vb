@@ -12,7 +12,7 @@ Partial Public Class frmMasterFileSelect
     ''' Handles btnAdd.Click. With nothing picked in qlstBxFrom it only shows a status message, so
     ''' no slot is touched.
     ''' </summary>
-    Private Sub qbttnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         If qlstBxFrom.SelectedItems.Count = 0 Then
             ' Here if user didn't make a selection
             DisplayStatus("Please select items")

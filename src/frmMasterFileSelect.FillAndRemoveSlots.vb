@@ -269,7 +269,7 @@ Partial Public Class frmMasterFileSelect
 #End Region
 
 #Region "Remove from selected list box"
-    Private Sub qbttnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         ' strMFType is Shared, so every open instance of this form reads the same value. Setting
         ' it for one instance changes how Remove behaves in any other instance that is open. The
         ' Case strings match exactly and case-sensitively; any type not listed falls through to
