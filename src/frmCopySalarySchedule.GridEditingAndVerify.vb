@@ -276,55 +276,55 @@ NextColumn:
     Private Sub GetSSByYear(ByVal Year2 As String)
         Dim RX As String()
         Dim DataList As String()
-        Dim Comp As String
-        ' If RX is empty, CNT is 0 and the ReDim below creates an empty array.
+        Dim CodeText As String
+        ' If RX is empty, DataCount is 0 and the ReDim below creates an empty array.
         RX = CallForMasterFileData(_MFID, qtbDi.Text, Year2, "", "", "", "", True)
         DataList = Nothing
-        Dim CNT As Integer = RX.Length
+        Dim DataCount As Integer = RX.Length
 
         Dim I As Integer
-        Dim J As Integer
-        Dim K As Integer
-        Dim L As Integer
-        Dim DevNo As Integer
-        Dim Best As Integer
-        Dim BeginCompID As Integer
+        Dim CodeLength As Integer
+        Dim FYLength As Integer
+        Dim NameStart As Integer
+        Dim NameLength As Integer
+        Dim DataIndex As Integer
+        Dim FYStart As Integer
         Dim CodeStart As Integer
-        Dim TOW As String
+        Dim NameText As String
 
-        '   Find company id
+        '   Find the code and name positions from the column lines
         For I = 0 To RX.Length - 1
             If Microsoft.VisualBasic.Left(RX(I), 1) = "D" Then
                 Exit For
             ElseIf Microsoft.VisualBasic.Left(RX(I), 1) = "K" Then
-                CNT = CNT - 1
+                DataCount = DataCount - 1
             ElseIf Microsoft.VisualBasic.Left(RX(I), 1) = "C" Then
-                CNT = CNT - 1
+                DataCount = DataCount - 1
                 If Mid(RX(I), 10, 2).ToUpper = "FY" Then
-                    BeginCompID = CInt(Mid(RX(I), 4, 3)) + 1
-                    K = CInt(Mid(RX(I), 7, 2))
+                    FYStart = CInt(Mid(RX(I), 4, 3)) + 1
+                    FYLength = CInt(Mid(RX(I), 7, 2))
                 ElseIf Mid(RX(I), 10, 4).ToUpper = "CODE" Then
                     CodeStart = CInt(Mid(RX(I), 4, 3)) + 1
-                    J = CInt(Mid(RX(I), 7, 2))
+                    CodeLength = CInt(Mid(RX(I), 7, 2))
                 ElseIf Mid(RX(I), 10, 4).ToUpper = "NAME" Then
-                    L = CInt(Mid(RX(I), 4, 3)) + 1
-                    DevNo = CInt(Mid(RX(I), 7, 2))
+                    NameStart = CInt(Mid(RX(I), 4, 3)) + 1
+                    NameLength = CInt(Mid(RX(I), 7, 2))
                 End If
             End If
         Next
 
         '--   Load code-name list
-        ReDim DataList(CNT - 1)
+        ReDim DataList(DataCount - 1)
 
-        ' Starting at RX.Length - CNT skips the counted header lines. This holds only when every K
-        ' and C line comes before the data.
-        For I = RX.Length - CNT To RX.Length - 1
+        ' Starting at RX.Length - DataCount skips the counted header lines. This holds only when
+        ' every K and C line comes before the data.
+        For I = RX.Length - DataCount To RX.Length - 1
             If Microsoft.VisualBasic.Left(RX(I), 1) = "D" Then
-                Comp = Mid(RX(I), CodeStart, J).Trim
-                TOW = Mid(RX(I), L, DevNo).Trim
+                CodeText = Mid(RX(I), CodeStart, CodeLength).Trim
+                NameText = Mid(RX(I), NameStart, NameLength).Trim
                 ' Only D lines fill DataList. Slots left over by other lines stay Nothing.
-                DataList(Best) = Comp & " : " & TOW
-                Best = Best + 1
+                DataList(DataIndex) = CodeText & " : " & NameText
+                DataIndex = DataIndex + 1
             End If
         Next
         LoadSiblings(DataList, True)

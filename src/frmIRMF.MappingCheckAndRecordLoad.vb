@@ -494,12 +494,12 @@ Partial Public Class frmIRMF
     Function DoesRecordExist(ByVal key As String) As Boolean
         Dim retval As String
         Dim objRC As GlobalServerCalls.RecordCall
-        Dim RateRec As TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES
+        Dim IntRulesRec As TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES
 
         Try
             objRC = New GlobalServerCalls.RecordCall
 
-            RateRec = New TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES
+            IntRulesRec = New TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES
 
             With objRC
                 .District = UserDiNo
@@ -512,8 +512,8 @@ Partial Public Class frmIRMF
             retval = GlobalServerCalls.CallForMasterfileRecord(objRC, GlobalServerCalls.MFOption.MF_OPTION_GET, True, 0, 0)
             If retval = "03" Then
                 Try
-                    RateRec = New TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES
-                    RateRec = RateRec.FromString(GlobalServerCalls._LastMFRecord.Substring(0, TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
+                    IntRulesRec = New TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES
+                    IntRulesRec = IntRulesRec.FromString(GlobalServerCalls._LastMFRecord.Substring(0, TELTANORSystem.Databases.PERPAY.D_ABT_INT_RULES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                 Catch ex As Exception
 
                 End Try
@@ -522,7 +522,7 @@ Partial Public Class frmIRMF
             ' Existence is decided by whether the parsed record carries a DaiLeaveGroup, not by
             ' the reply code alone. On any reply other than "03", the answer depends on the
             ' default value of DaiLeaveGroup in a new instance.
-            If IsNothing(RateRec.DaiLeaveGroup) = False Then
+            If IsNothing(IntRulesRec.DaiLeaveGroup) = False Then
                 Return (True)
             Else
                 Return (False)

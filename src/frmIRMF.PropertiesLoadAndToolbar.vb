@@ -163,8 +163,8 @@ Partial Public Class frmIRMF
         ' A record is loaded unless this is an add with no preload. Its key comes from column 0 of
         ' the row selected in the main form's grid.
         If Mode <> TELTANOREnumerations.DATA_FORM_MODE.AC_ADD OrElse Not ModeAddNoPreload Then
-            Dim dte As String = _mainForm.qgrdMasterFileData.GetCellValue(0, _mainForm.qgrdMasterFileData.GetCurrentRow()).ToString
-            SetDropDowns(dte)
+            Dim RowKey As String = _mainForm.qgrdMasterFileData.GetCellValue(0, _mainForm.qgrdMasterFileData.GetCurrentRow()).ToString
+            SetDropDowns(RowKey)
         Else
             ' An add with no preload starts on the global option with empty range tables.
             rbGlobalSite.Checked = True
@@ -578,12 +578,12 @@ Partial Public Class frmIRMF
                 ' drop-downs are set.
                 _FormLoading = True
 
-                Dim xx As String = _mainForm.GoToFirstRow(1)
+                Dim NewKey As String = _mainForm.GoToFirstRow(1)
 
                 ' A blank key from the main form means there is no first row to load. The current
                 ' screen is left as it is.
-                If xx.Trim <> "" Then
-                    SetDropDowns(xx)
+                If NewKey.Trim <> "" Then
+                    SetDropDowns(NewKey)
                 End If
             Catch ex As Exception
                 DisplayMessage(ex.Message)

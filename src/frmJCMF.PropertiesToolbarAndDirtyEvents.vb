@@ -264,9 +264,9 @@ Partial Public Class frmJCMF
                 _FormLoading = True
                 ' A blank result means there is no row to move to, and then the current record
                 ' stays on screen.
-                Dim VariantArrayElementValue As String = EntryPoint._mainForm.GoToFirstRow(1)
-                If VariantArrayElementValue.Trim <> "" Then
-                    cboSiblings.SelectedValue = VariantArrayElementValue
+                Dim NewKey As String = EntryPoint._mainForm.GoToFirstRow(1)
+                If NewKey.Trim <> "" Then
+                    cboSiblings.SelectedValue = NewKey
                     GetComplicatedMasterFileRecord()
                     _SiblingValue = cboSiblings.SelectedValue
                 End If
@@ -292,9 +292,9 @@ Partial Public Class frmJCMF
                     End If
                 End If
                 _FormLoading = True
-                Dim VariantArrayElementValue As String = EntryPoint._mainForm.GoToPreviousRow(1)
-                If VariantArrayElementValue.Trim <> "" Then
-                    cboSiblings.SelectedValue = VariantArrayElementValue
+                Dim NewKey As String = EntryPoint._mainForm.GoToPreviousRow(1)
+                If NewKey.Trim <> "" Then
+                    cboSiblings.SelectedValue = NewKey
                     GetComplicatedMasterFileRecord()
                     _SiblingValue = cboSiblings.SelectedValue
                 End If
@@ -319,9 +319,9 @@ Partial Public Class frmJCMF
                     End If
                 End If
                 _FormLoading = True
-                Dim VariantArrayElementValue As String = EntryPoint._mainForm.GoToNextRow(1)
-                If VariantArrayElementValue.Trim <> "" Then
-                    cboSiblings.SelectedValue = VariantArrayElementValue
+                Dim NewKey As String = EntryPoint._mainForm.GoToNextRow(1)
+                If NewKey.Trim <> "" Then
+                    cboSiblings.SelectedValue = NewKey
                     GetComplicatedMasterFileRecord()
                     _SiblingValue = cboSiblings.SelectedValue
                 End If
@@ -347,9 +347,9 @@ Partial Public Class frmJCMF
                     End If
                 End If
                 _FormLoading = True
-                Dim VariantArrayElementValue As String = EntryPoint._mainForm.GoToLastRow(1)
-                If VariantArrayElementValue.Trim <> "" Then
-                    cboSiblings.SelectedValue = VariantArrayElementValue
+                Dim NewKey As String = EntryPoint._mainForm.GoToLastRow(1)
+                If NewKey.Trim <> "" Then
+                    cboSiblings.SelectedValue = NewKey
                     GetComplicatedMasterFileRecord()
                     _SiblingValue = cboSiblings.SelectedValue
                 End If

@@ -174,7 +174,7 @@ Partial Public Class frmJCMF
     ''' <remarks></remarks>
     Public Sub LoadSiblings(ByRef pstrSibs() As String, Optional pblnReload As Boolean = False) _
         Implements _IComplicatedMasterFile.LoadSiblings
-        Dim delSiblings As DataRow
+        Dim SiblingRow As DataRow
         Dim i As Integer
 
         Try
@@ -192,14 +192,14 @@ Partial Public Class frmJCMF
                 ' empty table. A Nothing array throws here and is swallowed by the outer catch.
                 For i = 0 To UBound(pstrSibs)
                     Dim strItem As String = pstrSibs(i)
-                    delSiblings = .NewRow
+                    SiblingRow = .NewRow
                     ' Each entry is read as fixed-width columns: characters 1-30 hold the key and
                     ' 31-60 the description. For "000123" padded to 30 followed by "TEACHER", Key
                     ' is "000123" and Description is "000123 - TEACHER". Mid$ returns a shorter or
                     ' empty string for short input, so a short entry does not throw.
-                    delSiblings.Item("Key") = RTrim(Mid$(strItem, 1, 30))
-                    delSiblings.Item("Description") = RTrim(Mid$(strItem, 1, 30)) & " - " & RTrim(Mid$(strItem, 31, 30))
-                    .Rows.Add(delSiblings)
+                    SiblingRow.Item("Key") = RTrim(Mid$(strItem, 1, 30))
+                    SiblingRow.Item("Description") = RTrim(Mid$(strItem, 1, 30)) & " - " & RTrim(Mid$(strItem, 31, 30))
+                    .Rows.Add(SiblingRow)
                 Next i
 
             End With

@@ -305,7 +305,7 @@ Partial Public Class frmPBMF
                 Return False
             End If
 
-            Dim Option_Renamed As GlobalServerCalls.MFOption
+            Dim SaveOption As GlobalServerCalls.MFOption
 
             Dim ErrMsg As String = ""
             If Verify(ErrMsg) = False Then
@@ -438,14 +438,14 @@ Partial Public Class frmPBMF
                 .MpbFlagsRfu = .MpbFlagsRfu & qtxtRFU2.Text.PadLeft(1, " "c)
 
                 If Mode = TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.DATA_ENTRY_MODE_RECORD_ADD Then
-                    Option_Renamed = GlobalServerCalls.MFOption.MF_OPTION_ADD
+                    SaveOption = GlobalServerCalls.MFOption.MF_OPTION_ADD
                 Else
-                    Option_Renamed = GlobalServerCalls.MFOption.MF_OPTION_UPDATE
+                    SaveOption = GlobalServerCalls.MFOption.MF_OPTION_UPDATE
                 End If
 
                 'Check whether it is a delete
                 If _boofromDelete = True Then
-                    Option_Renamed = GlobalServerCalls.MFOption.MF_OPTION_DELETE
+                    SaveOption = GlobalServerCalls.MFOption.MF_OPTION_DELETE
                 End If
 
                 Dim MFData As New ComplexMasterFileData()
@@ -459,7 +459,7 @@ Partial Public Class frmPBMF
                 MFData.MFKey = MFData.mstrDistrict & MFData.mstrFY & MFData.code
                 MFData.mstrRecordToSave = _BonusCode.AsString(_MySocketProxy.ServerDataType)
 
-                If MFData.SaveRecord(Option_Renamed, MasterFile, Me) = False Then
+                If MFData.SaveRecord(SaveOption, MasterFile, Me) = False Then
                     Return False
                 End If
                 MFData = Nothing
