@@ -109,7 +109,7 @@ Partial Public Class frmTT01MF
             Next
             For Each tdate As Date In myDic.Keys
                 Dim strValue As String = myDic(tdate)
-                Dim itemX As New TELTANORListItem(FormatTELTANORDate(tdate) & " : " & strValue.ToString)
+                Dim itemX As New TELTANORListItem(FormatTELTANORDate(tdate) & " : " & strValue)
                 ' Inserting each ascending date at index 0 reverses the order, so the newest table
                 ' ends up first in the list.
                 .Items.Insert(0, itemX)

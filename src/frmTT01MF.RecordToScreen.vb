@@ -76,33 +76,32 @@ Partial Public Class frmTT01MF
                 qlTxfit00NeicAMax_Over.Text = qmbTxfit00NeicAMax_Over.Text
                 qmbTxfit00NeicAMaxAmt.ClipText = .Txfit00NeicAMaxAmt.ToString
                 qmbTxfit00NeicAMaxAmt_Also.ClipText = qmbTxfit00NeicAMaxAmt.Text
-                ' The stored value is converted to Double before scaling by 100. The display is
-                ' the Double's ToString, so a fraction such as 0.07 can show extra digits from
-                ' binary rounding.
-                qmbTxfit00NeicAMaxPct.ClipText = (CDbl(.Txfit00NeicAMaxPct) * 100).ToString
+                ' The display is the Double's ToString, so a fraction such as 0.07 can show extra
+                ' digits from binary rounding.
+                qmbTxfit00NeicAMaxPct.ClipText = (.Txfit00NeicAMaxPct * 100).ToString
                 qmbTxfit00NeicAMin.ClipText = .Txfit00NeicAMin.ToString
                 qmbTxfit00NeicAMin_Over.ClipText = qmbTxfit00NeicAMin.Text
-                qmbTxfit00NeicAMinPct.ClipText = (CDbl(.Txfit00NeicAMinPct) * 100).ToString
+                qmbTxfit00NeicAMinPct.ClipText = (.Txfit00NeicAMinPct * 100).ToString
 
                 qmbTxfit00NeicBMax.ClipText = .Txfit00NeicBMax.ToString
                 qmbTxfit00NeicBMax_Over.ClipText = qmbTxfit00NeicBMax.Text
                 qlTxfit00NeicBMax_Over.Text = qmbTxfit00NeicBMax_Over.Text
                 qmbTxfit00NeicBMaxAmt.ClipText = .Txfit00NeicBMaxAmt.ToString
                 qmbTxfit00NeicBMaxAmt_Also.ClipText = qmbTxfit00NeicBMaxAmt.Text
-                qmbTxfit00NeicBMaxPct.ClipText = (CDbl(.Txfit00NeicBMaxPct) * 100).ToString
+                qmbTxfit00NeicBMaxPct.ClipText = (.Txfit00NeicBMaxPct * 100).ToString
                 qmbTxfit00NeicBMin.ClipText = .Txfit00NeicBMin.ToString
                 qmbTxfit00NeicBMin_Over.ClipText = qmbTxfit00NeicBMin.Text
-                qmbTxfit00NeicBMinPct.ClipText = (CDbl(.Txfit00NeicBMinPct) * 100).ToString
+                qmbTxfit00NeicBMinPct.ClipText = (.Txfit00NeicBMinPct * 100).ToString
 
                 qmbTxfit00NeicCMax.ClipText = .Txfit00NeicCMax.ToString
                 qmbTxfit00NeicCMax_Over.ClipText = qmbTxfit00NeicCMax.Text
                 qlTxfit00NeicCMax_Over.Text = qmbTxfit00NeicCMax_Over.Text
                 qmbTxfit00NeicCMaxAmt.ClipText = .Txfit00NeicCMaxAmt.ToString
                 qmbTxfit00NeicCMaxAmt_Also.ClipText = qmbTxfit00NeicCMaxAmt.Text
-                qmbTxfit00NeicCMaxPct.ClipText = (CDbl(.Txfit00NeicCMaxPct) * 100).ToString
+                qmbTxfit00NeicCMaxPct.ClipText = (.Txfit00NeicCMaxPct * 100).ToString
                 qmbTxfit00NeicCMin.ClipText = .Txfit00NeicCMin.ToString
                 qmbTxfit00NeicCMin_Over.ClipText = qmbTxfit00NeicCMin.Text
-                qmbTxfit00NeicCMinPct.ClipText = (CDbl(.Txfit00NeicCMinPct) * 100).ToString
+                qmbTxfit00NeicCMinPct.ClipText = (.Txfit00NeicCMinPct * 100).ToString
 
                 ' The box is checked only when the flag is exactly "**". Blank, Nothing or any
                 ' other text leaves it unchecked.

@@ -49,7 +49,7 @@ Partial Public Class frmTT01MF
         If intLastEntry = -1 Then
             ' Only the wording of the message depends on the server data type; the comparison that
             ' leads here is the same for both.
-            If CStr(EntryPoint._MySocketProxy.ServerDataType) = "QDBI" Then
+            If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
                 strRet.AppendLine("The final table entry value must be greater than or equal to: 999,999!")
             Else
                 strRet.AppendLine("The final table entry value must be: 999,999!")
