@@ -62,7 +62,6 @@ Partial Public Class frmTT01MF
             If Mode = DATA_FORM_MODE.BLANK_MODE Then Exit Sub
             ' Cast to a money box, so that the code will work
             Dim qmb As TELTANORMoneyTextBoxControl = CType(sender, TELTANORMoneyTextBoxControl)
-            Dim strName As String = qmb.Name
             Dim intControlNumber As Integer
             ' The digits after the prefix give this bracket's index, and adding one gives the next
             ' bracket. For example, qmb20WSNotOver13 gives 14, which is qmb20WSOver14 and
@@ -124,7 +123,6 @@ Partial Public Class frmTT01MF
             If Mode = DATA_FORM_MODE.BLANK_MODE Then Exit Sub
             ' Cast to a money box, so that the code will work
             Dim qmb As TELTANORMoneyTextBoxControl = CType(sender, TELTANORMoneyTextBoxControl)
-            Dim strName As String = qmb.Name
             Dim intControlNumber As Integer
             ' For example, qmb20WCNotOver4 gives 5, which is qmb20WCOver5 on WitholdSingleNew.
             intControlNumber = CInt(qmb.Name.Replace("qmb20WCNotOver", "")) + 1

@@ -170,8 +170,7 @@ Partial Public Class frmTT01MF
         strBody.Append(InstaprintHeaderString)
         ' The detail string is built only after the header has been appended, so any work
         ' InstaprintDetailString does runs after InstaprintHeaderString.
-        Dim strBody1 As String = InstaprintDetailString()
-        strBody.Append(strBody1)
+        strBody.Append(InstaprintDetailString())
         Return strBody.ToString
 
     End Function

@@ -461,7 +461,6 @@ Partial Public Class frmTT01MF
         ' This marks the rows unchanged before writing.
         dtGridData.AcceptChanges()
 
-        Dim sw As New StringWriter()
         ' The table name "dtXMLDatatable" becomes the element name of each row in the file, and
         ' ReadXMLFile uses the same name. Both must change together.
         dtGridData.WriteXml(sFileName)
