@@ -69,7 +69,7 @@ Partial Public Class frmTT01MF
             ' and the Catch below swallows it.
             intControlNumber = CInt(qmb.Name.Replace("qmb20WSNotOver", "")) + 1
             Dim Over As TELTANORMoneyTextBoxControl
-            Dim l As TELTANORLabel
+            Dim lblOver As TELTANORLabel
 
             ' Indexes 1-9 are on the Single panel, 11-19 on the Married panel and 21-29 on the HOH
             ' panel. The target controls must have these exact names on the matching panel. If a
@@ -77,15 +77,15 @@ Partial Public Class frmTT01MF
             ' exception is discarded.
             If intControlNumber < 10 Then
                 Over = CType(WitholdSingleOld.Controls("qmb20WSOver" & intControlNumber.ToString), TELTANORMoneyTextBoxControl)
-                l = CType(WitholdSingleOld.Controls("ql20WSOver" & intControlNumber.ToString), TELTANORLabel)
+                lblOver = CType(WitholdSingleOld.Controls("ql20WSOver" & intControlNumber.ToString), TELTANORLabel)
 
             ElseIf intControlNumber < 20 Then
                 Over = CType(WitholdMarriedOld.Controls("qmb20WSOver" & intControlNumber.ToString), TELTANORMoneyTextBoxControl)
-                l = CType(WitholdMarriedOld.Controls("ql20WSOver" & intControlNumber.ToString), TELTANORLabel)
+                lblOver = CType(WitholdMarriedOld.Controls("ql20WSOver" & intControlNumber.ToString), TELTANORLabel)
 
             Else
                 Over = CType(WitholdHOHOld.Controls("qmb20WSOver" & intControlNumber.ToString), TELTANORMoneyTextBoxControl)
-                l = CType(WitholdHOHOld.Controls("ql20WSOver" & intControlNumber.ToString), TELTANORLabel)
+                lblOver = CType(WitholdHOHOld.Controls("ql20WSOver" & intControlNumber.ToString), TELTANORLabel)
 
             End If
 
@@ -94,11 +94,11 @@ Partial Public Class frmTT01MF
             ' next bracket starts at "0" instead of copying the entered text.
             If (CDbl(0 & qmb.Text) = dblAmt) Then
                 Over.ClipText = "0"
-                l.Text = "0"
+                lblOver.Text = "0"
             Else
                 ' Set the clip text on the Over textbox
                 Over.ClipText = qmb.Text
-                l.Text = qmb.Text
+                lblOver.Text = qmb.Text
             End If
 
         Catch ex As Exception
@@ -127,19 +127,19 @@ Partial Public Class frmTT01MF
             ' For example, qmb20WCNotOver4 gives 5, which is qmb20WCOver5 on WitholdSingleNew.
             intControlNumber = CInt(qmb.Name.Replace("qmb20WCNotOver", "")) + 1
             Dim Over As TELTANORMoneyTextBoxControl
-            Dim l As TELTANORLabel
+            Dim lblOver As TELTANORLabel
 
             If intControlNumber < 10 Then
                 Over = CType(WitholdSingleNew.Controls("qmb20WCOver" & intControlNumber.ToString), TELTANORMoneyTextBoxControl)
-                l = CType(WitholdSingleNew.Controls("ql20WCOver" & intControlNumber.ToString), TELTANORLabel)
+                lblOver = CType(WitholdSingleNew.Controls("ql20WCOver" & intControlNumber.ToString), TELTANORLabel)
 
             ElseIf intControlNumber < 20 Then
                 Over = CType(WitholdMarriedNew.Controls("qmb20WCOver" & intControlNumber.ToString), TELTANORMoneyTextBoxControl)
-                l = CType(WitholdMarriedNew.Controls("ql20WCOver" & intControlNumber.ToString), TELTANORLabel)
+                lblOver = CType(WitholdMarriedNew.Controls("ql20WCOver" & intControlNumber.ToString), TELTANORLabel)
 
             Else
                 Over = CType(WitholdHOHNew.Controls("qmb20WCOver" & intControlNumber.ToString), TELTANORMoneyTextBoxControl)
-                l = CType(WitholdHOHNew.Controls("ql20WCOver" & intControlNumber.ToString), TELTANORLabel)
+                lblOver = CType(WitholdHOHNew.Controls("ql20WCOver" & intControlNumber.ToString), TELTANORLabel)
 
             End If
 
@@ -147,11 +147,11 @@ Partial Public Class frmTT01MF
             ' the next lower limit to "0".
             If (CDbl(0 & qmb.Text) = dblAmt) Then
                 Over.ClipText = "0"
-                l.Text = "0"
+                lblOver.Text = "0"
             Else
                 ' Set the clip text on the Over textbox
                 Over.ClipText = qmb.Text
-                l.Text = qmb.Text
+                lblOver.Text = qmb.Text
             End If
 
         Catch ex As Exception

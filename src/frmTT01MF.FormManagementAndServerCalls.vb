@@ -270,12 +270,12 @@ Partial Public Class frmTT01MF
     ''' "1 record", and none shows "0 records".
     ''' </summary>
     Private Sub SetSiblingsLabel()
-        Dim sEv As String = "s"
+        Dim sPlural As String = "s"
         'first line is blank, so subtract 1
         Dim iSubtract As Integer
         If (qddSiblings.Items.Count >= 1) AndAlso (qddSiblings.Items(0).ToString.Trim = "") Then iSubtract = 1
-        If (qddSiblings.Items.Count - iSubtract) = 1 Then sEv = ""
-        qlSiblings.Text = (qddSiblings.Items.Count - iSubtract).ToString & " record" & sEv
+        If (qddSiblings.Items.Count - iSubtract) = 1 Then sPlural = ""
+        qlSiblings.Text = (qddSiblings.Items.Count - iSubtract).ToString & " record" & sPlural
     End Sub
 
     Private Sub AutoUpdateFields()

@@ -18,12 +18,12 @@ Partial Public Class frmTT01MF
     ''' when messages are returned.
     ''' </summary>
     Private Function VerifyWHCNew() As StringBuilder
-        Dim s As StringBuilder = New StringBuilder()
+        Dim sbErrors As StringBuilder = New StringBuilder()
         Dim sMessage As String = ""
 
         ' An empty table is not checked and gets no messages.
         If IsWHCNewEmpty() Then
-            Return s
+            Return sbErrors
         End If
         ' iMax 0 to 9 stands for tiers 20 to 29, and -1 means no tier reaches dblamtedit. Every
         ' later step treats it as the last tier to keep and check.
@@ -58,9 +58,9 @@ Partial Public Class frmTT01MF
             If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
                 ' This is the only path that leaves iMax at -1. With iMax at -1, every later step
                 ' is skipped, so this message is never joined by the ordering messages.
-                s.AppendLine("The final table entry value must be greater than or equal to: 999,999!")
+                sbErrors.AppendLine("The final table entry value must be greater than or equal to: 999,999!")
             Else
-                s.AppendLine("The final table entry value must be: 999,999!")
+                sbErrors.AppendLine("The final table entry value must be: 999,999!")
             End If
         End If
 
@@ -253,23 +253,23 @@ Partial Public Class frmTT01MF
         ' fails. Only pairs up to iMax are checked. The ElseIf chain stops at the first failing
         ' pair, so the message is added at most once.
         If (iMax > 0) AndAlso (CDbl("0" + qmb20WCNotOver21.Text) <= CDbl("0" + qmb20WCNotOver20.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 1) AndAlso (CDbl("0" + qmb20WCNotOver22.Text) <= CDbl("0" + qmb20WCNotOver21.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 2) AndAlso (CDbl("0" + qmb20WCNotOver23.Text) <= CDbl("0" + qmb20WCNotOver22.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 3) AndAlso (CDbl("0" + qmb20WCNotOver24.Text) <= CDbl("0" + qmb20WCNotOver23.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 4) AndAlso (CDbl("0" + qmb20WCNotOver25.Text) <= CDbl("0" + qmb20WCNotOver24.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 5) AndAlso (CDbl("0" + qmb20WCNotOver26.Text) <= CDbl("0" + qmb20WCNotOver25.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 6) AndAlso (CDbl("0" + qmb20WCNotOver27.Text) <= CDbl("0" + qmb20WCNotOver26.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 7) AndAlso (CDbl("0" + qmb20WCNotOver28.Text) <= CDbl("0" + qmb20WCNotOver27.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 8) AndAlso (CDbl("0" + qmb20WCNotOver29.Text) <= CDbl("0" + qmb20WCNotOver28.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         End If
 
         'Is Amount to be Withheld greater than zero for every box above the first
@@ -280,26 +280,26 @@ Partial Public Class frmTT01MF
         ' fails. Only tiers up to iMax are checked, and the ElseIf chain adds the message once,
         ' for the first failing tier.
         If (iMax > 1) AndAlso (CDbl("0" + qmb20WCTaxBase22.Text) <= 0) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 2) AndAlso (CDbl("0" + qmb20WCTaxBase23.Text) <= CDbl("0" + qmb20WCTaxBase22.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 3) AndAlso (CDbl("0" + qmb20WCTaxBase24.Text) <= CDbl("0" + qmb20WCTaxBase23.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 4) AndAlso (CDbl("0" + qmb20WCTaxBase25.Text) <= CDbl("0" + qmb20WCTaxBase24.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 5) AndAlso (CDbl("0" + qmb20WCTaxBase26.Text) <= CDbl("0" + qmb20WCTaxBase25.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 6) AndAlso (CDbl("0" + qmb20WCTaxBase27.Text) <= CDbl("0" + qmb20WCTaxBase26.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 7) AndAlso (CDbl("0" + qmb20WCTaxBase28.Text) <= CDbl("0" + qmb20WCTaxBase27.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         ElseIf (iMax > 8) AndAlso (CDbl("0" + qmb20WCTaxBase29.Text) <= CDbl("0" + qmb20WCTaxBase28.Text)) Then
-            s.AppendLine(sMessage)
+            sbErrors.AppendLine(sMessage)
         End If
 
         ' At most two lines come back: one for bounds and one for tax amounts, or else only the
         ' top amount message.
-        Return s
+        Return sbErrors
 
     End Function
 

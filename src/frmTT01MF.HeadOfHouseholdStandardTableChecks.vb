@@ -16,7 +16,7 @@ Partial Public Class frmTT01MF
         Dim sbError As StringBuilder = New StringBuilder
 
         ' Holds the current message text and is reused for both ordering checks.
-        Dim sNum As String = ""
+        Dim sMessage As String = ""
 
         'This sub verifies the correct entry of all possible data in
         'the table for a given Effective Date, if used.
@@ -249,51 +249,51 @@ Partial Public Class frmTT01MF
         End If
 
         'Check to see Not Over's increase for each line
-        sNum = "'But Not Over-' must INCREASE in value as you move down the table!"
+        sMessage = "'But Not Over-' must INCREASE in value as you move down the table!"
 
         ' Strict test: two equal limits count as an error. The ElseIf chain stops at the first bad
         ' pair, so this message is added at most once, and only rows up to lineval are compared.
         If lineval > 0 AndAlso (CDbl("0" & qmb20WSNotOver21.Text) <= CDbl("0" & qmb20WSNotOver20.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 1 AndAlso (CDbl("0" & qmb20WSNotOver22.Text) <= CDbl("0" & qmb20WSNotOver21.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 2 AndAlso (CDbl("0" & qmb20WSNotOver23.Text) <= CDbl("0" & qmb20WSNotOver22.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 3 AndAlso (CDbl("0" & qmb20WSNotOver24.Text) <= CDbl("0" & qmb20WSNotOver23.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 4 AndAlso (CDbl("0" & qmb20WSNotOver25.Text) <= CDbl("0" & qmb20WSNotOver24.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 5 AndAlso (CDbl("0" & qmb20WSNotOver26.Text) <= CDbl("0" & qmb20WSNotOver25.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 6 AndAlso (CDbl("0" & qmb20WSNotOver27.Text) <= CDbl("0" & qmb20WSNotOver26.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 7 AndAlso (CDbl("0" & qmb20WSNotOver28.Text) <= CDbl("0" & qmb20WSNotOver27.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 8 AndAlso (CDbl("0" & qmb20WSNotOver29.Text) <= CDbl("0" & qmb20WSNotOver28.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         End If
 
         'Check to see Tax amounts increase for each line
-        sNum = "Tax amounts must INCREASE in value as you move down the table!"
+        sMessage = "Tax amounts must INCREASE in value as you move down the table!"
         ' Row 1 has no tax base box, so row 2's amount is tested against zero instead of a
         ' previous value. A blank box reads as 0 and fails. The same first-failure, single-message
         ' rule applies as in the limit check.
         If lineval > 1 AndAlso CDbl("0" & qmb20WSTaxBase22.Text) <= 0 Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 2 AndAlso (CDbl("0" & qmb20WSTaxBase23.Text) <= CDbl("0" & qmb20WSTaxBase22.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 3 AndAlso (CDbl("0" & qmb20WSTaxBase24.Text) <= CDbl("0" & qmb20WSTaxBase23.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 4 AndAlso (CDbl("0" & qmb20WSTaxBase25.Text) <= CDbl("0" & qmb20WSTaxBase24.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 5 AndAlso (CDbl("0" & qmb20WSTaxBase26.Text) <= CDbl("0" & qmb20WSTaxBase25.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 6 AndAlso (CDbl("0" & qmb20WSTaxBase27.Text) <= CDbl("0" & qmb20WSTaxBase26.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 7 AndAlso (CDbl("0" & qmb20WSTaxBase28.Text) <= CDbl("0" & qmb20WSTaxBase27.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         ElseIf lineval > 8 AndAlso (CDbl("0" & qmb20WSTaxBase29.Text) <= CDbl("0" & qmb20WSTaxBase28.Text)) Then
-            sbError.AppendLine(sNum)
+            sbError.AppendLine(sMessage)
         End If
 
         ' The fields have already been rewritten at this point, whether or not any message was

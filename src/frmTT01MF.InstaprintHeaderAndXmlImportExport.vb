@@ -12,7 +12,7 @@ Partial Public Class frmTT01MF
     ''' </summary>
     Private Function InstaprintHeaderString() As String
         Dim sInstaprintTitle As String = ""
-        Dim sHTML As New StringBuilder
+        Dim sbHeader As New StringBuilder
         Dim sTemp As New StringBuilder
         Dim iCounter As Integer = 0
         Dim sPadString As String = ""
@@ -40,8 +40,8 @@ Partial Public Class frmTT01MF
             sTemp.Append("TELTANOR/OASIS")
             iCounter = 0
             sPadString = ""
-            sHTML.AppendLine(sTemp.ToString)
-            sHTML.AppendLine()
+            sbHeader.AppendLine(sTemp.ToString)
+            sbHeader.AppendLine()
 
             sTemp = New StringBuilder
             sInstaprintTitle = "Federal Income Tax"
@@ -50,16 +50,16 @@ Partial Public Class frmTT01MF
             iCounter = CInt((93 / 2) - (sInstaprintTitle.Length / 2))
             sTemp.Append(Space(iCounter))
             sTemp.AppendLine(sInstaprintTitle)
-            sHTML.AppendLine(sTemp.ToString)
-            sHTML.AppendLine()
+            sbHeader.AppendLine(sTemp.ToString)
+            sbHeader.AppendLine()
 
             sTemp = New StringBuilder
             sTemp.Append("   FY: ")
             sTemp.Append(TELTANORSystem.TELTANORNetBase.TELTANORClass.UserYear)
-            sHTML.AppendLine(sTemp.ToString)
+            sbHeader.AppendLine(sTemp.ToString)
 
             sTemp = New StringBuilder
-            sHTML.AppendLine()
+            sbHeader.AppendLine()
             sTemp.Append("   Effective Date       : ")
             ' The date is printed only when it is a real, non-zero date. Otherwise the label is
             ' printed with nothing after it.
@@ -68,12 +68,12 @@ Partial Public Class frmTT01MF
                     sTemp.Append(FormatTELTANORDate(qdpTxfit00EffDate.DateOnScreen))
                 End If
             End If
-            sHTML.AppendLine(sTemp.ToString)
+            sbHeader.AppendLine(sTemp.ToString)
 
             sTemp = New StringBuilder
             sTemp.Append("   Description          : ")
             sTemp.Append(qtbTxfit00Comment.Text.Trim)
-            sHTML.AppendLine(sTemp.ToString)
+            sbHeader.AppendLine(sTemp.ToString)
 
             sTemp = New StringBuilder
             sTemp.Append("   Supplemental tax rate: ")
@@ -81,17 +81,17 @@ Partial Public Class frmTT01MF
             ' not cut.
             sTemp.Append(qmbTxfit00SupRate.Text.PadLeft(5, " "))
             sTemp.Append("%")
-            sHTML.AppendLine(sTemp.ToString)
+            sbHeader.AppendLine(sTemp.ToString)
 
             sTemp = New StringBuilder
 
-            sHTML.AppendLine()
+            sbHeader.AppendLine()
 
         Catch ex As Exception
             Return ("")
         End Try
 
-        Return sHTML.ToString
+        Return sbHeader.ToString
     End Function
     ''' <summary>
     ''' Copies every cell of qg into a text grid held in a new user control, then puts it in
@@ -104,7 +104,7 @@ Partial Public Class frmTT01MF
         Dim ucTX01Data As New ucPVInstaprint            ' create the UC as an object
         Dim dt As New DataTable                         ' def working data table
         Dim drRow As DataRow                            ' hold the new data table row
-        Dim drColumnWidths As Dictionary(Of Integer, Integer)
+        Dim dicRowHeights As Dictionary(Of Integer, Integer)
         Dim dicFonts As Dictionary(Of Integer, Font)
         Dim drRowColors As Dictionary(Of Integer, Color)
 
@@ -154,16 +154,16 @@ Partial Public Class frmTT01MF
         drRow = dt.NewRow
         dt.Rows.Add(drRow)
 
-        drColumnWidths = New Dictionary(Of Integer, Integer)
+        dicRowHeights = New Dictionary(Of Integer, Integer)
         drRowColors = New Dictionary(Of Integer, Color)
         dicFonts = New Dictionary(Of Integer, Font)
         fntTotalFont = New Font("Courier New", 8, FontStyle.Bold)
 
         ' The settings for that last row are keyed by its row index.
-        drColumnWidths(ucTX01Data.grdPVInstaprint.Rows.Count - 1) = 3
+        dicRowHeights(ucTX01Data.grdPVInstaprint.Rows.Count - 1) = 3
         drRowColors(ucTX01Data.grdPVInstaprint.Rows.Count - 1) = Color.Black
 
-        ucTX01Data.SetRowHeights(drColumnWidths)
+        ucTX01Data.SetRowHeights(dicRowHeights)
         ucTX01Data.SetRowColors(drRowColors)
         ucTX01Data.grdPVInstaprint.HeaderFont = fntHeader
 
@@ -319,11 +319,11 @@ Partial Public Class frmTT01MF
         ' money text boxes are exported.
         For Each ctrl As Control In GroupBox2.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -332,11 +332,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In GroupBox3.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -345,11 +345,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In GroupBox4.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -358,11 +358,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In WitholdSingleOld.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -371,11 +371,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In WitholdSingleNew.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -384,11 +384,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In WitholdMarriedOld.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -397,11 +397,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In WitholdMarriedNew.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -409,11 +409,11 @@ Partial Public Class frmTT01MF
         Next
         For Each ctrl As Control In WitholdHOHOld.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -421,11 +421,11 @@ Partial Public Class frmTT01MF
         Next
         For Each ctrl As Control In WitholdHOHNew.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -434,11 +434,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In GroupBox7.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception
@@ -447,11 +447,11 @@ Partial Public Class frmTT01MF
 
         For Each ctrl As Control In GroupBox6.Controls
             Try
-                Dim tbUnused As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
+                Dim qmbField As TELTANORMoneyTextBoxControl = DirectCast(ctrl, TELTANORMoneyTextBoxControl)
 
                 drNewRow = dtGridData.NewRow
-                drNewRow("FieldName") = tbUnused.Name
-                drNewRow("FieldValue") = tbUnused.Text
+                drNewRow("FieldName") = qmbField.Name
+                drNewRow("FieldValue") = qmbField.Text
 
                 dtGridData.Rows.Add(drNewRow)
             Catch ex As Exception

@@ -16,7 +16,7 @@ Partial Public Class frmTT01MF
     ''' </summary>
     Private Function VerifyWHMNew() As StringBuilder
         Dim errmsg As New StringBuilder
-        Dim errortemp As String = ""
+        Dim strErr As String = ""
         ' When IsWHMNewEmpty returns True, the table is neither changed nor checked.
         If IsWHMNewEmpty() Then Return errmsg
         Dim LastRow As Integer = -1
@@ -226,48 +226,48 @@ Partial Public Class frmTT01MF
             ql20WCOver17.Text = qmb20WCOver17.Text : ql20WCOver18.Text = qmb20WCOver18.Text : ql20WCOver19.Text = qmb20WCOver19.Text
         End If
         'verify tax amounts  increase
-        errortemp = "'But Not Over-' must INCREASE in value as you move down the table!"
+        strErr = "'But Not Over-' must INCREASE in value as you move down the table!"
         ' The ElseIf chain reports only the first pair that is out of order, so this message
         ' appears at most once. Equal limits fail: 20,000 followed by 20,000 is an error.
         If LastRow > 0 AndAlso CDbl("0" + qmb20WCNotOver11.Text) <= CDbl("0" + qmb20WCNotOver10.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 1 AndAlso CDbl("0" + qmb20WCNotOver12.Text) <= CDbl("0" + qmb20WCNotOver11.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 2 AndAlso CDbl("0" + qmb20WCNotOver13.Text) <= CDbl("0" + qmb20WCNotOver12.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 3 AndAlso CDbl("0" + qmb20WCNotOver14.Text) <= CDbl("0" + qmb20WCNotOver13.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 4 AndAlso CDbl("0" + qmb20WCNotOver15.Text) <= CDbl("0" + qmb20WCNotOver14.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 5 AndAlso CDbl("0" + qmb20WCNotOver16.Text) <= CDbl("0" + qmb20WCNotOver15.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 6 AndAlso CDbl("0" + qmb20WCNotOver17.Text) <= CDbl("0" + qmb20WCNotOver16.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 7 AndAlso CDbl("0" + qmb20WCNotOver18.Text) <= CDbl("0" + qmb20WCNotOver17.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 8 AndAlso CDbl("0" + qmb20WCNotOver19.Text) <= CDbl("0" + qmb20WCNotOver18.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         End If
-        errortemp = "Tax amounts must INCREASE in value as you move down the table!"
+        strErr = "Tax amounts must INCREASE in value as you move down the table!"
         ' Row 12 is the first row with a tax base, so it is compared with zero instead of the row
         ' above. Each later row must be strictly greater than the one before it; for example,
         ' 1,500 followed by 1,500 fails. As with the limits, only the first failure is reported.
         If LastRow > 1 AndAlso CDbl("0" + qmb20WCTaxBase12.Text) <= 0 Then 'possible to have all low taxes
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 2 AndAlso CDbl("0" + qmb20WCTaxBase13.Text) <= CDbl("0" + qmb20WCTaxBase12.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 3 AndAlso CDbl("0" + qmb20WCTaxBase14.Text) <= CDbl("0" + qmb20WCTaxBase13.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 4 AndAlso CDbl("0" + qmb20WCTaxBase15.Text) <= CDbl("0" + qmb20WCTaxBase14.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 5 AndAlso CDbl("0" + qmb20WCTaxBase16.Text) <= CDbl("0" + qmb20WCTaxBase15.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 6 AndAlso CDbl("0" + qmb20WCTaxBase17.Text) <= CDbl("0" + qmb20WCTaxBase16.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 7 AndAlso CDbl("0" + qmb20WCTaxBase18.Text) <= CDbl("0" + qmb20WCTaxBase17.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         ElseIf LastRow > 8 AndAlso CDbl("0" + qmb20WCTaxBase19.Text) <= CDbl("0" + qmb20WCTaxBase18.Text) Then
-            errmsg.AppendLine(errortemp)
+            errmsg.AppendLine(strErr)
         End If
         Return errmsg
     End Function

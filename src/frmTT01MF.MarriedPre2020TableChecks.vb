@@ -10,48 +10,48 @@ Partial Public Class frmTT01MF
     ''' "Over" labels are refreshed.
     ''' </summary>
     Private Function VerifyWHB() As StringBuilder
-        Dim vstemp As New StringBuilder
-        Dim vstemp2 As String = ""
+        Dim sbErrors As New StringBuilder
+        Dim strErr As String = ""
         ' An empty table is not reported as an error, and the screen is left as it is.
         If IsWHbEmpty() Then
-            Return vstemp
+            Return sbErrors
         Else
             ' Index of the last bracket in use: 0 for row 10 up to 9 for row 19. The value -1
             ' means no row reached the threshold.
-            Dim vistarting As Integer = -1
+            Dim intLast As Integer = -1
 
             ' Rows are tested from the bottom up, so the lowest row that reaches the threshold
             ' wins even when an earlier row also reaches it. Prefixing "0" turns an empty box into
             ' 0 instead of a conversion error, and "0" + "1500" still reads as 1500.
             If CDbl("0" + qmbTxfit00NotOver19.Text) >= dblamtedit Then
-                vistarting = 9
+                intLast = 9
             Else
                 If CDbl("0" + qmbTxfit00NotOver18.Text) >= dblamtedit Then
-                    vistarting = 8
+                    intLast = 8
                 Else
                     If CDbl("0" + qmbTxfit00NotOver17.Text) >= dblamtedit Then
-                        vistarting = 7
+                        intLast = 7
                     Else
                         If CDbl("0" + qmbTxfit00NotOver16.Text) >= dblamtedit Then
-                            vistarting = 6
+                            intLast = 6
                         Else
                             If CDbl("0" + qmbTxfit00NotOver15.Text) >= dblamtedit Then
-                                vistarting = 5
+                                intLast = 5
                             Else
                                 If CDbl("0" + qmbTxfit00NotOver14.Text) >= dblamtedit Then
-                                    vistarting = 4
+                                    intLast = 4
                                 Else
                                     If CDbl("0" + qmbTxfit00NotOver13.Text) >= dblamtedit Then
-                                        vistarting = 3
+                                        intLast = 3
                                     Else
                                         If CDbl("0" + qmbTxfit00NotOver12.Text) >= dblamtedit Then
-                                            vistarting = 2
+                                            intLast = 2
                                         Else
                                             If CDbl("0" + qmbTxfit00NotOver11.Text) >= dblamtedit Then
-                                                vistarting = 1
+                                                intLast = 1
                                             Else
                                                 If CDbl("0" + qmbTxfit00NotOver10.Text) >= dblamtedit Then
-                                                    vistarting = 0
+                                                    intLast = 0
                                                 End If
                                             End If
                                         End If
@@ -64,22 +64,22 @@ Partial Public Class frmTT01MF
             End If
 
             ' When no row reaches the threshold, nothing is cleared or carried forward. Both
-            ' increase checks below are then skipped too, because they need vistarting above 0 or
+            ' increase checks below are then skipped too, because they need intLast above 0 or
             ' 1. The message text quotes 999,999 whatever value dblamtedit holds.
-            If vistarting = -1 Then
+            If intLast = -1 Then
                 ' Only the wording depends on the server data type; either branch adds a single
                 ' line.
                 If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
-                    vstemp.AppendLine("The final table entry value must be greater than or equal to: 999,999!")
+                    sbErrors.AppendLine("The final table entry value must be greater than or equal to: 999,999!")
                 Else
-                    vstemp.AppendLine("The final table entry value must be: 999,999!")
+                    sbErrors.AppendLine("The final table entry value must be: 999,999!")
                 End If
             Else
                 ' Everything after the last bracket in use is zeroed, so leftover entries in those
                 ' rows are not carried along. Example: if row 12 is the last row to reach the
-                ' threshold, vistarting is 2 and rows 13 to 19 are cleared. A value of 9 needs no
+                ' threshold, intLast is 2 and rows 13 to 19 are cleared. A value of 9 needs no
                 ' case because row 19 is the last row. Row 10 has only an upper limit box.
-                Select Case vistarting
+                Select Case intLast
                     Case 0
                         qmbTxfit00NotOver11.ClipText = "0"
                         qmbTxfit00NotOver12.ClipText = "0"
@@ -225,21 +225,21 @@ Partial Public Class frmTT01MF
                         qmbTxfit00TaxPct19.ClipText = "0"
                 End Select
                 ' Each used row's lower limit is the upper limit of the row above it. Example:
-                ' with NotOver10 of 10,000, NotOver11 of 30,000 and vistarting 2, Over11 becomes
-                ' 10,000 and Over12 becomes 30,000. Rows after vistarting are not given a lower
+                ' with NotOver10 of 10,000, NotOver11 of 30,000 and intLast 2, Over11 becomes
+                ' 10,000 and Over12 becomes 30,000. Rows after intLast are not given a lower
                 ' limit here.
-                If vistarting > 0 Then qmbTxfit00Over11.ClipText = qmbTxfit00NotOver10.Text
-                If vistarting > 1 Then qmbTxfit00Over12.ClipText = qmbTxfit00NotOver11.Text
-                If vistarting > 2 Then qmbTxfit00Over13.ClipText = qmbTxfit00NotOver12.Text
-                If vistarting > 3 Then qmbTxfit00Over14.ClipText = qmbTxfit00NotOver13.Text
-                If vistarting > 4 Then qmbTxfit00Over15.ClipText = qmbTxfit00NotOver14.Text
-                If vistarting > 5 Then qmbTxfit00Over16.ClipText = qmbTxfit00NotOver15.Text
-                If vistarting > 6 Then qmbTxfit00Over17.ClipText = qmbTxfit00NotOver16.Text
-                If vistarting > 7 Then qmbTxfit00Over18.ClipText = qmbTxfit00NotOver17.Text
-                If vistarting > 8 Then qmbTxfit00Over19.ClipText = qmbTxfit00NotOver18.Text
+                If intLast > 0 Then qmbTxfit00Over11.ClipText = qmbTxfit00NotOver10.Text
+                If intLast > 1 Then qmbTxfit00Over12.ClipText = qmbTxfit00NotOver11.Text
+                If intLast > 2 Then qmbTxfit00Over13.ClipText = qmbTxfit00NotOver12.Text
+                If intLast > 3 Then qmbTxfit00Over14.ClipText = qmbTxfit00NotOver13.Text
+                If intLast > 4 Then qmbTxfit00Over15.ClipText = qmbTxfit00NotOver14.Text
+                If intLast > 5 Then qmbTxfit00Over16.ClipText = qmbTxfit00NotOver15.Text
+                If intLast > 6 Then qmbTxfit00Over17.ClipText = qmbTxfit00NotOver16.Text
+                If intLast > 7 Then qmbTxfit00Over18.ClipText = qmbTxfit00NotOver17.Text
+                If intLast > 8 Then qmbTxfit00Over19.ClipText = qmbTxfit00NotOver18.Text
                 ' The labels copy the "Over" boxes, so they must be set after the carry-forward
                 ' above to show the new lower limits. All nine labels are refreshed whatever
-                ' vistarting is.
+                ' intLast is.
                 qlTxfit00Over11.Text = qmbTxfit00Over11.Text
                 qlTxfit00Over12.Text = qmbTxfit00Over12.Text
                 qlTxfit00Over13.Text = qmbTxfit00Over13.Text
@@ -254,42 +254,42 @@ Partial Public Class frmTT01MF
             ' Upper limits must rise strictly from row 10 down to the last bracket in use, so
             ' equal neighbours also fail. The nesting stops at the first pair that fails. This
             ' message is added at most once, and pairs below a failing pair are not checked.
-            vstemp2 = "'But Not Over-' must INCREASE in value as you move down the table!"
-            If vistarting > 0 Then
+            strErr = "'But Not Over-' must INCREASE in value as you move down the table!"
+            If intLast > 0 Then
                 If CDbl("0" + qmbTxfit00NotOver11.Text) <= CDbl("0" + qmbTxfit00NotOver10.Text) Then
-                    vstemp.AppendLine(vstemp2)
+                    sbErrors.AppendLine(strErr)
                 Else
-                    If vistarting > 1 Then
+                    If intLast > 1 Then
                         If CDbl("0" + qmbTxfit00NotOver12.Text) <= CDbl("0" + qmbTxfit00NotOver11.Text) Then
-                            vstemp.AppendLine(vstemp2)
+                            sbErrors.AppendLine(strErr)
                         Else
-                            If vistarting > 2 Then
+                            If intLast > 2 Then
                                 If CDbl("0" + qmbTxfit00NotOver13.Text) <= CDbl("0" + qmbTxfit00NotOver12.Text) Then
-                                    vstemp.AppendLine(vstemp2)
+                                    sbErrors.AppendLine(strErr)
                                 Else
-                                    If vistarting > 3 Then
+                                    If intLast > 3 Then
                                         If CDbl("0" + qmbTxfit00NotOver14.Text) <= CDbl("0" + qmbTxfit00NotOver13.Text) Then
-                                            vstemp.AppendLine(vstemp2)
+                                            sbErrors.AppendLine(strErr)
                                         Else
-                                            If vistarting > 4 Then
+                                            If intLast > 4 Then
                                                 If CDbl("0" + qmbTxfit00NotOver15.Text) <= CDbl("0" + qmbTxfit00NotOver14.Text) Then
-                                                    vstemp.AppendLine(vstemp2)
+                                                    sbErrors.AppendLine(strErr)
                                                 Else
-                                                    If vistarting > 5 Then
+                                                    If intLast > 5 Then
                                                         If CDbl("0" + qmbTxfit00NotOver16.Text) <= CDbl("0" + qmbTxfit00NotOver15.Text) Then
-                                                            vstemp.AppendLine(vstemp2)
+                                                            sbErrors.AppendLine(strErr)
                                                         Else
-                                                            If vistarting > 6 Then
+                                                            If intLast > 6 Then
                                                                 If CDbl("0" + qmbTxfit00NotOver17.Text) <= CDbl("0" + qmbTxfit00NotOver16.Text) Then
-                                                                    vstemp.AppendLine(vstemp2)
+                                                                    sbErrors.AppendLine(strErr)
                                                                 Else
-                                                                    If vistarting > 7 Then
+                                                                    If intLast > 7 Then
                                                                         If CDbl("0" + qmbTxfit00NotOver18.Text) <= CDbl("0" + qmbTxfit00NotOver17.Text) Then
-                                                                            vstemp.AppendLine(vstemp2)
+                                                                            sbErrors.AppendLine(strErr)
                                                                         Else
-                                                                            If vistarting > 8 Then
+                                                                            If intLast > 8 Then
                                                                                 If CDbl("0" + qmbTxfit00NotOver19.Text) <= CDbl("0" + qmbTxfit00NotOver18.Text) Then
-                                                                                    vstemp.AppendLine(vstemp2)
+                                                                                    sbErrors.AppendLine(strErr)
                                                                                 End If
                                                                             End If
                                                                         End If
@@ -309,42 +309,42 @@ Partial Public Class frmTT01MF
                 End If
             End If
 
-            vstemp2 = "Tax amounts must INCREASE in value as you move down the table!"
+            strErr = "Tax amounts must INCREASE in value as you move down the table!"
             ' Tax amounts are checked from row 12 on and only down to the last bracket in use, so
             ' a table ending at row 10 or 11 skips this check entirely. Row 12's amount only has
             ' to be above zero because there is no row 11 amount to compare it with. Like the
             ' check above, this reports at most once and stops at the first failing pair.
-            If vistarting > 1 Then
+            If intLast > 1 Then
                 If CDbl("0" + qmbTxfit00TaxBase12.Text) <= 0 Then
-                    vstemp.AppendLine(vstemp2)
+                    sbErrors.AppendLine(strErr)
                 Else
-                    If vistarting > 2 Then
+                    If intLast > 2 Then
                         If CDbl("0" + qmbTxfit00TaxBase13.Text) <= CDbl("0" + qmbTxfit00TaxBase12.Text) Then
-                            vstemp.AppendLine(vstemp2)
+                            sbErrors.AppendLine(strErr)
                         Else
-                            If vistarting > 3 Then
+                            If intLast > 3 Then
                                 If CDbl("0" + qmbTxfit00TaxBase14.Text) <= CDbl("0" + qmbTxfit00TaxBase13.Text) Then
-                                    vstemp.AppendLine(vstemp2)
+                                    sbErrors.AppendLine(strErr)
                                 Else
-                                    If vistarting > 4 Then
+                                    If intLast > 4 Then
                                         If CDbl("0" + qmbTxfit00TaxBase15.Text) <= CDbl("0" + qmbTxfit00TaxBase14.Text) Then
-                                            vstemp.AppendLine(vstemp2)
+                                            sbErrors.AppendLine(strErr)
                                         Else
-                                            If vistarting > 5 Then
+                                            If intLast > 5 Then
                                                 If CDbl("0" + qmbTxfit00TaxBase16.Text) <= CDbl("0" + qmbTxfit00TaxBase15.Text) Then
-                                                    vstemp.AppendLine(vstemp2)
+                                                    sbErrors.AppendLine(strErr)
                                                 Else
-                                                    If vistarting > 6 Then
+                                                    If intLast > 6 Then
                                                         If CDbl("0" + qmbTxfit00TaxBase17.Text) <= CDbl("0" + qmbTxfit00TaxBase16.Text) Then
-                                                            vstemp.AppendLine(vstemp2)
+                                                            sbErrors.AppendLine(strErr)
                                                         Else
-                                                            If vistarting > 7 Then
+                                                            If intLast > 7 Then
                                                                 If CDbl("0" + qmbTxfit00TaxBase18.Text) <= CDbl("0" + qmbTxfit00TaxBase17.Text) Then
-                                                                    vstemp.AppendLine(vstemp2)
+                                                                    sbErrors.AppendLine(strErr)
                                                                 Else
-                                                                    If vistarting > 8 Then
+                                                                    If intLast > 8 Then
                                                                         If CDbl("0" + qmbTxfit00TaxBase19.Text) <= CDbl("0" + qmbTxfit00TaxBase18.Text) Then
-                                                                            vstemp.AppendLine(vstemp2)
+                                                                            sbErrors.AppendLine(strErr)
                                                                         End If
                                                                     End If
                                                                 End If
@@ -364,7 +364,7 @@ Partial Public Class frmTT01MF
 
             ' The result holds at most two lines: either the threshold message on its own, or one
             ' or both of the increase messages.
-            Return vstemp
+            Return sbErrors
         End If
     End Function
 

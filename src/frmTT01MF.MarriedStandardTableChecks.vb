@@ -18,7 +18,7 @@ Partial Public Class frmTT01MF
     Private Function VerifyWHMOld() As System.Text.StringBuilder
         ' intLast stays -1 when no row reaches dblamtedit. Every check below is guarded by intLast
         ' > n, so at -1 none of them run.
-        Dim ErrMsg As New System.Text.StringBuilder, highamt As String = "", intLast As Integer = -1
+        Dim ErrMsg As New System.Text.StringBuilder, strErr As String = "", intLast As Integer = -1
 
         ' When IsWHMOldEmpty reports the table empty, nothing is cleared or copied and no errors
         ' are returned.
@@ -248,51 +248,51 @@ Partial Public Class frmTT01MF
         ' ElseIf stops at the first pair that is out of order, so this message appears at most
         ' once however many rows are wrong. Equal values also fail: 10,000 followed by 10,000 is
         ' an error. The comparison uses "0" & Text, so an empty box counts as 0.
-        highamt = "'But Not Over-' must INCREASE in value as you move down the table!"
+        strErr = "'But Not Over-' must INCREASE in value as you move down the table!"
         ' Only rows up to intLast are compared. The zeroed rows after it would otherwise always
         ' fail.
         If intLast > 0 AndAlso (CDbl(0 & qmb20WSNotOver11.Text) <= CDbl(0 & qmb20WSNotOver10.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 1 AndAlso (CDbl(0 & qmb20WSNotOver12.Text) <= CDbl(0 & qmb20WSNotOver11.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 2 AndAlso (CDbl(0 & qmb20WSNotOver13.Text) <= CDbl(0 & qmb20WSNotOver12.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 3 AndAlso (CDbl(0 & qmb20WSNotOver14.Text) <= CDbl(0 & qmb20WSNotOver13.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 4 AndAlso (CDbl(0 & qmb20WSNotOver15.Text) <= CDbl(0 & qmb20WSNotOver14.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 5 AndAlso (CDbl(0 & qmb20WSNotOver16.Text) <= CDbl(0 & qmb20WSNotOver15.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 6 AndAlso (CDbl(0 & qmb20WSNotOver17.Text) <= CDbl(0 & qmb20WSNotOver16.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 7 AndAlso (CDbl(0 & qmb20WSNotOver18.Text) <= CDbl(0 & qmb20WSNotOver17.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 8 AndAlso (CDbl(0 & qmb20WSNotOver19.Text) <= CDbl(0 & qmb20WSNotOver18.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         End If
 
         ' This check is independent of the one above. Both messages can be returned together. As
         ' there, ElseIf reports at most one failing row.
-        highamt = "Tax amounts must INCREASE in value as you move down the table!"
+        strErr = "Tax amounts must INCREASE in value as you move down the table!"
         ' Row 1 has no tax amount box, so the chain starts at row 2 and requires a value above 0.
         ' For example, TaxBase12 = 0 fails, and TaxBase12 = 500 followed by TaxBase13 = 500 fails.
         ' With intLast at 0 or 1, no tax amount is checked.
         If intLast > 1 AndAlso (CDbl(0 & qmb20WSTaxBase12.Text) <= 0) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 2 AndAlso (CDbl(0 & qmb20WSTaxBase13.Text) <= CDbl(0 & qmb20WSTaxBase12.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 3 AndAlso (CDbl(0 & qmb20WSTaxBase14.Text) <= CDbl(0 & qmb20WSTaxBase13.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 4 AndAlso (CDbl(0 & qmb20WSTaxBase15.Text) <= CDbl(0 & qmb20WSTaxBase14.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 5 AndAlso (CDbl(0 & qmb20WSTaxBase16.Text) <= CDbl(0 & qmb20WSTaxBase15.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 6 AndAlso (CDbl(0 & qmb20WSTaxBase17.Text) <= CDbl(0 & qmb20WSTaxBase16.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 7 AndAlso (CDbl(0 & qmb20WSTaxBase18.Text) <= CDbl(0 & qmb20WSTaxBase17.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         ElseIf intLast > 8 AndAlso (CDbl(0 & qmb20WSTaxBase19.Text) <= CDbl(0 & qmb20WSTaxBase18.Text)) Then
-            ErrMsg.AppendLine(highamt)
+            ErrMsg.AppendLine(strErr)
         End If
 
         ' Returns the collected error lines. If there are none, the builder is empty.

@@ -16,13 +16,13 @@ Partial Public Class frmTT01MF
     ''' </summary>
     Private Function VerifyWHSNew() As System.Text.StringBuilder
 
-        Dim sbTemp As New System.Text.StringBuilder
-        Dim sWho As String = ""
+        Dim sbErrors As New System.Text.StringBuilder
+        Dim sMessage As String = ""
 
         ' An empty table returns before any field is changed, so nothing is cleared or copied and
         ' no message is added.
         If IsWHSNewEmpty() Then
-            Return sbTemp
+            Return sbErrors
         End If
 
         'get level
@@ -58,9 +58,9 @@ Partial Public Class frmTT01MF
             ' Both branches follow the same greater-or-equal test above; only the message text
             ' depends on the server type.
             If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
-                sbTemp.AppendLine("The final table entry value must be greater than or equal to: 999,999!")
+                sbErrors.AppendLine("The final table entry value must be greater than or equal to: 999,999!")
             Else
-                sbTemp.AppendLine("The final table entry value must be: 999,999!")
+                sbErrors.AppendLine("The final table entry value must be: 999,999!")
             End If
         Else
             'need to clear items above level
@@ -258,54 +258,54 @@ Partial Public Class frmTT01MF
             Me.ql20WCOver9.Text = Me.qmb20WCOver9.Text
         End If
 
-        sWho = "'But Not Over-' must INCREASE in value as you move down the table!"
+        sMessage = "'But Not Over-' must INCREASE in value as you move down the table!"
         ' Each limit must be strictly greater than the one above it, compared only through the
         ' level. An empty limit reads as 0, so it fails whenever the previous limit is positive.
         ' The ElseIf chain stops at the first failing pair, so this message is added at most once.
         If iLvl > 0 AndAlso CDbl("0" & Me.qmb20WCNotOver1.Text) <= CDbl("0" & Me.qmb20WCNotOver0.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 1 AndAlso CDbl("0" & Me.qmb20WCNotOver2.Text) <= CDbl("0" & Me.qmb20WCNotOver1.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 2 AndAlso CDbl("0" & Me.qmb20WCNotOver3.Text) <= CDbl("0" & Me.qmb20WCNotOver2.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 3 AndAlso CDbl("0" & Me.qmb20WCNotOver4.Text) <= CDbl("0" & Me.qmb20WCNotOver3.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 4 AndAlso CDbl("0" & Me.qmb20WCNotOver5.Text) <= CDbl("0" & Me.qmb20WCNotOver4.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 5 AndAlso CDbl("0" & Me.qmb20WCNotOver6.Text) <= CDbl("0" & Me.qmb20WCNotOver5.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 6 AndAlso CDbl("0" & Me.qmb20WCNotOver7.Text) <= CDbl("0" & Me.qmb20WCNotOver6.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 7 AndAlso CDbl("0" & Me.qmb20WCNotOver8.Text) <= CDbl("0" & Me.qmb20WCNotOver7.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 8 AndAlso CDbl("0" & Me.qmb20WCNotOver9.Text) <= CDbl("0" & Me.qmb20WCNotOver8.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         End If
 
-        sWho = "Tax amounts must INCREASE in value as you move down the table!"
+        sMessage = "Tax amounts must INCREASE in value as you move down the table!"
         ' Bracket 2's tax amount has no earlier amount to compare with, so it only has to be above
         ' zero. Later amounts must strictly exceed the one before, through the level. Only the
         ' first failure adds the message.
         If iLvl > 1 AndAlso "0" & Me.qmb20WCTaxBase2.Text <= 0 Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 2 AndAlso CDbl("0" & Me.qmb20WCTaxBase3.Text) <= CDbl("0" & Me.qmb20WCTaxBase2.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 3 AndAlso CDbl("0" & Me.qmb20WCTaxBase4.Text) <= CDbl("0" & Me.qmb20WCTaxBase3.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 4 AndAlso CDbl("0" & Me.qmb20WCTaxBase5.Text) <= CDbl("0" & Me.qmb20WCTaxBase4.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 5 AndAlso CDbl("0" & Me.qmb20WCTaxBase6.Text) <= CDbl("0" & Me.qmb20WCTaxBase5.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 6 AndAlso CDbl("0" & Me.qmb20WCTaxBase7.Text) <= CDbl("0" & Me.qmb20WCTaxBase6.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 7 AndAlso CDbl("0" & Me.qmb20WCTaxBase8.Text) <= CDbl("0" & Me.qmb20WCTaxBase7.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         ElseIf iLvl > 8 AndAlso CDbl("0" & Me.qmb20WCTaxBase9.Text) <= CDbl("0" & Me.qmb20WCTaxBase8.Text) Then
-            sbTemp.AppendLine(sWho)
+            sbErrors.AppendLine(sMessage)
         End If
         ' Even when this is empty, the bracket fields may already have been cleared and copied
         ' above.
-        Return sbTemp
+        Return sbErrors
     End Function
 #End Region
 End Class
