@@ -141,7 +141,7 @@ Partial Public Class frmGMAPMF
         End Set
     End Property
 
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmGMAPMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' The abandon prompt appears only for unsaved changes in Add or Edit mode. Cancelling it
         ' keeps the form open and skips SaveSettings.
@@ -156,7 +156,7 @@ Partial Public Class frmGMAPMF
         SaveSettings()
 
     End Sub
-    Private Sub frmVDMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGMAPMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()

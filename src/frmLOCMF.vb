@@ -81,7 +81,7 @@ Partial Public Class frmLOCMF
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub frmPosCtlBonusCode_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmLOCMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Dirty Then
             If Me.Mode = TELTANOREnumerations.DATA_FORM_MODE.cModeAdd Or Me.Mode = TELTANOREnumerations.DATA_FORM_MODE.cModeUpdate Then
                 If Me.Dirty Then
@@ -94,7 +94,7 @@ Partial Public Class frmLOCMF
         ' Settings are saved even when the close is cancelled above.
         SaveSettings()
     End Sub
-    Private Sub frmPosCtlBonusCode_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmLOCMF_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' This runs first. LoadSettings and LoadHardCodedDropDowns both read _OrgLevelFormats.
         GlobalServerCalls.GetOrgLevelFormats(Me.Name)
         LoadSettings()

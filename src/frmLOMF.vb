@@ -139,7 +139,7 @@ Partial Public Class frmLOMF
     ''' Only asks when there are unsaved changes in add or edit mode; answering No keeps the form
     ''' open. Settings are saved even when the close is cancelled.
     ''' </summary>
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmLOMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Dirty Then
             If Mode = DATA_FORM_MODE.AddRecMode OrElse Mode = DATA_FORM_MODE.EditRecMode Then
                 If Dirty Then
@@ -155,7 +155,7 @@ Partial Public Class frmLOMF
     ''' <summary>
     ''' GetOrgLevelFormats must run before SetLabelCaptions, which reads the definitions it fills.
     ''' </summary>
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLOMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()

@@ -128,7 +128,7 @@ Partial Public Class frmPAMF
 #End Region
 
 #Region "Form Initialization/Termination"
-    Private Sub frmPosCtlBonusCode_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmPAMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Only add and update modes prompt. Settings are saved even when the close is cancelled.
         If Dirty Then
             If Me.Mode = DATA_FORM_MODE.DM_ADD OrElse Me.Mode = DATA_FORM_MODE.DM_UPD Then
@@ -142,7 +142,7 @@ Partial Public Class frmPAMF
         SaveSettings()
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPAMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()

@@ -148,7 +148,7 @@ Partial Public Class frmPEMF
 
     Private _boofromDelete As Boolean = False
 
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPEMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' The prompt appears only in add or update mode. Answering No cancels the close.
         If Dirty Then
@@ -165,7 +165,7 @@ Partial Public Class frmPEMF
         SaveSettings()
     End Sub
 
-    Private Sub frmDSMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPEMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim strinitialCode As String
 
         ' BuildDT must run first: it creates the columns of _Districts and _EditRuleData and the

@@ -182,7 +182,7 @@ Partial Public Class frmPSImport
     'Form Events
 #Region "Form Events"
 
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPSImport_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The abandon prompt appears only when the form is dirty in add or edit mode.
         If Me.Dirty = True Then
             If Me.Mode = QSSEnumerations.DATA_FORM_MODE.ADMS_ADD_MODE OrElse Me.Mode = QSSEnumerations.DATA_FORM_MODE.ADMS_EDIT_MODE Then
@@ -199,7 +199,7 @@ Partial Public Class frmPSImport
         SaveSettings()
 
     End Sub
-    Private Sub frmDSMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPSImport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Pre Loading
         BuildDT()
         BuildGrid()
@@ -242,7 +242,7 @@ Partial Public Class frmPSImport
             tempCell = New DataGridViewComboBoxColumn()
 
             ' The Deferred column can display only values found in _DeferredDT. BuildDT must run
-            ' before this, as frmDSMF_Load does.
+            ' before this, as frmPSImport_Load does.
             tempCell.DataSource = _DeferredDT
             tempCell.DisplayMember = "Description"
             tempCell.ValueMember = "Value"

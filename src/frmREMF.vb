@@ -157,7 +157,7 @@ Partial Public Class frmREMF
     ''' Prompts only in ADD or EDIT mode with unsaved changes, and answering No cancels the close.
     ''' SaveSettings runs even when the close is cancelled.
     ''' </summary>
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmREMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Check if there are unsaved changed before the form closes
         If Me.Dirty Then
             If Me.Mode = DATA_FORM_MODE.FORMMODE_ADD OrElse Me.Mode = DATA_FORM_MODE.FORMMODE_EDIT Then
@@ -175,7 +175,7 @@ Partial Public Class frmREMF
     ''' LoadMasterFiles binds the combos. EnableDisableFields runs last because the navigation
     ''' buttons depend on the grid row the record came from.
     ''' </summary>
-    Private Sub frmDSMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmREMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Call the sub procedure to set up the hard coded arrays and collections
         BuildDT()

@@ -140,7 +140,7 @@ Partial Public Class frmSDMF
             _InitialRow = Value
         End Set
     End Property
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmSDMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Only add and update modes ask before closing. Settings are saved even when the close is
         ' cancelled.
         If Dirty Then
@@ -152,7 +152,7 @@ Partial Public Class frmSDMF
         End If
         SaveSettings()
     End Sub
-    Private Sub frmDSMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSDMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The order matters. The table needs its columns before blank rows are added, and the grid
         ' binds to the filled table. The status strips are set up before the record is fetched so
         ' that the dirty marker can be shown.

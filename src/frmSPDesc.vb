@@ -95,11 +95,11 @@ Partial Public Class frmSPDesc
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
-    Private Sub frmDSMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmSPDesc_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         SaveSettings()
     End Sub
 
-    Private Sub frmDSMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSPDesc_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         frmWait.WaitMessage = "Loading window. Please wait.."
         ' Shown modeless over this form while the tables and grids are built.
         frmWait.Show(Me)

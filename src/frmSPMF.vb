@@ -174,7 +174,7 @@ Partial Public Class frmSPMF
         InitializeComponent()
     End Sub
 
-    Private Sub frmDSMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmSPMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Me.Dirty = True Then
             If Me.Mode = TELTANOREnumerations.DATA_FORM_MODE.MODE_ADD OrElse Me.Mode = TELTANOREnumerations.DATA_FORM_MODE.MODE_EDIT Then
                 If Me.Dirty = True Then
@@ -189,7 +189,7 @@ Partial Public Class frmSPMF
         SaveSettings()
     End Sub
 
-    Private Sub frmDSMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSPMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The order matters. BuildDT creates _Option and the grid table columns that BuildGrid
         ' binds to. LoadMasterFiles must fill _StatDedCodes before BuildGrid copies it into the
         ' code columns.

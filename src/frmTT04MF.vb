@@ -489,7 +489,7 @@ Partial Public Class frmTT04MF
 
     End Sub
 
-    Private Sub frmTT02MF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTT04MF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         _FormLoaded = True
 
