@@ -450,10 +450,10 @@ Partial Public Class frmHOMF
             ' state list.
             If Trim(_StateRecord.Kind) = "ST" Or Trim(_StateRecord.Kind) <> "CO" Then
                 With Me._State
-                    Dim statestate As DataRow = .NewRow()
-                    statestate("Value") = _StateRecord.Code
-                    statestate("Description") = _StateRecord.Code & " - " & _StateRecord.Name
-                    .Rows.Add(statestate)
+                    Dim stateRow As DataRow = .NewRow()
+                    stateRow("Value") = _StateRecord.Code
+                    stateRow("Description") = _StateRecord.Code & " - " & _StateRecord.Name
+                    .Rows.Add(stateRow)
                 End With
             End If
         Next

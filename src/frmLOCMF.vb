@@ -427,17 +427,17 @@ Partial Public Class frmLOCMF
     End Function
     Private Function GetStateLevels() As String
         Dim drState As DataRow
-        Dim [CSTR] As New PERPAY.M_COUNTRY_STATE
+        Dim countryState As New PERPAY.M_COUNTRY_STATE
 
         For Each kvpState As KeyValuePair(Of String, IMasterfileRetriever) In _CountryStateDictionary
-            [CSTR] = CType(kvpState.Value, PERPAY.M_COUNTRY_STATE)
+            countryState = CType(kvpState.Value, PERPAY.M_COUNTRY_STATE)
             ' Rows are added for every Kind except "CO".
-            If Trim([CSTR].Kind) = "ST" Or
-                    Trim([CSTR].Kind) <> "CO" Then
+            If Trim(countryState.Kind) = "ST" Or
+                    Trim(countryState.Kind) <> "CO" Then
                 With _State
                     drState = .NewRow()
-                    drState("Value") = CType([CSTR], PERPAY.M_COUNTRY_STATE).Code
-                    drState("Description") = CType([CSTR], PERPAY.M_COUNTRY_STATE).Code & " - " & [CSTR].Name
+                    drState("Value") = CType(countryState, PERPAY.M_COUNTRY_STATE).Code
+                    drState("Description") = CType(countryState, PERPAY.M_COUNTRY_STATE).Code & " - " & countryState.Name
                     .Rows.Add(drState)
                 End With
             End If

@@ -1691,15 +1691,15 @@ Partial Public Class frmPEMF
                     If drMyRow("Data_Type").ToString <> "N" Then Exit Sub
 
                     Dim grid As TELTANORGridNET = CType(sender, TELTANORGridNET)
-                    Dim decolderTextbox As New TELTANORMoneyTextBoxControl
-                    decolderTextbox.MoneyPrecision = CInt(drMyRow("Decimal_Places").ToString)
+                    Dim moneyBox As New TELTANORMoneyTextBoxControl
+                    moneyBox.MoneyPrecision = CInt(drMyRow("Decimal_Places").ToString)
                     ' Same maximum as Verify: Data_Length 5 and Decimal_Places 2 give 99999.99.
-                    decolderTextbox.MaxAmount = CDbl("".ToString.PadLeft(CInt(drMyRow("Data_Length").ToString), "9"c) + "." + "".ToString.PadLeft(CInt(drMyRow("Decimal_Places").ToString), "9"c))
-                    decolderTextbox.Text = grid.EditingControl.Text
+                    moneyBox.MaxAmount = CDbl("".ToString.PadLeft(CInt(drMyRow("Data_Length").ToString), "9"c) + "." + "".ToString.PadLeft(CInt(drMyRow("Decimal_Places").ToString), "9"c))
+                    moneyBox.Text = grid.EditingControl.Text
 
                     ' The cell is replaced with the money textbox's formatted value, using the
                     ' field's own precision and maximum.
-                    qgrdPayrollEditRules.SetCellValue(e.ColumnIndex, e.RowIndex, decolderTextbox.FormattedValue)
+                    qgrdPayrollEditRules.SetCellValue(e.ColumnIndex, e.RowIndex, moneyBox.FormattedValue)
 
             End Select
 

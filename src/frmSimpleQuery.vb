@@ -798,7 +798,7 @@ Partial Public Class frmSimpleQuery
             Return False
         End Try
     End Function
-    Private Sub ChangeRowInSiblings(ByVal CodeValue As String, ByVal Decription As String)
+    Private Sub ChangeRowInSiblings(ByVal CodeValue As String, ByVal Description As String)
         Try
             If _Siblings.Rows.Count > 0 Then
                 For iRow As Integer = 0 To _Siblings.Rows.Count - 1
@@ -806,7 +806,7 @@ Partial Public Class frmSimpleQuery
                         _Siblings.Rows(iRow)("Key") = RTrim(CodeValue)
                         ' Keeps the same "code - name" display format that LoadDropdownValues
                         ' builds.
-                        _Siblings.Rows(iRow)("Description") = RTrim(CodeValue) & " - " & RTrim(Decription)
+                        _Siblings.Rows(iRow)("Description") = RTrim(CodeValue) & " - " & RTrim(Description)
                         Exit For
                     End If
                 Next

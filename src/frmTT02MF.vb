@@ -236,13 +236,13 @@ Partial Public Class frmTT02MF
             Return _Mode
         End Get
         Set(ByVal value As TELTANOREnumerations.DATA_FORM_MODE)
-            Dim laf As Boolean
+            Dim addedAfterLoad As Boolean
 
             _AddedOnLoad = False
             ' Entering add mode after the form has loaded sets _AddedOnLoad again after
             ' SetFormMode, so LoadSiblings does not wait a second time.
             If Not (Mode = TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE) AndAlso (value = TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE) Then
-                laf = _FormLoaded
+                addedAfterLoad = _FormLoaded
             End If
             ' Leaving add or change mode for inspect with unsaved edits asks first. Yes exits
             ' before _Mode changes, so the user stays in the editing mode to save; No discards the
@@ -261,7 +261,7 @@ Partial Public Class frmTT02MF
             End If
             _Mode = value
             SetFormMode(value)
-            If laf Then
+            If addedAfterLoad Then
                 _AddedOnLoad = True
             End If
         End Set
@@ -419,9 +419,9 @@ Partial Public Class frmTT02MF
 #Region " Methods "
 
     Private Sub GetTXSIT03Tables()
-        Dim ej As DateTime = qdpEffDate.DateOnScreen
-        If IsDate(ej) AndAlso Not isZeroDate(ej) Then
-            Dim effDate As String = getCCYYMMDDStringFromDate(ej)
+        Dim effectiveDate As DateTime = qdpEffDate.DateOnScreen
+        If IsDate(effectiveDate) AndAlso Not isZeroDate(effectiveDate) Then
+            Dim effDate As String = getCCYYMMDDStringFromDate(effectiveDate)
             ' While this is set, sibling selections are ignored and the add-mode wait in
             ' LoadSiblings keeps looping.
             _GettingTT03Tables = True
@@ -441,9 +441,9 @@ Partial Public Class frmTT02MF
         Dim txsit03Local As TXSIT03 = FillTXSIT03Table()
         Dim effDate As String
         Dim rt As String
-        Dim ej As DateTime = qdpEffDate.DateOnScreen
-        If IsDate(ej) AndAlso Not isZeroDate(ej) Then
-            effDate = getCCYYMMDDStringFromDate(ej)
+        Dim effectiveDate As DateTime = qdpEffDate.DateOnScreen
+        If IsDate(effectiveDate) AndAlso Not isZeroDate(effectiveDate) Then
+            effDate = getCCYYMMDDStringFromDate(effectiveDate)
         Else
             MessageBox.Show("Please enter an effective date.", "Change Tax Table", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
@@ -454,7 +454,7 @@ Partial Public Class frmTT02MF
             DisplayMessage(Replace(msg, vbCrLf, ".  "))
             Exit Sub
         End If
-        txsit03Local.Txsit03EffDate = ej
+        txsit03Local.Txsit03EffDate = effectiveDate
         ' Change passes False, True; the add call passes True, False.
         rt = GlobalServerCalls.CallForTXSIT03Table_UpdateAdd(effDate, txsit03Local, False, True)
         ' "03" means success and "04" means failure, with the text in _LastErrorInfo. Any other
@@ -537,9 +537,9 @@ Partial Public Class frmTT02MF
         Try
             Dim txsit03Local As TXSIT03 = FillTXSIT03Table()
             Dim effDate As String
-            Dim ej As DateTime = txsit03Local.Txsit03EffDate
-            If IsDate(ej) AndAlso Not isZeroDate(ej) Then
-                effDate = getCCYYMMDDStringFromDate(ej)
+            Dim effectiveDate As DateTime = txsit03Local.Txsit03EffDate
+            If IsDate(effectiveDate) AndAlso Not isZeroDate(effectiveDate) Then
+                effDate = getCCYYMMDDStringFromDate(effectiveDate)
             Else
                 MessageBox.Show("Please enter an effective date.", "Change Tax Table", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
@@ -547,8 +547,8 @@ Partial Public Class frmTT02MF
 
             ' Checked with the server before verifying. A returned record with a non-zero date
             ' means a table already has this date.
-            Dim ejxx As Boolean = DoesTT03Exist(ej)
-            If ejxx Then
+            Dim tableExists As Boolean = DoesTT03Exist(effectiveDate)
+            If tableExists Then
                 MessageBox.Show("A Tax Table with this Effective Date already exists", "Add Tax Table", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
@@ -1077,14 +1077,14 @@ Partial Public Class frmTT02MF
         ' Takes the text before " : " as the date. For "09/17/2008 : Rates", InStr returns 11,
         ' Left keeps "09/17/2008 " and Trim leaves "09/17/2008". If there is no " : ", InStr
         ' returns 0, the empty result is not a date, and the form is cleared.
-        Dim ej As String = Strings.Left(qddSiblings.Text, InStr(qddSiblings.Text, " : ")).Trim
-        If Not IsDate(ej) Then
+        Dim dateText As String = Strings.Left(qddSiblings.Text, InStr(qddSiblings.Text, " : ")).Trim
+        If Not IsDate(dateText) Then
             ClearForm()
             SetSiblingsLabel()
             qdpEffDate.ClearDate()
             Exit Sub
         End If
-        Dim effDate As Date = CDate(ej)
+        Dim effDate As Date = CDate(dateText)
         ' GetTXSIT03Tables takes its date from qdpEffDate, so the picker is set before the fetch.
         qdpEffDate.Value = effDate
         GetTXSIT03Tables()
@@ -1235,9 +1235,9 @@ Partial Public Class frmTT02MF
     End Sub
 
     Private Function DoesTT03Exist(ByVal EffDate As Date) As Boolean
-        Dim txxsit03 As TXSIT03 = GlobalServerCalls.CallForTXSIT03Table(getCCYYMMDDStringFromDate(EffDate))
+        Dim foundTable As TXSIT03 = GlobalServerCalls.CallForTXSIT03Table(getCCYYMMDDStringFromDate(EffDate))
         ' A zero date in the returned record means no table exists for that date.
-        If Not isZeroDate(txxsit03.Txsit03EffDate) Then
+        If Not isZeroDate(foundTable.Txsit03EffDate) Then
             Return True
         End If
         Return False

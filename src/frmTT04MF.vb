@@ -1377,30 +1377,30 @@ Partial Public Class frmTT04MF
 
     Private Sub qmb_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles qmbACR.Validating, qmbEmployeeDisability.Validating, qmbEmployeeRate.Validating, qmbEmployerDisability.Validating, qmbEmployerRate.Validating
 
-        Dim qtxar As TELTANORMoneyTextBoxControl = CType(sender, TELTANORMoneyTextBoxControl)
+        Dim rateBox As TELTANORMoneyTextBoxControl = CType(sender, TELTANORMoneyTextBoxControl)
 
         ' Only values above MAX_RATE are clamped. e.Cancel is never set, so focus always moves on.
-        If qtxar.Equals(Me.qmbACR) Then
+        If rateBox.Equals(Me.qmbACR) Then
             If CDbl("0" & Me.qmbACR.Text) > MAX_RATE Then
                 Me.qmbACR.ClipText = MAX_RATE.ToString
                 Exit Sub
             End If
-        ElseIf qtxar.Equals(Me.qmbEmployeeDisability) Then
+        ElseIf rateBox.Equals(Me.qmbEmployeeDisability) Then
             If CDbl("0" & Me.qmbEmployeeDisability.Text) > MAX_RATE Then
                 Me.qmbEmployeeDisability.ClipText = MAX_RATE.ToString
                 Exit Sub
             End If
-        ElseIf qtxar.Equals(Me.qmbEmployeeRate) Then
+        ElseIf rateBox.Equals(Me.qmbEmployeeRate) Then
             If CDbl("0" & Me.qmbEmployeeRate.Text) > MAX_RATE Then
                 Me.qmbEmployeeRate.ClipText = MAX_RATE.ToString
                 Exit Sub
             End If
-        ElseIf qtxar.Equals(Me.qmbEmployerDisability) Then
+        ElseIf rateBox.Equals(Me.qmbEmployerDisability) Then
             If CDbl("0" & Me.qmbEmployerDisability.Text) > MAX_RATE Then
                 Me.qmbEmployerDisability.ClipText = MAX_RATE.ToString
                 Exit Sub
             End If
-        ElseIf qtxar.Equals(Me.qmbEmployerRate) Then
+        ElseIf rateBox.Equals(Me.qmbEmployerRate) Then
             If CDbl("0" & Me.qmbEmployerRate.Text) > MAX_RATE Then
                 Me.qmbEmployerRate.ClipText = MAX_RATE.ToString
                 Exit Sub

@@ -1349,20 +1349,20 @@ Partial Public Class frmTT10MF
         For i = records.Length - entrycount To records.Length - 1
             ' This pass starts just after the control lines counted above.
             If Strings.Left(records(i), 1) = "D" Then
-                Dim d0 As String = Mid(records(i), DescStart, DescLength).Trim
-                Dim l0 As Date = getDateFromCCYYMMDDString(Mid(records(i), DateStart, DateLength).Trim)
+                Dim lineDescription As String = Mid(records(i), DescStart, DescLength).Trim
+                Dim lineDate As Date = getDateFromCCYYMMDDString(Mid(records(i), DateStart, DateLength).Trim)
 
                 Dim sdate As String = ""
 
                 ' A missing or unreadable date is keyed as ZERO_DATE with blank date text.
                 ' Effective dates must be unique, because SortedDictionary.Add throws on a
                 ' repeated key, and any two undated lines share ZERO_DATE.
-                If IsDate(l0) AndAlso Not isZeroDate(l0) _
-                Then sdate = FormatTELTANORDate(l0) _
-                Else l0 = TELTANORDateTimePicker2.ZERO_DATE
+                If IsDate(lineDate) AndAlso Not isZeroDate(lineDate) _
+                Then sdate = FormatTELTANORDate(lineDate) _
+                Else lineDate = TELTANORDateTimePicker2.ZERO_DATE
 
                 'Load EFF date, and description
-                sdLookup.Add(l0, sdate & " : " & d0)
+                sdLookup.Add(lineDate, sdate & " : " & lineDescription)
                 ec += 1
             End If
         Next

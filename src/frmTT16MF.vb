@@ -1279,7 +1279,7 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
     Private Sub UpdateUtahStateTaxTable()
         ' The record is built from the grid before the date checks. It carries
         ' dtpEffDate.DateOnScreen as read at this moment.
-        Dim temptmsit01 As TXUTRET = FillUtahStateTaxTable()
+        Dim retirementTable As TXUTRET = FillUtahStateTaxTable()
         Dim str As String
 
         Dim dt As Date = dtpEffDate.DateOnScreen
@@ -1302,9 +1302,9 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
         Select Case Mode
             Case DATA_FORM_MODE.DATA_UPDATE_MODE
                 ' Add and update use the same server call and differ only in the last two flags.
-                ret = GlobalServerCalls.CallForUtahStateRetirementTable_UpdateAdd(UserDiNo, UserYear, str, temptmsit01, False, True)
+                ret = GlobalServerCalls.CallForUtahStateRetirementTable_UpdateAdd(UserDiNo, UserYear, str, retirementTable, False, True)
             Case DATA_FORM_MODE.DATA_ADD_MODE
-                ret = GlobalServerCalls.CallForUtahStateRetirementTable_UpdateAdd(UserDiNo, UserYear, str, temptmsit01, True, False)
+                ret = GlobalServerCalls.CallForUtahStateRetirementTable_UpdateAdd(UserDiNo, UserYear, str, retirementTable, True, False)
         End Select
 
         ' "03" is success, and "04" is failure with the reason in _LastErrorInfo. Any other code,
@@ -1368,9 +1368,9 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
     End Sub
     Private Function FillUtahStateTaxTable() As TXUTRET
         Dim tempTxutret As New TXUTRET
-        Dim x3Row, x6Row As Integer
-        x3Row = -1
-        x6Row = -1
+        Dim rs01Row, rs02Row As Integer
+        rs01Row = -1
+        rs02Row = -1
         Dim ndx As Integer
         ' Any exception in this Try is dropped, and the record built up to that point is still
         ' returned.
@@ -1428,10 +1428,10 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
                             ' end-edit pads it, so "1" and "01" both match. If more than one row
                             ' has "01" or "02", the last one found sets the summary rates.
                             If .Item(_GRD_RS, ndx).Value.ToString.PadLeft(2, "0"c) = "01" Then
-                                x3Row = ndx
+                                rs01Row = ndx
                             End If
                             If .Item(_GRD_RS, ndx).Value.ToString.PadLeft(2, "0"c) = "02" Then
-                                x6Row = ndx
+                                rs02Row = ndx
                             End If
                             tempTxutret.TxutretXRs(ndx) = .Item(_GRD_RS, ndx).Value.ToString
                             tempTxutret.TxutretXSded(ndx) = .Item(_GRD_SDED, ndx).Value.ToString
@@ -1477,14 +1477,14 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
                 ' Summary rates use the fractions already divided above. For example, EE 6.0000
                 ' and BO 0.5000 on the "01" row give NeRate 0.06 + 0.005 = 0.065. Without an "01"
                 ' or "02" row, these fields are not set here.
-                If x3Row <> -1 Then
-                    .TxutretNeRate = CDec(.TxutretXEeRate(x3Row)) + CDec(.TxutretXBoRate(x3Row))
-                    .TxutretNrRate = CDec(.TxutretXErRate(x3Row))
-                    .TxutretNr401kRate = CDec(.TxutretX401kRate(x3Row))
+                If rs01Row <> -1 Then
+                    .TxutretNeRate = CDec(.TxutretXEeRate(rs01Row)) + CDec(.TxutretXBoRate(rs01Row))
+                    .TxutretNrRate = CDec(.TxutretXErRate(rs01Row))
+                    .TxutretNr401kRate = CDec(.TxutretX401kRate(rs01Row))
                 End If
-                If x6Row <> -1 Then
-                    .TxutretCeRate = CDec(.TxutretXEeRate(x6Row)) + CDec(.TxutretXBoRate(x6Row))
-                    .TxutretCrRate = CDec(.TxutretXErRate(x6Row))
+                If rs02Row <> -1 Then
+                    .TxutretCeRate = CDec(.TxutretXEeRate(rs02Row)) + CDec(.TxutretXBoRate(rs02Row))
+                    .TxutretCrRate = CDec(.TxutretXErRate(rs02Row))
                 End If
             End With
         Catch ex As Exception
@@ -1494,11 +1494,11 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
     End Function
 
     Private Function FillCaliforniaStateTaxTable() As TXSIT05
-        Dim temptmsit06 As New TXSIT05
+        Dim tempTxsit05 As New TXSIT05
 
-        InitTT06Structure(temptmsit06)
+        InitTT06Structure(tempTxsit05)
 
-        Return temptmsit06
+        Return tempTxsit05
     End Function
 
     Private Sub InitTT06Structure(ByRef temptxsit05 As TXSIT05)

@@ -30,7 +30,7 @@ Partial Public Class frmWCMFChanges
     Private Sub frmWCMFChanges_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         LoadFormSettings(Me, 643, 497, "")
-        SeupToolbar()
+        SetupToolbar()
         SetUpMenuIcons()
         ' FormatMainGrid must run before LoadData, because LoadData writes to columns by position.
         FormatMainGrid()
@@ -160,7 +160,7 @@ Partial Public Class frmWCMFChanges
         End Try
     End Function
 
-    Private Sub SeupToolbar()
+    Private Sub SetupToolbar()
 
         Me.Icon = TELTANORGlobal.GetTELTANORIcon("icoQSSPERSONNEL24")
 

@@ -91,12 +91,12 @@ Public Class uctlCalendar
         End Set
     End Property
 
-    Public Sub DisplayShortLables()
-        AptCalendar.DisplayShortLables()
+    Public Sub DisplayShortLabels()
+        AptCalendar.DisplayShortLabels()
     End Sub
 
-    Public Sub HideShortLables()
-        AptCalendar.HideShortLables()
+    Public Sub HideShortLabels()
+        AptCalendar.HideShortLabels()
     End Sub
 
     Public Property CalendarDataTable() As DataTable

@@ -79,7 +79,7 @@ Public Class uctlMonthView
 
         InitializeComponent()
 
-        ' The short labels stay hidden until DisplayShortLables is called.
+        ' The short labels stay hidden until DisplayShortLabels is called.
         ShortPaidWorkLabel.Visibility = System.Windows.Visibility.Collapsed
         ShortPaidHolidaysLabel.Visibility = System.Windows.Visibility.Collapsed
         ShortPaidVacationLabel.Visibility = System.Windows.Visibility.Collapsed
@@ -194,10 +194,10 @@ Public Class uctlMonthView
     End Property
 
     ''' <summary>
-    ''' Shows the short lables.
+    ''' Shows the short labels.
     ''' </summary>
     ''' <remarks></remarks>
-    Public Sub DisplayShortLables()
+    Public Sub DisplayShortLabels()
         ShortPaidWorkLabel.Visibility = System.Windows.Visibility.Visible
         ShortPaidHolidaysLabel.Visibility = System.Windows.Visibility.Visible
         ShortPaidVacationLabel.Visibility = System.Windows.Visibility.Visible
@@ -205,13 +205,13 @@ Public Class uctlMonthView
     End Sub
 
     ''' <summary>
-    ''' Hides the short lables.
+    ''' Hides the short labels.
     ''' </summary>
     ''' <remarks>
     ''' Workers user control can sometimes hide the labels (In instances where the groupbox already
     ''' shows the total.)
     ''' </remarks>
-    Public Sub HideShortLables()
+    Public Sub HideShortLabels()
         ShortPaidWorkLabel.Visibility = System.Windows.Visibility.Collapsed
         ShortPaidHolidaysLabel.Visibility = System.Windows.Visibility.Collapsed
         ShortPaidVacationLabel.Visibility = System.Windows.Visibility.Collapsed

@@ -35,11 +35,11 @@ Partial Public Class uctlNewCalendar
             edit.DisplayVCRButtons = value
         End Set
     End Property
-    Public Sub DisplayShortLables()
-        edit.DisplayShortLables()
+    Public Sub DisplayShortLabels()
+        edit.DisplayShortLabels()
     End Sub
-    Public Sub HideShortLables()
-        edit.HideShortLables()
+    Public Sub HideShortLabels()
+        edit.HideShortLabels()
     End Sub
     Public Sub GoToMonth(ByVal NewDate As System.DateTime)
         edit.GoToMonth(NewDate)
