@@ -752,12 +752,12 @@ Partial Public Class frmGMAPMF
                 For i = 0 To .RowCount - 1
                     ' PadRight pads but never shortens. The layout depends on the editing limits
                     ' of 4 and 8 characters set in qgrdGMAP_EditingControlShowing.
-                    strBusLine &= CStr(.Item(_GRD_GROUP, i).Value.ToString.PadRight(4, " "c))
+                    strBusLine &= .Item(_GRD_GROUP, i).Value.ToString.PadRight(4, " "c)
                     strBusLine &= Space(30)
-                    strBusLine &= CStr(.Item(_GRD_DR, i).Value.ToString.PadRight(8, " "c))
-                    strBusLine &= CStr(.Item(_GRD_DR_SUB_OBJ, i).Value.ToString.PadRight(8, " "c))
-                    strBusLine &= CStr(.Item(_GRD_CR, i).Value.ToString.PadRight(8, " "c))
-                    strBusLine &= CStr(.Item(_GRD_CR_SUB_OBJ, i).Value.ToString.PadRight(8, " "c))
+                    strBusLine &= .Item(_GRD_DR, i).Value.ToString.PadRight(8, " "c)
+                    strBusLine &= .Item(_GRD_DR_SUB_OBJ, i).Value.ToString.PadRight(8, " "c)
+                    strBusLine &= .Item(_GRD_CR, i).Value.ToString.PadRight(8, " "c)
+                    strBusLine &= .Item(_GRD_CR_SUB_OBJ, i).Value.ToString.PadRight(8, " "c)
                 Next
             End With
 
@@ -1049,7 +1049,7 @@ Partial Public Class frmGMAPMF
                 If .Item(_GRD_DR, i).Value Is Nothing OrElse .Item(_GRD_DR, i).Value.ToString.PadLeft(8, "0"c) = "00000000" Then
                     objectBuf.Append(Space(8))
                 Else
-                    objectBuf.Append(CStr(.Item(_GRD_DR, i).Value.ToString.PadLeft(8, "0"c)))
+                    objectBuf.Append(.Item(_GRD_DR, i).Value.ToString.PadLeft(8, "0"c))
                 End If
 
                 ' When the district does not use sub objects, 8 spaces are still sent so each
@@ -1058,7 +1058,7 @@ Partial Public Class frmGMAPMF
                     If .Item(_GRD_DR_SUB_OBJ, i).Value Is Nothing OrElse .Item(_GRD_DR_SUB_OBJ, i).Value.ToString.PadLeft(8, "0"c) = "00000000" Then
                         objectBuf.Append(Space(8))
                     Else
-                        objectBuf.Append(CStr(.Item(_GRD_DR_SUB_OBJ, i).Value.ToString.PadLeft(8, "0"c)))
+                        objectBuf.Append(.Item(_GRD_DR_SUB_OBJ, i).Value.ToString.PadLeft(8, "0"c))
                     End If
                 Else
                     ' since sub object is not in use, put 8 blanks in
@@ -1072,14 +1072,14 @@ Partial Public Class frmGMAPMF
                 If .Item(_GRD_CR, i).Value Is Nothing OrElse .Item(_GRD_CR, i).Value.ToString.PadLeft(8, "0"c) = "00000000" Then
                     objectBuf.Append(Space(8))
                 Else
-                    objectBuf.Append(CStr(.Item(_GRD_CR, i).Value.ToString.PadLeft(8, "0"c)))
+                    objectBuf.Append(.Item(_GRD_CR, i).Value.ToString.PadLeft(8, "0"c))
                 End If
 
                 If .Columns(_GRD_CR_SUB_OBJ).Visible Then
                     If .Item(_GRD_CR_SUB_OBJ, i).Value Is Nothing OrElse .Item(_GRD_CR_SUB_OBJ, i).Value.ToString.PadLeft(8, "0"c) = "00000000" Then
                         objectBuf.Append(Space(8))
                     Else
-                        objectBuf.Append(CStr(.Item(_GRD_CR_SUB_OBJ, i).Value.ToString.PadLeft(8, "0"c)))
+                        objectBuf.Append(.Item(_GRD_CR_SUB_OBJ, i).Value.ToString.PadLeft(8, "0"c))
                     End If
                 Else
                     ' since sub object is not in use, put 8 blanks in

@@ -436,8 +436,8 @@ Partial Public Class frmLOCMF
                     Trim(countryState.Kind) <> "CO" Then
                 With _State
                     drState = .NewRow()
-                    drState("Value") = CType(countryState, PERPAY.M_COUNTRY_STATE).Code
-                    drState("Description") = CType(countryState, PERPAY.M_COUNTRY_STATE).Code & " - " & countryState.Name
+                    drState("Value") = countryState.Code
+                    drState("Description") = countryState.Code & " - " & countryState.Name
                     .Rows.Add(drState)
                 End With
             End If

@@ -830,7 +830,7 @@ Partial Public Class frmLOMF
                 Try
                     ' Preselects the code in column 0 of the grid's current row. A missing row or
                     ' value is ignored.
-                    .SelectedValue = CType(_mainForm.qgrdMasterFileData.GetCellValue(0, _mainForm.qgrdMasterFileData.GetCurrentRow), Object).ToString.Trim
+                    .SelectedValue = _mainForm.qgrdMasterFileData.GetCellValue(0, _mainForm.qgrdMasterFileData.GetCurrentRow).ToString.Trim
                 Catch ex As Exception
                     ' Do nothing....
                 End Try

@@ -232,8 +232,8 @@ Partial Friend Class frmPositionReport3DAP
 			Mid(strSpacedText, 6, 30) = txtReportTitle.Text.PadRight(30, Chr(32))
 			Mid(strSpacedText, 36, 1) = cboSort.SelectedValue.ToString
 			Mid(strSpacedText, 37, 1) = cboFormat.SelectedValue.ToString
-			Mid(strSpacedText, 38, 8) = getMMDDYYYYDateNoFormatFromDate(CDate(dtpPositionDateStart.DateOnScreen))
-			Mid(strSpacedText, 48, 8) = getMMDDYYYYDateNoFormatFromDate(CDate(dtpPositionDateEnd.DateOnScreen))
+			Mid(strSpacedText, 38, 8) = getMMDDYYYYDateNoFormatFromDate(dtpPositionDateStart.DateOnScreen)
+			Mid(strSpacedText, 48, 8) = getMMDDYYYYDateNoFormatFromDate(dtpPositionDateEnd.DateOnScreen)
 			Mid(strSpacedText, 58, 2) = cboYear.SelectedValue.ToString
 		Catch ex As Exception
 			_CreateReportMessage = ex.Message

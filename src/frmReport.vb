@@ -112,10 +112,10 @@ Partial Friend Class frmReport
                 ' "AB   Smith  " displays as "AB Smith". With KeyStart 1 and KeyLen 2 its key is
                 ' "AB".
                 If Section2Start > 0 Then
-                    x = CStr(Mid(value(i), 1, Section2Start - 1)).TrimEnd & " "
-                    y = CStr(Mid(value(i), Section2Start)).Trim
+                    x = Mid(value(i), 1, Section2Start - 1).TrimEnd & " "
+                    y = Mid(value(i), Section2Start).Trim
                 Else
-                    x = CStr(value(i)).TrimEnd
+                    x = value(i).TrimEnd
                 End If
                 'takes advantage of .net trimming
                 li = New TELTANORListItem((x & y).TrimEnd, Mid(value(i), KeyStart, KeyLen))
@@ -143,10 +143,10 @@ Partial Friend Class frmReport
             x = "" : y = ""
             For i As Int32 = 0 To value.Length - 1
                 If Section2Start > 0 Then
-                    x = CStr(Mid(value(i), 1, Section2Start - 1)).TrimEnd & " "
-                    y = CStr(Mid(value(i), Section2Start)).Trim
+                    x = Mid(value(i), 1, Section2Start - 1).TrimEnd & " "
+                    y = Mid(value(i), Section2Start).Trim
                 Else
-                    x = CStr(value(i)).TrimEnd
+                    x = value(i).TrimEnd
                 End If
                 li = New TELTANORListItem(x & y, Mid(value(i), KeyStart, KeyLen))
                 qddCustomList2.AddItem(li)

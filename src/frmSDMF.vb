@@ -388,7 +388,7 @@ Partial Public Class frmSDMF
             _FormLoading = True
             holdValue = _mainForm.GoToFirstRow(1)
             If holdValue.Trim <> "" Then
-                SetDropDowns(CStr(holdValue))
+                SetDropDowns(holdValue)
             End If
         Catch ex As Exception
         Finally
@@ -409,7 +409,7 @@ Partial Public Class frmSDMF
             _FormLoading = True
             holdValue = _mainForm.GoToPreviousRow(1)
             If holdValue.Trim <> "" Then
-                SetDropDowns(CStr(holdValue))
+                SetDropDowns(holdValue)
             End If
         Catch ex As Exception
         Finally
@@ -432,7 +432,7 @@ Partial Public Class frmSDMF
 
             holdValue = _mainForm.GoToNextRow(1)
             If holdValue.Trim <> "" Then
-                SetDropDowns(CStr(holdValue))
+                SetDropDowns(holdValue)
             End If
         Catch ex As Exception
         Finally
@@ -453,7 +453,7 @@ Partial Public Class frmSDMF
             _FormLoading = True
             holdValue = _mainForm.GoToLastRow(1)
             If holdValue.Trim <> "" Then
-                SetDropDowns(CStr(holdValue))
+                SetDropDowns(holdValue)
             End If
         Catch ex As Exception
         Finally

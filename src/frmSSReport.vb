@@ -48,18 +48,18 @@ Partial Friend Class frmSSReport
     End Sub
     Public Property MFID As String
         Get
-            Return DirectCast(Me, frmSSReport)._MFID
+            Return _MFID
         End Get
         Set(ByVal Value As String)
-            DirectCast(Me, frmSSReport)._MFID = Value
+            _MFID = Value
         End Set
     End Property
     Public Property MasterFileName As String
         Get
-            Return DirectCast(Me, frmSSReport)._MasterFileName
+            Return _MasterFileName
         End Get
         Set(ByVal Value As String)
-            DirectCast(Me, frmSSReport)._MasterFileName = Value
+            _MasterFileName = Value
         End Set
     End Property
     Public WriteOnly Property FY4 As String
@@ -76,13 +76,13 @@ Partial Friend Class frmSSReport
     End Property
     Public Property UseSortOption As Boolean
         Get
-            Return DirectCast(Me, frmSSReport)._UseSortOption
+            Return _UseSortOption
         End Get
         Set(ByVal Value As Boolean)
-            DirectCast(Me, frmSSReport)._UseSortOption = Value
+            _UseSortOption = Value
             ' When hidden, an empty sort value is sent instead of the combo's tag.
-            DirectCast(Me, frmSSReport).qlSortOption.Visible = Value
-            DirectCast(Me, frmSSReport).qddSortOption.Visible = Value
+            qlSortOption.Visible = Value
+            qddSortOption.Visible = Value
         End Set
     End Property
     Private Sub frmSSReport_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated

@@ -370,7 +370,7 @@ Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
                 ' are doubled for the filter syntax, so O'K becomes Key = 'O''K'.
                 Dim FoundKey() As System.Data.DataRow = _Siblings.Select("Key = '" & Replace(Trim(txtCode.Text), "'", "''") & "'")
                 If Not FoundKey Is Nothing AndAlso FoundKey.Length > 0 Then
-                    DisplayMessage(CStr(Trim(txtCode.Text) & " already exists"))
+                    DisplayMessage(Trim(txtCode.Text) & " already exists")
                     txtCode.Focus()
                     Return False
                 Else

@@ -125,7 +125,7 @@ Partial Public Class frmSimpleQuery
             If msmfMasterFile.Masterfile.HasAdditionalFields AndAlso msmfMasterFile.NumberOfAdditionalFields > 0 Then
                 Dim increaseInHeight As Integer
                 ' The form grows 26 pixels per additional field. For example, 3 fields add 78.
-                increaseInHeight = CInt(26 * msmfMasterFile.NumberOfAdditionalFields)
+                increaseInHeight = 26 * msmfMasterFile.NumberOfAdditionalFields
                 Me.Height += increaseInHeight
                 For intfield As Integer = 0 To msmfMasterFile.NumberOfAdditionalFields - 1
                     'Create and place an additional text box if we have additional fields
@@ -221,7 +221,7 @@ Partial Public Class frmSimpleQuery
                     Exit Sub
                 End If
             End If
-            Dim frmParent As frmMain = CType(EntryPoint._mainForm, frmMain)
+            Dim frmParent As frmMain = EntryPoint._mainForm
             ' The main form is moved to the chosen code before the record is read back from it.
             frmParent.GoToRowForCode(cboSiblings.SelectedValue.ToString, 0)
             msmfMasterFile = frmParent.GetMasterFileRecord(False, TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.dmModeNone, False)
@@ -308,7 +308,7 @@ Partial Public Class frmSimpleQuery
                     Exit Sub
                 End If
             End If
-            Dim frmParent As frmMain = CType(EntryPoint._mainForm, frmMain)
+            Dim frmParent As frmMain = EntryPoint._mainForm
             Dim sRet As String
             ' A blank return means the main form did not move, so nothing is reloaded.
             sRet = frmParent.GoToFirstRow(0)
@@ -335,7 +335,7 @@ Partial Public Class frmSimpleQuery
                     Exit Sub
                 End If
             End If
-            Dim frmParent As frmMain = CType(EntryPoint._mainForm, frmMain)
+            Dim frmParent As frmMain = EntryPoint._mainForm
             Dim sRet As String
             sRet = frmParent.GoToPreviousRow(0)
             If sRet.Trim <> "" Then
@@ -359,7 +359,7 @@ Partial Public Class frmSimpleQuery
                     Exit Sub
                 End If
             End If
-            Dim frmParent As frmMain = CType(EntryPoint._mainForm, frmMain)
+            Dim frmParent As frmMain = EntryPoint._mainForm
             Dim sRet As String
             sRet = frmParent.GoToNextRow(0)
             If sRet.Trim <> "" Then
@@ -382,7 +382,7 @@ Partial Public Class frmSimpleQuery
                     Exit Sub
                 End If
             End If
-            Dim frmParent As frmMain = CType(EntryPoint._mainForm, frmMain)
+            Dim frmParent As frmMain = EntryPoint._mainForm
             Dim sRet As String
             sRet = frmParent.GoToLastRow(0)
             If sRet.Trim <> "" Then
@@ -400,7 +400,7 @@ Partial Public Class frmSimpleQuery
         If Me.Cursor = Cursors.WaitCursor Then Exit Sub
         Try
             Me.Cursor = Cursors.WaitCursor
-            TELTANORFormPrinter.PrintForm(CType(Me, Form), True, True)
+            TELTANORFormPrinter.PrintForm(Me, True, True)
         Catch ex As Exception
         Finally
             Me.Cursor = Cursors.Default
@@ -642,7 +642,7 @@ Partial Public Class frmSimpleQuery
                 .name = txtName.Text
                 Dim txt As TELTANORTextBox
                 If msmfMasterFile.Masterfile.HasAdditionalFields Then
-                    For ic As Integer = 0 To CInt(.NumberOfAdditionalFields - 1)
+                    For ic As Integer = 0 To .NumberOfAdditionalFields - 1
                         txt = TryCast(FindControlByName(Me, String.Concat("txtAdditional", CStr(ic))), TELTANORTextBox)
                         .AddDataToAdditionalField(msmfMasterFile.AdditionalFieldsDefinition(ic).FieldNum, txt.Text)
                     Next
@@ -704,7 +704,7 @@ Partial Public Class frmSimpleQuery
             Else
                 'set the selected index to 0 and then execute a "go to row " for that select row
                 cboSiblings.SelectedIndex = 0
-                Dim frmParent As frmMain = CType(EntryPoint._mainForm, frmMain)
+                Dim frmParent As frmMain = EntryPoint._mainForm
                 frmParent.GoToRowForCode(cboSiblings.SelectedValue.ToString, 0)
                 msmfMasterFile = EntryPoint._mainForm.GetMasterFileRecord(False, TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.dmModeNone, False)
                 LoadData()
@@ -820,7 +820,7 @@ Partial Public Class frmSimpleQuery
         Dim datarec As String = ""
         If msmfMasterFile.Masterfile.HasAdditionalFields Then
             Try
-                For dx As Integer = 0 To CInt(msmfMasterFile.NumberOfAdditionalFields - 1)
+                For dx As Integer = 0 To msmfMasterFile.NumberOfAdditionalFields - 1
                     datarec &= msmfMasterFile.GetAddlDataRec(dx).value
                 Next
             Catch Ex As Exception
@@ -1008,7 +1008,7 @@ Partial Public Class frmSimpleQuery
     Private Sub SetUpStatusStrips()
         'Set up the statusstrip for the forms. StatusStrip is docked higher up than the regular toolstrip, thereby 
         'imparting the statusstrip more priority
-        _SSManager = New TELTANORStatusStripManager(CType(Me, Form))
+        _SSManager = New TELTANORStatusStripManager(Me)
         ' Statustrip panels are in the following order : [chkNumber][chkPageNumber][chkRecordNumber][chkDirtyPanel][chkDataAccessMode][chkCurrentUser][chkCurrentDI][chkCurrentYear][chkPrinter]
         ' To display the appropriate information on the statusstrip, set the value of chkNumber and so on, as required. For example the TELTANORDataEntry sets these values to false
         ' This order is critical only so much as you should be aware of this when supplying any arguments to the method as all arguments have a particular display of name and value.
@@ -1119,7 +1119,7 @@ Partial Public Class frmSimpleQuery
                     tslAudit.Text = CreateAuditInfo(.AuditID, .AuditDate, .AuditTime)
                     If .Masterfile.HasAdditionalFields Then
                         Try
-                            For dx As Integer = 0 To CInt(.NumberOfAdditionalFields - 1)
+                            For dx As Integer = 0 To .NumberOfAdditionalFields - 1
                                 Dim txt As TELTANORTextBox
                                 txt = TryCast(FindControlByName(Me, "txtAdditional" & CStr(dx)), TELTANORTextBox)
                                 txt.Text = .GetAddlDataRec(dx).value

@@ -1324,7 +1324,7 @@ Partial Public Class frmTT04MF
             ' This pads so "HSS/OASIS" ends at column 93, which is 93 - 64 - 9 = 20 spaces in the
             ' example above. A negative width makes PadRight throw, and the catch returns an empty
             ' header.
-            i = CType(93 - sb.ToString.Length - "HSS/OASIS".Length, Integer)
+            i = 93 - sb.ToString.Length - "HSS/OASIS".Length
             s = s.PadRight(i, " "c)
             sb.Append(s)
 

@@ -677,8 +677,8 @@ Public Class uctlMonthView
 
             'Now update the paid work stats.
             Dim e As New TotalChangedEventArgs
-            e.Holidays = CType(sumHoliday, Decimal)
-            e.VacationDays = CType(sumVacation, Decimal)
+            e.Holidays = sumHoliday
+            e.VacationDays = sumVacation
             ' Half days count 0.5 and quarter days 0.25. For example, 20 W, 3 / and 2 \ give 20 +
             ' 1.5 + 0.5 = 22. The multiplications run in Double, and rounding to 2 places before
             ' the cast removes any binary fraction that arithmetic may leave.
