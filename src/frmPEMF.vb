@@ -264,14 +264,14 @@ Partial Public Class frmPEMF
             ' read cells by index.
             .Columns.Add(colCodeVal)
 
-            .Columns(0).Name = _GRD_FIELD_NAME
-            .Columns(0).HeaderText = _GRD_FIELD_NAME
-            .Columns(0).ReadOnly = False
-            .Columns(0).Visible = True
-            .Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(0).Width = 475
-            .Columns(0).DefaultCellStyle.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            .Columns(_GRD_FIELD).Name = _GRD_FIELD_NAME
+            .Columns(_GRD_FIELD).HeaderText = _GRD_FIELD_NAME
+            .Columns(_GRD_FIELD).ReadOnly = False
+            .Columns(_GRD_FIELD).Visible = True
+            .Columns(_GRD_FIELD).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_FIELD).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_FIELD).Width = 475
+            .Columns(_GRD_FIELD).DefaultCellStyle.Font = New System.Drawing.Font("Courier New", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 
             'Q Column
             Dim colQVal As New DataGridViewComboBoxColumn()
@@ -281,13 +281,13 @@ Partial Public Class frmPEMF
 
             .Columns.Add(colQVal)
 
-            .Columns(1).Name = _GRD_Q_NAME
-            .Columns(1).HeaderText = _GRD_Q_NAME
-            .Columns(1).ReadOnly = False
-            .Columns(1).Visible = True
-            .Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(1).Width = 50
+            .Columns(_GRD_Q).Name = _GRD_Q_NAME
+            .Columns(_GRD_Q).HeaderText = _GRD_Q_NAME
+            .Columns(_GRD_Q).ReadOnly = False
+            .Columns(_GRD_Q).Visible = True
+            .Columns(_GRD_Q).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_Q).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_Q).Width = 50
 
             'Op Column
             Dim colOpVal As New DataGridViewComboBoxColumn()
@@ -298,67 +298,67 @@ Partial Public Class frmPEMF
 
             .Columns.Add(colOpVal)
 
-            .Columns(2).Name = _GRD_OP_NAME
-            .Columns(2).HeaderText = "Op"
-            .Columns(2).ReadOnly = False
-            .Columns(2).Visible = True
-            .Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(2).Width = 50
+            .Columns(_GRD_OP).Name = _GRD_OP_NAME
+            .Columns(_GRD_OP).HeaderText = "Op"
+            .Columns(_GRD_OP).ReadOnly = False
+            .Columns(_GRD_OP).Visible = True
+            .Columns(_GRD_OP).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_OP).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_OP).Width = 50
 
             Dim qTextBoxCol1 As New TELTANORTextBoxColumn()
             .Columns.Add(qTextBoxCol1)
-            .Columns(3).Name = _GRD_LOW1_NAME
-            .Columns(3).HeaderText = "Low"
-            .Columns(3).Visible = True
-            .Columns(3).Width = 100
-            .Columns(3).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(3).ReadOnly = False
+            .Columns(_GRD_LOW1).Name = _GRD_LOW1_NAME
+            .Columns(_GRD_LOW1).HeaderText = "Low"
+            .Columns(_GRD_LOW1).Visible = True
+            .Columns(_GRD_LOW1).Width = 100
+            .Columns(_GRD_LOW1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_LOW1).ReadOnly = False
 
             Dim qTextBoxCol2 As New TELTANORTextBoxColumn()
             .Columns.Add(qTextBoxCol2)
-            .Columns(4).Name = _GRD_HIGH1_NAME
-            .Columns(4).HeaderText = "High"
-            .Columns(4).Visible = True
-            .Columns(4).Width = 100
-            .Columns(4).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(4).ReadOnly = False
+            .Columns(_GRD_HIGH1).Name = _GRD_HIGH1_NAME
+            .Columns(_GRD_HIGH1).HeaderText = "High"
+            .Columns(_GRD_HIGH1).Visible = True
+            .Columns(_GRD_HIGH1).Width = 100
+            .Columns(_GRD_HIGH1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_HIGH1).ReadOnly = False
 
             Dim qTextBoxCol3 As New TELTANORTextBoxColumn()
             .Columns.Add(qTextBoxCol3)
-            .Columns(5).Name = _GRD_LOW2_NAME
-            .Columns(5).HeaderText = "Low"
-            .Columns(5).Visible = True
-            .Columns(5).Width = 100
-            .Columns(5).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(5).ReadOnly = False
+            .Columns(_GRD_LOW2).Name = _GRD_LOW2_NAME
+            .Columns(_GRD_LOW2).HeaderText = "Low"
+            .Columns(_GRD_LOW2).Visible = True
+            .Columns(_GRD_LOW2).Width = 100
+            .Columns(_GRD_LOW2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_LOW2).ReadOnly = False
 
             Dim qTextBoxCol4 As New TELTANORTextBoxColumn()
             .Columns.Add(qTextBoxCol4)
-            .Columns(6).Name = _GRD_HIGH2_NAME
-            .Columns(6).HeaderText = "High"
-            .Columns(6).Visible = True
-            .Columns(6).Width = 100
-            .Columns(6).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(6).ReadOnly = False
+            .Columns(_GRD_HIGH2).Name = _GRD_HIGH2_NAME
+            .Columns(_GRD_HIGH2).HeaderText = "High"
+            .Columns(_GRD_HIGH2).Visible = True
+            .Columns(_GRD_HIGH2).Width = 100
+            .Columns(_GRD_HIGH2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_HIGH2).ReadOnly = False
 
             Dim qTextBoxCol5 As New TELTANORTextBoxColumn()
             .Columns.Add(qTextBoxCol5)
-            .Columns(7).Name = _GRD_LOW3_NAME
-            .Columns(7).HeaderText = "Low"
-            .Columns(7).Visible = True
-            .Columns(7).Width = 100
-            .Columns(7).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(7).ReadOnly = False
+            .Columns(_GRD_LOW3).Name = _GRD_LOW3_NAME
+            .Columns(_GRD_LOW3).HeaderText = "Low"
+            .Columns(_GRD_LOW3).Visible = True
+            .Columns(_GRD_LOW3).Width = 100
+            .Columns(_GRD_LOW3).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_LOW3).ReadOnly = False
 
             Dim qTextBoxCol6 As New TELTANORTextBoxColumn()
             .Columns.Add(qTextBoxCol6)
-            .Columns(8).Name = _GRD_HIGH3_NAME
-            .Columns(8).HeaderText = "High"
-            .Columns(8).Visible = True
-            .Columns(8).Width = 100
-            .Columns(8).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(8).ReadOnly = False
+            .Columns(_GRD_HIGH3).Name = _GRD_HIGH3_NAME
+            .Columns(_GRD_HIGH3).HeaderText = "High"
+            .Columns(_GRD_HIGH3).Visible = True
+            .Columns(_GRD_HIGH3).Width = 100
+            .Columns(_GRD_HIGH3).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_HIGH3).ReadOnly = False
 
             .DataSource = _EditRuleData
 
@@ -843,19 +843,19 @@ Partial Public Class frmPEMF
                 ' 10 each (4+2+2+60). This matches the layout BuildFieldData reads back. Rows
                 ' whose Field is blank are skipped, so blank grid rows never reach the record.
                 For rowCounter = 0 To qgrdPayrollEditRules.RowCount - 1
-                    If qgrdPayrollEditRules.Rows(rowCounter).Cells(0).Value.ToString <> "" Then
+                    If qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_FIELD).Value.ToString <> "" Then
                         intLineChangesCount += 1
                         ' PadRight only pads and never truncates. A value longer than its width
                         ' would push every later field of the line out of place.
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(0).Value.ToString.PadRight(4, " "c)  'Field
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(1).Value.ToString.PadRight(2, " "c)  'Q
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(2).Value.ToString.PadRight(2, " "c)  'Op
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(3).Value.ToString.PadRight(10, " "c)  'Low1
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(4).Value.ToString.PadRight(10, " "c)  'High1
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(5).Value.ToString.PadRight(10, " "c)  'Low2
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(6).Value.ToString.PadRight(10, " "c)  'High2
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(7).Value.ToString.PadRight(10, " "c)  'Low3
-                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(8).Value.ToString.PadRight(10, " "c)  'High3
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_FIELD).Value.ToString.PadRight(4, " "c)  'Field
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_Q).Value.ToString.PadRight(2, " "c)  'Q
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_OP).Value.ToString.PadRight(2, " "c)  'Op
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_LOW1).Value.ToString.PadRight(10, " "c)  'Low1
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_HIGH1).Value.ToString.PadRight(10, " "c)  'High1
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_LOW2).Value.ToString.PadRight(10, " "c)  'Low2
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_HIGH2).Value.ToString.PadRight(10, " "c)  'High2
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_LOW3).Value.ToString.PadRight(10, " "c)  'Low3
+                        .mstrRecordToSave &= qgrdPayrollEditRules.Rows(rowCounter).Cells(_GRD_HIGH3).Value.ToString.PadRight(10, " "c)  'High3
 
                     End If
 
@@ -958,27 +958,27 @@ Partial Public Class frmPEMF
             For i = 0 To qgrdPayrollEditRules.RowCount - 1
 
                 ' Rows with an empty Field are ignored, matching the rows Save skips.
-                If qgrdPayrollEditRules.Rows(i).Cells(0).Value.ToString <> "" Then
+                If qgrdPayrollEditRules.Rows(i).Cells(_GRD_FIELD).Value.ToString <> "" Then
 
                     'The rules are not verified until the row is committed or changed so try to make sure that the appropriate
                     'rules are enforced here
-                    If qgrdPayrollEditRules.Rows(i).Cells(1).Value.ToString = "" Then
+                    If qgrdPayrollEditRules.Rows(i).Cells(_GRD_Q).Value.ToString = "" Then
                         DisplayMessage("If Field is entered, Qualifier is required")
                         Me.rbSoft.Focus()
                         Return False
 
                     End If
 
-                    If qgrdPayrollEditRules.Rows(i).Cells(1).Value.ToString = "Q" Then boofoundRowQVal = True
+                    If qgrdPayrollEditRules.Rows(i).Cells(_GRD_Q).Value.ToString = "Q" Then boofoundRowQVal = True
                     ' These flags are set before the row's value checks, but a failing row returns
                     ' at once, so the flags matter only when every row passes.
-                    If qgrdPayrollEditRules.Rows(i).Cells(1).Value.ToString = "I" OrElse qgrdPayrollEditRules.Rows(i).Cells(1).Value.ToString = "X" Then boofoundRowIorX = True
-                    If qgrdPayrollEditRules.Rows(i).Cells(3).Value.ToString = "" AndAlso _
-                         qgrdPayrollEditRules.Rows(i).Cells(4).Value.ToString = "" AndAlso _
-                         qgrdPayrollEditRules.Rows(i).Cells(5).Value.ToString = "" AndAlso _
-                         qgrdPayrollEditRules.Rows(i).Cells(6).Value.ToString = "" AndAlso _
-                         qgrdPayrollEditRules.Rows(i).Cells(7).Value.ToString = "" AndAlso _
-                         qgrdPayrollEditRules.Rows(i).Cells(8).Value.ToString = "" Then
+                    If qgrdPayrollEditRules.Rows(i).Cells(_GRD_Q).Value.ToString = "I" OrElse qgrdPayrollEditRules.Rows(i).Cells(_GRD_Q).Value.ToString = "X" Then boofoundRowIorX = True
+                    If qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW1).Value.ToString = "" AndAlso _
+                         qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH1).Value.ToString = "" AndAlso _
+                         qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW2).Value.ToString = "" AndAlso _
+                         qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH2).Value.ToString = "" AndAlso _
+                         qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW3).Value.ToString = "" AndAlso _
+                         qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH3).Value.ToString = "" Then
                         DisplayMessage("If Field is entered, at least one value or range must be entered")
                         Me.qgrdPayrollEditRules.Focus()
                         Return False
@@ -986,12 +986,12 @@ Partial Public Class frmPEMF
 
                     ' When an Operator is set, the line compares against a single value, so only
                     ' Low1 may be filled.
-                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(2).Value.ToString) <> "" Then
-                        If qgrdPayrollEditRules.Rows(i).Cells(4).Value.ToString <> "" OrElse _
-                            qgrdPayrollEditRules.Rows(i).Cells(5).Value.ToString <> "" OrElse _
-                            qgrdPayrollEditRules.Rows(i).Cells(6).Value.ToString <> "" OrElse _
-                            qgrdPayrollEditRules.Rows(i).Cells(7).Value.ToString <> "" OrElse _
-                            qgrdPayrollEditRules.Rows(i).Cells(8).Value.ToString <> "" Then
+                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_OP).Value.ToString) <> "" Then
+                        If qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH1).Value.ToString <> "" OrElse _
+                            qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW2).Value.ToString <> "" OrElse _
+                            qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH2).Value.ToString <> "" OrElse _
+                            qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW3).Value.ToString <> "" OrElse _
+                            qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH3).Value.ToString <> "" Then
 
                             DisplayMessage("If an Operator is entered, only the first Low value may be entered.")
                             Me.qgrdPayrollEditRules.Focus()
@@ -1004,7 +1004,7 @@ Partial Public Class frmPEMF
                     ' Rows.Find needs a primary key on _PERulesFields. If the code is not found,
                     ' drMyRow is Nothing and the next line throws; the outer Catch then makes
                     ' Verify return False with no message.
-                    drMyRow = _PERulesFields.Rows.Find(Trim(qgrdPayrollEditRules.Rows(i).Cells(0).Value.ToString))
+                    drMyRow = _PERulesFields.Rows.Find(Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_FIELD).Value.ToString))
                     Dim datatype As String = drMyRow("Data_Type").ToString
                     If datatype = "N" Then
                         Dim maxval As Double
@@ -1012,7 +1012,7 @@ Partial Public Class frmPEMF
                         ' places. For example, Data_Length 5 and Decimal_Places 2 give "99999" +
                         ' "." + "99" = 99999.99.
                         maxval = CDbl("".ToString.PadLeft(CInt(drMyRow("Data_Length").ToString), "9"c) + "." + "".ToString.PadLeft(CInt(drMyRow("Decimal_Places").ToString), "9"c))
-                        For j = 3 To 8
+                        For j = _GRD_LOW1 To _GRD_HIGH3
                             If qgrdPayrollEditRules.Rows(i).Cells(j).Value.ToString <> "" Then
                                 If CDbl(qgrdPayrollEditRules.Rows(i).Cells(j).Value.ToString) > maxval Then
                                     DisplayMessage("The value may not be greater than " + maxval.ToString + ".")
@@ -1023,7 +1023,7 @@ Partial Public Class frmPEMF
                         Next
 
                     Else
-                        For j = 3 To 8
+                        For j = _GRD_LOW1 To _GRD_HIGH3
                             If qgrdPayrollEditRules.Rows(i).Cells(j).Value.ToString.Length > CInt(drMyRow("Data_Length").ToString) Then
                                 DisplayMessage("The value may not be more than " + drMyRow("Data_Length").ToString + " characters.")
                                 Me.qgrdPayrollEditRules.Focus()
@@ -1033,10 +1033,10 @@ Partial Public Class frmPEMF
 
                     End If
 
-                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(3).Value.ToString) <> "" Then
-                        If Trim(qgrdPayrollEditRules.Rows(i).Cells(4).Value.ToString) <> "" Then
+                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW1).Value.ToString) <> "" Then
+                        If Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH1).Value.ToString) <> "" Then
                             If drMyRow("Data_Type").ToString = "N" Then
-                                If CDbl(qgrdPayrollEditRules.Rows(i).Cells(3).Value.ToString) > CDbl(qgrdPayrollEditRules.Rows(i).Cells(4).Value.ToString) Then
+                                If CDbl(qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW1).Value.ToString) > CDbl(qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH1).Value.ToString) Then
                                     DisplayMessage("The Low Value may not be greater than the High")
                                     Me.qgrdPayrollEditRules.Focus()
                                     Return False
@@ -1044,7 +1044,7 @@ Partial Public Class frmPEMF
                             Else
                                 ' For non-numeric fields this compares the values as text, so "10"
                                 ' sorts before "9". Only numeric fields are compared by value.
-                                If qgrdPayrollEditRules.Rows(i).Cells(3).Value.ToString > qgrdPayrollEditRules.Rows(i).Cells(4).Value.ToString Then
+                                If qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW1).Value.ToString > qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH1).Value.ToString Then
                                     DisplayMessage("The Low Value may not be greater than the High")
                                     Me.qgrdPayrollEditRules.Focus()
                                     Return False
@@ -1053,16 +1053,16 @@ Partial Public Class frmPEMF
                         End If
                     End If
 
-                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(5).Value.ToString) <> "" Then
-                        If Trim(qgrdPayrollEditRules.Rows(i).Cells(6).Value.ToString) <> "" Then
+                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW2).Value.ToString) <> "" Then
+                        If Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH2).Value.ToString) <> "" Then
                             If drMyRow("Data_Type").ToString = "N" Then
-                                If CDbl(qgrdPayrollEditRules.Rows(i).Cells(5).Value.ToString) > CDbl(qgrdPayrollEditRules.Rows(i).Cells(6).Value.ToString) Then
+                                If CDbl(qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW2).Value.ToString) > CDbl(qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH2).Value.ToString) Then
                                     DisplayMessage("The Low Value may not be greater than the High")
                                     Me.qgrdPayrollEditRules.Focus()
                                     Return False
                                 End If
                             Else
-                                If qgrdPayrollEditRules.Rows(i).Cells(5).Value.ToString > qgrdPayrollEditRules.Rows(i).Cells(6).Value.ToString Then
+                                If qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW2).Value.ToString > qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH2).Value.ToString Then
                                     DisplayMessage("The Low Value may not be greater than the High")
                                     Me.qgrdPayrollEditRules.Focus()
                                     Return False
@@ -1071,16 +1071,16 @@ Partial Public Class frmPEMF
                         End If
                     End If
 
-                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(7).Value.ToString) <> "" Then
-                        If Trim(qgrdPayrollEditRules.Rows(i).Cells(8).Value.ToString) <> "" Then
+                    If Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW3).Value.ToString) <> "" Then
+                        If Trim(qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH3).Value.ToString) <> "" Then
                             If drMyRow("Data_Type").ToString = "N" Then
-                                If CDbl(qgrdPayrollEditRules.Rows(i).Cells(7).Value.ToString) > CDbl(qgrdPayrollEditRules.Rows(i).Cells(8).Value.ToString) Then
+                                If CDbl(qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW3).Value.ToString) > CDbl(qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH3).Value.ToString) Then
                                     DisplayMessage("The Low Value may not be greater than the High")
                                     Me.qgrdPayrollEditRules.Focus()
                                     Return False
                                 End If
                             Else
-                                If qgrdPayrollEditRules.Rows(i).Cells(7).Value.ToString > qgrdPayrollEditRules.Rows(i).Cells(8).Value.ToString Then
+                                If qgrdPayrollEditRules.Rows(i).Cells(_GRD_LOW3).Value.ToString > qgrdPayrollEditRules.Rows(i).Cells(_GRD_HIGH3).Value.ToString Then
                                     DisplayMessage("The Low Value may not be greater than the High")
                                     Me.qgrdPayrollEditRules.Focus()
                                     Return False
@@ -1681,12 +1681,12 @@ Partial Public Class frmPEMF
             qgrdPayrollEditRules.EndEdit() 'Need to stop editing to set the rowstate to dirty
 
             Select Case e.ColumnIndex
-                Case 0  'Field
+                Case _GRD_FIELD  'Field
 
-                Case 3, 4, 5, 6, 7, 8
+                Case _GRD_LOW1, _GRD_HIGH1, _GRD_LOW2, _GRD_HIGH2, _GRD_LOW3, _GRD_HIGH3
                     'Only Validate Low or High
                     Dim drMyRow As DataRow
-                    drMyRow = _PERulesFields.Rows.Find(Trim(qgrdPayrollEditRules.Rows(qgrdPayrollEditRules.CurrentCell.RowIndex).Cells(0).Value.ToString))
+                    drMyRow = _PERulesFields.Rows.Find(Trim(qgrdPayrollEditRules.Rows(qgrdPayrollEditRules.CurrentCell.RowIndex).Cells(_GRD_FIELD).Value.ToString))
                     ' Only numeric fields are reformatted; text values are left as typed.
                     If drMyRow("Data_Type").ToString <> "N" Then Exit Sub
 
@@ -1718,10 +1718,10 @@ Partial Public Class frmPEMF
     Private Sub qgrdRules_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPayrollEditRules.EditingControlShowing
 
         Select Case qgrdPayrollEditRules.CurrentCell.ColumnIndex
-            Case 3, 4, 5, 6, 7, 8        '"strLowValue1, strHighValue1, strLowValue2, strHighValue2, strLowValue3, strHighValue3
+            Case _GRD_LOW1, _GRD_HIGH1, _GRD_LOW2, _GRD_HIGH2, _GRD_LOW3, _GRD_HIGH3        '"strLowValue1, strHighValue1, strLowValue2, strHighValue2, strLowValue3, strHighValue3
 
                 Dim drMyRow As DataRow
-                drMyRow = _PERulesFields.Rows.Find(Trim(qgrdPayrollEditRules.Rows(qgrdPayrollEditRules.CurrentCell.RowIndex).Cells(0).Value.ToString))
+                drMyRow = _PERulesFields.Rows.Find(Trim(qgrdPayrollEditRules.Rows(qgrdPayrollEditRules.CurrentCell.RowIndex).Cells(_GRD_FIELD).Value.ToString))
                 If drMyRow Is Nothing Then Exit Sub
                 Dim qTBC As TELTANORTextBoxEditingControl = TryCast(e.Control, TELTANORTextBoxEditingControl)
                 ' The limit depends on the Field chosen in the same row, so it is set each time an

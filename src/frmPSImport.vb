@@ -224,19 +224,19 @@ Partial Public Class frmPSImport
             .GlobalMoneyTextBox.AllowNegativeNumbers = False
 
             .Columns.Add(New DataGridViewCheckBoxColumn)
-            .Columns(0).Name = _GRD_IMPORT_NAME
-            .Columns(0).HeaderText = _GRD_IMPORT_NAME
-            .Columns(0).Visible = True
-            .Columns(0).Width = 50
+            .Columns(_GRD_IMPORT).Name = _GRD_IMPORT_NAME
+            .Columns(_GRD_IMPORT).HeaderText = _GRD_IMPORT_NAME
+            .Columns(_GRD_IMPORT).Visible = True
+            .Columns(_GRD_IMPORT).Width = 50
 
             .Columns.Add(New GUI.Controls.QSSTextBoxColumn)
-            .Columns(1).Name = _GRD_PAYROLL_NAME
-            .Columns(1).HeaderText = _GRD_PAYROLL_NAME
-            .Columns(1).ReadOnly = True
-            .Columns(1).Visible = True
-            .Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(1).Width = 50
+            .Columns(_GRD_PAYROLL).Name = _GRD_PAYROLL_NAME
+            .Columns(_GRD_PAYROLL).HeaderText = _GRD_PAYROLL_NAME
+            .Columns(_GRD_PAYROLL).ReadOnly = True
+            .Columns(_GRD_PAYROLL).Visible = True
+            .Columns(_GRD_PAYROLL).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAYROLL).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAYROLL).Width = 50
 
             ' Add Deferred Cell
             tempCell = New DataGridViewComboBoxColumn()
@@ -249,71 +249,71 @@ Partial Public Class frmPSImport
 
             .Columns.Add(tempCell)
 
-            .Columns(2).Name = _GRD_DEFERRED_NAME
-            .Columns(2).HeaderText = _GRD_DEFERRED_NAME
-            .Columns(2).ReadOnly = True
-            .Columns(2).Visible = True
-            .Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(2).Width = 150
-            .Columns(2).DefaultCellStyle.Font = New Font("Courier New", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+            .Columns(_GRD_DEFERRED).Name = _GRD_DEFERRED_NAME
+            .Columns(_GRD_DEFERRED).HeaderText = _GRD_DEFERRED_NAME
+            .Columns(_GRD_DEFERRED).ReadOnly = True
+            .Columns(_GRD_DEFERRED).Visible = True
+            .Columns(_GRD_DEFERRED).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_DEFERRED).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_DEFERRED).Width = 150
+            .Columns(_GRD_DEFERRED).DefaultCellStyle.Font = New Font("Courier New", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
             .Columns.Add(New GUI.Controls.QSSDateTimePicker2Column)
-            .Columns(3).Name = _GRD_START_NAME
-            .Columns(3).HeaderText = _GRD_START_NAME
-            .Columns(3).Width = 87
-            .Columns(3).ReadOnly = True
-            .Columns(3).Visible = True
+            .Columns(_GRD_START).Name = _GRD_START_NAME
+            .Columns(_GRD_START).HeaderText = _GRD_START_NAME
+            .Columns(_GRD_START).Width = 87
+            .Columns(_GRD_START).ReadOnly = True
+            .Columns(_GRD_START).Visible = True
 
             .Columns.Add(New GUI.Controls.QSSDateTimePicker2Column)
-            .Columns(4).Name = _GRD_END_NAME
-            .Columns(4).HeaderText = _GRD_END_NAME
-            .Columns(4).Width = 87
-            .Columns(4).ReadOnly = True
-            .Columns(4).Visible = True
+            .Columns(_GRD_END).Name = _GRD_END_NAME
+            .Columns(_GRD_END).HeaderText = _GRD_END_NAME
+            .Columns(_GRD_END).Width = 87
+            .Columns(_GRD_END).ReadOnly = True
+            .Columns(_GRD_END).Visible = True
 
             .Columns.Add(New GUI.Controls.QSSDateTimePicker2Column)
-            .Columns(5).Name = _GRD_PAID_NAME
-            .Columns(5).HeaderText = _GRD_PAID_NAME
-            .Columns(5).Width = 87
-            .Columns(5).ReadOnly = True
-            .Columns(5).Visible = True
+            .Columns(_GRD_PAID).Name = _GRD_PAID_NAME
+            .Columns(_GRD_PAID).HeaderText = _GRD_PAID_NAME
+            .Columns(_GRD_PAID).Width = 87
+            .Columns(_GRD_PAID).ReadOnly = True
+            .Columns(_GRD_PAID).Visible = True
 
             .Columns.Add(New GUI.Controls.QSSMoneyTextBoxColumn2)
-            .Columns(6).Name = _GRD_DAYS_NAME
-            .Columns(6).HeaderText = _GRD_DAYS_NAME
-            .Columns(6).ReadOnly = True
-            .Columns(6).Visible = True
-            .Columns(6).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(6).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(6).Width = 50
+            .Columns(_GRD_DAYS).Name = _GRD_DAYS_NAME
+            .Columns(_GRD_DAYS).HeaderText = _GRD_DAYS_NAME
+            .Columns(_GRD_DAYS).ReadOnly = True
+            .Columns(_GRD_DAYS).Visible = True
+            .Columns(_GRD_DAYS).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_DAYS).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_DAYS).Width = 50
 
             .Columns.Add(New GUI.Controls.QSSMoneyTextBoxColumn2)
-            .Columns(7).Name = _GRD_HOURS_NAME
-            .Columns(7).HeaderText = _GRD_HOURS_NAME
-            .Columns(7).ReadOnly = True
-            .Columns(7).Visible = True
-            .Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(7).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(7).Width = 50
+            .Columns(_GRD_HOURS).Name = _GRD_HOURS_NAME
+            .Columns(_GRD_HOURS).HeaderText = _GRD_HOURS_NAME
+            .Columns(_GRD_HOURS).ReadOnly = True
+            .Columns(_GRD_HOURS).Visible = True
+            .Columns(_GRD_HOURS).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_HOURS).Width = 50
 
             .Columns.Add(New GUI.Controls.QSSMoneyTextBoxColumn2)
-            .Columns(8).Name = _GRD_WEEKS_NAME
-            .Columns(8).HeaderText = _GRD_WEEKS_NAME
-            .Columns(8).ReadOnly = True
-            .Columns(8).Visible = True
-            .Columns(8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(8).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(8).Width = 50
+            .Columns(_GRD_WEEKS).Name = _GRD_WEEKS_NAME
+            .Columns(_GRD_WEEKS).HeaderText = _GRD_WEEKS_NAME
+            .Columns(_GRD_WEEKS).ReadOnly = True
+            .Columns(_GRD_WEEKS).Visible = True
+            .Columns(_GRD_WEEKS).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_WEEKS).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_WEEKS).Width = 50
 
             .Columns.Add(New GUI.Controls.QSSTextBoxColumn)
-            .Columns(9).Name = _GRD_LOCAL_USE_NAME
-            .Columns(9).HeaderText = "Local Use"
-            .Columns(9).ReadOnly = True
-            .Columns(9).Visible = True
-            .Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(9).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(9).Width = 50
+            .Columns(_GRD_LOCAL_USE).Name = _GRD_LOCAL_USE_NAME
+            .Columns(_GRD_LOCAL_USE).HeaderText = "Local Use"
+            .Columns(_GRD_LOCAL_USE).ReadOnly = True
+            .Columns(_GRD_LOCAL_USE).Visible = True
+            .Columns(_GRD_LOCAL_USE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_LOCAL_USE).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_LOCAL_USE).Width = 50
 
             ' Columns are added by hand before the DataSource is set, and AutoGenerateColumns is
             ' off, so binding adds no duplicate columns. Each column is then mapped by name.
@@ -845,7 +845,7 @@ Partial Public Class frmPSImport
         Dim i As Integer
         For i = 0 To Me.qgrdPayrolls.RowCount - 1
             ' Column 0 is the Import check box.
-            qgrdPayrolls.Item(0, i).Value = True
+            qgrdPayrolls.Item(_GRD_IMPORT, i).Value = True
         Next
         _Dirty = True
     End Sub
@@ -853,7 +853,7 @@ Partial Public Class frmPSImport
     Private Sub btnUnselectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnselectAll.Click
         Dim i As Integer
         For i = 0 To Me.qgrdPayrolls.RowCount - 1
-            qgrdPayrolls.Item(0, i).Value = False
+            qgrdPayrolls.Item(_GRD_IMPORT, i).Value = False
         Next
         _Dirty = True
     End Sub

@@ -183,87 +183,87 @@ Partial Public Class frmSDMF
             Dim tcDropDown As New DataGridViewComboBoxColumn()
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(0).Name = _GRD_CODE1_NAME
-            .Columns(0).HeaderText = "Code"
-            .Columns(0).ReadOnly = False
-            .Columns(0).Visible = True
-            .Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(0).Width = 50
+            .Columns(_GRD_CODE1).Name = _GRD_CODE1_NAME
+            .Columns(_GRD_CODE1).HeaderText = "Code"
+            .Columns(_GRD_CODE1).ReadOnly = False
+            .Columns(_GRD_CODE1).Visible = True
+            .Columns(_GRD_CODE1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_CODE1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_CODE1).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(1).Name = _GRD_NAME1_NAME
-            .Columns(1).HeaderText = "Name"
-            .Columns(1).ReadOnly = False
-            .Columns(1).Visible = True
-            .Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(1).Width = 150
+            .Columns(_GRD_NAME1).Name = _GRD_NAME1_NAME
+            .Columns(_GRD_NAME1).HeaderText = "Name"
+            .Columns(_GRD_NAME1).ReadOnly = False
+            .Columns(_GRD_NAME1).Visible = True
+            .Columns(_GRD_NAME1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_NAME1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_NAME1).Width = 150
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(2).Name = _GRD_REF1_NAME
-            .Columns(2).HeaderText = "Ref"
-            .Columns(2).ReadOnly = False
-            .Columns(2).Visible = True
-            .Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(2).Width = 50
-            .Columns(2).DividerWidth = 10
+            .Columns(_GRD_REF1).Name = _GRD_REF1_NAME
+            .Columns(_GRD_REF1).HeaderText = "Ref"
+            .Columns(_GRD_REF1).ReadOnly = False
+            .Columns(_GRD_REF1).Visible = True
+            .Columns(_GRD_REF1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_REF1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_REF1).Width = 50
+            .Columns(_GRD_REF1).DividerWidth = 10
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(3).Name = _GRD_CODE2_NAME
-            .Columns(3).HeaderText = "Code"
-            .Columns(3).ReadOnly = False
-            .Columns(3).Visible = True
-            .Columns(3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(3).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(3).Width = 50
+            .Columns(_GRD_CODE2).Name = _GRD_CODE2_NAME
+            .Columns(_GRD_CODE2).HeaderText = "Code"
+            .Columns(_GRD_CODE2).ReadOnly = False
+            .Columns(_GRD_CODE2).Visible = True
+            .Columns(_GRD_CODE2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_CODE2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_CODE2).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(4).Name = _GRD_NAME2_NAME
-            .Columns(4).HeaderText = "Name"
-            .Columns(4).ReadOnly = False
-            .Columns(4).Visible = True
-            .Columns(4).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(4).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(4).Width = 150
+            .Columns(_GRD_NAME2).Name = _GRD_NAME2_NAME
+            .Columns(_GRD_NAME2).HeaderText = "Name"
+            .Columns(_GRD_NAME2).ReadOnly = False
+            .Columns(_GRD_NAME2).Visible = True
+            .Columns(_GRD_NAME2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_NAME2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_NAME2).Width = 150
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(5).Name = _GRD_REF2_NAME
-            .Columns(5).HeaderText = "Ref"
-            .Columns(5).ReadOnly = False
-            .Columns(5).Visible = True
-            .Columns(5).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(5).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(5).Width = 50
-            .Columns(5).DividerWidth = 10
+            .Columns(_GRD_REF2).Name = _GRD_REF2_NAME
+            .Columns(_GRD_REF2).HeaderText = "Ref"
+            .Columns(_GRD_REF2).ReadOnly = False
+            .Columns(_GRD_REF2).Visible = True
+            .Columns(_GRD_REF2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_REF2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_REF2).Width = 50
+            .Columns(_GRD_REF2).DividerWidth = 10
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(6).Name = _GRD_CODE3_NAME
-            .Columns(6).HeaderText = "Code"
-            .Columns(6).ReadOnly = False
-            .Columns(6).Visible = True
-            .Columns(6).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(6).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(6).Width = 50
+            .Columns(_GRD_CODE3).Name = _GRD_CODE3_NAME
+            .Columns(_GRD_CODE3).HeaderText = "Code"
+            .Columns(_GRD_CODE3).ReadOnly = False
+            .Columns(_GRD_CODE3).Visible = True
+            .Columns(_GRD_CODE3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_CODE3).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_CODE3).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(7).Name = _GRD_NAME3_NAME
-            .Columns(7).HeaderText = "Name"
-            .Columns(7).ReadOnly = False
-            .Columns(7).Visible = True
-            .Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(7).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(7).Width = 150
+            .Columns(_GRD_NAME3).Name = _GRD_NAME3_NAME
+            .Columns(_GRD_NAME3).HeaderText = "Name"
+            .Columns(_GRD_NAME3).ReadOnly = False
+            .Columns(_GRD_NAME3).Visible = True
+            .Columns(_GRD_NAME3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_NAME3).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_NAME3).Width = 150
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(8).Name = _GRD_REF3_NAME
-            .Columns(8).HeaderText = "Ref"
-            .Columns(8).ReadOnly = False
-            .Columns(8).Visible = True
-            .Columns(8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(8).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(8).Width = 50
+            .Columns(_GRD_REF3).Name = _GRD_REF3_NAME
+            .Columns(_GRD_REF3).HeaderText = "Ref"
+            .Columns(_GRD_REF3).ReadOnly = False
+            .Columns(_GRD_REF3).Visible = True
+            .Columns(_GRD_REF3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_REF3).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_REF3).Width = 50
 
             ' Binding comes after the columns exist. Each column's DataPropertyName is then set to
             ' the matching table column.
@@ -1023,7 +1023,7 @@ Partial Public Class frmSDMF
 
         ' Only the ref columns 2, 5 and 8 are padded.
         Select Case e.ColumnIndex
-            Case 2, 5, 8
+            Case _GRD_REF1, _GRD_REF2, _GRD_REF3
 
                 Dim ctlGrid As TELTANORGridNET
                 Dim ctlText As TELTANORTextBoxEditingControl
@@ -1048,7 +1048,7 @@ Partial Public Class frmSDMF
         ' Editing limits: ref is up to 4 letters or digits, name is up to 12 and code up to 4,
         ' both under the alphabetic spec. These column numbers must match the _GRD_ constants.
         Select Case qgrdStatDeds.CurrentCell.ColumnIndex
-            Case 2, 5, 8
+            Case _GRD_REF1, _GRD_REF2, _GRD_REF3
 
 
                 Dim tb As TELTANORTextBoxEditingControl = TryCast(e.Control, TELTANORTextBoxEditingControl)
@@ -1056,14 +1056,14 @@ Partial Public Class frmSDMF
                 tb.MaxLength = 4
                 tb.ContentSpec = TELTANOREnumerations.TELTANORTextSpec.v_AlphaNumbers
                 tb.AllowNegativeNumbers = False
-            Case 1, 4, 7
+            Case _GRD_NAME1, _GRD_NAME2, _GRD_NAME3
 
                 Dim tb As TELTANORTextBoxEditingControl = TryCast(e.Control, TELTANORTextBoxEditingControl)
 
                 tb.MaxLength = 12
                 tb.ContentSpec = TELTANOREnumerations.TELTANORTextSpec.v_Alpha
                 tb.AllowNegativeNumbers = False
-            Case 0, 3, 6
+            Case _GRD_CODE1, _GRD_CODE2, _GRD_CODE3
 
 
                 Dim tb As TELTANORTextBoxEditingControl = TryCast(e.Control, TELTANORTextBoxEditingControl)

@@ -60,8 +60,8 @@ Partial Public Class frmSPMF
 
 #Region "Constants to build data grid columns"
     ''' <summary>
-    ''' Column indices of the two code groups per row. VerifyData, Setdata and the grid event
-    ''' handlers use the literal numbers 0-7, which must stay in step with these.
+    ''' Column indices of the two code groups per row. VerifyData and the grid event handlers
+    ''' use these; Setdata computes the same numbers 0-7, which must stay in step with them.
     ''' </summary>
     Private Const _GRD_STAT_DED1 As Integer = 0
 
@@ -944,57 +944,57 @@ Partial Public Class frmSPMF
             For intcount = 0 To 10 - 1
                 With qgrdStatDeds
                     'Get the statutory deduction field.  If this is blank, all fields in this row should be blank
-                    If .Item(0, intcount).Value.ToString = "" Then
-                        If .Item(1, intcount).Value.ToString <> "" Then
+                    If .Item(_GRD_STAT_DED1, intcount).Value.ToString = "" Then
+                        If .Item(_GRD_OPTION1, intcount).Value.ToString <> "" Then
                             DisplayMessage("Statutory Deduction is required")
-                            qgrdStatDeds.CurrentCell = .Item(0, intcount)
+                            qgrdStatDeds.CurrentCell = .Item(_GRD_STAT_DED1, intcount)
                             Return False
-                        ElseIf .Item(2, intcount).Value.ToString <> "" Then
+                        ElseIf .Item(_GRD_CY1, intcount).Value.ToString <> "" Then
                             DisplayMessage("Statutory Deduction is required")
-                            qgrdStatDeds.CurrentCell = .Item(0, intcount)
+                            qgrdStatDeds.CurrentCell = .Item(_GRD_STAT_DED1, intcount)
                             Return False
 
-                        ElseIf .Item(3, intcount).Value.ToString <> "" Then
+                        ElseIf .Item(_GRD_RATE1, intcount).Value.ToString <> "" Then
                             DisplayMessage("Statutory Deduction is required")
-                            qgrdStatDeds.CurrentCell = .Item(0, intcount)
+                            qgrdStatDeds.CurrentCell = .Item(_GRD_STAT_DED1, intcount)
                             Return False
                         End If
                     Else 'there's a statutory deduction so keep the row's data
-                        strHoldStaDed(intcount2) = .Item(0, intcount).Value.ToString
-                        strHoldOpt(intcount2) = .Item(1, intcount).Value.ToString
-                        strHoldCY(intcount2) = .Item(2, intcount).Value.ToString
+                        strHoldStaDed(intcount2) = .Item(_GRD_STAT_DED1, intcount).Value.ToString
+                        strHoldOpt(intcount2) = .Item(_GRD_OPTION1, intcount).Value.ToString
+                        strHoldCY(intcount2) = .Item(_GRD_CY1, intcount).Value.ToString
                         ' A blank rate is saved as 0.
-                        If .Item(3, intcount).Value.ToString = "" Then
+                        If .Item(_GRD_RATE1, intcount).Value.ToString = "" Then
                             strHoldRate(intcount2) = 0
                         Else
-                            strHoldRate(intcount2) = CDbl(.Item(3, intcount).Value.ToString)
+                            strHoldRate(intcount2) = CDbl(.Item(_GRD_RATE1, intcount).Value.ToString)
                         End If
                         intcount2 = intcount2 + 1
                     End If
 
-                    If .Item(4, intcount).Value.ToString = "" Then
-                        If .Item(5, intcount).Value.ToString <> "" Then
+                    If .Item(_GRD_STAT_DED2, intcount).Value.ToString = "" Then
+                        If .Item(_GRD_OPTION2, intcount).Value.ToString <> "" Then
                             DisplayMessage("Statutory Deduction is required")
-                            qgrdStatDeds.CurrentCell = .Item(4, intcount)
+                            qgrdStatDeds.CurrentCell = .Item(_GRD_STAT_DED2, intcount)
                             Return False
-                        ElseIf .Item(6, intcount).Value.ToString <> "" Then
+                        ElseIf .Item(_GRD_CY2, intcount).Value.ToString <> "" Then
                             DisplayMessage("Statutory Deduction is required")
-                            qgrdStatDeds.CurrentCell = .Item(4, intcount)
+                            qgrdStatDeds.CurrentCell = .Item(_GRD_STAT_DED2, intcount)
                             Return False
 
-                        ElseIf .Item(7, intcount).Value.ToString <> "" Then
+                        ElseIf .Item(_GRD_RATE2, intcount).Value.ToString <> "" Then
                             DisplayMessage("Statutory Deduction is required")
-                            qgrdStatDeds.CurrentCell = .Item(4, intcount)
+                            qgrdStatDeds.CurrentCell = .Item(_GRD_STAT_DED2, intcount)
                             Return False
                         End If
                     Else 'there's a statutory deduction so keep the row's data
-                        strHoldStaDed(intcount2) = .Item(4, intcount).Value.ToString
-                        strHoldOpt(intcount2) = .Item(5, intcount).Value.ToString
-                        strHoldCY(intcount2) = .Item(6, intcount).Value.ToString
-                        If .Item(7, intcount).Value.ToString = "" Then
+                        strHoldStaDed(intcount2) = .Item(_GRD_STAT_DED2, intcount).Value.ToString
+                        strHoldOpt(intcount2) = .Item(_GRD_OPTION2, intcount).Value.ToString
+                        strHoldCY(intcount2) = .Item(_GRD_CY2, intcount).Value.ToString
+                        If .Item(_GRD_RATE2, intcount).Value.ToString = "" Then
                             strHoldRate(intcount2) = 0
                         Else
-                            strHoldRate(intcount2) = CDbl(.Item(7, intcount).Value.ToString)
+                            strHoldRate(intcount2) = CDbl(.Item(_GRD_RATE2, intcount).Value.ToString)
                         End If
                         intcount2 = intcount2 + 1
                     End If
@@ -1535,7 +1535,7 @@ Partial Public Class frmSPMF
         Select Case e.ColumnIndex
             ' Rate columns are re-shown with four decimals after editing. For example, "12.5"
             ' becomes "12.5000". An empty entry is left as is.
-            Case 3, 7
+            Case _GRD_RATE1, _GRD_RATE2
                 cp = CType(CType(sender, TELTANORGridNET).EditingControl, TELTANORMoneyTextBoxEditingControl)
                 If Not cp Is Nothing Then
                     If cp.Text <> "" Then
@@ -1560,7 +1560,7 @@ Partial Public Class frmSPMF
 
     Private Sub qgrdStatDeds_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles qgrdStatDeds.EditingControlShowing
         Select Case qgrdStatDeds.CurrentCell.ColumnIndex
-            Case 2, 6
+            Case _GRD_CY1, _GRD_CY2
                 Dim tb1 As TELTANORTextBoxEditingControl
 
                 tb1 = TryCast(e.Control, TELTANORTextBoxEditingControl)
@@ -1568,7 +1568,7 @@ Partial Public Class frmSPMF
                 tb1.MaxLength = 2
                 tb1.ContentSpec = TELTANOREnumerations.TELTANORTextSpec.TextSpec_AlphaNumeric
                 tb1.AllowNegativeNumbers = False
-            Case 3, 7
+            Case _GRD_RATE1, _GRD_RATE2
                 Dim tb1 As TELTANORMoneyTextBoxEditingControl
 
                 tb1 = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
