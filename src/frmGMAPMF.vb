@@ -1350,10 +1350,10 @@ Partial Public Class frmGMAPMF
             End With
 
           
-            Dim _GMAPed As String
-            _GMAPed = GlobalServerCalls.CallForMasterfileRecord(myRecCall, GlobalServerCalls.MFOption.MF_OPTION_GET, 0, 0)
+            Dim getResult As String
+            getResult = GlobalServerCalls.CallForMasterfileRecord(myRecCall, GlobalServerCalls.MFOption.MF_OPTION_GET, 0, 0)
 
-            Select Case _GMAPed
+            Select Case getResult
                 Case "03"
                     Try
                         Dim strArr(0) As String
@@ -1419,10 +1419,10 @@ Partial Public Class frmGMAPMF
                 .MFID = _MasterFile.SecurityID
                 .RC_AdditionalData = ""
             End With
-            Dim _GMAPed As String
-            _GMAPed = GlobalServerCalls.CallForMasterfileRecord(myRecCall, GlobalServerCalls.MFOption.MF_OPTION_GET, True, 0, 0)
+            Dim getResult As String
+            getResult = GlobalServerCalls.CallForMasterfileRecord(myRecCall, GlobalServerCalls.MFOption.MF_OPTION_GET, True, 0, 0)
 
-            Select Case _GMAPed
+            Select Case getResult
                 Case "03"
                     Try
 
