@@ -495,7 +495,7 @@ Partial Public Class frmTT04MF
 
     End Sub
 
-    Private Sub frmTT02MF_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub frmTT04MF_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         If _FormIsClosing Then
             ' Painting is skipped while closing. Otherwise the caption is rebuilt on every paint,
             ' with " *" marking unsaved changes.
