@@ -162,7 +162,6 @@ Partial Public Class frmDAPMF
                             ' AcctPseudoModeChanged.
                             If Pseudo Then
                                 Try
-                                    '18266
                                     If ACEC Is Nothing = False Then
                                         ACEC.ToggleAccountMode()
                                         AcctPseudoModeChanged(ACEC, ACEC.PseudoMode)
@@ -186,7 +185,6 @@ Partial Public Class frmDAPMF
                                     ' check below validates the real account. If resolving throws,
                                     ' the user is told and the cell is not accepted.
                                     GridAccount = newvalue
-                                    '18266
                                     If ACEC Is Nothing = False Then
                                         ACEC.ToggleAccountMode()
                                     End If

@@ -543,7 +543,7 @@ Partial Public Class frmDAPMF
         If Mode <> DATA_FORM_MODE.ADD_RECORD_MODE Then Exit Sub
         'Do not validate the position number if it is not numeric.
         If Not IsNumeric(txtPosition.Text) Then Exit Sub
-        'Ensure the position number is padded with zeros (this corrects the TP# 20773 issue).
+        'Ensure the position number is padded with zeros.
         txtPosition.Text = txtPosition.Text.PadLeft(6, "0"c)
         'Look for duplicate position numbers in the database before adding a record.
         If IsDuplicatePosition() Then

@@ -331,10 +331,8 @@ Partial Public Class frmDAPMF
                         txtPosition.Editable = True
                     End If
                 Else
-                    'teltanor 20543
                     ' no auto number edit
                     txtPosition.Editable = (Not _UseOdometer)
-                    'teltanor 20543 end
                 End If
 
                 ' PositionNameMode "2" locks the name and abbreviation. Any other value, including
@@ -355,14 +353,12 @@ Partial Public Class frmDAPMF
                 dtpAppClose.Editable = True
                 cboStatus.Editable = True
                 cboRollover.Editable = True
-                'QS-21780
                 If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
                     ' The absence location and comment only become editable when the server data
                     ' type is "QDBI". Otherwise they keep the read-only baseline.
                     cboAbsenceLoc.Editable = True
                     txtComment.Editable = True
                 End If
-                'QS-21780 End
                 cboLocation.Editable = True
                 cboWorkCalendar.Editable = True
                 txtMonthYear.Editable = True
@@ -474,12 +470,10 @@ Partial Public Class frmDAPMF
                 dtpAppClose.Editable = True
                 cboStatus.Editable = True
                 cboRollover.Editable = True
-                'QS-21780
                 If EntryPoint._MySocketProxy.ServerDataType = "QDBI" Then
                     cboAbsenceLoc.Editable = True
                     txtComment.Editable = True
                 End If
-                'QS-21780 End
                 cboLocation.Editable = True
                 cboWorkCalendar.Editable = True
                 txtMonthYear.Editable = True
@@ -490,7 +484,7 @@ Partial Public Class frmDAPMF
                 txtFTE.Editable = True
                 txtFTEMultiplier.Editable = True
                 chkMultiplierEnabled.Editable = True
-                'TELTANOR-20064 3/25/2021 moved from cboJobCode because of null error
+                'moved from cboJobCode because of null error
                 Placement1.Enabled = True
 
                 cboCalculateFlag.Editable = True
@@ -661,7 +655,7 @@ Partial Public Class frmDAPMF
             _CommittingCboJobCode = False
         End If
 
-        'TELTANOR-22353 If add mode or tab sel <> acct noen enabled
+        'If add mode or tab sel <> acct noen enabled
         tsmClearAccountLine.Enabled = (datamode <> DATA_FORM_MODE.ADD_MODE) AndAlso (_USERSEC_PP0020.AccountScreenOK) AndAlso (TabAddresses.SelectedTab Is tabAccounts)
         ' The toolbar button always mirrors the menu item. It is enabled only outside ADD_MODE,
         ' with AccountScreenOK, while the Accounts tab is selected.

@@ -6,7 +6,6 @@ Imports TELTANORSystem.Classes
 Partial Public Class frmDAPMF
     Implements _IComplicatedMasterFile
     Private _frmDAPMFResize As Boolean 'sets a flag when the form is being resized
-    'TFS 17691 Quick fix
     Private _OrganizationLevel As String = ""
     Private _intAccountRecord As Integer = 0
     Private WithEvents _XDSCB As New MyXDSCallBack

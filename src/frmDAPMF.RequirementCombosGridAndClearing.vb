@@ -347,10 +347,8 @@ Partial Public Class frmDAPMF
 
                 'Set Default Start and End Dates
                 Try
-                    'MODStart070607
                     grdMain.SetCellValue(5, I, "<Select Date>")
                     grdMain.SetCellValue(6, I, "<Select Date>")
-                    'MODStart070607
                 Catch ex As System.Exception
                 End Try
 
@@ -371,7 +369,7 @@ Partial Public Class frmDAPMF
                         'Calculated FTE
                         internalMoneyControl.MoneyPrecision = 4
                         Dim CalculatedFTE As Double = 0.0
-                        If Not IsNothing(_PositionRecord) Then 'XMODREQ538
+                        If Not IsNothing(_PositionRecord) Then
                             Try
                                 ' Percent is a whole percentage, so it is divided by 100. Example:
                                 ' JobFte 0.8 with Percent 50 gives 0.4. FTE stays 0 when there is
@@ -391,7 +389,6 @@ Partial Public Class frmDAPMF
                         grdMain.SetCellValue(4, I, Me.internalAcctControl.Text)
 
                         'Start and End Dates
-                        'MODStart070607
                         If isZeroDate(_AccountRecord(I).DateStart) = False Then
                             grdMain.SetCellValue(5, I, _AccountRecord(I).DateStart)
                         End If
@@ -399,7 +396,6 @@ Partial Public Class frmDAPMF
                             grdMain.SetCellValue(6, I, _AccountRecord(I).DateEnd)
                         End If
 
-                        'MODStart070607
 
                         grdMain.SetCellValue(7, I, _AccountRecord(I).WkLocFlag)
                     End If
@@ -426,10 +422,8 @@ Partial Public Class frmDAPMF
 
 
                 grdMain.SetCellValue(0, i, CStr(i + 1) + ".")
-                'MODStart070607
                 grdMain.SetCellValue(5, i, "<Select Date>")
                 grdMain.SetCellValue(6, i, "<Select Date>")
-                'MODEND070607
             Next i
         Catch ex As Exception
         End Try
@@ -592,7 +586,7 @@ Partial Public Class frmDAPMF
                 End If
             End If
         Next ctl
-        'XMODOct161 added - code can be called before cboFY is properly initialized
+        'code can be called before cboFY is properly initialized
         Try
             ' The loop above set cboFY to index 0, so the current year is put back afterwards. The
             ' Try covers calls made before cboFY is initialized.

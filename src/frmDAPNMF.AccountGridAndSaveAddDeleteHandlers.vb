@@ -172,7 +172,6 @@ Partial Public Class frmDAPNMF
             ' Column 4 holds the account. If the cell text leaves the account control with no
             ' ClipText, the cell is rewritten with FormatAcct's output for that text.
             If e.ColumnIndex = 4 Then 'account
-                '13076
                 Dim strAcct As String = ""
                 If .GetCellValue(4, e.RowIndex) IsNot Nothing Then strAcct = .GetCellValue(4, e.RowIndex).ToString()
                 internalAcctControl.Text = strAcct
@@ -638,7 +637,7 @@ Cleanup:
                     Dim tmp1 As String
                     tmp1 = txtName.Text
 
-                    '16901 we are not reloading the supplementaries tab, so if they change the value reload everything
+                    'we are not reloading the supplementaries tab, so if they change the value reload everything
                     If _ReloadAfterUpdate = True Then
                         Mode = DATA_FORM_MODE.BREAK_MODE
                         ' Sibling positions are reloaded only when the name differs from the one

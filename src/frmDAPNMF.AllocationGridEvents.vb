@@ -45,7 +45,6 @@ Partial Public Class frmDAPNMF
                     Dim rowView As DataRowView = TryCast(row.DataBoundItem, DataRowView)
                     Dim recnum As Integer
                     If rowView IsNot Nothing Then
-                        '593849
                         rowView.CreateChildView("PosAllocRelation")
 
                         ' Starting the edit shows the nested editing control, which
@@ -120,7 +119,6 @@ Partial Public Class frmDAPNMF
                             End If
 
 
-                            '593849
                             _lastPosAllocChildGrid.Columns("Recnum").Visible = False
                             _lastPosAllocChildGrid.Columns("PcpaFunction").Visible = False
                             ' The child table's column ExtendedProperties can make recnum visible.
@@ -234,7 +232,6 @@ Partial Public Class frmDAPNMF
                         If Trim(JF.JbfFunction) <> "" Then
                             functionName = JF.JbfName & " (" & JF.JbfNameAbbr & ")"
                         Else
-                            '593849
                             DisplayMessage("Function " & functionCode & " not found")
                         End If
                         .SetCellValue(.Columns("PcpaFunctionName").Index, e.RowIndex, functionName)
@@ -245,7 +242,6 @@ Partial Public Class frmDAPNMF
                     ' A non-numeric location is reported and left as typed. A numeric one is
                     ' rewritten to a fixed length of 4, filled with '0'.
                     If Not IsNumeric(Location) Then
-                        '593849
                         DisplayMessage("Location must be numeric")
                     Else
                         .SetCellValue(.Columns("PcpaLocation").Index, e.RowIndex, GetFixedLengthString(Location, 4, "0"c, False))
@@ -310,7 +306,6 @@ Partial Public Class frmDAPNMF
                             Dim Row As DataGridViewRow = .Rows(e.RowIndex)
                             Dim PosAllocView As DataRowView = TryCast(Row.DataBoundItem, DataRowView)
                             If PosAllocView IsNot Nothing Then
-                                '593849
                                 Dim view As DataView = PosAllocView.CreateChildView("PosAllocRelation")
                                 ' for each row of the function, fetch the start and end time from the dataview
                                 ' if both are over a certain time, consider the cell 'set' in the time grid and build a string

@@ -135,12 +135,11 @@ Partial Public Class frmDAPNMF
             ' follows each lookup combo below.
             If Me.cboJobCode.SelectedValue Is Nothing Then AddNotOnFileToCombo(Me.cboJobCode, _JobCodeDataSet, .JobCode.ToString().PadLeft(6, "0"), "**Not on file**", New String() {"", "", ""})
             'NOTE: If you add this field to diffrent data entry screen .. please review the following segment 
-            'Temp-104 code for issue Job code change
             Dim sDefaultCategory As String = ""
             ' Setting SelectedValue in code does not raise SelectionChangeCommitted, so the
             ' handler is run by hand. This must stay ahead of the category assignment, because the
             ' value it leaves in cboCategory is read next as the job code's default.
-            cboJobCode_SelectionChangeCommitted(Nothing, Nothing) 'Temp-104 code for issue Job code change
+            cboJobCode_SelectionChangeCommitted(Nothing, Nothing)
             Try
                 ' When no category is selected, ToString on Nothing throws. The Catch leaves
                 ' sDefaultCategory as "", which turns off the warning below.

@@ -152,7 +152,6 @@ Partial Public Class frmDAPNMF
     ''' </summary>
     Private Sub PopulateConType()
 
-        '04/04/2011 TIS#100373
         While __XDSBusy
             System.Windows.Forms.Application.DoEvents()
         End While
@@ -204,7 +203,7 @@ Partial Public Class frmDAPNMF
         _ContractTypeDataSet.Rows.Add(Row)
 
 
-        '04/04/2011 TIS#100373 changeing _contracttypes to type M_CONTRACT_TYPE
+        'changeing _contracttypes to type M_CONTRACT_TYPE
         Dim _contracttype As New M_CONTRACT_TYPE
 
         ' The stored district is trimmed but CurrentDistrict is not. Padding on the current value
@@ -351,7 +350,6 @@ Partial Public Class frmDAPNMF
     ''' </summary>
     Private Sub PopulateSenority()
 
-        '04/04/2011 TIS#100373
         While __XDSBusy
             System.Windows.Forms.Application.DoEvents()
         End While
@@ -429,7 +427,6 @@ Partial Public Class frmDAPNMF
     End Sub
     Private Sub PopulateBonus()
 
-        '02/03/2011 TIS#100373
         'Note: After some testing, it was discovered that the system had to go out to the database 
         '   only on an infrequent basis. Thus, the mf data is reloaded only if the district or year has changed.
 
