@@ -814,7 +814,7 @@ Partial Public Class frmDAPMF
 
         '******** Grid Validation
         'Validate each line on the grid.
-        Dim blnFoundOneGoodAccouort As Boolean = False
+        Dim blnFoundOneGoodAccount As Boolean = False
         Dim intRowIDX As Integer = 0
         Dim strAcct As String
         Dim strPercent As String
@@ -837,7 +837,7 @@ Partial Public Class frmDAPMF
                     ' This is set before the account is validated. Any row with an account
                     ' satisfies the at-least-one rule, but a failing row still returns False
                     ' below.
-                    blnFoundOneGoodAccouort = True
+                    blnFoundOneGoodAccount = True
                     If _USERSEC_PP0020.ValidateAccount Then
                         ValidateAccount.ValidateAccountString(CurrentDistrict, _CurrentYear2Digits, strAcct, False)
                         If ValidateAccount.ValidAccount = False Then
@@ -1020,7 +1020,7 @@ Partial Public Class frmDAPMF
 
 
         'There must be at least one good account line.
-        If blnFoundOneGoodAccouort = False AndAlso _USERSEC_PP0020.ValidateAccount Then
+        If blnFoundOneGoodAccount = False AndAlso _USERSEC_PP0020.ValidateAccount Then
             DisplayMessage("You must enter at least one account on the account distribution screen.")
             MessageBox.Show("You must enter at least one account on the account distribution screen.", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
@@ -1029,7 +1029,7 @@ Partial Public Class frmDAPMF
         ' When account validation is off, no account is required, the percentages need not total
         ' 100, and ValidateAccountRecord is not called. The per-row range checks above still
         ' apply.
-        If blnFoundOneGoodAccouort = True AndAlso _USERSEC_PP0020.ValidateAccount Then
+        If blnFoundOneGoodAccount = True AndAlso _USERSEC_PP0020.ValidateAccount Then
 
             '***************** Percentage Validation for itotal 100%
             '***************** and get position account line.

@@ -27,7 +27,7 @@ Partial Public Class frmDAPNMF
     ''' This re-entrancy guard is set while RowsAdded adds a table row, so the RowsAdded event that
     ''' the add raises is ignored.
     ''' </summary>
-    Private bb As Boolean
+    Private _AddingAllocationRow As Boolean
 
 
     ''' <summary>
@@ -387,14 +387,14 @@ Partial Public Class frmDAPNMF
     Private Sub grdFunctions_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles grdFunctions.RowsAdded
         ' the row cannot be added to the datatable, the row is not in the view yet
 
-        If bb = False AndAlso Not _MY_PC_POS_ALLOCATION_dataset Is Nothing AndAlso grdFunctions.Columns.Count = _MY_PC_POS_ALLOCATION_dataset.Tables("pc_pos_allocation").Columns.Count Then
+        If _AddingAllocationRow = False AndAlso Not _MY_PC_POS_ALLOCATION_dataset Is Nothing AndAlso grdFunctions.Columns.Count = _MY_PC_POS_ALLOCATION_dataset.Tables("pc_pos_allocation").Columns.Count Then
             Try
                 ' Only a single row added past the end of the table gets a matching new table row.
                 If e.RowCount = 1 AndAlso e.RowIndex > _MY_PC_POS_ALLOCATION_dataset.Tables("pc_pos_allocation").Rows.Count - 1 Then
-                    bb = True
-                    ' Adding the row raises RowsAdded again. bb makes that nested call do nothing.
+                    _AddingAllocationRow = True
+                    ' Adding the row raises RowsAdded again. _AddingAllocationRow makes that nested call do nothing.
                     _MY_PC_POS_ALLOCATION_dataset.Tables("pc_pos_allocation").Rows.Add(_MY_PC_POS_ALLOCATION_dataset.Tables("pc_pos_allocation").NewRow)
-                    bb = False
+                    _AddingAllocationRow = False
                 End If
             Catch ex As Exception
             End Try

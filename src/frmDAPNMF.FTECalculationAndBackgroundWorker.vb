@@ -354,315 +354,315 @@ Partial Public Class frmDAPNMF
         Dim dt_PosAllocChild As New DataTable("Schedules")
 
         ' PC_POS_ALLOCATION COLUMNS
-        Dim abc As New DataColumn("recnum", GetType(System.Int32))
-        abc.Caption = "recnum"
+        Dim newColumn As New DataColumn("recnum", GetType(System.Int32))
+        newColumn.Caption = "recnum"
         'This is the first column, used as the Primary  & Foreign Key
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 60)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 60)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaDiNo", GetType(System.String))
-        abc.Caption = "DiNo"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 39)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaDiNo", GetType(System.String))
+        newColumn.Caption = "DiNo"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 39)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaFunction", GetType(System.String))
-        abc.Caption = "Function"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 58)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaFunction", GetType(System.String))
+        newColumn.Caption = "Function"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 58)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaFunctionName", GetType(System.String))
-        abc.Caption = "Name"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 100)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaFunctionName", GetType(System.String))
+        newColumn.Caption = "Name"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 100)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaYrNo", GetType(System.String))
-        abc.Caption = "Year"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 43)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaYrNo", GetType(System.String))
+        newColumn.Caption = "Year"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 43)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaPosition", GetType(System.String))
-        abc.Caption = "Position"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 57)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaPosition", GetType(System.String))
+        newColumn.Caption = "Position"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 57)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaDateStart", GetType(System.DateTime))
-        abc.Caption = "Start"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 103)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaDateStart", GetType(System.DateTime))
+        newColumn.Caption = "Start"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 103)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaDateEnd", GetType(System.DateTime))
-        abc.Caption = "End"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 103)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaDateEnd", GetType(System.DateTime))
+        newColumn.Caption = "End"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 103)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaLocation", GetType(System.String))
-        abc.Caption = "Location"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 55)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaLocation", GetType(System.String))
+        newColumn.Caption = "Location"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 55)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAlloc.Columns.Add(newColumn)
 
         ' The % value is a Double here, while the FTE totals above use Decimal.
-        abc = New DataColumn("PcpaPercentage", GetType(System.Double))
-        abc.Caption = "%"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 60)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaPercentage", GetType(System.Double))
+        newColumn.Caption = "%"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 60)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaFundingClass", GetType(System.String))
-        abc.Caption = "Funding Class"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 84)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaFundingClass", GetType(System.String))
+        newColumn.Caption = "Funding Class"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 84)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaComment", GetType(System.String))
-        abc.Caption = "Comment"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 61)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaComment", GetType(System.String))
+        newColumn.Caption = "Comment"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 61)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAlloc.Columns.Add(newColumn)
 
         ' Seven day blocks follow, day1 to day7. Each block has a Boolean day flag plus a
         ' start and an end time, and all of them are hidden and read-only.
-        abc = New DataColumn("PcpaWork_day1", GetType(System.Boolean))
-        abc.Caption = "Work_day1"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_day1", GetType(System.Boolean))
+        newColumn.Caption = "Work_day1"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_startTime1", GetType(System.DateTime))
-        abc.Caption = "Work_startTime1"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_startTime1", GetType(System.DateTime))
+        newColumn.Caption = "Work_startTime1"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_endTime1", GetType(System.DateTime))
-        abc.Caption = "Work_endTime1"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_endTime1", GetType(System.DateTime))
+        newColumn.Caption = "Work_endTime1"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_day2", GetType(System.Boolean))
-        abc.Caption = "Work_day2"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_day2", GetType(System.Boolean))
+        newColumn.Caption = "Work_day2"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_startTime2", GetType(System.DateTime))
-        abc.Caption = "Work_startTime2"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_startTime2", GetType(System.DateTime))
+        newColumn.Caption = "Work_startTime2"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_endTime2", GetType(System.DateTime))
-        abc.Caption = "Work_endTime2"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_endTime2", GetType(System.DateTime))
+        newColumn.Caption = "Work_endTime2"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_day3", GetType(System.Boolean))
-        abc.Caption = "Work_day3"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_day3", GetType(System.Boolean))
+        newColumn.Caption = "Work_day3"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_startTime3", GetType(System.DateTime))
-        abc.Caption = "Work_startTime3"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_startTime3", GetType(System.DateTime))
+        newColumn.Caption = "Work_startTime3"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_endTime3", GetType(System.DateTime))
-        abc.Caption = "Work_endTime3"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_endTime3", GetType(System.DateTime))
+        newColumn.Caption = "Work_endTime3"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_day4", GetType(System.Boolean))
-        abc.Caption = "Work_day4"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_day4", GetType(System.Boolean))
+        newColumn.Caption = "Work_day4"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_startTime4", GetType(System.DateTime))
-        abc.Caption = "Work_startTime4"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_startTime4", GetType(System.DateTime))
+        newColumn.Caption = "Work_startTime4"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_endTime4", GetType(System.DateTime))
-        abc.Caption = "Work_endTime4"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_endTime4", GetType(System.DateTime))
+        newColumn.Caption = "Work_endTime4"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_day5", GetType(System.Boolean))
-        abc.Caption = "Work_day5"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_day5", GetType(System.Boolean))
+        newColumn.Caption = "Work_day5"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_startTime5", GetType(System.DateTime))
-        abc.Caption = "Work_startTime5"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_startTime5", GetType(System.DateTime))
+        newColumn.Caption = "Work_startTime5"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_endTime5", GetType(System.DateTime))
-        abc.Caption = "Work_endTime5"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_endTime5", GetType(System.DateTime))
+        newColumn.Caption = "Work_endTime5"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_day6", GetType(System.Boolean))
-        abc.Caption = "Work_day6"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_day6", GetType(System.Boolean))
+        newColumn.Caption = "Work_day6"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_startTime6", GetType(System.DateTime))
-        abc.Caption = "Work_startTime6"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_startTime6", GetType(System.DateTime))
+        newColumn.Caption = "Work_startTime6"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_endTime6", GetType(System.DateTime))
-        abc.Caption = "Work_endTime6"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_endTime6", GetType(System.DateTime))
+        newColumn.Caption = "Work_endTime6"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_day7", GetType(System.Boolean))
-        abc.Caption = "Work_day7"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_day7", GetType(System.Boolean))
+        newColumn.Caption = "Work_day7"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_startTime7", GetType(System.DateTime))
-        abc.Caption = "Work_startTime7"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_startTime7", GetType(System.DateTime))
+        newColumn.Caption = "Work_startTime7"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaWork_endTime7", GetType(System.DateTime))
-        abc.Caption = "Work_endTime7"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 80)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaWork_endTime7", GetType(System.DateTime))
+        newColumn.Caption = "Work_endTime7"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 80)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
         ' Schedule is a visible, editable string column that sits alongside the hidden day and
         ' time columns.
-        abc = New DataColumn("Schedule", GetType(System.String))
-        abc.Caption = "Schedule"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 265)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("Schedule", GetType(System.String))
+        newColumn.Caption = "Schedule"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 265)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaAuditId", GetType(System.String))
-        abc.Caption = "AuditId"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 53)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaAuditId", GetType(System.String))
+        newColumn.Caption = "AuditId"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 53)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaAuditDate", GetType(System.DateTime))
-        abc.Caption = "AuditDate"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 68)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaAuditDate", GetType(System.DateTime))
+        newColumn.Caption = "AuditDate"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 68)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
-        abc = New DataColumn("PcpaAuditTime", GetType(System.DateTime))
-        abc.Caption = "AuditTime"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 68)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAlloc.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaAuditTime", GetType(System.DateTime))
+        newColumn.Caption = "AuditTime"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 68)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAlloc.Columns.Add(newColumn)
 
         ' PC_POS_ALLOCATION_Schedule COLUMNS
-        abc = New DataColumn("recnum", GetType(System.Int32))
-        abc.Caption = "recnum"
+        newColumn = New DataColumn("recnum", GetType(System.Int32))
+        newColumn.Caption = "recnum"
         'This is the first column, used as the Primary  & Foreign Key
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 60)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAllocChild.Columns.Add(abc)
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 60)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAllocChild.Columns.Add(newColumn)
 
         ' PcpaFunction is repeated in the child table but is not part of the relation.
-        abc = New DataColumn("PcpaFunction", GetType(System.String))
-        abc.Caption = "Function"
-        abc.ExtendedProperties.Add("Visible", False)
-        abc.ExtendedProperties.Add("Width", 60)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAllocChild.Columns.Add(abc)
+        newColumn = New DataColumn("PcpaFunction", GetType(System.String))
+        newColumn.Caption = "Function"
+        newColumn.ExtendedProperties.Add("Visible", False)
+        newColumn.ExtendedProperties.Add("Width", 60)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAllocChild.Columns.Add(newColumn)
 
-        abc = New DataColumn("Selected", GetType(System.Boolean))
-        abc.Caption = "Selected"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 60)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAllocChild.Columns.Add(abc)
+        newColumn = New DataColumn("Selected", GetType(System.Boolean))
+        newColumn.Caption = "Selected"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 60)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAllocChild.Columns.Add(newColumn)
 
-        abc = New DataColumn("Day", GetType(System.String))
-        abc.Caption = "Day"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 40)
-        abc.ExtendedProperties.Add("ReadOnly", True)
-        dt_PosAllocChild.Columns.Add(abc)
+        newColumn = New DataColumn("Day", GetType(System.String))
+        newColumn.Caption = "Day"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 40)
+        newColumn.ExtendedProperties.Add("ReadOnly", True)
+        dt_PosAllocChild.Columns.Add(newColumn)
 
-        abc = New DataColumn("Start", GetType(System.DateTime))
-        abc.Caption = "Start"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 90)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAllocChild.Columns.Add(abc)
+        newColumn = New DataColumn("Start", GetType(System.DateTime))
+        newColumn.Caption = "Start"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 90)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAllocChild.Columns.Add(newColumn)
 
-        abc = New DataColumn("End", GetType(System.DateTime))
-        abc.Caption = "End"
-        abc.ExtendedProperties.Add("Visible", True)
-        abc.ExtendedProperties.Add("Width", 90)
-        abc.ExtendedProperties.Add("ReadOnly", False)
-        dt_PosAllocChild.Columns.Add(abc)
+        newColumn = New DataColumn("End", GetType(System.DateTime))
+        newColumn.Caption = "End"
+        newColumn.ExtendedProperties.Add("Visible", True)
+        newColumn.ExtendedProperties.Add("Width", 90)
+        newColumn.ExtendedProperties.Add("ReadOnly", False)
+        dt_PosAllocChild.Columns.Add(newColumn)
 
         ' Both tables must belong to the dataset before Relations.Add, or the add throws.
         Me._PosAllocParentTable = dt_PosAlloc

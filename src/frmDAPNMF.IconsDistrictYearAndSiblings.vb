@@ -136,7 +136,7 @@ Partial Public Class frmDAPNMF
                 Dim toDate As Date = GlobalServerCalls.GetSoftwareDateGL(CurrentYear2Digits)
                 startDate = GlobalServerCalls.GlobalSoftwareDateTo
                 fromDate = GlobalServerCalls.GlobalSoftwareDateFrom
-                Dim tmpsu As String
+                Dim acctClassText As String
                 ' With two columns or fewer there is nothing to total, and the boxes are not
                 ' touched.
                 If .Columns.Count > 2 Then
@@ -158,8 +158,8 @@ Partial Public Class frmDAPNMF
                         ' checked further.
                         If .GetCellValue(4, i) Is Nothing = False Then
                             Try
-                                tmpsu = .GetCellValue(4, i).ToString
-                                tmpac.Text = tmpsu
+                                acctClassText = .GetCellValue(4, i).ToString
+                                tmpac.Text = acctClassText
                                 ' A row is skipped when its account class is not the full length
                                 ' for this district. If reading or formatting the class throws,
                                 ' the row is still counted.

@@ -219,8 +219,8 @@ Partial Public Class frmDAPNMF
                 End Try
 
                 Dim X As Integer
-                Dim cs As Integer
-                Dim csaction As Boolean
+                Dim benefitNumber As Integer
+                Dim benefitSelected As Boolean
                 X = 0
                 ' Column 0 holds a 1-based benefit number and column 2 its on/off state. Numbers 1
                 ' to 32 set a character in BenMaskX1 and higher numbers set one in BenMaskX2:
@@ -229,20 +229,20 @@ Partial Public Class frmDAPNMF
                 ' wrapped, so a cell that is not a number or a Boolean raises out of Save before
                 ' anything is written, and a number below 1 gives a negative index.
                 For X = 0 To grdBenefits.RowCount - 1
-                    cs = CInt(grdBenefits.GetCellValue(0, X))
-                    csaction = CBool(grdBenefits.GetCellValue(2, X))
+                    benefitNumber = CInt(grdBenefits.GetCellValue(0, X))
+                    benefitSelected = CBool(grdBenefits.GetCellValue(2, X))
 
-                    If cs <= 32 Then
-                        If (csaction) Then
-                            .BenMaskX1(cs - 1) = "1"
+                    If benefitNumber <= 32 Then
+                        If (benefitSelected) Then
+                            .BenMaskX1(benefitNumber - 1) = "1"
                         Else
-                            .BenMaskX1(cs - 1) = "0"
+                            .BenMaskX1(benefitNumber - 1) = "0"
                         End If
                     Else
-                        If (csaction) Then
-                            .BenMaskX2(cs - 33) = "1"
+                        If (benefitSelected) Then
+                            .BenMaskX2(benefitNumber - 33) = "1"
                         Else
-                            .BenMaskX2(cs - 33) = "0"
+                            .BenMaskX2(benefitNumber - 33) = "0"
                         End If
                     End If
                 Next
