@@ -722,8 +722,7 @@ Partial Public Class frmDAPMF
                             _AccountRecord(accountCount).Dist = _PositionRecord.RefDi
                             _AccountRecord(accountCount).Year = _PositionRecord.RefYear
                             _AccountRecord(accountCount).Code = _PositionRecord.Code
-                            Dim tep_Acct_Class As String = internalAcctControl.ClipText
-                            _AccountRecord(accountCount).Acctclass = tep_Acct_Class
+                            _AccountRecord(accountCount).Acctclass = internalAcctControl.ClipText
                             Dim strDate As String = ""
                             Try
                                 strDate = FormatTELTANORDate(grdMain.GetCellValue(6, i))
@@ -1474,8 +1473,7 @@ Partial Public Class frmDAPMF
                             _AccountRecord(accountCount).Dist = _PositionRecord.RefDi
                             _AccountRecord(accountCount).Year = _PositionRecord.RefYear
                             _AccountRecord(accountCount).Code = _PositionRecord.Code
-                            Dim tep_Acct_Class As String = internalAcctControl.ClipText
-                            _AccountRecord(accountCount).Acctclass = tep_Acct_Class
+                            _AccountRecord(accountCount).Acctclass = internalAcctControl.ClipText
                             Dim strDate As String = ""
                             Try
                                 strDate = FormatTELTANORDate(grdMain.GetCellValue(6, i))

@@ -57,8 +57,8 @@ Partial Public Class frmDAPMF
         ' checked.
         If _USERSEC_POSOLAP.OverlapEnabled Then
             Try
-                If txtMaxOverlap.Text.ToString.Trim <> "" Then
-                    If CInt(txtMaxOverlap.Text.ToString) > _USERSEC_POSOLAP.MaximumDays Then
+                If txtMaxOverlap.Text.Trim <> "" Then
+                    If CInt(txtMaxOverlap.Text) > _USERSEC_POSOLAP.MaximumDays Then
                         DisplayMessage("The Maximum Overlap exceeds the allowed value from the POSOLAP USERSEC. (Max Value = " & _USERSEC_POSOLAP.MaximumDays.ToString & ")")
                         MessageBox.Show("The Maximum Overlap exceeds the allowed value from the POSOLAP USERSEC. (Max Value = " & _USERSEC_POSOLAP.MaximumDays.ToString & ")", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         txtMaxOverlap.Focus()

@@ -79,10 +79,10 @@ Partial Public Class frmDAPNMF
         ' Applies only when POSOLAP overlap is enabled; an empty box passes.
         If _USERSEC_POSOLAP.OverlapEnabled Then
             Try
-                If txtMaxOverlap.Text.ToString.Trim <> "" Then
+                If txtMaxOverlap.Text.Trim <> "" Then
                     ' CInt rounds halves to the even neighbour, so 10.5 is compared as 10 and 11.5
                     ' as 12.
-                    If CInt(txtMaxOverlap.Text.ToString) > _USERSEC_POSOLAP.MaximumDays Then
+                    If CInt(txtMaxOverlap.Text) > _USERSEC_POSOLAP.MaximumDays Then
                         DisplayMessage("The Maximum Overlap exceeds the allowed value from the POSOLAP USERSEC. (Max Value = " + _USERSEC_POSOLAP.MaximumDays.ToString + ")")
                         MessageBox.Show("The Maximum Overlap exceeds the allowed value from the POSOLAP USERSEC. (Max Value = " + _USERSEC_POSOLAP.MaximumDays.ToString + ")", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         txtMaxOverlap.Focus()
