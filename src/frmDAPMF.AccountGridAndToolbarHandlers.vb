@@ -38,8 +38,8 @@ Partial Public Class frmDAPMF
 
         grdMain.EndEdit()
         Try
-            If e.ColumnIndex = 1 Then
-                Dim strPercent As String = grdMain.Rows(e.RowIndex).Cells(1).Value
+            If e.ColumnIndex = CPercent Then
+                Dim strPercent As String = grdMain.Rows(e.RowIndex).Cells(CPercent).Value
                 If Not IsNothing(strPercent) Then
                     If Not strPercent.Trim = "" Then
 
@@ -64,14 +64,14 @@ Partial Public Class frmDAPMF
                             ' recalculated.
                             If dblNumber > 100 Then
                                 MessageBox.Show("The Percent cannot be greater than 100 percent.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                                grdMain.SetCellValue(2, e.RowIndex, "0")         ' Index the appropriate cellValue
+                                grdMain.SetCellValue(CFTE, e.RowIndex, "0")         ' Index the appropriate cellValue
                                 _booDisplayedGridError = True
                                 GoTo ExitSub
                             End If
 
                             If dblNumber < 0 Then
                                 MessageBox.Show("The Percent cannot be less than zero.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                                grdMain.SetCellValue(2, e.RowIndex, "0")         ' Index the appropriate cellValue
+                                grdMain.SetCellValue(CFTE, e.RowIndex, "0")         ' Index the appropriate cellValue
                                 _booDisplayedGridError = True
                                 GoTo ExitSub
                             End If
@@ -88,7 +88,7 @@ Partial Public Class frmDAPMF
                                 .ClipText = dblNumber.ToString
                             End With
 
-                            grdMain.SetCellValue(1, e.RowIndex, internalMoneyControl.Text)
+                            grdMain.SetCellValue(CPercent, e.RowIndex, internalMoneyControl.Text)
                             With internalMoneyControl
                                 .DisplayZeroWhenEmpty = False
                                 .DisplayDollarSign = False
@@ -97,12 +97,12 @@ Partial Public Class frmDAPMF
                                 .AllowNegativeNumbers = False
                                 .ClipText = AnnualSalary.ToString
                             End With
-                            grdMain.SetCellValue(2, e.RowIndex, internalMoneyControl.Text)
+                            grdMain.SetCellValue(CFTE, e.RowIndex, internalMoneyControl.Text)
 
 
                         Catch ex As Exception
                             MessageBox.Show("You must enter a numeric percent.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                            grdMain.SetCellValue(2, e.RowIndex, "0")
+                            grdMain.SetCellValue(CFTE, e.RowIndex, "0")
                             _booDisplayedGridError = True
                             GoTo ExitSub
 
@@ -112,11 +112,11 @@ Partial Public Class frmDAPMF
                     Else
                         ' A blank or missing percent clears column 2, and totals are still
                         ' recalculated.
-                        grdMain.SetCellValue(2, e.RowIndex, "")
+                        grdMain.SetCellValue(CFTE, e.RowIndex, "")
 
                     End If
                 Else
-                    grdMain.SetCellValue(2, e.RowIndex, "")
+                    grdMain.SetCellValue(CFTE, e.RowIndex, "")
 
                 End If
                 ' Each column block jumps to Exit_and_Calc or ExitSub, so at most one block runs
@@ -131,9 +131,9 @@ Partial Public Class frmDAPMF
 
 
         Try
-            If e.ColumnIndex = 4 Then
+            If e.ColumnIndex = CAccount Then
 
-                Dim GridAccount As String = grdMain.Rows(e.RowIndex).Cells(4).Value
+                Dim GridAccount As String = grdMain.Rows(e.RowIndex).Cells(CAccount).Value
 
                 ' Pseudo mode is read from the active editing control. When no account editor is
                 ' active, Pseudo stays False and the text is validated as a plain account.
@@ -220,18 +220,18 @@ Partial Public Class frmDAPMF
 
 
         Try
-            If e.ColumnIndex = 5 Then
+            If e.ColumnIndex = CStart Then
 
                 Try
 
 
                     ' The cell is rewritten in TELTANOR date format before it is read back and
                     ' checked.
-                    grdMain.Rows(e.RowIndex).Cells(5).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(5).Value)
-                    Dim strDate As String = grdMain.Rows(e.RowIndex).Cells(5).Value
+                    grdMain.Rows(e.RowIndex).Cells(CStart).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CStart).Value)
+                    Dim strDate As String = grdMain.Rows(e.RowIndex).Cells(CStart).Value
 
                     If IsDate(strDate) AndAlso Not (isZeroDate(strDate)) Then
-                        Dim strEndDate As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(6).Value)
+                        Dim strEndDate As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CEnd).Value)
                         If Not IsDate(strEndDate) OrElse isZeroDate(strEndDate) Then strEndDate = ""
                         If Not strDate.Trim = "" Then
                             Dim dtStart As Date
@@ -294,16 +294,16 @@ Partial Public Class frmDAPMF
 
 
         Try
-            If e.ColumnIndex = 6 Then
+            If e.ColumnIndex = CEnd Then
                 Try
-                    grdMain.Rows(e.RowIndex).Cells(6).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(6).Value)
+                    grdMain.Rows(e.RowIndex).Cells(CEnd).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CEnd).Value)
                     ' In this block the names are swapped: dtStart receives the end date from
                     ' column 6 and dtEnd receives the start date from column 5.
-                    Dim strDate As String = grdMain.Rows(e.RowIndex).Cells(6).Value
+                    Dim strDate As String = grdMain.Rows(e.RowIndex).Cells(CEnd).Value
 
                     If IsDate(strDate) AndAlso Not (isZeroDate(strDate)) Then
 
-                        Dim strStartDate As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(5).Value)
+                        Dim strStartDate As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CStart).Value)
 
                         If Not IsDate(strStartDate) OrElse isZeroDate(strStartDate) Then strStartDate = ""
                         If Not strDate.Trim = "" Then
@@ -392,7 +392,7 @@ ExitSub:
         Try
             ' The lookup opens only when the click lands on column 3 and column 3 is also the
             ' current cell.
-            If grdMain.HitTest(e.X, e.Y).ColumnIndex <> 3 Then Exit Sub
+            If grdMain.HitTest(e.X, e.Y).ColumnIndex <> CAccountLookup Then Exit Sub
         Catch ex As Exception
             Exit Try
         End Try

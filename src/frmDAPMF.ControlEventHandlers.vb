@@ -87,7 +87,7 @@ Partial Public Class frmDAPMF
             ' Column 1 is also the money column checked in grdMain_CellValidating, so both places
             ' must change together.
             Select Case grdNetColOrdinal
-                Case 1 'Amount
+                Case CPercent 'Amount
                     ' If the editor is not a money box, msk is Nothing and the first assignment
                     ' throws; the outer Catch swallows it and no limits are set.
                     Dim msk As TELTANORMoneyTextBoxEditingControl = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
@@ -102,7 +102,7 @@ Partial Public Class frmDAPMF
                         .MaxLength = 6
                         .AllowNegativeNumbers = False
                     End With
-                Case 4 'Account
+                Case CAccount 'Account
                     If (TypeOf e.Control Is TELTANORAccountClassEditingControl) Then
                         Dim net As TELTANORAccountClass = TryCast(e.Control, TELTANORAccountClass)
                         If net IsNot Nothing Then
@@ -160,7 +160,7 @@ Partial Public Class frmDAPMF
                 CType(grdMain, TELTANORGridNET).EndEdit() 'Added to save the cell value before clicking on the save button
 
                 'CHECK IF THE CURRENT COLUMN IS MONEY COLUMN()
-                If e.ColumnIndex = 1 Then
+                If e.ColumnIndex = CPercent Then
                     'GET THE EDITING CONTROL
                     Dim ctl As TELTANORMoneyTextBoxEditingControl = CType(CType(sender, TELTANORGridNET).EditingControl, _
                                                                       TELTANORMoneyTextBoxEditingControl)

@@ -430,7 +430,7 @@ Partial Public Class frmDAPMF
         ' In view mode the account control is still refreshed, but the grid is left unchanged.
         ' Otherwise column 4 of the current row gets the formatted account.
         If Me.Mode <> TELTANORSystem.ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.ModeView Then
-            grdMain.SetCellValue(4, grdMain.GetCurrentRow(), internalAcctControl.FormattedText)
+            grdMain.SetCellValue(CAccount, grdMain.GetCurrentRow(), internalAcctControl.FormattedText)
         End If
     End Sub
 

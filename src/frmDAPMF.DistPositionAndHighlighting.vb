@@ -137,9 +137,9 @@ Partial Public Class frmDAPMF
                     dtEndDate = Nothing
                     ' The row number is written before any skip, so excluded rows are numbered
                     ' too.
-                    .Rows(RowIndex).Cells(0).Value = (RowIndex + 1).ToString & "."
+                    .Rows(RowIndex).Cells(CLineNum).Value = (RowIndex + 1).ToString & "."
 
-                    Dim obj As Object = .GetCellValue(4, RowIndex) '4 = column for account code
+                    Dim obj As Object = .GetCellValue(CAccount, RowIndex) '4 = column for account code
 
                     If obj IsNot Nothing Then
                         Try
@@ -154,7 +154,7 @@ Partial Public Class frmDAPMF
                         Catch ex As Exception
                         End Try
 
-                        obj = .GetCellValue(5, RowIndex) '5 = column for acct start date
+                        obj = .GetCellValue(CStart, RowIndex) '5 = column for acct start date
                         If obj IsNot Nothing Then
                             Date.TryParse(obj.ToString, dtStartDate)
                             ' A start date before the fiscal year is clamped to the software
@@ -164,7 +164,7 @@ Partial Public Class frmDAPMF
                             End If
                         End If
 
-                        obj = .GetCellValue(6, RowIndex) '6 = column for acct end date
+                        obj = .GetCellValue(CEnd, RowIndex) '6 = column for acct end date
                         If obj IsNot Nothing Then
                             Date.TryParse(obj.ToString, dtEndDate)
                         End If
@@ -187,14 +187,14 @@ Partial Public Class frmDAPMF
                             End If
                         End If
 
-                        obj = .GetCellValue(1, RowIndex) '1 = column for FTE account percent
+                        obj = .GetCellValue(CPercent, RowIndex) '1 = column for FTE account percent
                         If obj IsNot Nothing Then
                             strPercent = obj.ToString
                             ' Non-numeric percent or FTE text adds nothing to the totals.
                             If IsNumeric(strPercent) Then AcctPctTotal += CDbl(strPercent)
                         End If
 
-                        obj = .GetCellValue(2, RowIndex) '2 = column for FTE
+                        obj = .GetCellValue(CFTE, RowIndex) '2 = column for FTE
                         If obj IsNot Nothing Then
                             strFTE = obj.ToString
                             If IsNumeric(strFTE) Then AcctFTETotal += CDbl(strFTE)

@@ -383,14 +383,14 @@ Partial Public Class frmDAPMF
         With grdMain
             ' Column 4 holds the account. When the control holds no entered characters for the
             ' cell's value, the cell is rewritten with FormatAcct of the raw value.
-            If e.ColumnIndex = 4 Then
+            If e.ColumnIndex = CAccount Then
                 Dim str4 As String = ""
-                If Not .GetCellValue(4, e.RowIndex) Is Nothing Then
-                    str4 = .GetCellValue(4, e.RowIndex).ToString
+                If Not .GetCellValue(CAccount, e.RowIndex) Is Nothing Then
+                    str4 = .GetCellValue(CAccount, e.RowIndex).ToString
                 End If
                 internalAcctControl.Text = str4
                 If internalAcctControl.ClipText = "" Then
-                    .SetCellValue(4, e.RowIndex, internalAcctControl.FormatAcct(str4))
+                    .SetCellValue(CAccount, e.RowIndex, internalAcctControl.FormatAcct(str4))
                 End If
             End If
         End With

@@ -347,14 +347,14 @@ Partial Public Class frmDAPMF
 
                 'Set Default Start and End Dates
                 Try
-                    grdMain.SetCellValue(5, I, "<Select Date>")
-                    grdMain.SetCellValue(6, I, "<Select Date>")
+                    grdMain.SetCellValue(CStart, I, "<Select Date>")
+                    grdMain.SetCellValue(CEnd, I, "<Select Date>")
                 Catch ex As System.Exception
                 End Try
 
 
                 ' Row labels start at 1, so I = 0 shows "1.".
-                grdMain.SetCellValue(0, I, CStr(I + 1) + ".")
+                grdMain.SetCellValue(CLineNum, I, CStr(I + 1) + ".")
 
                 If Not IsNothing(_AccountRecord) Then
 
@@ -364,7 +364,7 @@ Partial Public Class frmDAPMF
                         ' Percent is shown with 2 decimals, for example 50 shows as 50.00 when the
                         ' control pads to its precision.
                         Me.internalMoneyControl.ClipText = _AccountRecord(I).Percent.ToString
-                        grdMain.SetCellValue(1, I, Me.internalMoneyControl.Text)
+                        grdMain.SetCellValue(CPercent, I, Me.internalMoneyControl.Text)
 
                         'Calculated FTE
                         internalMoneyControl.MoneyPrecision = 4
@@ -381,23 +381,23 @@ Partial Public Class frmDAPMF
                         End If
 
                         Me.internalMoneyControl.ClipText = CalculatedFTE.ToString
-                        grdMain.SetCellValue(2, I, Me.internalMoneyControl.Text)
+                        grdMain.SetCellValue(CFTE, I, Me.internalMoneyControl.Text)
 
                         'Account classification
 
                         internalAcctControl.ClipText = _AccountRecord(I).Acctclass
-                        grdMain.SetCellValue(4, I, Me.internalAcctControl.Text)
+                        grdMain.SetCellValue(CAccount, I, Me.internalAcctControl.Text)
 
                         'Start and End Dates
                         If isZeroDate(_AccountRecord(I).DateStart) = False Then
-                            grdMain.SetCellValue(5, I, _AccountRecord(I).DateStart)
+                            grdMain.SetCellValue(CStart, I, _AccountRecord(I).DateStart)
                         End If
                         If isZeroDate(_AccountRecord(I).DateEnd) = False Then
-                            grdMain.SetCellValue(6, I, _AccountRecord(I).DateEnd)
+                            grdMain.SetCellValue(CEnd, I, _AccountRecord(I).DateEnd)
                         End If
 
 
-                        grdMain.SetCellValue(7, I, _AccountRecord(I).WkLocFlag)
+                        grdMain.SetCellValue(CXColumn, I, _AccountRecord(I).WkLocFlag)
                     End If
                 End If
 
@@ -421,9 +421,9 @@ Partial Public Class frmDAPMF
                 grdMain.AddRow()
 
 
-                grdMain.SetCellValue(0, i, CStr(i + 1) + ".")
-                grdMain.SetCellValue(5, i, "<Select Date>")
-                grdMain.SetCellValue(6, i, "<Select Date>")
+                grdMain.SetCellValue(CLineNum, i, CStr(i + 1) + ".")
+                grdMain.SetCellValue(CStart, i, "<Select Date>")
+                grdMain.SetCellValue(CEnd, i, "<Select Date>")
             Next i
         Catch ex As Exception
         End Try

@@ -704,7 +704,7 @@ Partial Public Class frmDAPMF
                 For i = 0 To 23
                     Dim griddedValue As String = ""
                     Try
-                        griddedValue = grdMain.Rows(i).Cells(4).Value
+                        griddedValue = grdMain.Rows(i).Cells(CAccount).Value
                     Catch ex As Exception
                     End Try
                     If Not IsNothing(griddedValue) Then
@@ -725,7 +725,7 @@ Partial Public Class frmDAPMF
                             _AccountRecord(accountCount).Acctclass = internalAcctControl.ClipText
                             Dim strDate As String = ""
                             Try
-                                strDate = FormatTELTANORDate(grdMain.GetCellValue(6, i))
+                                strDate = FormatTELTANORDate(grdMain.GetCellValue(CEnd, i))
                             Catch ex As Exception
                             End Try
                             ' Column 6 is the end date and column 5 the start date. Text that
@@ -737,7 +737,7 @@ Partial Public Class frmDAPMF
                             End If
                             strDate = ""
                             Try
-                                strDate = FormatTELTANORDate(grdMain.GetCellValue(5, i))
+                                strDate = FormatTELTANORDate(grdMain.GetCellValue(CStart, i))
                             Catch ex As Exception
                             End Try
                             If Not IsDate(strDate) Then
@@ -747,7 +747,7 @@ Partial Public Class frmDAPMF
                             End If
                             Dim strPercent As String = ""
                             Try
-                                strPercent = Trim(grdMain.GetCellValue(1, i))
+                                strPercent = Trim(grdMain.GetCellValue(CPercent, i))
                             Catch ex As Exception
 
                             End Try
@@ -761,7 +761,7 @@ Partial Public Class frmDAPMF
                             'POSITION WORK LOCATION FLAG
                             Dim WorkLocation As String = Nothing
                             Try
-                                WorkLocation = grdMain.GetCellValue(7, i)
+                                WorkLocation = grdMain.GetCellValue(CXColumn, i)
                             Catch ex As Exception
                             End Try
                             ' Column 7 holds the work-location flag; a Nothing cell saves a single
@@ -1462,7 +1462,7 @@ Partial Public Class frmDAPMF
                 For i = 0 To 23
                     Dim griddedValue As String = ""
                     Try
-                        griddedValue = grdMain.Rows(i).Cells(4).Value
+                        griddedValue = grdMain.Rows(i).Cells(CAccount).Value
                     Catch ex As Exception
                     End Try
                     If Not IsNothing(griddedValue) Then
@@ -1476,7 +1476,7 @@ Partial Public Class frmDAPMF
                             _AccountRecord(accountCount).Acctclass = internalAcctControl.ClipText
                             Dim strDate As String = ""
                             Try
-                                strDate = FormatTELTANORDate(grdMain.GetCellValue(6, i))
+                                strDate = FormatTELTANORDate(grdMain.GetCellValue(CEnd, i))
                             Catch ex As Exception
                             End Try
                             If Not IsDate(strDate) Then
@@ -1486,7 +1486,7 @@ Partial Public Class frmDAPMF
                             End If
                             strDate = ""
                             Try
-                                strDate = FormatTELTANORDate(grdMain.GetCellValue(5, i))
+                                strDate = FormatTELTANORDate(grdMain.GetCellValue(CStart, i))
                             Catch ex As Exception
                             End Try
                             If Not IsDate(strDate) Then
@@ -1496,7 +1496,7 @@ Partial Public Class frmDAPMF
                             End If
                             Dim strPercent As String = ""
                             Try
-                                strPercent = Trim(grdMain.GetCellValue(1, i))
+                                strPercent = Trim(grdMain.GetCellValue(CPercent, i))
                             Catch ex As Exception
 
                             End Try
@@ -1508,7 +1508,7 @@ Partial Public Class frmDAPMF
                             'POSITION WORK LOCATION FLAG
                             Dim WorkLocation As String = Nothing
                             Try
-                                WorkLocation = grdMain.GetCellValue(7, i)
+                                WorkLocation = grdMain.GetCellValue(CXColumn, i)
                             Catch ex As Exception
                             End Try
                             If IsNothing(WorkLocation) Then

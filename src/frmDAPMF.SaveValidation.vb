@@ -824,7 +824,7 @@ Partial Public Class frmDAPMF
         For intRowIDX = 0 To 23
             strAcct = ""
             Try
-                strAcct = grdMain.Rows(intRowIDX).Cells(4).Value
+                strAcct = grdMain.Rows(intRowIDX).Cells(CAccount).Value
             Catch ex As Exception
             End Try
             If Not IsNothing(strAcct) Then
@@ -844,7 +844,7 @@ Partial Public Class frmDAPMF
                             DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: " & ValidateAccount.ErrorMessage)
                             MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: " & ValidateAccount.ErrorMessage, TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             grdMain.GotoCell(intRowIDX, 4, True)
-                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(4)
+                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CAccount)
                             grdMain.Focus()
                             Return False
                         End If
@@ -858,7 +858,7 @@ Partial Public Class frmDAPMF
                             DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: " & ValidateAccount.ErrorMessage)
                             MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: " & ValidateAccount.ErrorMessage, TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             grdMain.GotoCell(intRowIDX, 4, True)
-                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(4)
+                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CAccount)
                             grdMain.Focus()
                             Return False
                         End If
@@ -867,7 +867,7 @@ Partial Public Class frmDAPMF
                     '*********** Percent Range Validation
                     strPercent = ""
                     Try
-                        strPercent = grdMain.Rows(intRowIDX).Cells(1).Value
+                        strPercent = grdMain.Rows(intRowIDX).Cells(CPercent).Value
                     Catch ex As Exception
                     End Try
 
@@ -880,7 +880,7 @@ Partial Public Class frmDAPMF
                         DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: has an invalid percent entered.")
                         MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: has an invalid percent entered.", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         grdMain.GotoCell(intRowIDX, 1, True)
-                        grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(1)
+                        grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CPercent)
                         grdMain.Focus()
                         Return False
                     End Try
@@ -888,14 +888,14 @@ Partial Public Class frmDAPMF
                         DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: the Percent cannot be greater than 100 percent.")
                         MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: the Percent cannot be greater than 100 percent.", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         grdMain.GotoCell(intRowIDX, 1, True)
-                        grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(1)
+                        grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CPercent)
                         grdMain.Focus()
                         Return False
                     ElseIf dblPer < 0 Then
                         DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: the Percent cannot be less than zero.")
                         MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: the Percent cannot be less than zero.", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         grdMain.GotoCell(intRowIDX, 1, True)
-                        grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(1)
+                        grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CPercent)
                         grdMain.Focus()
                         Return False
                     End If
@@ -908,7 +908,7 @@ Partial Public Class frmDAPMF
 
 
                     Try
-                        sStartDate = grdMain.Rows(intRowIDX).Cells(5).Value
+                        sStartDate = grdMain.Rows(intRowIDX).Cells(CStart).Value
                     Catch ex As Exception
 
                     End Try
@@ -919,7 +919,7 @@ Partial Public Class frmDAPMF
                     sEndDate = ""
 
                     Try
-                        sEndDate = grdMain.Rows(intRowIDX).Cells(6).Value
+                        sEndDate = grdMain.Rows(intRowIDX).Cells(CEnd).Value
                     Catch ex As Exception
 
                     End Try
@@ -945,7 +945,7 @@ Partial Public Class frmDAPMF
                             DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: Invalid Start date.")
                             MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: Invalid Start date.", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             grdMain.GotoCell(intRowIDX, 5, True)
-                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(5)
+                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CStart)
                             grdMain.Focus()
 
                             Return False
@@ -955,7 +955,7 @@ Partial Public Class frmDAPMF
                             DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: The start date must be within fiscal year " & _CurrentYear2Digits & ".")
                             MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: The start date must be within fiscal year " & _CurrentYear2Digits & ".", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             grdMain.GotoCell(intRowIDX, 5, True)
-                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(5)
+                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CStart)
                             grdMain.Focus()
 
                             Return False
@@ -968,7 +968,7 @@ Partial Public Class frmDAPMF
                                     DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: Invalid end date.")
                                     MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: Invalid end date.", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                     grdMain.GotoCell(intRowIDX, 6, True)
-                                    grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(6)
+                                    grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CEnd)
                                     grdMain.Focus()
                                     Return False
                                 End Try
@@ -983,7 +983,7 @@ Partial Public Class frmDAPMF
                                     _booDisplayedGridError = True
 
                                     grdMain.GotoCell(intRowIDX, 6, True)
-                                    grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(6)
+                                    grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CEnd)
                                     grdMain.Focus()
                                     Return False
                                 End If
@@ -1001,7 +1001,7 @@ Partial Public Class frmDAPMF
                             DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: Invalid end date.")
                             MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: Invalid end date.", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             grdMain.GotoCell(intRowIDX, 6, True)
-                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(6)
+                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CEnd)
                             grdMain.Focus()
                             Return False
                         End Try
@@ -1009,7 +1009,7 @@ Partial Public Class frmDAPMF
                             DisplayMessage("Account Line " & (intRowIDX + 1).ToString & " error: The end date must not be prior to fiscal year " & _CurrentYear2Digits & ".")
                             MessageBox.Show("Account Line " & (intRowIDX + 1).ToString & " error: The end date must not be prior to fiscal year " & _CurrentYear2Digits & ".", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             grdMain.GotoCell(intRowIDX, 6, True)
-                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(6)
+                            grdMain.CurrentCell = grdMain.Rows(intRowIDX).Cells(CEnd)
                             grdMain.Focus()
                             Return False
                         End If
@@ -1040,7 +1040,7 @@ Partial Public Class frmDAPMF
             For intRowIDX = 0 To 23
                 Dim strCellValue As String = ""
                 Try
-                    strCellValue = grdMain.GetCellValue(4, intRowIDX)
+                    strCellValue = grdMain.GetCellValue(CAccount, intRowIDX)
                 Catch ex As Exception
 
                 End Try
@@ -1063,7 +1063,7 @@ Partial Public Class frmDAPMF
 
                         Dim strEndDate As String = ""
                         Try
-                            strEndDate = grdMain.GetCellValue(6, intRowIDX)
+                            strEndDate = grdMain.GetCellValue(CEnd, intRowIDX)
                         Catch ex As Exception
                         End Try
 
@@ -1075,7 +1075,7 @@ Partial Public Class frmDAPMF
 
                         Dim strStartDate As String = ""
                         Try
-                            strStartDate = grdMain.GetCellValue(5, intRowIDX)
+                            strStartDate = grdMain.GetCellValue(CStart, intRowIDX)
                         Catch ex As Exception
                         End Try
 
@@ -1087,7 +1087,7 @@ Partial Public Class frmDAPMF
 
                         Dim strCellPercent As String = ""
                         Try
-                            strCellPercent = grdMain.GetCellValue(1, intRowIDX)
+                            strCellPercent = grdMain.GetCellValue(CPercent, intRowIDX)
                             If IsNothing(strCellPercent) Then strCellPercent = ""
                         Catch ex As Exception
 
@@ -1143,7 +1143,7 @@ Partial Public Class frmDAPMF
                         Dim strAcctWLF As String = ""
 
                         Try
-                            strAcctWLF = grdMain.GetCellValue(7, intRowIDX)
+                            strAcctWLF = grdMain.GetCellValue(CXColumn, intRowIDX)
                         Catch ex As Exception
                         End Try
 
@@ -1182,7 +1182,7 @@ Partial Public Class frmDAPMF
                 ' This error is not tied to a row, so focus goes to the account cell of the first
                 ' row.
                 grdMain.GotoCell(0, 4, True)
-                grdMain.CurrentCell = grdMain.Rows(0).Cells(4)
+                grdMain.CurrentCell = grdMain.Rows(0).Cells(CAccount)
                 grdMain.Focus()
                 Return False
             End If

@@ -171,11 +171,11 @@ Partial Public Class frmDAPNMF
         With grdMain
             ' Column 4 holds the account. If the cell text leaves the account control with no
             ' ClipText, the cell is rewritten with FormatAcct's output for that text.
-            If e.ColumnIndex = 4 Then 'account
+            If e.ColumnIndex = CAccount Then 'account
                 Dim strAcct As String = ""
-                If .GetCellValue(4, e.RowIndex) IsNot Nothing Then strAcct = .GetCellValue(4, e.RowIndex).ToString()
+                If .GetCellValue(CAccount, e.RowIndex) IsNot Nothing Then strAcct = .GetCellValue(CAccount, e.RowIndex).ToString()
                 internalAcctControl.Text = strAcct
-                If internalAcctControl.ClipText = "" Then .SetCellValue(4, e.RowIndex, internalAcctControl.FormatAcct(strAcct))
+                If internalAcctControl.ClipText = "" Then .SetCellValue(CAccount, e.RowIndex, internalAcctControl.FormatAcct(strAcct))
             End If
         End With
 
@@ -220,13 +220,13 @@ Partial Public Class frmDAPNMF
             ' Column 1 is the percent and column 2 the computed FTE. For example, 50 percent with
             ' txtFTE 0.8 gives 50 * 0.8 / 100 = 0.4, written with precision 4. A blank percent
             ' blanks the FTE.
-            If e.ColumnIndex = 1 Then
-                Dim strFTEValue As String = grdMain.Rows(e.RowIndex).Cells(1).Value
+            If e.ColumnIndex = CPercent Then
+                Dim strFTEValue As String = grdMain.Rows(e.RowIndex).Cells(CPercent).Value
                 If IsNothing(strFTEValue) Then
-                    grdMain.SetCellValue(2, e.RowIndex, "")
+                    grdMain.SetCellValue(CFTE, e.RowIndex, "")
                 Else
                     If strFTEValue.Trim = "" Then
-                        grdMain.SetCellValue(2, e.RowIndex, "")
+                        grdMain.SetCellValue(CFTE, e.RowIndex, "")
                     Else
                         Try
 
@@ -250,12 +250,12 @@ Partial Public Class frmDAPNMF
                             ' ShowAcctTotals.
                             If dblFTEPercent > 100 Then
                                 MessageBox.Show("The Percent cannot be greater than 100 percent.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                                grdMain.SetCellValue(2, e.RowIndex, "0")
+                                grdMain.SetCellValue(CFTE, e.RowIndex, "0")
                                 _booDisplayedGridError = True
                                 GoTo Cleanup
                             ElseIf dblFTEPercent < 0 Then
                                 MessageBox.Show("The Percent cannot be less than zero.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                                grdMain.SetCellValue(2, e.RowIndex, "0")
+                                grdMain.SetCellValue(CFTE, e.RowIndex, "0")
                                 _booDisplayedGridError = True
                                 GoTo Cleanup
                             End If
@@ -271,7 +271,7 @@ Partial Public Class frmDAPNMF
                                 .AllowNegativeNumbers = False
                                 .ClipText = dblFTEPercent.ToString
                             End With
-                            grdMain.SetCellValue(1, e.RowIndex, internalMoneyControl.Text)
+                            grdMain.SetCellValue(CPercent, e.RowIndex, internalMoneyControl.Text)
 
                             With internalMoneyControl
                                 .DisplayZeroWhenEmpty = False
@@ -281,12 +281,12 @@ Partial Public Class frmDAPNMF
                                 .AllowNegativeNumbers = False
                                 .ClipText = dblFTE.ToString
                             End With
-                            grdMain.SetCellValue(2, e.RowIndex, internalMoneyControl.Text)
+                            grdMain.SetCellValue(CFTE, e.RowIndex, internalMoneyControl.Text)
                         Catch ex As Exception
                             ' Reached when CDbl fails, and also when anything else in this block
                             ' throws.
                             MessageBox.Show("You must enter a numeric percent.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            grdMain.SetCellValue(2, e.RowIndex, "0")
+                            grdMain.SetCellValue(CFTE, e.RowIndex, "0")
                             _booDisplayedGridError = True
                             GoTo Cleanup
                         End Try
@@ -302,8 +302,8 @@ Partial Public Class frmDAPNMF
 
         'Account Column
         Try
-            If e.ColumnIndex = 4 Then
-                Dim strAcct As String = grdMain.Rows(e.RowIndex).Cells(4).Value
+            If e.ColumnIndex = CAccount Then
+                Dim strAcct As String = grdMain.Rows(e.RowIndex).Cells(CAccount).Value
                 ' Pseudo mode comes from the active editing control. When that is not an account
                 ' editing control, the value is treated as a regular account.
                 Dim acctPseudoMode As Boolean
@@ -380,17 +380,17 @@ Partial Public Class frmDAPNMF
             ' Column 5 is reformatted before it is checked. An invalid or zero start date skips
             ' all checks. An invalid or zero end date counts as blank, so only the fiscal-year
             ' check applies.
-            If e.ColumnIndex = 5 Then
+            If e.ColumnIndex = CStart Then
                 Try
                     ' Format the start date 1/1/2013
-                    grdMain.Rows(e.RowIndex).Cells(5).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(5).Value)
+                    grdMain.Rows(e.RowIndex).Cells(CStart).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CStart).Value)
 
-                    Dim strDateBegin As String = grdMain.Rows(e.RowIndex).Cells(5).Value
+                    Dim strDateBegin As String = grdMain.Rows(e.RowIndex).Cells(CStart).Value
                     If IsDate(strDateBegin) = False OrElse isZeroDate(strDateBegin) = True Then
                         GoTo ShowTotals
                     End If
 
-                    Dim strDateEnd As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(6).Value)
+                    Dim strDateEnd As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CEnd).Value)
                     If IsDate(strDateEnd) = False OrElse isZeroDate(strDateEnd) = True Then
                         strDateEnd = ""
                     End If
@@ -438,17 +438,17 @@ Partial Public Class frmDAPNMF
 
         'End date Column
         Try
-            If e.ColumnIndex = 6 Then
+            If e.ColumnIndex = CEnd Then
                 Try
                     ' Format the end date 1/1/2013
-                    grdMain.Rows(e.RowIndex).Cells(6).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(6).Value)
+                    grdMain.Rows(e.RowIndex).Cells(CEnd).Value = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CEnd).Value)
 
-                    Dim strDateEnd As String = grdMain.Rows(e.RowIndex).Cells(6).Value
+                    Dim strDateEnd As String = grdMain.Rows(e.RowIndex).Cells(CEnd).Value
                     If IsDate(strDateEnd) = False OrElse isZeroDate(strDateEnd) = True Then
                         GoTo ShowTotals
                     End If
 
-                    Dim strDateBegin As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(5).Value)
+                    Dim strDateBegin As String = FormatTELTANORDate(grdMain.Rows(e.RowIndex).Cells(CStart).Value)
                     If IsDate(strDateBegin) = False OrElse isZeroDate(strDateBegin) = True Then
                         strDateBegin = ""
                     End If
@@ -530,7 +530,7 @@ Cleanup:
         Try
             ' Clicks outside column 3 are ignored. If HitTest throws, the current-column check
             ' below decides.
-            If grdMain.HitTest(e.X, e.Y).ColumnIndex <> 3 Then
+            If grdMain.HitTest(e.X, e.Y).ColumnIndex <> CAccountLookup Then
                 Exit Sub
             End If
 

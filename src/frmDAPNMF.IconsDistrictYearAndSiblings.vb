@@ -153,12 +153,12 @@ Partial Public Class frmDAPNMF
                         Dim tmpEndDate As Date = Nothing
                         ' Column 0 is renumbered "1.", "2.", ... on every pass, including rows
                         ' that are then skipped.
-                        .Rows(i).Cells(0).Value = (i + 1).ToString & "."
+                        .Rows(i).Cells(CLineNum).Value = (i + 1).ToString & "."
                         ' Rows with no account class value in column 4 are neither counted nor
                         ' checked further.
-                        If .GetCellValue(4, i) Is Nothing = False Then
+                        If .GetCellValue(CAccount, i) Is Nothing = False Then
                             Try
-                                acctClassText = .GetCellValue(4, i).ToString
+                                acctClassText = .GetCellValue(CAccount, i).ToString
                                 tmpac.Text = acctClassText
                                 ' A row is skipped when its account class is not the full length
                                 ' for this district. If reading or formatting the class throws,
@@ -169,12 +169,12 @@ Partial Public Class frmDAPNMF
                             End Try
 
                             'make sure this is the active one
-                            If .GetCellValue(5, i) Is Nothing = False Then
+                            If .GetCellValue(CStart, i) Is Nothing = False Then
                                 ' A failed parse leaves the date at its initial default value.
-                                Date.TryParse(.GetCellValue(5, i).ToString, tmpStartDate)
+                                Date.TryParse(.GetCellValue(CStart, i).ToString, tmpStartDate)
                             End If
-                            If .GetCellValue(6, i) Is Nothing = False Then
-                                Date.TryParse(.GetCellValue(6, i).ToString, tmpEndDate)
+                            If .GetCellValue(CEnd, i) Is Nothing = False Then
+                                Date.TryParse(.GetCellValue(CEnd, i).ToString, tmpEndDate)
                             End If
                             ' A row with neither date is always counted. Otherwise it counts only
                             ' if the GL software date falls inside the dates it has: start on or
@@ -200,8 +200,8 @@ Partial Public Class frmDAPNMF
                             End If
 
                             'get the pct
-                            If .GetCellValue(1, i) Is Nothing = False Then
-                                strpct = .GetCellValue(1, i).ToString
+                            If .GetCellValue(CPercent, i) Is Nothing = False Then
+                                strpct = .GetCellValue(CPercent, i).ToString
                                 ' Values that are not numeric add nothing, so a bad cell lowers
                                 ' the total instead of stopping it.
                                 If IsNumeric(strpct) Then
@@ -209,8 +209,8 @@ Partial Public Class frmDAPNMF
                                 End If
                             End If
                             'get the fte
-                            If .GetCellValue(2, i) Is Nothing = False Then
-                                strfte = .GetCellValue(2, i).ToString
+                            If .GetCellValue(CFTE, i) Is Nothing = False Then
+                                strfte = .GetCellValue(CFTE, i).ToString
                                 If IsNumeric(strfte) Then
                                     intfte += CDbl(strfte)
                                 End If

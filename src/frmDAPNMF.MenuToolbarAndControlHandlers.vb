@@ -250,7 +250,7 @@ Partial Public Class frmDAPNMF
             Select Case grdMain.GetCurrentColumn()
                 ' Allocation settings: two decimals, at most 999, at most 6 characters. For
                 ' example "999.99" is exactly 6 characters. Negatives are not allowed.
-                Case 1
+                Case CPercent
                     'Allocation column
                     m = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
                     If m IsNot Nothing Then
@@ -262,7 +262,7 @@ Partial Public Class frmDAPNMF
                         m.MaxLength = 6
                         m.AllowNegativeNumbers = False
                     End If
-                Case 4
+                Case CAccount
                     'Account Code column
                     If TypeOf e.Control Is TELTANORAccountClassEditingControl Then
                         c = TryCast(e.Control, Controls.TELTANORAccountClass)
@@ -338,7 +338,7 @@ Partial Public Class frmDAPNMF
 
             'fisrt thing we should do here is to get a value that has been formatted and put that value into the grid
             'this is required because of the properties we are giving to the TELTANORGridNetEditingControl underlying control
-            If e.ColumnIndex = 1 Then   'Allocation column
+            If e.ColumnIndex = CPercent Then   'Allocation column
                 grid = CType(sender, TELTANORGridNET)
                 m = CType(grid.EditingControl, TELTANORMoneyTextBoxEditingControl)
                 grdMain.SetCellValue(e.ColumnIndex, e.RowIndex, m.FormattedValue)

@@ -110,8 +110,8 @@ Partial Public Class frmDAPNMF
             .Columns("Line").SortMode = DataGridViewColumnSortMode.NotSortable
 
             .Columns.Add(_PercentCol)
-            .Columns.Item(1).Name = "Percent"
-            .Columns.Item(1).HeaderText = "Percent"
+            .Columns.Item(CPercent).Name = "Percent"
+            .Columns.Item(CPercent).HeaderText = "Percent"
             .Columns.Item("Percent").Width = 57
             .Columns.Item("Percent").ReadOnly = True
             .Columns.Item("Percent").Visible = True
@@ -129,8 +129,8 @@ Partial Public Class frmDAPNMF
             .Columns("FTE").SortMode = DataGridViewColumnSortMode.NotSortable
 
             .Columns.Add(_LookupCol)
-            .Columns.Item(3).Name = "AcctLookup"
-            .Columns.Item(3).HeaderText = ""
+            .Columns.Item(CAccountLookup).Name = "AcctLookup"
+            .Columns.Item(CAccountLookup).HeaderText = ""
             .Columns.Item("AcctLookup").Width = 20
             .Columns.Item("AcctLookup").ReadOnly = False
             .Columns.Item("AcctLookup").Visible = True
@@ -140,12 +140,12 @@ Partial Public Class frmDAPNMF
             SetupAccountDistributionGrid()
 
             .Columns.Add(_AcctCol)
-            .Columns.Item(4).Name = "Account"
+            .Columns.Item(CAccount).Name = "Account"
             ' When a district is found, the header uses the district's own account title.
             If _MyDistrictFound = False Then
-                .Columns.Item(4).HeaderText = "Account"
+                .Columns.Item(CAccount).HeaderText = "Account"
             Else
-                .Columns.Item(4).HeaderText = _MyDistRecord.AcctTitle
+                .Columns.Item(CAccount).HeaderText = _MyDistRecord.AcctTitle
             End If
 
             .Columns.Item("Account").Width = 345
@@ -214,8 +214,8 @@ Partial Public Class frmDAPNMF
             ' Indexes 1, 3, 4 and 7 assume the columns are added in exactly this order: Line,
             ' Percent, FTE, AcctLookup, Account, Start, End, X. Inserting or moving an Add call
             ' renames the wrong column, and the name-based lookups that follow then act on it.
-            .Columns.Item(7).Name = "X"
-            .Columns.Item(7).HeaderText = "X"
+            .Columns.Item(CXColumn).Name = "X"
+            .Columns.Item(CXColumn).HeaderText = "X"
 
             .Columns.Item("X").Width = 35
             .Columns.Item("X").ReadOnly = True
@@ -287,8 +287,8 @@ Partial Public Class frmDAPNMF
             End With
             .Columns.Add(_ApprovCol)
             ' Index 1 is _ApprovCol because Line is column 0.
-            .Columns.Item(1).Name = "Approve"
-            .Columns.Item(1).HeaderText = ""
+            .Columns.Item(CApprove).Name = "Approve"
+            .Columns.Item(CApprove).HeaderText = ""
             .Columns.Item("Approve").Width = 35
             .Columns.Item("Approve").ReadOnly = False
             .Columns.Item("Approve").Visible = True

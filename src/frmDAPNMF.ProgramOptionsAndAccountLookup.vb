@@ -69,8 +69,8 @@ Partial Public Class frmDAPNMF
         Try
             With grdMain
                 If .RowIndex >= 0 Then
-                    If Not .GetCellValue(4, .RowIndex) Is Nothing Then
-                        strAcct = .GetCellValue(4, .RowIndex).ToString
+                    If Not .GetCellValue(CAccount, .RowIndex) Is Nothing Then
+                        strAcct = .GetCellValue(CAccount, .RowIndex).ToString
                     End If
                 End If
             End With
@@ -133,7 +133,7 @@ Partial Public Class frmDAPNMF
         ' ClipText is set in every mode, but the grid cell is written only when the form is not in
         ' display mode.
         If Not Mode = TELTANOREnumerations.DATA_FORM_MODE.DisplayMode Then
-            grdMain.SetCellValue(4, grdMain.GetCurrentRow, internalAcctControl.FormattedText)
+            grdMain.SetCellValue(CAccount, grdMain.GetCurrentRow, internalAcctControl.FormattedText)
         End If
     End Sub
 #End Region

@@ -326,12 +326,12 @@ Partial Public Class frmDAPNMF
                 grdMain.AddRow()
                 ' Both date columns start blank and are overwritten only when the record holds
                 ' a non-zero date.
-                grdMain.SetCellValue(5, cntr, FormatTELTANORDate(""))
-                grdMain.SetCellValue(6, cntr, FormatTELTANORDate(""))
+                grdMain.SetCellValue(CStart, cntr, FormatTELTANORDate(""))
+                grdMain.SetCellValue(CEnd, cntr, FormatTELTANORDate(""))
 
-                grdMain.SetCellValue(0, cntr, CStr(cntr + 1) & ".")
+                grdMain.SetCellValue(CLineNum, cntr, CStr(cntr + 1) & ".")
                 ' Column 3 gets "L" on every row, including rows with no account record.
-                grdMain.SetCellValue(3, cntr, "L")
+                grdMain.SetCellValue(CAccountLookup, cntr, "L")
 
                 If Not IsNothing(_AccountRecord) Then
                     If cntr <= UBound(_AccountRecord) Then
@@ -339,7 +339,7 @@ Partial Public Class frmDAPNMF
                         ' precision at 4.
                         internalMoneyControl.MoneyPrecision = 2 'remember for value display we only show two decimal places for zeroes.. so 2 is enough
                         internalMoneyControl.ClipText = _AccountRecord(cntr).Percent.ToString
-                        grdMain.SetCellValue(1, cntr, internalMoneyControl.Text)
+                        grdMain.SetCellValue(CPercent, cntr, internalMoneyControl.Text)
                         ' Must be set before ClipText below, or the FTE share would be rounded
                         ' to two decimals.
                         internalMoneyControl.MoneyPrecision = 4
@@ -356,16 +356,16 @@ Partial Public Class frmDAPNMF
                             End Try
                         End If
                         internalMoneyControl.ClipText = fte.ToString
-                        grdMain.SetCellValue(2, cntr, internalMoneyControl.Text)
+                        grdMain.SetCellValue(CFTE, cntr, internalMoneyControl.Text)
                         internalAcctControl.ClipText = _AccountRecord(cntr).Acctclass
-                        grdMain.SetCellValue(4, cntr, internalAcctControl.Text)
+                        grdMain.SetCellValue(CAccount, cntr, internalAcctControl.Text)
                         If Not isZeroDate(_AccountRecord(cntr).DateStart) Then
-                            grdMain.SetCellValue(5, cntr, _AccountRecord(cntr).DateStart)
+                            grdMain.SetCellValue(CStart, cntr, _AccountRecord(cntr).DateStart)
                         End If
                         If Not isZeroDate(_AccountRecord(cntr).DateEnd) Then
-                            grdMain.SetCellValue(6, cntr, _AccountRecord(cntr).DateEnd)
+                            grdMain.SetCellValue(CEnd, cntr, _AccountRecord(cntr).DateEnd)
                         End If
-                        grdMain.SetCellValue(7, cntr, _AccountRecord(cntr).WkLocFlag)
+                        grdMain.SetCellValue(CXColumn, cntr, _AccountRecord(cntr).WkLocFlag)
                     End If
                 End If
             Next
@@ -391,9 +391,9 @@ LeaveLoadGrdMain:
             Dim cntr As Integer = 0
             For cntr = 0 To 23
                 grdMain.AddRow()
-                grdMain.SetCellValue(0, cntr, CStr(cntr + 1) & ".")
-                grdMain.SetCellValue(5, cntr, FormatTELTANORDate(""))
-                grdMain.SetCellValue(6, cntr, FormatTELTANORDate(""))
+                grdMain.SetCellValue(CLineNum, cntr, CStr(cntr + 1) & ".")
+                grdMain.SetCellValue(CStart, cntr, FormatTELTANORDate(""))
+                grdMain.SetCellValue(CEnd, cntr, FormatTELTANORDate(""))
             Next
 
         Catch ex As Exception

@@ -923,7 +923,7 @@ Partial Public Class frmDAPNMF
                 Dim acctClass As String
                 acctClass = ""
                 Try
-                    acctClass = CStr(grdMain.Rows(countX).Cells(4).Value)
+                    acctClass = CStr(grdMain.Rows(countX).Cells(CAccount).Value)
                 Catch ex As Exception
                 End Try
 
@@ -952,7 +952,7 @@ Partial Public Class frmDAPNMF
                     ' Column 6 is the end date and column 5 the start date. If formatting fails,
                     ' the string stays empty, IsDate rejects it, and ZERO_DATE is stored, just as
                     ' for a zero date.
-                    Zdate = FormatTELTANORDate(grdMain.GetCellValue(6, countX))
+                    Zdate = FormatTELTANORDate(grdMain.GetCellValue(CEnd, countX))
                 Catch ex As Exception
                     Exit Try
                 End Try
@@ -966,7 +966,7 @@ Partial Public Class frmDAPNMF
                 Dim sZdate As String
                 sZdate = ""
                 Try
-                    sZdate = FormatTELTANORDate(grdMain.GetCellValue(5, countX))
+                    sZdate = FormatTELTANORDate(grdMain.GetCellValue(CStart, countX))
                 Catch ex As Exception
                     Exit Try
                 End Try
@@ -982,7 +982,7 @@ Partial Public Class frmDAPNMF
                 nPercent = ""
                 Try
                     ' Column 1 is the split percentage, and a blank cell means 0.
-                    nPercent = Trim(CStr(grdMain.GetCellValue(1, countX)))
+                    nPercent = Trim(CStr(grdMain.GetCellValue(CPercent, countX)))
                 Catch ex As Exception
                 End Try
                 If nPercent = "" Then
@@ -996,7 +996,7 @@ Partial Public Class frmDAPNMF
                 WkLocFlag = Nothing
 
                 Try
-                    WkLocFlag = CStr(grdMain.GetCellValue(7, countX))
+                    WkLocFlag = CStr(grdMain.GetCellValue(CXColumn, countX))
                 Catch ex As Exception
                 End Try
 
@@ -1967,7 +1967,7 @@ Partial Public Class frmDAPNMF
                 Dim acctClass As String
                 acctClass = ""
                 Try
-                    acctClass = CStr(grdMain.Rows(countX).Cells(4).Value)
+                    acctClass = CStr(grdMain.Rows(countX).Cells(CAccount).Value)
                 Catch ex As Exception
                 End Try
 
@@ -1986,7 +1986,7 @@ Partial Public Class frmDAPNMF
                 Dim Zdate As String
                 Zdate = ""
                 Try
-                    Zdate = FormatTELTANORDate(grdMain.GetCellValue(6, countX))
+                    Zdate = FormatTELTANORDate(grdMain.GetCellValue(CEnd, countX))
                 Catch ex As Exception
                     Exit Try
                 End Try
@@ -2000,7 +2000,7 @@ Partial Public Class frmDAPNMF
                 Dim sZdate As String
                 sZdate = ""
                 Try
-                    sZdate = FormatTELTANORDate(grdMain.GetCellValue(5, countX))
+                    sZdate = FormatTELTANORDate(grdMain.GetCellValue(CStart, countX))
                 Catch ex As Exception
                     Exit Try
                 End Try
@@ -2015,7 +2015,7 @@ Partial Public Class frmDAPNMF
 
                 nPercent = ""
                 Try
-                    nPercent = Trim(CStr(grdMain.GetCellValue(1, countX)))
+                    nPercent = Trim(CStr(grdMain.GetCellValue(CPercent, countX)))
                 Catch ex As Exception
                 End Try
 
@@ -2030,7 +2030,7 @@ Partial Public Class frmDAPNMF
                 Dim WkLocFlag As String
                 WkLocFlag = Nothing
                 Try
-                    WkLocFlag = CStr(grdMain.GetCellValue(7, countX))
+                    WkLocFlag = CStr(grdMain.GetCellValue(CXColumn, countX))
                 Catch ex As Exception
                 End Try
 

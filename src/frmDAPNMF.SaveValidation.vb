@@ -1002,7 +1002,7 @@ Partial Public Class frmDAPNMF
             Try
                 ' If the grid has fewer than 24 rows, the row lookup throws and the class stays
                 ' empty, so that line is skipped.
-                strAcctClass = CType(grdMain.Rows(intIndex).Cells(4).Value, String)
+                strAcctClass = CType(grdMain.Rows(intIndex).Cells(CAccount).Value, String)
             Catch ex As Exception
 
             End Try
@@ -1027,7 +1027,7 @@ Partial Public Class frmDAPNMF
                     ' and ErrorMessage, so each result is read directly after its own call.
                     If ValidateAccount.ValidAccount = False Then
                         grdMain.GotoCell(intIndex, 4, True)
-                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(4)
+                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CAccount)
                         DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: " & ValidateAccount.ErrorMessage)
                         MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: " & ValidateAccount.ErrorMessage, ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         grdMain.Focus()
@@ -1044,7 +1044,7 @@ Partial Public Class frmDAPNMF
                             ValidateAccount.ValidateAccountObject(CurrentDistrict, CurrentYear2Digits, strAcctClass, _USERSEC_PP0022.UsePOCVUsersec)
                             If ValidateAccount.ValidAccount = False Then
                                 grdMain.GotoCell(intIndex, 4, True)
-                                grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(4)
+                                grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CAccount)
                                 DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: " & ValidateAccount.ErrorMessage)
                                 MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: " & ValidateAccount.ErrorMessage, ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 grdMain.Focus()
@@ -1057,7 +1057,7 @@ Partial Public Class frmDAPNMF
                     Dim strPercent As String = ""
 
                     Try
-                        strPercent = CType(grdMain.Rows(intIndex).Cells(1).Value, String)
+                        strPercent = CType(grdMain.Rows(intIndex).Cells(CPercent).Value, String)
                     Catch ex As Exception
 
                     End Try
@@ -1069,7 +1069,7 @@ Partial Public Class frmDAPNMF
                         dblPercent = CDbl(strPercent)
                     Catch ex As Exception
                         grdMain.GotoCell(intIndex, 1, True)
-                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(1)
+                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CPercent)
                         DisplayMessage("Account Line " & (intIndex + 1).ToString & " has an invalid percent entered.")
                         MessageBox.Show("Account Line " & (intIndex + 1).ToString & " has an invalid percent entered.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         grdMain.Focus()
@@ -1080,7 +1080,7 @@ Partial Public Class frmDAPNMF
                     ' only on the second pass.
                     If dblPercent > 100 Then
                         grdMain.GotoCell(intIndex, 1, True)
-                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(1)
+                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CPercent)
                         DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: the Percent cannot be greater than 100 percent.")
                         MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: the Percent cannot be greater than 100 percent.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         grdMain.Focus()
@@ -1088,7 +1088,7 @@ Partial Public Class frmDAPNMF
                         Exit Function
                     ElseIf dblPercent < 0 Then
                         grdMain.GotoCell(intIndex, 1, True)
-                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(1)
+                        grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CPercent)
                         DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: the Percent cannot be less than zero.")
                         MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: the Percent cannot be less than zero.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         grdMain.Focus()
@@ -1100,7 +1100,7 @@ Partial Public Class frmDAPNMF
                         Dim strFromDate As String = ""
 
                         Try
-                            strFromDate = CType(grdMain.Rows(intIndex).Cells(5).Value, String)
+                            strFromDate = CType(grdMain.Rows(intIndex).Cells(CStart).Value, String)
                             If IsDate(strFromDate) Then
                                 If Not isZeroDate(CDate(strFromDate)) Then
                                     If IsDateBeforeFiscalYear(CurrentYear2Digits, CDate(strFromDate)) Then
@@ -1126,8 +1126,8 @@ Partial Public Class frmDAPNMF
                             strToDate = ""
                             ' A cell whose Value is Nothing throws on ToString. The Catch leaves
                             ' strToDate empty, so the line is treated as having no end date.
-                            If Not String.IsNullOrEmpty(grdMain.Rows(intIndex).Cells(6).Value.ToString) Then
-                                strToDate = grdMain.Rows(intIndex).Cells(6).Value.ToString
+                            If Not String.IsNullOrEmpty(grdMain.Rows(intIndex).Cells(CEnd).Value.ToString) Then
+                                strToDate = grdMain.Rows(intIndex).Cells(CEnd).Value.ToString
                             End If
                             If IsDate(strToDate) Then
                                 If Not isZeroDate(CDate(strToDate)) Then
@@ -1152,7 +1152,7 @@ Partial Public Class frmDAPNMF
                                 varFromDate = CDate(strFromDate)
                             Catch ex As Exception
                                 grdMain.GotoCell(intIndex, 5, True)
-                                grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(5)
+                                grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CStart)
                                 DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: Invalid Start date.")
                                 MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: Invalid Start date.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 grdMain.Focus()
@@ -1162,7 +1162,7 @@ Partial Public Class frmDAPNMF
                             If Not isZeroDate(varFromDate) Then
                                 If Not IsDateInFiscalYear(CurrentYear2Digits, varFromDate) Then
                                     grdMain.GotoCell(intIndex, 5, True)
-                                    grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(5)
+                                    grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CStart)
                                     DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: The start date must be within fiscal year " + CurrentYear2Digits + ".")
                                     MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: The start date must be within fiscal year " + CurrentYear2Digits + ".", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                     grdMain.Focus()
@@ -1176,7 +1176,7 @@ Partial Public Class frmDAPNMF
                                     varToDate = CDate(strToDate)
                                 Catch ex As Exception
                                     grdMain.GotoCell(intIndex, 6, True)
-                                    grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(6)
+                                    grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CEnd)
                                     DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: Invalid end date.")
                                     MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: Invalid end date.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                     grdMain.Focus()
@@ -1190,7 +1190,7 @@ Partial Public Class frmDAPNMF
                                         ' check that sets _booDisplayedGridError.
                                         If varFromDate > varToDate Then
                                             grdMain.GotoCell(intIndex, 6, True)
-                                            grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(6)
+                                            grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CEnd)
                                             DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: The start date cannot be greater than the end date.")
                                             MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: The start date cannot be greater than the end date.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                             _booDisplayedGridError = True
@@ -1210,7 +1210,7 @@ Partial Public Class frmDAPNMF
                                 varToDate = CDate(strToDate)
                             Catch ex As Exception
                                 grdMain.GotoCell(intIndex, 6, True)
-                                grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(6)
+                                grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CEnd)
                                 DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: Invalid end date.")
                                 MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: Invalid end date.", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 grdMain.Focus()
@@ -1220,7 +1220,7 @@ Partial Public Class frmDAPNMF
                             If Not isZeroDate(varToDate) Then
                                 If IsDateBeforeFiscalYear(CurrentYear2Digits, varToDate) Then
                                     grdMain.GotoCell(intIndex, 6, True)
-                                    grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(6)
+                                    grdMain.CurrentCell = grdMain.Rows(intIndex).Cells(CEnd)
                                     DisplayMessage("Account Line " & (intIndex + 1).ToString & " error: The end date must not be prior to fiscal year " + CurrentYear2Digits + ".")
                                     MessageBox.Show("Account Line " & (intIndex + 1).ToString & " error: The end date must not be prior to fiscal year " + CurrentYear2Digits + ".", ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                     grdMain.Focus()
@@ -1260,7 +1260,7 @@ Partial Public Class frmDAPNMF
                     booIncludeInSum = False
                     Dim strAcctClass As String = ""
                     Try
-                        strAcctClass = grdMain.GetCellValue(4, intIndex)
+                        strAcctClass = grdMain.GetCellValue(CAccount, intIndex)
                     Catch ex As Exception
 
                     End Try
@@ -1281,8 +1281,8 @@ Partial Public Class frmDAPNMF
                             varAcct(intCount).Acctclass = internalAcctControl.ClipText
                             Dim strDate As String = ""
                             Try
-                                If Not String.IsNullOrEmpty(grdMain.Rows(intIndex).Cells(6).Value.ToString) Then
-                                    strDate = grdMain.GetCellValue(6, intIndex).ToString
+                                If Not String.IsNullOrEmpty(grdMain.Rows(intIndex).Cells(CEnd).Value.ToString) Then
+                                    strDate = grdMain.GetCellValue(CEnd, intIndex).ToString
                                 End If
                             Catch ex As Exception
 
@@ -1297,7 +1297,7 @@ Partial Public Class frmDAPNMF
                             End If
                             Dim strDate1 As String = ""
                             Try
-                                strDate1 = grdMain.GetCellValue(5, intIndex)
+                                strDate1 = grdMain.GetCellValue(CStart, intIndex)
                             Catch ex As Exception
 
                             End Try
@@ -1321,7 +1321,7 @@ Partial Public Class frmDAPNMF
                             Dim strPercent As String = ""
 
                             Try
-                                strPercent = grdMain.GetCellValue(1, intIndex)
+                                strPercent = grdMain.GetCellValue(CPercent, intIndex)
                                 If IsNothing(strPercent) Then
                                     strPercent = ""
                                 End If
@@ -1345,7 +1345,7 @@ Partial Public Class frmDAPNMF
                             End If
                             Dim str As String = ""
                             Try
-                                str = grdMain.GetCellValue(7, intIndex)
+                                str = grdMain.GetCellValue(CXColumn, intIndex)
                             Catch ex As Exception
 
                             End Try
