@@ -157,7 +157,7 @@ Partial Public Class frmDAPMF
             Try
 
                 ' The edit is committed before the formatted value is copied into the cell.
-                CType(grdMain, TELTANORGridNET).EndEdit() 'Added to save the cell value before clicking on the save button
+                grdMain.EndEdit() 'Added to save the cell value before clicking on the save button
 
                 'CHECK IF THE CURRENT COLUMN IS MONEY COLUMN()
                 If e.ColumnIndex = CPercent Then
