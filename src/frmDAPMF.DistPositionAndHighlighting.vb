@@ -70,7 +70,7 @@ Partial Public Class frmDAPMF
         End Property
         Public ReadOnly Property AuditDate As String
             Get
-                Return TELTANORSystem.TELTANORNetBase.CoreRoutines.GetFixedLengthString(Trim(Me._AuditDate), 8, "0"c, False)
+                Return TELTANORSystem.TELTANORNetBase.CoreRoutines.GetFixedLengthString(Trim(Me._AuditDate), _C_AUDITDATE_LEN, "0"c, False)
             End Get
         End Property
         Public Property AuditID As String
