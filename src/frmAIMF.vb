@@ -158,10 +158,8 @@ Partial Public Class frmAIMF
         LoadMasterFiles()
         BuildGrid()
 
-        ' OW-1946
         LoadSettings()
         SetUpStatusStrips()
-        ' OW-1946
         SetupIcons()
 
 
@@ -1366,7 +1364,7 @@ Partial Public Class frmAIMF
 
 
     Public Sub GetComplicatedMasterFileRecord() Implements _IComplicatedMasterFile.GetComplicatedMasterFileRecord
-        ' OW-1669 Leave Groups module-wise and MF-wise changes
+        ' Leave Groups module-wise and MF-wise changes
         Try
 
             Dim MySearchCall As New GlobalServerCalls.RecordCall
@@ -1376,18 +1374,16 @@ Partial Public Class frmAIMF
             With MySearchCall
                 .District = QSSSystem.QSSNetBase.QSSClass.UserDiNo
                 .FY = QSSSystem.QSSNetBase.QSSClass.UserYear
-                ' OW-2239 start
                 If Not IsNothing(EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow)) Then
                     .MFKey = .District & EntryPoint._mainForm.qgrdMasterFileData.GetCellValue(0, EntryPoint._mainForm.qgrdMasterFileData.GetCurrentRow).ToString
                 Else
                     .MFKey = ""
                     .MFKey = QSSSystem.QSSNetBase.QSSClass.UserDiNo.PadLeft(2, CChar("0")) & Trim(Me.cboSiblings.SelectedValue.ToString)
                 End If
-                ' OW-2239 End
                 .MFID = _MasterFile.SecurityID
                 .RC_AdditionalData = ""
             End With
-            ' OW-1669 Leave Groups module-wise and MF-wise changes
+            ' Leave Groups module-wise and MF-wise changes
 
             ' Call Server
             Dim status As String

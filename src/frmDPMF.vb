@@ -589,14 +589,14 @@ Partial Public Class frmDPMF
             .DataSource = _RetSys1
             .ValueMember = "Value"
             .DisplayMember = "Description"
-            .SelectedValue = "" '11/04/2016 - HRTrack - 34255 - Placed the initial load of blank value for %, Ret-system, FICA
+            .SelectedValue = "" 'Placed the initial load of blank value for %, Ret-system, FICA
         End With
 
         With cmbRetSystem2
             .DataSource = _RetSys2
             .ValueMember = "Value"
             .DisplayMember = "Description"
-            .SelectedValue = "" '11/04/2016 - HRTrack - 34255 - Placed the initial load of blank value for %, Ret-system, FICA
+            .SelectedValue = "" 'Placed the initial load of blank value for %, Ret-system, FICA
         End With
 
         Return ""

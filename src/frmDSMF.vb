@@ -502,7 +502,6 @@ Partial Public Class frmDSMF
             Cursor = Cursors.Default
         End Try
     End Sub
-    '#323   300132
     Private Function SetDropDowns(holdValue As String) As String
         ' Setting the combo fires SelectedIndexChanged. Callers set _FormLoading first so the
         ' handler ignores it.
