@@ -308,7 +308,7 @@ Module EntryPoint
     End If
 
     'Register the Main Form object with TELTANORClass
-    TELTANORSystem.TELTANORNetBase.TELTANORClass.RegisterMainForm(CType(_mainForm, System.Windows.Forms.Form))
+    TELTANORSystem.TELTANORNetBase.TELTANORClass.RegisterMainForm(_mainForm)
     TELTANORSystem.TELTANORNetBase.TELTANORGlobal.RegisterTerminator(_mainForm)
     TELTANORSystem.TELTANORNetBase.TELTANORGlobal.RegisterSocketCallBack(_SCB)
     TELTANORSystem.TELTANORNetBase.TELTANORGlobal.RegisterXDSCallBack(_XDSCB)

@@ -1083,7 +1083,7 @@ Partial Public Class frmAFMF
                 .Columns.Add("Key", Type.GetType("System.String"))
                 .Columns.Add("Description", Type.GetType("System.String"))
 
-                Dim dTotRcds As Integer = CInt(pstrSibs.GetUpperBound(0))
+                Dim dTotRcds As Integer = pstrSibs.GetUpperBound(0)
                 Dim dCurRcd As Integer
                 Dim dRow As DataRow
                 Dim arRcd As String

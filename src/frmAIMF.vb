@@ -840,7 +840,7 @@ Partial Public Class frmAIMF
         If Me.Cursor = Cursors.WaitCursor Then Exit Sub
         Try
             Me.Cursor = Cursors.WaitCursor
-            QSSFormPrinter.PrintForm(CType(Me, System.Windows.Forms.Form), True, True)
+            QSSFormPrinter.PrintForm(Me, True, True)
 
         Catch ex As Exception
 
@@ -896,7 +896,7 @@ Partial Public Class frmAIMF
     Private Sub SaveSettings()
         Try
             'Saving the latest changes on the columns and his order.
-            SaveCustomSettings.SaveFormSettings(CType(Me, System.Windows.Forms.Form), "")
+            SaveCustomSettings.SaveFormSettings(Me, "")
 
         Catch ex As Exception
 
@@ -906,7 +906,7 @@ Partial Public Class frmAIMF
 
     Private Sub LoadSettings()
         Try
-            SaveCustomSettings.LoadFormSettings(CType(Me, System.Windows.Forms.Form), 890, 700, "")
+            SaveCustomSettings.LoadFormSettings(Me, 890, 700, "")
         Catch ex As Exception
 
         End Try
@@ -1226,7 +1226,7 @@ Partial Public Class frmAIMF
 
     Private Sub SetUpStatusStrips()
 
-        Me._SSManager = New QSSStatusStripManager(CType(Me, System.Windows.Forms.Form))
+        Me._SSManager = New QSSStatusStripManager(Me)
 
         Me._SSManager.SetUpStatusStrips(True, True, True, False, True, True, True, True, True, QSSEnumerations.QSSStatusStripMode.QssStatusStripMode_All, Me.Mode)
 

@@ -107,7 +107,7 @@ Partial Public Class frmBMCLMF
         ' column 1 of the main grid's current row.
         If Mode <> DATA_FORM_MODE.AddNoInit Then
             Dim strCurrent As String
-            strCurrent = CStr(_MainForm.qgrdMasterFileData.GetCellValue(CType(1, Object), _MainForm.qgrdMasterFileData.GetCurrentRow))
+            strCurrent = CStr(_MainForm.qgrdMasterFileData.GetCellValue(1, _MainForm.qgrdMasterFileData.GetCurrentRow))
             Call SetDropDowns(strCurrent)
         End If
         EnableDisableFields()

@@ -1115,7 +1115,7 @@ Partial Public Class frmBMFTMF
             For intRowCount = 0 To qgrdFTEAmounts.RowCount - 1
                 If DoesRowHaveData(intRowCount) Then
                     'If the range is extended gt 0 then it must be filled in
-                    If CType(qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount).Value.ToString, String) = "" Then
+                    If qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount).Value.ToString = "" Then
                         DisplayMessage("FTE Low is required.")
                         qgrdFTEAmounts.CurrentCell = qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount)
                         Return (False)
@@ -1125,7 +1125,7 @@ Partial Public Class frmBMFTMF
                     If intRowCount < qgrdFTEAmounts.RowCount - 1 Then
                         ' Only adjacent rows are compared, which relies on OrderRows having put
                         ' equal Lows next to each other.
-                        If CType(qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount).Value.ToString, String) = CType(qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount + 1).Value.ToString, String) Then
+                        If qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount).Value.ToString = qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount + 1).Value.ToString Then
                             DisplayMessage("Duplicate FTE Low values are not allowed.")
                             qgrdFTEAmounts.CurrentCell = qgrdFTEAmounts(_GRD_FTE_LOW, intRowCount)
                             Return (False)
@@ -1134,7 +1134,7 @@ Partial Public Class frmBMFTMF
 
                     'check for employee and employer
                     If qcboType.SelectedValue.ToString = "L" Then
-                        If CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString, String) = "" AndAlso CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString, String) = "" Then
+                        If qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString = "" AndAlso qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString = "" Then
                             DisplayMessage("Either Employee Amount or Employer Amount is required.")
 
                             qgrdFTEAmounts.CurrentCell = qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount)
@@ -1144,11 +1144,11 @@ Partial Public Class frmBMFTMF
                         ' A blank side is filled in as the target minus the other side. For a
                         ' target of 500.00 with employer 350.00, the employee amount becomes
                         ' 150.00. The equality check below then always passes for that row.
-                        If CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString, String) = "" Then
+                        If qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString = "" Then
                             qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value = (dblPlanSum - CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString, Decimal)).ToString("N2")
                         End If
 
-                        If CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString, String) = "" Then
+                        If qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString = "" Then
                             qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value = (dblPlanSum - CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString, Decimal)).ToString("N2")
                         End If
 
@@ -1159,13 +1159,13 @@ Partial Public Class frmBMFTMF
                         End If
 
                     Else
-                        If CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString, String) = "" Then
+                        If qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString = "" Then
                             DisplayMessage("Employee Amount is required.")
 
                             qgrdFTEAmounts.CurrentCell = qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount)
                             Return (False)
                         End If
-                        If CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString, String) = "" Then
+                        If qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString = "" Then
                             DisplayMessage("Employer Amount is required.")
 
                             qgrdFTEAmounts.CurrentCell = qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount)
@@ -1176,7 +1176,7 @@ Partial Public Class frmBMFTMF
 
                     ' Percent rows may total at most 100. Dollar rows may total at most 9999.99,
                     ' the same limit as MaxAmount in the editing control.
-                    If CType(qcboAmounts.SelectedValue.ToString, String) = "P" Then
+                    If qcboAmounts.SelectedValue.ToString = "P" Then
                         If CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, intRowCount).Value.ToString, Decimal) + CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, intRowCount).Value.ToString, Decimal) > 100 Then
                             DisplayMessage("Employee percent + employer percent cannot be larger than 100.00")
 
@@ -1247,7 +1247,7 @@ Partial Public Class frmBMFTMF
                     ' found, the label shows the plan's amount instead.
                     If e.RowIndex = 0 Then
                         If Not _booPlanRead Then
-                            If CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, String) <> "" AndAlso CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, String) <> "" Then
+                            If qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString <> "" AndAlso qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString <> "" Then
                                 qlblTotalPercent.Text = (CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, Decimal) + CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, Decimal)).ToString("N2")
 
                             Else
@@ -1408,7 +1408,7 @@ Partial Public Class frmBMFTMF
             ' A lookup needs Plan, Level and a non-zero start date. Without them, the label shows
             ' row 0's own total and _booPlanRead stays False.
             If ((qtxtPlan.Text = "") OrElse (qtxtLevel.Text = "")) Or isZeroDate(qdateStartDate.DateOnScreen) Then
-                If CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, String) <> "" AndAlso CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, String) <> "" Then
+                If qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString <> "" AndAlso qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString <> "" Then
                     qlblTotalPercent.Text = (CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, Decimal) + CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, Decimal)).ToString("N2")
 
                 Else
@@ -1446,7 +1446,7 @@ Partial Public Class frmBMFTMF
                 DisplayMessage("")
 
             Else
-                If CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, String) <> "" AndAlso CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, String) <> "" Then
+                If qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString <> "" AndAlso qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString <> "" Then
                     qlblTotalPercent.Text = (CType(qgrdFTEAmounts(_GRD_EMPE_AMOUNT, 0).Value.ToString, Decimal) + CType(qgrdFTEAmounts(_GRD_EMPR_AMOUNT, 0).Value.ToString, Decimal)).ToString("N2")
 
                 Else

@@ -275,7 +275,7 @@ Partial Public Class frmBPRMF
                     Dim sbcj As Integer = 1
                     For Each objString In pvarData
 
-                        Dim myBENTBL As PERPAY.BENEFIT_CTL = CType(Nothing, PERPAY.BENEFIT_CTL)
+                        Dim myBENTBL As PERPAY.BENEFIT_CTL = Nothing
                         myBENTBL = myBENTBL.FromString(objString, _MySocketProxy.ServerDataType)
                         For x As Integer = 0 To 11
                             _BenCtlData(sbcj) = myBENTBL.Bcname(x)

@@ -383,7 +383,7 @@ Partial Public Class frmCAMF
 
     Private Sub SaveSettings()
         Try
-            Dim tempForm As Form = CType(Me, Form)
+            Dim tempForm As Form = Me
             TELTANORSystem.TELTANORNetBase.SaveCustomSettings.SaveFormSettings(tempForm, "")
         Catch ex As Exception
 
@@ -392,7 +392,7 @@ Partial Public Class frmCAMF
 
     Private Sub LoadSettings()
         Try
-            Dim tempForm As Form = CType(Me, Form)
+            Dim tempForm As Form = Me
             TELTANORSystem.TELTANORNetBase.SaveCustomSettings.LoadFormSettings(tempForm, 890, 700, "")
         Catch ex As Exception
 

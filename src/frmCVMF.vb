@@ -434,8 +434,8 @@ Partial Public Class frmCVMF
             ' still appended.
             Try
                 If Not mCredExpDesc(loopCount).CdedDesc Is Nothing Then
-                    GetData = CType(GetData & mCredExpDesc(loopCount).CdedSeqNo.ToString.PadLeft(2, "0"c), String)
-                    GetData = CType(GetData & mCredExpDesc(loopCount).CdedDesc.ToString.PadRight(60, " "c), String)
+                    GetData = GetData & mCredExpDesc(loopCount).CdedSeqNo.ToString.PadLeft(2, "0"c)
+                    GetData = GetData & mCredExpDesc(loopCount).CdedDesc.ToString.PadRight(60, " "c)
                 End If
             Catch ex As Exception
             End Try
@@ -775,9 +775,9 @@ Partial Public Class frmCVMF
                                 ' +1 is there because Mid is 1-based. Before FromString parses it,
                                 ' the slice is prefixed with 12 spaces for a QDBI server and 10
                                 ' otherwise.
-                                strHold = CType(Space(10) & Mid(_LastMFRecord, M_CRED_MASTERS.GetSize(_MySocketProxy.ServerDataType) + 1 + (62 * localindex), CInt(_LastMFRecordSize)), String)
+                                strHold = Space(10) & Mid(_LastMFRecord, M_CRED_MASTERS.GetSize(_MySocketProxy.ServerDataType) + 1 + (62 * localindex), CInt(_LastMFRecordSize))
                             Else
-                                strHold = CType(Space(12) & Mid(_LastMFRecord, M_CRED_MASTERS.GetSize(_MySocketProxy.ServerDataType) + 1 + (62 * localindex), CInt(_LastMFRecordSize)), String)
+                                strHold = Space(12) & Mid(_LastMFRecord, M_CRED_MASTERS.GetSize(_MySocketProxy.ServerDataType) + 1 + (62 * localindex), CInt(_LastMFRecordSize))
                             End If
                             mCredExpDesc(localindex) = mCredExpDesc(localindex).FromString(strHold, _MySocketProxy.ServerDataType)
                         Next

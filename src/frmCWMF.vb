@@ -911,7 +911,7 @@ Partial Public Class frmCWMF
             End With
             'retrieve the long description info
             txtComments.Text = ""
-            For ictr As Integer = 0 To CInt(mCredExpDesc.Length) - 1
+            For ictr As Integer = 0 To mCredExpDesc.Length - 1
                 If mCredExpDesc(ictr).CdedDesc IsNot Nothing Then
                     ' Each stored line is followed by a newline, so the text always ends in CRLF.
                     ' LoadCommentsIntoArray relies on this not making an extra line.

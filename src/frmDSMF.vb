@@ -1196,7 +1196,7 @@ Partial Public Class frmDSMF
                         ' records already parsed are kept.
                         ReDim _DedSchedule(5)
                         For i As Integer = 0 To NoOfRecords - 1
-                            _DedSchedule(i) = _DedSchedule(i).FromString(GlobalServerCalls._LastMFRecord.Substring((i * intSizeOf), intSizeOf), CType(EntryPoint._MySocketProxy, TELTANORSocketProxy).ServerDataType)
+                            _DedSchedule(i) = _DedSchedule(i).FromString(GlobalServerCalls._LastMFRecord.Substring((i * intSizeOf), intSizeOf), EntryPoint._MySocketProxy.ServerDataType)
                         Next
                     Catch
                     End Try
@@ -1232,7 +1232,7 @@ Partial Public Class frmDSMF
             If s = "03" Then
                 Try
                     DedScheduleRec = New M_DED_SCHEDULE()
-                    DedScheduleRec = DedScheduleRec.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_DED_SCHEDULE.GetSize(EntryPoint._MySocketProxy.ServerDataType)), CType(EntryPoint._MySocketProxy, TELTANORSocketProxy).ServerDataType)
+                    DedScheduleRec = DedScheduleRec.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_DED_SCHEDULE.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                 Catch
                 End Try
             End If
