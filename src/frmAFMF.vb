@@ -479,13 +479,13 @@ Partial Public Class frmAFMF
 
 
                 For grid_index = 0 To Me.qgFTE.RowCount - 1
-                    If Me.qgFTE.Rows(grid_index).Cells.Item(0).Value IsNot Nothing AndAlso Me.qgFTE.Rows(grid_index).Cells.Item(0).Value.ToString <> "" Then
+                    If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_1).Value IsNot Nothing AndAlso Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_1).Value.ToString <> "" Then
 
                         ' Each grid row holds two slots: the left set goes to index row*2 and the
                         ' right set to row*2+1. Example: the right set of row 3 lands in slot 7.
-                        .FteFromPer((grid_index * 2) + 0) = Me.qgFTE.Rows(grid_index).Cells.Item(0).Value.ToString  'PerFrom1
-                        .FteToPer((grid_index * 2) + 0) = Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString   'PerTo1
-                        .FteAllowed((grid_index * 2) + 0) = Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString  'FTE1
+                        .FteFromPer((grid_index * 2) + 0) = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_1).Value.ToString  'PerFrom1
+                        .FteToPer((grid_index * 2) + 0) = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_1).Value.ToString   'PerTo1
+                        .FteAllowed((grid_index * 2) + 0) = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_1).Value.ToString  'FTE1
                     Else
                         .FteFromPer((grid_index * 2) + 0) = 0
                         .FteToPer((grid_index * 2) + 0) = 0
@@ -494,11 +494,11 @@ Partial Public Class frmAFMF
                     End If
 
 
-                    If Me.qgFTE.Rows(grid_index).Cells.Item(3).Value IsNot Nothing AndAlso Me.qgFTE.Rows(grid_index).Cells.Item(3).Value.ToString <> "" Then
+                    If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_2).Value IsNot Nothing AndAlso Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_2).Value.ToString <> "" Then
 
-                        .FteFromPer((grid_index * 2) + 1) = Me.qgFTE.Rows(grid_index).Cells.Item(3).Value.ToString  'PerFrom2
-                        .FteToPer((grid_index * 2) + 1) = Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString  'PerTo2
-                        .FteAllowed((grid_index * 2) + 1) = Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString  'FTE2
+                        .FteFromPer((grid_index * 2) + 1) = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_2).Value.ToString  'PerFrom2
+                        .FteToPer((grid_index * 2) + 1) = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_2).Value.ToString  'PerTo2
+                        .FteAllowed((grid_index * 2) + 1) = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_2).Value.ToString  'FTE2
 
                     Else
                         .FteFromPer((grid_index * 2) + 1) = 0
@@ -605,26 +605,26 @@ Partial Public Class frmAFMF
 
                     For grid_index = 0 To .RowCount - 1
 
-                        If Me.qgFTE.Rows(grid_index).Cells.Item(0).Value.ToString <> "" Then
-                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(0).Value.ToString) > 1 Then
+                        If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_1).Value.ToString <> "" Then
+                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_1).Value.ToString) > 1 Then
                                 Me._IComplicatedMasterFile_DisplayMessage("From value may not be greater than 1.0000.")
                                 Return False
                             End If
 
-                            If Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString = "" Then
+                            If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_1).Value.ToString = "" Then
                                 Me._IComplicatedMasterFile_DisplayMessage("To value is required if From value is entered.")
                                 Return False
                             End If
-                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString) > 1 Then
+                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_1).Value.ToString) > 1 Then
                                 Me._IComplicatedMasterFile_DisplayMessage("To value may not be greater than 1.0000.")
                                 Return False
                             End If
 
-                            If Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString = "" Then
+                            If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_1).Value.ToString = "" Then
                                 Me._IComplicatedMasterFile_DisplayMessage("FTE value is required if From value is entered.")
                                 Return False
                             End If
-                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString) > 1 Then
+                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_1).Value.ToString) > 1 Then
                                 Me._IComplicatedMasterFile_DisplayMessage("FTE value may not be greater than 1.0000.")
                                 Return False
                             End If
@@ -632,52 +632,52 @@ Partial Public Class frmAFMF
 
                             ' build new row to add.
                             drNew = _HoldFTEDates.NewRow
-                            drNew("PerFrom") = Me.qgFTE.Rows(grid_index).Cells.Item(0).Value.ToString
-                            drNew("PerTo") = Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString
-                            drNew("FTE") = Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString
+                            drNew("PerFrom") = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_1).Value.ToString
+                            drNew("PerTo") = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_1).Value.ToString
+                            drNew("FTE") = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_1).Value.ToString
                             _HoldFTEDates.Rows.Add(drNew)
 
                         Else
-                            If Me.qgFTE.Rows(grid_index).Cells.Item(1).Value.ToString <> "" OrElse Me.qgFTE.Rows(grid_index).Cells.Item(2).Value.ToString <> "" Then
+                            If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_1).Value.ToString <> "" OrElse Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_1).Value.ToString <> "" Then
                                 Me._IComplicatedMasterFile_DisplayMessage("From value is required if To or FTE value is entered.")
                                 Return False
                             End If
 
                         End If
 
-                        If Me.qgFTE.Rows(grid_index).Cells.Item(3).Value.ToString <> "" Then
-                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(3).Value.ToString) > 1 Then
+                        If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_2).Value.ToString <> "" Then
+                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_2).Value.ToString) > 1 Then
                                 Me._IComplicatedMasterFile_DisplayMessage("From value may not be greater than 1.0000.")
                                 Return False
                             End If
 
-                            If Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString = "" Then
+                            If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_2).Value.ToString = "" Then
                                 Me._IComplicatedMasterFile_DisplayMessage("To value is required if From value is entered.")
                                 Return False
                             End If
-                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString) > 1 Then
+                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_2).Value.ToString) > 1 Then
                                 Me._IComplicatedMasterFile_DisplayMessage("To value may not be greater than 1.0000.")
                                 Return False
                             End If
 
-                            If Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString = "" Then
+                            If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_2).Value.ToString = "" Then
                                 Me._IComplicatedMasterFile_DisplayMessage("FTE value is required if From value is entered.")
                                 Return False
                             End If
-                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString) > 1 Then
+                            If CDbl(Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_2).Value.ToString) > 1 Then
                                 Me._IComplicatedMasterFile_DisplayMessage("FTE value may not be greater than 1.0000.")
                                 Return False
                             End If
 
                             ' build new row to add.
                             drNew = _HoldFTEDates.NewRow
-                            drNew("PerFrom") = Me.qgFTE.Rows(grid_index).Cells.Item(3).Value.ToString
-                            drNew("PerTo") = Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString
-                            drNew("FTE") = Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString
+                            drNew("PerFrom") = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FROM_2).Value.ToString
+                            drNew("PerTo") = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_2).Value.ToString
+                            drNew("FTE") = Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_2).Value.ToString
                             _HoldFTEDates.Rows.Add(drNew)
 
                         Else
-                            If Me.qgFTE.Rows(grid_index).Cells.Item(4).Value.ToString <> "" OrElse Me.qgFTE.Rows(grid_index).Cells.Item(5).Value.ToString <> "" Then
+                            If Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_TO_2).Value.ToString <> "" OrElse Me.qgFTE.Rows(grid_index).Cells.Item(_GRD_FTE_2).Value.ToString <> "" Then
                                 Me._IComplicatedMasterFile_DisplayMessage("From value is required if To or FTE value is entered.")
                                 Return False
                             End If
@@ -740,14 +740,14 @@ Partial Public Class frmAFMF
 
                 If (int_index Mod 2) = 0 Then
 
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(0).Value = CDbl(drNew("PerFrom")).ToString("f4") 'PerFrom1
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(1).Value = CDbl(drNew("PerTo")).ToString("f4") 'PerTo1
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(2).Value = CDbl(drNew("FTE")).ToString("f4") 'FTE1
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FROM_1).Value = CDbl(drNew("PerFrom")).ToString("f4") 'PerFrom1
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_TO_1).Value = CDbl(drNew("PerTo")).ToString("f4") 'PerTo1
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FTE_1).Value = CDbl(drNew("FTE")).ToString("f4") 'FTE1
 
                 Else
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(3).Value = CDbl(drNew("PerFrom")).ToString("f4") 'PerFrom2
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(4).Value = CDbl(drNew("PerTo")).ToString("f4") 'PerTo2
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(5).Value = CDbl(drNew("FTE")).ToString("f4") 'FTE2
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FROM_2).Value = CDbl(drNew("PerFrom")).ToString("f4") 'PerFrom2
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_TO_2).Value = CDbl(drNew("PerTo")).ToString("f4") 'PerTo2
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FTE_2).Value = CDbl(drNew("FTE")).ToString("f4") 'FTE2
 
                     int_index_table += 1
                 End If
@@ -762,14 +762,14 @@ Partial Public Class frmAFMF
 
                 If (int_index Mod 2) = 0 Then
 
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(0).Value = "" 'PerFrom1
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(1).Value = "" 'PerTo1
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(2).Value = "" 'FTE1
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FROM_1).Value = "" 'PerFrom1
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_TO_1).Value = "" 'PerTo1
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FTE_1).Value = "" 'FTE1
 
                 Else
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(3).Value = "" 'PerFrom2
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(4).Value = "" 'PerTo2
-                    Me.qgFTE.Rows(int_index_table).Cells.Item(5).Value = "" 'FTE2
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FROM_2).Value = "" 'PerFrom2
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_TO_2).Value = "" 'PerTo2
+                    Me.qgFTE.Rows(int_index_table).Cells.Item(_GRD_FTE_2).Value = "" 'FTE2
 
                     int_index_table += 1
                 End If

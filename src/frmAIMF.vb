@@ -961,8 +961,8 @@ Partial Public Class frmAIMF
 
                     For Y = X * 9 To X * 9 + 8
 
-                        If Me.qgrdLeaveBuckets.Item(Y - X * 9 + 3, X).Value.ToString <> "" Then
-                            .AbiAddlIndices(Y) = CInt(Me.qgrdLeaveBuckets.Item(Y - X * 9 + 3, X).Value.ToString)
+                        If Me.qgrdLeaveBuckets.Item(Y - X * 9 + _GRD_BORROW_FROM1, X).Value.ToString <> "" Then
+                            .AbiAddlIndices(Y) = CInt(Me.qgrdLeaveBuckets.Item(Y - X * 9 + _GRD_BORROW_FROM1, X).Value.ToString)
 
                         Else
                             .AbiAddlIndices(Y) = 0
@@ -1557,9 +1557,9 @@ Partial Public Class frmAIMF
 
                     For Y = X * 9 To X * 9 + 8
                         If .AbiAddlIndices(Y) <> 0 Then
-                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + 3, X).Value = .AbiAddlIndices(Y)
+                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + _GRD_BORROW_FROM1, X).Value = .AbiAddlIndices(Y)
                         Else
-                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + 3, X).Value = ""
+                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + _GRD_BORROW_FROM1, X).Value = ""
                         End If
                     Next
 
@@ -1916,9 +1916,9 @@ Partial Public Class frmAIMF
 
                     For Y = X * 9 To X * 9 + 8
                         If .AbiAddlIndices(Y) <> 0 Then
-                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + 3, X).Value = .AbiAddlIndices(Y)
+                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + _GRD_BORROW_FROM1, X).Value = .AbiAddlIndices(Y)
                         Else
-                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + 3, X).Value = ""
+                            Me.qgrdLeaveBuckets.Item(Y - X * 9 + _GRD_BORROW_FROM1, X).Value = ""
                         End If
                     Next
 

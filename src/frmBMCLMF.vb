@@ -459,9 +459,9 @@ Partial Public Class frmBMCLMF
             strCommand = TELTANORClass.UserDiNo.PadLeft(2, "0")
             strCommand += cboSiblings.SelectedValue.ToString
             For intIcount = 0 To qgrdVolDedList.RowCount - 1
-                If Not qgrdVolDedList.Item(0, intIcount).Value Is Nothing Then
-                    If qgrdVolDedList.Item(0, intIcount).Value.ToString <> "" Then
-                        strCommand += qgrdVolDedList.Item(0, intIcount).Value.ToString.PadRight(4, CType(" ", Char))
+                If Not qgrdVolDedList.Item(_GRD_VOLDED, intIcount).Value Is Nothing Then
+                    If qgrdVolDedList.Item(_GRD_VOLDED, intIcount).Value.ToString <> "" Then
+                        strCommand += qgrdVolDedList.Item(_GRD_VOLDED, intIcount).Value.ToString.PadRight(4, CType(" ", Char))
                     End If
                 End If
             Next
@@ -518,7 +518,7 @@ Partial Public Class frmBMCLMF
                 ' A cell holding DBNull or "" does not count as a line. A cell holding Nothing
                 ' raises an exception here, and the Catch returns False without showing any
                 ' message.
-                If Trim(qgrdVolDedList.Item(0, Counter).Value.ToString) <> "" Then
+                If Trim(qgrdVolDedList.Item(_GRD_VOLDED, Counter).Value.ToString) <> "" Then
                     _booLineEntered = True
                 End If
             Next

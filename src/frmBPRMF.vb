@@ -1573,76 +1573,76 @@ Partial Public Class frmBPRMF
 
                 'Build columns
                 .Columns.Add(New DataGridViewTextBoxColumn)
-                .Columns(0).Name = "Row Number"
-                .Columns(0).HeaderText = ""
-                .Columns(0).Visible = True
-                .Columns(0).Width = 25
-                .Columns(0).Resizable = DataGridViewTriState.False
-                .Columns(0).ReadOnly = True
+                .Columns(_GRD_ROW_NUMBER).Name = "Row Number"
+                .Columns(_GRD_ROW_NUMBER).HeaderText = ""
+                .Columns(_GRD_ROW_NUMBER).Visible = True
+                .Columns(_GRD_ROW_NUMBER).Width = 25
+                .Columns(_GRD_ROW_NUMBER).Resizable = DataGridViewTriState.False
+                .Columns(_GRD_ROW_NUMBER).ReadOnly = True
 
                 .Columns.Add(New DataGridViewTextBoxColumn)
-                .Columns(1).Name = "Benefit Name"
-                .Columns(1).HeaderText = "Benefit Name"
-                .Columns(1).Visible = True
+                .Columns(_GRD_NAME).Name = "Benefit Name"
+                .Columns(_GRD_NAME).HeaderText = "Benefit Name"
+                .Columns(_GRD_NAME).Visible = True
 
                 Dim lcboBaseType As New DataGridViewComboBoxColumn()
                 lcboBaseType.DataSource = _BaseType
                 lcboBaseType.DisplayMember = "Description"
                 lcboBaseType.ValueMember = "Value"
                 .Columns.Add(lcboBaseType)
-                .Columns(2).Name = "Base Type"
-                .Columns(2).HeaderText = "Base Type"
+                .Columns(_GRD_BASE_TYPE).Name = "Base Type"
+                .Columns(_GRD_BASE_TYPE).HeaderText = "Base Type"
                 .Columns("Base Type").ReadOnly = False
                 .Columns("Base Type").Visible = True
                 .Columns("Base Type").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                 .Columns("Base Type").SortMode = DataGridViewColumnSortMode.NotSortable
 
                 .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-                .Columns(3).Name = "Base Amount"
-                .Columns(3).HeaderText = "Base Amount/%"
-                .Columns(3).Visible = True
-                .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Columns(_GRD_BASE_AMOUNT).Name = "Base Amount"
+                .Columns(_GRD_BASE_AMOUNT).HeaderText = "Base Amount/%"
+                .Columns(_GRD_BASE_AMOUNT).Visible = True
+                .Columns(_GRD_BASE_AMOUNT).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
                 .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-                .Columns(4).Name = "Limit Amount"
-                .Columns(4).HeaderText = "Limit Amount"
-                .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Columns(_GRD_LIMIT_AMOUNT).Name = "Limit Amount"
+                .Columns(_GRD_LIMIT_AMOUNT).HeaderText = "Limit Amount"
+                .Columns(_GRD_LIMIT_AMOUNT).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
                 Dim lcboPType As New DataGridViewComboBoxColumn()
                 lcboPType.DataSource = _PType
                 lcboPType.DisplayMember = "Description"
                 lcboPType.ValueMember = "Value"
                 .Columns.Add(lcboPType)
-                .Columns(5).Name = "PT"
-                .Columns(5).HeaderText = "PT"
+                .Columns(_GRD_PROJ_TYPE).Name = "PT"
+                .Columns(_GRD_PROJ_TYPE).HeaderText = "PT"
                 .Columns("PT").ReadOnly = False
                 .Columns("PT").Visible = True
                 .Columns("PT").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                 .Columns("PT").SortMode = DataGridViewColumnSortMode.NotSortable
 
                 .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-                .Columns(6).Name = "Project Amount"
-                .Columns(6).HeaderText = "Project Amount/%"
-                .Columns(6).Visible = True
-                .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Columns(_GRD_PROJ_AMOUNT).Name = "Project Amount"
+                .Columns(_GRD_PROJ_AMOUNT).HeaderText = "Project Amount/%"
+                .Columns(_GRD_PROJ_AMOUNT).Visible = True
+                .Columns(_GRD_PROJ_AMOUNT).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
                 Dim lcboRefNum As New DataGridViewComboBoxColumn()
                 lcboRefNum.DataSource = _RefNum
                 lcboRefNum.DisplayMember = "Description"
                 lcboRefNum.ValueMember = "Value"
                 .Columns.Add(lcboRefNum)
-                .Columns(7).Name = "Reference"
-                .Columns(7).HeaderText = "Reference #"
+                .Columns(_GRD_REF_NUM).Name = "Reference"
+                .Columns(_GRD_REF_NUM).HeaderText = "Reference #"
                 .Columns("Reference").ReadOnly = False
                 .Columns("Reference").Visible = True
                 .Columns("Reference").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
                 .Columns("Reference").SortMode = DataGridViewColumnSortMode.NotSortable
 
                 .Columns.Add(New DataGridViewTextBoxColumn)
-                .Columns(8).Name = "Name"
-                .Columns(8).HeaderText = "Name"
-                .Columns(8).ReadOnly = True
-                .Columns(8).Visible = True
+                .Columns(_GRD_REF_NAME).Name = "Name"
+                .Columns(_GRD_REF_NAME).HeaderText = "Name"
+                .Columns(_GRD_REF_NAME).ReadOnly = True
+                .Columns(_GRD_REF_NAME).Visible = True
 
                 ' AutoGenerateColumns is off, so only the columns built above appear. Each is tied
                 ' to a _RateTable column by the DataPropertyName settings below, including

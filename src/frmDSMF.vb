@@ -601,31 +601,31 @@ Partial Public Class frmDSMF
                     ' from there.
                     For i = iGrdRow To qgrdDedSchedule.RowCount - 1
                         iGrdRow = i + 1
-                        If qgrdDedSchedule.Item(0, i).Value.ToString() <> "" Then
-                            .MdsPayroll(iData) = qgrdDedSchedule.Item(0, i).Value.ToString().PadLeft(2, "0")
-                            If qgrdDedSchedule.Item(1, i).Value.ToString() = "" Then
+                        If qgrdDedSchedule.Item(_GRD_PAYROLL, i).Value.ToString() <> "" Then
+                            .MdsPayroll(iData) = qgrdDedSchedule.Item(_GRD_PAYROLL, i).Value.ToString().PadLeft(2, "0")
+                            If qgrdDedSchedule.Item(_GRD_PAYROLL_FLAG, i).Value.ToString() = "" Then
                                 .MdsPayrollFlag(iData) = ""
                             Else
                                 ' The grid stores check boxes as the text "True" or "False"
                                 ' because the table columns have no type. A checked box becomes
                                 ' "I" and an unchecked one becomes "".
-                                .MdsPayrollFlag(iData) = IIf(CBool(qgrdDedSchedule.Item(1, i).Value.ToString()), "I", "").ToString()
+                                .MdsPayrollFlag(iData) = IIf(CBool(qgrdDedSchedule.Item(_GRD_PAYROLL_FLAG, i).Value.ToString()), "I", "").ToString()
                             End If
 
-                            .MdsUserField(iData) = qgrdDedSchedule.Item(6, i).Value.ToString()
+                            .MdsUserField(iData) = qgrdDedSchedule.Item(_GRD_LOCAL_USE, i).Value.ToString()
 
                             ' A blank factor cell is saved as 0. This matches CellValidating,
                             ' which blanks out a zero factor.
-                            If qgrdDedSchedule.Item(2, i).Value.ToString() = "" Then
+                            If qgrdDedSchedule.Item(_GRD_EMPR_FACTOR, i).Value.ToString() = "" Then
                                 .MdsEmprFactor(iData) = 0
                             Else
-                                .MdsEmprFactor(iData) = CDbl(qgrdDedSchedule.Item(2, i).Value.ToString())
+                                .MdsEmprFactor(iData) = CDbl(qgrdDedSchedule.Item(_GRD_EMPR_FACTOR, i).Value.ToString())
                             End If
 
-                            If qgrdDedSchedule.Item(4, i).Value.ToString() = "" Then
+                            If qgrdDedSchedule.Item(_GRD_EMPE_FACTOR, i).Value.ToString() = "" Then
                                 .MdsEmpeFactor(iData) = 0
                             Else
-                                .MdsEmpeFactor(iData) = CDbl(qgrdDedSchedule.Item(4, i).Value.ToString())
+                                .MdsEmpeFactor(iData) = CDbl(qgrdDedSchedule.Item(_GRD_EMPE_FACTOR, i).Value.ToString())
                             End If
 
                             ' Employer and employee disable flags are separate numbered fields,
@@ -893,8 +893,8 @@ Partial Public Class frmDSMF
             Dim n As Integer = 0
             Dim i As Integer = 0
             For i = 0 To qgrdDedSchedule.RowCount - 1
-                If qgrdDedSchedule.Item(0, i).Value.ToString() <> "" Then
-                    PRCodes(n) = qgrdDedSchedule.Item(0, i).Value.ToString().PadLeft(2, "0")
+                If qgrdDedSchedule.Item(_GRD_PAYROLL, i).Value.ToString() <> "" Then
+                    PRCodes(n) = qgrdDedSchedule.Item(_GRD_PAYROLL, i).Value.ToString().PadLeft(2, "0")
                     n += 1
                 End If
             Next
@@ -906,7 +906,7 @@ Partial Public Class frmDSMF
                 Dim bValidCode As Boolean = False
                 n = 0
                 For i = 0 To qgrdDedSchedule.RowCount - 1
-                    If qgrdDedSchedule.Item(0, i).Value.ToString() <> "" Then
+                    If qgrdDedSchedule.Item(_GRD_PAYROLL, i).Value.ToString() <> "" Then
                         ' A code is accepted only when the third character of its answer is "Y".
                         ' bValidCode is set when any code fails that test.
                         If Mid(stAnswer(n), 3, 1) <> "Y" Then
