@@ -850,17 +850,17 @@ Module EntryPoint
     bgrMasterFiles.CancelAsync()
   End Sub
 
-  Private Sub bgrLongProcess_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgrMasterFiles.ProgressChanged
+  Private Sub bgrMasterFiles_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgrMasterFiles.ProgressChanged
   End Sub
 
-  Private Sub bgrLongProcess_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgrMasterFiles.RunWorkerCompleted
+  Private Sub bgrMasterFiles_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgrMasterFiles.RunWorkerCompleted
   End Sub
 
   ''' <summary>
   ''' The _XDSBusy wait keeps two background runs from overlapping. The flag is cleared only after
   ''' DoneGettingBackgroundMF has set _BackgroundMFReceived.
   ''' </summary>
-  Private Sub bgrLongProcess_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgrMasterFiles.DoWork
+  Private Sub bgrMasterFiles_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgrMasterFiles.DoWork
     Do While _XDSBusy = True
       System.Windows.Forms.Application.DoEvents()
     Loop
@@ -1033,7 +1033,7 @@ Module EntryPoint
     _CSSFDictionary = TELTANORSystem.TELTANORNetBase.QSSXDSProxy.ReturnMFAsObjectDictionary(dicKPs, New TELTANORSystem.Databases.GLDSYS.CSSF_OPTION, _MySocketProxy.ServerDataType)
 
     ' Set last, after every dictionary and the field table are filled, because
-    ' bgrLongProcess_DoWork waits on this flag and BackgroundMFReceived exposes it as the sign
+    ' bgrMasterFiles_DoWork waits on this flag and BackgroundMFReceived exposes it as the sign
     ' that the background data is complete.
     _BackgroundMFReceived = True
   End Sub

@@ -964,7 +964,7 @@ EnableDisableFields_ERR:
         _Dirty = True
     End Sub
 
-    Private Sub cmbLevelType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLevelCode.SelectedIndexChanged
+    Private Sub cmbLevelCode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLevelCode.SelectedIndexChanged
         _Dirty = True
     End Sub
 

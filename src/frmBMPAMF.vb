@@ -1128,7 +1128,7 @@ Partial Public Class frmBMPAMF
 #End Region
 
     'Dirty flagging when value change.
-    Private Sub cmbLevelType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qcboPackageCode.SelectedIndexChanged, qcboSalarySchedule.SelectedIndexChanged
+    Private Sub qcboPackageCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qcboPackageCode.SelectedIndexChanged, qcboSalarySchedule.SelectedIndexChanged
         ' Writes the field, not the Dirty property, so the lock-mode override and the "*" marker
         ' on the status strip are not applied by this handler. Setdata sets Dirty back to False
         ' after it fills these combos, so loading a record does not leave the form dirty.

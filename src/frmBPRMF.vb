@@ -272,14 +272,14 @@ Partial Public Class frmBPRMF
                     ' index 1. The first record fills 1 to 12 and the second 13 to 24, matching
                     ' the reference numbers; index 0 stays unused.
                     Dim pvarData() As String = SplitRecords(arrAllData, PERPAY.BENEFIT_CTL.GetSize(_MySocketProxy.ServerDataType), False)
-                    Dim sbcj As Integer = 1
+                    Dim benCtlIndex As Integer = 1
                     For Each objString In pvarData
 
                         Dim myBENTBL As PERPAY.BENEFIT_CTL = Nothing
                         myBENTBL = myBENTBL.FromString(objString, _MySocketProxy.ServerDataType)
                         For x As Integer = 0 To 11
-                            _BenCtlData(sbcj) = myBENTBL.Bcname(x)
-                            sbcj = sbcj + 1
+                            _BenCtlData(benCtlIndex) = myBENTBL.Bcname(x)
+                            benCtlIndex = benCtlIndex + 1
                         Next
                     Next
                 Catch ex As Exception
