@@ -430,16 +430,16 @@ Public NotInheritable Class RequiredFieldsHighlighter
         ' missing get marked.
         iep.Clear()
         'reapply the highlight for empty fields
-        Dim wassHighlighted As Boolean = False
+        Dim wasHighlighted As Boolean = False
 
         If RequiredFieldsHighlighter.OriginalHighlightedStateDictionary.ContainsKey(theForm) Then
-            wassHighlighted = RequiredFieldsHighlighter.OriginalHighlightedStateDictionary.Item(theForm)
+            wasHighlighted = RequiredFieldsHighlighter.OriginalHighlightedStateDictionary.Item(theForm)
         End If
 
         ' The highlight is reapplied first, so every field shows the highlight icon again. The
         ' loop below then swaps it for the validation icon on missing fields only, and valid
         ' fields keep the highlight icon.
-        If wassHighlighted Then
+        If wasHighlighted Then
             RequiredFieldsHighlighter.HighlightRequiredFields(theForm)
         End If
 
@@ -511,7 +511,7 @@ Public NotInheritable Class RequiredFieldsHighlighter
 
                 If showErrorIcons Then
                     'clear the error
-                    If wassHighlighted Then
+                    If wasHighlighted Then
                         ' The highlight icon is removed so a missing field shows only the
                         ' validation icon.
                         ep.SetError(p.theControl, Nothing)

@@ -183,28 +183,28 @@ Partial Public Class frmAddTT11
 
     Private Sub SetSiblingsLabel()
 
-        Dim SubfixToUse As String = "s"
+        Dim SuffixToUse As String = "s"
 
-        Dim CountNonBlank As Integer
+        Dim CountBlank As Integer
 
         If qddSiblings.Items.Count >= 1 Then
 
             ' A blank first entry is not counted. For a blank plus 3 tables, the label shows "3
             ' records".
             If qddSiblings.Items.Item(0).ToString.Trim = "" Then
-                CountNonBlank = 1
+                CountBlank = 1
             Else
-                CountNonBlank = 0
+                CountBlank = 0
             End If
 
         Else
-            CountNonBlank = 0
+            CountBlank = 0
 
         End If
 
-        If qddSiblings.Items.Count - CountNonBlank = 1 Then SubfixToUse = ""
+        If qddSiblings.Items.Count - CountBlank = 1 Then SuffixToUse = ""
 
-        qlSiblings.Text = CStr(qddSiblings.Items.Count - CountNonBlank) & " record" & SubfixToUse
+        qlSiblings.Text = CStr(qddSiblings.Items.Count - CountBlank) & " record" & SuffixToUse
 
     End Sub
 

@@ -942,7 +942,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                     Dim r As DataRow = Me._Dates.NewRow
                     Dim sDateTemp As String
 
-                    sDateTemp = CovertValueToDate(.MbdBoardDate((a * 5) + 0).ToString)
+                    sDateTemp = ConvertValueToDate(.MbdBoardDate((a * 5) + 0).ToString)
                     ' Date.MinValue from the record (or a blank saved by SaveData) comes back as
                     ' this text and is shown as an empty cell.
                     If sDateTemp <> "1/1/0001" Then
@@ -952,7 +952,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                     End If
 
 
-                    sDateTemp = CovertValueToDate(.MbdBoardDate((a * 5) + 1).ToString)
+                    sDateTemp = ConvertValueToDate(.MbdBoardDate((a * 5) + 1).ToString)
                     If sDateTemp <> "1/1/0001" Then
                         r("Col2") = getMMDDYYYYDateFromDate(CDate(sDateTemp))
                     Else
@@ -960,21 +960,21 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                     End If
 
 
-                    sDateTemp = CovertValueToDate(.MbdBoardDate((a * 5) + 2).ToString)
+                    sDateTemp = ConvertValueToDate(.MbdBoardDate((a * 5) + 2).ToString)
                     If sDateTemp <> "1/1/0001" Then
                         r("Col3") = getMMDDYYYYDateFromDate(CDate(sDateTemp))
                     Else
                         r("Col3") = ""
                     End If
 
-                    sDateTemp = CovertValueToDate(.MbdBoardDate((a * 5) + 3).ToString)
+                    sDateTemp = ConvertValueToDate(.MbdBoardDate((a * 5) + 3).ToString)
                     If sDateTemp <> "1/1/0001" Then
                         r("Col4") = getMMDDYYYYDateFromDate(CDate(sDateTemp))
                     Else
                         r("Col4") = ""
                     End If
 
-                    sDateTemp = CovertValueToDate(.MbdBoardDate((a * 5) + 4).ToString)
+                    sDateTemp = ConvertValueToDate(.MbdBoardDate((a * 5) + 4).ToString)
                     If sDateTemp <> "1/1/0001" Then
                         r("Col5") = getMMDDYYYYDateFromDate(CDate(sDateTemp))
                     Else
@@ -1059,7 +1059,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                         ' as a date is blanked, so VerifyData later sees it as an empty cell.
                         Dim strDate As String = CStr(Me.qgDates.Rows(e.RowIndex).Cells(Me.qgDates.Columns(e.ColumnIndex).Index).Value)
                         If strDate <> Nothing Then
-                            strDate = CovertValueToDate(strDate)
+                            strDate = ConvertValueToDate(strDate)
                             If strDate.Trim <> "" Then
                                 Me.qgDates.SetCellValue(e.ColumnIndex, e.RowIndex, getMMDDYYYYDateFromDate(CDate(strDate)))
                             Else
@@ -1073,7 +1073,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                     Try
                         Dim strDate As String = CStr(Me.qgDates.Rows(e.RowIndex).Cells(Me.qgDates.Columns(e.ColumnIndex).Index).Value)
                         If strDate <> Nothing Then
-                            strDate = CovertValueToDate(strDate)
+                            strDate = ConvertValueToDate(strDate)
                             If strDate.Trim <> "" Then
                                 Me.qgDates.SetCellValue(e.ColumnIndex, e.RowIndex, getMMDDYYYYDateFromDate(CDate(strDate)))
                             Else
@@ -1087,7 +1087,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                     Try
                         Dim strDate As String = CStr(Me.qgDates.Rows(e.RowIndex).Cells(Me.qgDates.Columns(e.ColumnIndex).Index).Value)
                         If strDate <> Nothing Then
-                            strDate = CovertValueToDate(strDate)
+                            strDate = ConvertValueToDate(strDate)
                             If strDate.Trim <> "" Then
                                 Me.qgDates.SetCellValue(e.ColumnIndex, e.RowIndex, getMMDDYYYYDateFromDate(CDate(strDate)))
                             Else
@@ -1101,7 +1101,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                     Try
                         Dim strDate As String = CStr(Me.qgDates.Rows(e.RowIndex).Cells(Me.qgDates.Columns(e.ColumnIndex).Index).Value)
                         If strDate <> Nothing Then
-                            strDate = CovertValueToDate(strDate)
+                            strDate = ConvertValueToDate(strDate)
                             If strDate.Trim <> "" Then
                                 Me.qgDates.SetCellValue(e.ColumnIndex, e.RowIndex, getMMDDYYYYDateFromDate(CDate(strDate)))
                             Else
@@ -1115,7 +1115,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
                     Try
                         Dim strDate As String = CStr(Me.qgDates.Rows(e.RowIndex).Cells(Me.qgDates.Columns(e.ColumnIndex).Index).Value)
                         If strDate <> Nothing Then
-                            strDate = CovertValueToDate(strDate)
+                            strDate = ConvertValueToDate(strDate)
                             If strDate.Trim <> "" Then
                                 Me.qgDates.SetCellValue(e.ColumnIndex, e.RowIndex, getMMDDYYYYDateFromDate(CDate(strDate)))
                             Else
@@ -1160,7 +1160,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
             iIndex = (5 * row) + col
 
             ' A new year (no record read) holds no dates yet: its old value stays blank.
-            If Me._BoardDates.MbdBoardDate IsNot Nothing Then strOldValue = CovertValueToDate(Me._BoardDates.MbdBoardDate(iIndex).ToString)
+            If Me._BoardDates.MbdBoardDate IsNot Nothing Then strOldValue = ConvertValueToDate(Me._BoardDates.MbdBoardDate(iIndex).ToString)
 
             If strOldValue = "1/1/0001" Then
                 strOldValue = ""
@@ -1180,7 +1180,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
     ''' MMDDYY, with the century from getFullYear. Eight digits are read as MMDDYYYY, so "09302024"
     ''' becomes 30 September 2024. Anything else, or an impossible month or day, returns "".
     ''' </summary>
-    Private Function CovertValueToDate(ByVal pString As String) As String
+    Private Function ConvertValueToDate(ByVal pString As String) As String
 
         If InStr(pString, "/") > 0 Then
             Try

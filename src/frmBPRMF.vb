@@ -221,7 +221,7 @@ Partial Public Class frmBPRMF
 
         ' The benefit name key needs the two-character year before the record load fills it.
         SetFiscalYear()
-        GetBenifitCtlData()
+        GetBenefitCtlData()
         LoadHardCodedDropDowns()
 
         If Mode = DATA_FORM_MODE.ModeAdd Then
@@ -244,7 +244,7 @@ Partial Public Class frmBPRMF
     ''' Loads benefit names from the "BCT" master file into _BenCtlData for the reference-name
     ''' column. It returns "" on every path and reports failures only in the status line.
     ''' </summary>
-    Private Function GetBenifitCtlData() As String
+    Private Function GetBenefitCtlData() As String
         Dim strRetVal As String
         Dim rsTempDateCall2 As GlobalServerCalls.RecordCall
         rsTempDateCall2 = New GlobalServerCalls.RecordCall
