@@ -84,7 +84,7 @@ Partial Public Class frmAddTT11
         Dim Cancel As Boolean
 
         ' The source table is passed as the combo's full display text, not just the parsed date.
-        RaiseEvent AddTT11(qdpEffDate.DateOnScreen, qtbName.Text.ToString, qddSiblings.Text, qckAddFrom.Checked, Cancel)
+        RaiseEvent AddTT11(qdpEffDate.DateOnScreen, qtbName.Text, qddSiblings.Text, qckAddFrom.Checked, Cancel)
 
         If Not Cancel Then
             ' Set before Close so that FormClosing does not also raise AddTT11Cancelled.

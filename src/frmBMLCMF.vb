@@ -459,13 +459,13 @@ Partial Public Class frmBMLCMF
                     .BlcAgeLow = "00"
                 Else
                     ' A one-digit age is left-padded to two characters, so "5" is stored as "05".
-                    .BlcAgeLow = CType(Me.Controls("txtAgeFrom"), TELTANORTextBox).Text.ToString.PadLeft(2, "0"c)
+                    .BlcAgeLow = CType(Me.Controls("txtAgeFrom"), TELTANORTextBox).Text.PadLeft(2, "0"c)
                 End If
 
                 If CType(Me.Controls("txtAgeTo"), TELTANORTextBox).Text = "" Then
                     .BlcAgeHigh = "00"
                 Else
-                    .BlcAgeHigh = CType(Me.Controls("txtAgeTo"), TELTANORTextBox).Text.ToString.PadLeft(2, "0"c)
+                    .BlcAgeHigh = CType(Me.Controls("txtAgeTo"), TELTANORTextBox).Text.PadLeft(2, "0"c)
                 End If
                 .BlcDist = UserDiNo
                 .BlcLevel = CType(Me.Controls("txtCode"), TELTANORTextBox).Text
