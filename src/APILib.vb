@@ -55,7 +55,7 @@ Module APILib
 
             ' The buffer is pre-sized to 512 null characters because the API writes into it and
             ' never grows it. Len(sBuf) passes that same 512 as nSize.
-            Dim sBuf As String = New String(vbNullChar, 512)
+            Dim sBuf As String = New String(vbNullChar, FMT_MSG_BUF_SIZE)
 
             ' Language id 0 lets the system pick the message language.
             iRtn = FormatMessage(FMT_MSG_FROM_SYSTEM Or &H200, API_NULL, ErrCode, API_NULL, sBuf, Len(sBuf), API_NULL)
@@ -65,12 +65,11 @@ Module APILib
             Else
                 ' API did not provide an error description, we'll try our own
 
-                sBuf = New String(vbNullChar, 512)
+                sBuf = New String(vbNullChar, FMT_MSG_BUF_SIZE)
 
                 ' The first lookup failed, so this formats the error from that failed
                 ' FormatMessage call, not ErrCode. The text then describes why the lookup failed.
-                ' &H1000S is the same flag as FMT_MSG_FROM_SYSTEM.
-                iRtn = FormatMessage(&H1000S Or &H200, API_NULL, System.Runtime.InteropServices.Marshal.GetLastWin32Error(), API_NULL, sBuf, Len(sBuf), IGNORE)
+                iRtn = FormatMessage(FMT_MSG_FROM_SYSTEM Or &H200, API_NULL, System.Runtime.InteropServices.Marshal.GetLastWin32Error(), API_NULL, sBuf, Len(sBuf), IGNORE)
 
 
                 If iRtn > API_NULL Then
