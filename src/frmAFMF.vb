@@ -85,7 +85,7 @@ Partial Public Class frmAFMF
     End Property
 #End Region
 #Region "Form Events"
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmAFMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.Dirty Then
             If Me.Mode = DATA_FORM_MODE.eModeAdd OrElse Me.Mode = DATA_FORM_MODE.eModeUpdate Then
                 If Me.Dirty Then
@@ -99,7 +99,7 @@ Partial Public Class frmAFMF
         SaveSettings()
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAFMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' BuildDT must come first, because BuildGrid binds the columns to the _FTEDates column
         ' names it creates.
         BuildDT()

@@ -126,7 +126,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
 
     End Sub
 
-    Private Sub frmPosCtlBonusCode_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmBDMF_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Me.Dirty Then
             If Me.Mode = QSSEnumerations.DATA_FORM_MODE.DATA_FORM_MODE_ADD OrElse Me.Mode = QSSEnumerations.DATA_FORM_MODE.DATA_FORM_MODE_UPDATE Then
                 ' Only add and update modes can hold unsaved edits worth prompting about.
@@ -140,7 +140,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
     End Sub
 
 
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBDMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.LoadSettings()
         Me.SetUpStatusStrips()
         Me.SetupIcons()

@@ -151,7 +151,7 @@ Partial Public Class frmBMCAMF
 
 #Region "General Form events "
 
-    Private Sub frmDSMF_FormClosing( _
+    Private Sub frmBMCAMF_FormClosing( _
         ByVal sender As Object, _
         ByVal e As FormClosingEventArgs) _
         Handles Me.FormClosing
@@ -184,7 +184,7 @@ Partial Public Class frmBMCAMF
 
     End Sub
 
-    Private Sub frmDSMF_Load(ByVal sender As Object, _
+    Private Sub frmBMCAMF_Load(ByVal sender As Object, _
                 ByVal e As EventArgs) Handles Me.Load
 
         ' One combo serves both lists. BaseParticipation "BS" shows it as Benefit Status, anything

@@ -82,7 +82,7 @@ Partial Public Class frmBMCLMF
     ''' Only add and edit modes ask before closing. Settings are saved even when the close is
     ''' cancelled.
     ''' </summary>
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBMCLMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Dirty = True Then
             If Mode = DATA_FORM_MODE.AddWithInit Or Mode = DATA_FORM_MODE.EditExistingData Then
                 If Dirty = True Then
@@ -92,7 +92,7 @@ Partial Public Class frmBMCLMF
         End If
         SaveSettings()
     End Sub
-    Private Sub frmDSMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmBMCLMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' frmMain hands an add without preload on as ModeAddNoPreload; this form knows it as AddNoInit.
         If ModeAddNoPreload AndAlso Mode = DATA_FORM_MODE.AddWithInit Then Mode = DATA_FORM_MODE.AddNoInit
         ' BuildDT must run before BuildGrid, because the grid column binds to the VolDed column.

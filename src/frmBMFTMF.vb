@@ -136,7 +136,7 @@ Partial Public Class frmBMFTMF
 
     End Sub
 
-    Private Sub frmDSMF_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBMFTMF_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim msg As String
 
         If Dirty Then
@@ -153,7 +153,7 @@ Partial Public Class frmBMFTMF
         SaveSettings()
     End Sub
 
-    Private Sub frmDSMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmBMFTMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         lblPercent.Visible = False
         lblPremium.Visible = True
 

@@ -120,7 +120,7 @@ Partial Public Class frmBMLCMF
 #End Region
 
 #Region "Form Events"
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBMLCMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Dirty = True Then
             ' The abandon prompt applies only in add and edit. Answering No cancels the close, but
             ' the form settings are still saved below.
@@ -135,7 +135,7 @@ Partial Public Class frmBMLCMF
         SaveSettings()
     End Sub
 
-    Private Sub frmDSMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBMLCMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' BuildDT must bind the level-type list before SetDropDowns loads a record, or the
         ' record's level type has no item to select.
         BuildDT()

@@ -128,7 +128,7 @@ Partial Public Class frmBMPAMF
 
 #Region "Loading the page and setting it up"
 
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBMPAMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.Dirty = True Then
             If Mode = DATA_FORM_MODE.eAddMode Or Mode = DATA_FORM_MODE.eEditMode Then
                 If Me.Dirty = True Then
@@ -157,7 +157,7 @@ Partial Public Class frmBMPAMF
 
     Private _CurrentFormat As String = ""
 
-    Private Sub frmDSMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBMPAMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Order matters. The combos need their data sources before a record is selected into them,
         ' and the status strip manager must exist before Dirty can show its marker.
         BuildDT()

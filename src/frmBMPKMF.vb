@@ -124,7 +124,7 @@ Partial Public Class frmBMPKMF
     ''' The prompt shows only in add or update mode with unsaved changes, and answering No cancels
     ''' the close. Settings are saved even when the close is cancelled.
     ''' </summary>
-    Private Sub frmDSMF_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmBMPKMF_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         'check to see that nothing has been changed.  If it has give warning.
         If Me.Dirty Then
@@ -146,7 +146,7 @@ Partial Public Class frmBMPKMF
     ''' fills _PlanType, both before BuildGrid binds the grid to them. The grid and combos must
     ''' exist before SetDropDowns loads a record into them.
     ''' </summary>
-    Private Sub frmVDMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBMPKMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Call LoadSettings()
         Call SetUpStatusStrips()

@@ -181,7 +181,7 @@ Partial Public Class frmBPRMF
 
 #Region "Form Events"
 
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmBPRMF_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         'Check for unsaved data
         If Dirty Then
@@ -203,7 +203,7 @@ Partial Public Class frmBPRMF
 
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBPRMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Load any saved settings
         LoadSettings()
 

@@ -134,7 +134,7 @@ Partial Public Class frmCAMF
         End If
         SaveSettings()
     End Sub
-    Private Sub frmPosCtlBonusCode_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmCAMF_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()

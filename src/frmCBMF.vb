@@ -142,7 +142,7 @@ Partial Public Class frmCBMF
     ''' <summary>
     ''' Settings are saved on every close attempt, including one the user cancels.
     ''' </summary>
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmCBMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Dirty = True Then
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.DATA_FORM_MODE_ADD_ONLY OrElse Mode = TELTANOREnumerations.DATA_FORM_MODE.DATA_FORM_MODE_UPDATE_ONLY Then
                 If Dirty = True Then
@@ -155,7 +155,7 @@ Partial Public Class frmCBMF
         SaveSettings()
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmCBMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()

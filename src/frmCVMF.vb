@@ -98,7 +98,7 @@ Partial Public Class frmCVMF
         End Set
     End Property
 
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmCVMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Dirty Then        'CHECK TO SEE IF THE DATA HAS BEEN CHANGED - IF SO GIVE THE USER A CHANCE TO SAVE IT.
             If Mode = DATA_FORM_MODE.ModeEdit Or Mode = DATA_FORM_MODE.ModeAdd Then
                 If Dirty Then
@@ -113,7 +113,7 @@ Partial Public Class frmCVMF
         SaveSettings()
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmCVMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()

@@ -117,7 +117,7 @@ Partial Public Class frmCWMF
 
     End Sub
 
-    Private Sub frmPosCtlBonusCode_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmCWMF_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         If Dirty Then
             If Mode = DATA_FORM_MODE.ModeEdit OrElse Mode = DATA_FORM_MODE.ModeAdd Then
                 If Dirty AndAlso MsgBox("The data on the form has been changed." + vbNewLine + "Do you wish to abandon your change?", MsgBoxStyle.YesNo, _MyTitle) = MsgBoxResult.No Then
@@ -130,7 +130,7 @@ Partial Public Class frmCWMF
 
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmCWMF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.LoadSettings()
 
         SetUpStatusStrips()

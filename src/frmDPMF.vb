@@ -143,7 +143,7 @@ Partial Public Class frmDPMF
     ''' <summary>
     ''' Form closing
     ''' </summary>
-    Private Sub frmHOMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDPMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.Dirty Then
             If Me.Mode = DATA_FORM_MODE.ADD_MODE OrElse Me.Mode = DATA_FORM_MODE.EDIT_MODE Then
                 If Me.Dirty Then
@@ -161,7 +161,7 @@ Partial Public Class frmDPMF
     ''' <summary>
     ''' Form load
     ''' </summary>
-    Private Sub frmHOMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmDPMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.LoadSettings()
         Me.SetUpStatusStrips()
         Me.SetupIcons()
