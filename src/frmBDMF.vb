@@ -1016,7 +1016,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
 
     End Sub
 
-    Private Sub qtxtLevel1_TextChanged(sender As Object, e As EventArgs) Handles txtCode.TextChanged
+    Private Sub txtCode_TextChanged(sender As Object, e As EventArgs) Handles txtCode.TextChanged
 
         Me.Dirty = True
 

@@ -904,7 +904,7 @@ Partial Public Class frmBMCLMF
         Next
         Return l_str_Code
     End Function
-    Private Sub qgrdPayrolls_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdVolDedList.CellValueChanged
+    Private Sub qgrdVolDedList_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdVolDedList.CellValueChanged
         ' This writes the field directly, so the AddNoInit rule and the "*" status panel in the
         ' Dirty setter are bypassed.
         _Dirty = True

@@ -1201,7 +1201,7 @@ Partial Public Class frmBMFTMF
         Return (True)
     End Function
 
-    Private Sub qgrdPayrolls_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles qgrdFTEAmounts.CellValidating
+    Private Sub qgrdFTEAmounts_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles qgrdFTEAmounts.CellValidating
         Dim temp As QSSSystem.GUI.Controls.QSSMoneyTextBoxEditingControl
         Me.qgrdFTEAmounts.EndEdit()
         Select Case e.ColumnIndex

@@ -1530,7 +1530,7 @@ Partial Public Class frmBMPKMF
         Me._Dirty = True
     End Sub
 
-    Private Sub qtxtAbbr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged, txtAbbrev.TextChanged, txtName.TextChanged
+    Private Sub txtAbbrev_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged, txtAbbrev.TextChanged, txtName.TextChanged
         Me._Dirty = True
 
     End Sub
@@ -1539,7 +1539,7 @@ Partial Public Class frmBMPKMF
     ''' These handlers write _Dirty, not Dirty, so the inquiry check and the DirtyPanel update are
     ''' skipped.
     ''' </summary>
-    Private Sub cmbStateMail_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qcboAmounts.SelectedValueChanged, qcboCobraFlag.SelectedValueChanged, qcboCoverageLevel.SelectedValueChanged, qcboFTE.SelectedValueChanged, qcboFTELock.SelectedValueChanged, qcboSalary.SelectedValueChanged, qcboSalaryLock.SelectedValueChanged, qcboSect125.SelectedValueChanged
+    Private Sub qcboAmounts_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qcboAmounts.SelectedValueChanged, qcboCobraFlag.SelectedValueChanged, qcboCoverageLevel.SelectedValueChanged, qcboFTE.SelectedValueChanged, qcboFTELock.SelectedValueChanged, qcboSalary.SelectedValueChanged, qcboSalaryLock.SelectedValueChanged, qcboSect125.SelectedValueChanged
         Me._Dirty = True
 
     End Sub

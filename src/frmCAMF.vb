@@ -1017,7 +1017,7 @@ Partial Public Class frmCAMF
 
 #Region " Control Events "
 
-    Private Sub qtxtLevel1_TextChanged(sender As Object, e As System.EventArgs) _
+    Private Sub txtName_TextChanged(sender As Object, e As System.EventArgs) _
         Handles txtName.TextChanged, txtCode.TextChanged, qtxtAbbr.TextChanged, _
                 txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True

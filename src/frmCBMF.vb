@@ -1004,7 +1004,7 @@ Partial Public Class frmCBMF
         End Try
     End Sub
 
-    Private Sub qtxtLevel1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, qtxtAbbr.TextChanged, _
+    Private Sub txtCode_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, qtxtAbbr.TextChanged, _
                 txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True
     End Sub

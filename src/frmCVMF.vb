@@ -879,7 +879,7 @@ Partial Public Class frmCVMF
 
 #End Region 'REQUIRED ROUTINES FOR COMPLICATED MASTER FILES
 
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qtxtAbbr.TextChanged, txtCode.TextChanged, txtName.TextChanged, _
+    Private Sub qtxtAbbr_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qtxtAbbr.TextChanged, txtCode.TextChanged, txtName.TextChanged, _
                 txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True
     End Sub

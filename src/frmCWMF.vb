@@ -931,7 +931,7 @@ Partial Public Class frmCWMF
             _FormLoading = False
         End Try
     End Sub
-    Private Sub qtxtLevel1_TextChanged(sender As Object, e As EventArgs) Handles txtName.TextChanged, qtxtAbbr.TextChanged, txtCode.TextChanged,
+    Private Sub txtName_TextChanged(sender As Object, e As EventArgs) Handles txtName.TextChanged, qtxtAbbr.TextChanged, txtCode.TextChanged,
                                                                                 txtComments.TextChanged, qchkLock.CheckedChanged
         Dirty = True
     End Sub

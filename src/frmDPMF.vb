@@ -1199,7 +1199,7 @@ Partial Public Class frmDPMF
     ''' <summary>
     ''' Combo box value change sub
     ''' </summary>
-    Private Sub qcmbBSubject_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbState.SelectedValueChanged, cmbRetSystem1.SelectedValueChanged, cmbRetSystem2.SelectedValueChanged
+    Private Sub cmbState_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbState.SelectedValueChanged, cmbRetSystem1.SelectedValueChanged, cmbRetSystem2.SelectedValueChanged
         Dim pcbxCombo As TELTANORComboBox = CType(sender, TELTANORComboBox)
         ' A value not in the list reads back as Nothing. Resetting it to "" selects the blank row,
         ' so Save's SelectedValue.ToString calls do not get Nothing.
@@ -1210,7 +1210,7 @@ Partial Public Class frmDPMF
     ''' <summary>
     ''' Text box data changed - set Dirty flag to true
     ''' </summary>
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, txtAddress1.TextChanged, txtAddress2.TextChanged, txtZIP.TextChanged, txtCity.TextChanged, txtSUIID.TextChanged, txtFICAID.TextChanged, txtWorkersCompRate.TextChanged, txtSITID.TextChanged, txtPercent1.TextChanged, txtPercent2.TextChanged
+    Private Sub txtCode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, txtAddress1.TextChanged, txtAddress2.TextChanged, txtZIP.TextChanged, txtCity.TextChanged, txtSUIID.TextChanged, txtFICAID.TextChanged, txtWorkersCompRate.TextChanged, txtSITID.TextChanged, txtPercent1.TextChanged, txtPercent2.TextChanged
         Me.Dirty = True
     End Sub
 

@@ -1466,7 +1466,7 @@ Partial Public Class frmDSMF
 
 #Region "Grid Events"
 
-    Private Sub qgrdACBuckets_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles qgrdDedSchedule.CellValidating
+    Private Sub qgrdDedSchedule_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles qgrdDedSchedule.CellValidating
         Try
             qgrdDedSchedule.EndEdit() 'nov24,2008=added
             Select Case e.ColumnIndex
@@ -1509,7 +1509,7 @@ Partial Public Class frmDSMF
         _Dirty = True
     End Sub
 
-    Private Sub qgrdACBuckets_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles qgrdDedSchedule.EditingControlShowing
+    Private Sub qgrdDedSchedule_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles qgrdDedSchedule.EditingControlShowing
 
         Select Case qgrdDedSchedule.CurrentCell.ColumnIndex
             Case _GRD_PAYROLL
