@@ -453,7 +453,7 @@ Partial Public Class frmPSMF
 							End If
 							.MpsUserField(count) = qgrdPayrolls.Item(8, rowCount).Value.ToString()
 						Else
-							'Ticket #1072 - Add / clear values on the form if not entered.
+							'Add / clear values on the form if not entered.
 							.MpsPayHours(count) = 0.0
 							.MpsPayDays(count) = 0.0
 							.MpsPayWeeks(count) = 0.0

@@ -45,8 +45,6 @@ Partial Public Class frmPSMF
                 Return False
             End If
 
-            ' [START] ROPAY-19 November 22, 2018
-
             Dim intCount As Integer
             For intCount = 0 To qgrdPayrolls.RowCount - 1
                 ' Rows with a blank first column are skipped entirely, so empty lines may stay in
@@ -99,7 +97,6 @@ Partial Public Class frmPSMF
                     End If
                 End If
             Next intCount
-            ' [END] ROPAY-19 November 22, 2018
 
             'Pay Schedule business rules -- Def Pay and Payback must differ when a deferment is defined.
             If Mid(USERSEC_PAYCTL.Buffer, 3, 1) = "R" Then
@@ -337,7 +334,7 @@ Partial Public Class frmPSMF
             Dim objCall As New GlobalServerCalls.RecordCall
             ' Clears the grid table before the call, so rows from the previous record can't mix
             ' with the new one, even if the call fails.
-            _PayScheduleGridDT.Rows.Clear() '30543
+            _PayScheduleGridDT.Rows.Clear()
 
             ReDim _PaySchedule(5)
             Dim strResponse As String

@@ -235,7 +235,6 @@ Partial Public Class frmTT03MF
         StringSelectedDate = Strings.Left(qddSiblings.Text,
         InStr(qddSiblings.Text, " : ")).Trim
 
-        'HR99-8
         'Trap for error string
         If Not IsDate(StringSelectedDate) Then
             ClearForm()
