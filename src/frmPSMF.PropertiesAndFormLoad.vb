@@ -257,13 +257,13 @@ Partial Public Class frmPSMF
             ' Columns are then addressed by index 0-8, so the .Columns(n) lines depend on this
             ' add order.
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(0).Name = _GRD_PAYROLL_NAME
-            .Columns(0).HeaderText = _GRD_PAYROLL_NAME
-            .Columns(0).ReadOnly = False
-            .Columns(0).Visible = True
-            .Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(0).Width = 50
+            .Columns(_GRD_PAYROLL).Name = _GRD_PAYROLL_NAME
+            .Columns(_GRD_PAYROLL).HeaderText = _GRD_PAYROLL_NAME
+            .Columns(_GRD_PAYROLL).ReadOnly = False
+            .Columns(_GRD_PAYROLL).Visible = True
+            .Columns(_GRD_PAYROLL).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAYROLL).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAYROLL).Width = 50
 
             Dim ColCombo As New System.Windows.Forms.DataGridViewComboBoxColumn
             ColCombo.DataSource = _DeferredDT
@@ -271,71 +271,71 @@ Partial Public Class frmPSMF
             ColCombo.ValueMember = "Value"
             .Columns.Add(ColCombo)
 
-            .Columns(1).Name = _GRD_DEFERRED_NAME
-            .Columns(1).HeaderText = _GRD_DEFERRED_NAME
-            .Columns(1).ReadOnly = False
-            .Columns(1).Visible = True
-            .Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(1).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(1).Width = 150
-            .Columns(1).DefaultCellStyle.Font = New Font("Courier New", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+            .Columns(_GRD_DEFERRED).Name = _GRD_DEFERRED_NAME
+            .Columns(_GRD_DEFERRED).HeaderText = _GRD_DEFERRED_NAME
+            .Columns(_GRD_DEFERRED).ReadOnly = False
+            .Columns(_GRD_DEFERRED).Visible = True
+            .Columns(_GRD_DEFERRED).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_DEFERRED).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_DEFERRED).Width = 150
+            .Columns(_GRD_DEFERRED).DefaultCellStyle.Font = New Font("Courier New", 8.25!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
             .Columns.Add(New TELTANORDateTimePicker2Column)
-            .Columns(2).Name = _GRD_START_NAME
-            .Columns(2).HeaderText = _GRD_START_NAME
-            .Columns(2).Width = 87
-            .Columns(2).ReadOnly = False
-            .Columns(2).Visible = True
+            .Columns(_GRD_START).Name = _GRD_START_NAME
+            .Columns(_GRD_START).HeaderText = _GRD_START_NAME
+            .Columns(_GRD_START).Width = 87
+            .Columns(_GRD_START).ReadOnly = False
+            .Columns(_GRD_START).Visible = True
 
             .Columns.Add(New TELTANORDateTimePicker2Column)
-            .Columns(3).Name = _GRD_END_NAME
-            .Columns(3).HeaderText = _GRD_END_NAME
-            .Columns(3).Width = 87
-            .Columns(3).ReadOnly = False
-            .Columns(3).Visible = True
+            .Columns(_GRD_END).Name = _GRD_END_NAME
+            .Columns(_GRD_END).HeaderText = _GRD_END_NAME
+            .Columns(_GRD_END).Width = 87
+            .Columns(_GRD_END).ReadOnly = False
+            .Columns(_GRD_END).Visible = True
 
             .Columns.Add(New TELTANORDateTimePicker2Column)
-            .Columns(4).Name = _GRD_PAID_NAME
-            .Columns(4).HeaderText = _GRD_PAID_NAME
-            .Columns(4).Width = 87
-            .Columns(4).ReadOnly = False
-            .Columns(4).Visible = True
+            .Columns(_GRD_PAID).Name = _GRD_PAID_NAME
+            .Columns(_GRD_PAID).HeaderText = _GRD_PAID_NAME
+            .Columns(_GRD_PAID).Width = 87
+            .Columns(_GRD_PAID).ReadOnly = False
+            .Columns(_GRD_PAID).Visible = True
 
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(5).Name = _GRD_DAYS_NAME
-            .Columns(5).HeaderText = _GRD_DAYS_NAME
-            .Columns(5).ReadOnly = False
-            .Columns(5).Visible = True
-            .Columns(5).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(5).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(5).Width = 50
+            .Columns(_GRD_DAYS).Name = _GRD_DAYS_NAME
+            .Columns(_GRD_DAYS).HeaderText = _GRD_DAYS_NAME
+            .Columns(_GRD_DAYS).ReadOnly = False
+            .Columns(_GRD_DAYS).Visible = True
+            .Columns(_GRD_DAYS).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_DAYS).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_DAYS).Width = 50
 
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(6).Name = _GRD_HOURS_NAME
-            .Columns(6).HeaderText = _GRD_HOURS_NAME
-            .Columns(6).ReadOnly = False
-            .Columns(6).Visible = True
-            .Columns(6).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(6).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(6).Width = 50
+            .Columns(_GRD_HOURS).Name = _GRD_HOURS_NAME
+            .Columns(_GRD_HOURS).HeaderText = _GRD_HOURS_NAME
+            .Columns(_GRD_HOURS).ReadOnly = False
+            .Columns(_GRD_HOURS).Visible = True
+            .Columns(_GRD_HOURS).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_HOURS).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_HOURS).Width = 50
 
             .Columns.Add(New TELTANORMoneyTextBoxColumn2)
-            .Columns(7).Name = _GRD_WEEKS_NAME
-            .Columns(7).HeaderText = _GRD_WEEKS_NAME
-            .Columns(7).ReadOnly = False
-            .Columns(7).Visible = True
-            .Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(7).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(7).Width = 50
+            .Columns(_GRD_WEEKS).Name = _GRD_WEEKS_NAME
+            .Columns(_GRD_WEEKS).HeaderText = _GRD_WEEKS_NAME
+            .Columns(_GRD_WEEKS).ReadOnly = False
+            .Columns(_GRD_WEEKS).Visible = True
+            .Columns(_GRD_WEEKS).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_WEEKS).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_WEEKS).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(8).Name = _GRD_LOCAL_USE_NAME
-            .Columns(8).HeaderText = "Local Use"
-            .Columns(8).ReadOnly = False
-            .Columns(8).Visible = True
-            .Columns(8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(8).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(8).Width = 50
+            .Columns(_GRD_LOCAL_USE).Name = _GRD_LOCAL_USE_NAME
+            .Columns(_GRD_LOCAL_USE).HeaderText = "Local Use"
+            .Columns(_GRD_LOCAL_USE).ReadOnly = False
+            .Columns(_GRD_LOCAL_USE).Visible = True
+            .Columns(_GRD_LOCAL_USE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_LOCAL_USE).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_LOCAL_USE).Width = 50
 
             ' DataPropertyName is set after DataSource, and each column binds to the field of
             ' the same name. Binding is by name, so the days and hours lines below may appear

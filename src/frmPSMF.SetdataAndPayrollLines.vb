@@ -176,7 +176,7 @@ Partial Public Class frmPSMF
 
             ' These are the three decimal-amount columns set up in EditingControlShowing. Any
             ' failure is ignored and the cell keeps its value.
-            Case 5, 6, 7
+            Case _GRD_DAYS, _GRD_HOURS, _GRD_WEEKS
                 Try
 
                     MoneyTextBoxEditingControl = CType(CType(sender, TELTANORSystem.GUI.Controls.TELTANORGridNET).EditingControl, TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxEditingControl)
@@ -248,14 +248,14 @@ Partial Public Class frmPSMF
         ' Column indices must match the grid's column order.
         Select Case qgrdPayrolls.CurrentCell.ColumnIndex()
             ' The payroll number is limited to two digits with no sign.
-            Case 0 ' Payroll
+            Case _GRD_PAYROLL
                 TextBoxEditingControl = TryCast(e.Control, GUI.Controls.TELTANORTextBoxEditingControl)
                 TextBoxEditingControl.MaxLength = 2
                 TextBoxEditingControl.ContentSpec = TELTANOREnumerations.TELTANORTextSpec.NumericOnly
                 TextBoxEditingControl.AllowNegativeNumbers = False
 
             ' Limit is 999.99, and MaxLength 6 matches the six characters of "999.99".
-            Case 5, 7
+            Case _GRD_DAYS, _GRD_WEEKS
                 MoneyTextBoxEditingControl = TryCast(e.Control, GUI.Controls.TELTANORMoneyTextBoxEditingControl)
                 MoneyTextBoxEditingControl.DisplayZeroWhenEmpty = False
                 MoneyTextBoxEditingControl.DisplayDollarSign = False
@@ -266,7 +266,7 @@ Partial Public Class frmPSMF
                 MoneyTextBoxEditingControl.AllowNegativeNumbers = False
 
             ' This column allows up to 9999.99, and MaxLength 7 matches that width.
-            Case 6
+            Case _GRD_HOURS
                 MoneyTextBoxEditingControl = TryCast(e.Control, GUI.Controls.TELTANORMoneyTextBoxEditingControl)
                 MoneyTextBoxEditingControl.DisplayZeroWhenEmpty = False
                 MoneyTextBoxEditingControl.DisplayDollarSign = False
@@ -421,11 +421,11 @@ Partial Public Class frmPSMF
         With qgrdPayrolls
             For iCnt = 0 To .GetTotalRows - 1
                 ' Only rows with a payroll number are advanced.
-                If .Item(0, iCnt).Value.ToString <> "" Then
+                If .Item(_GRD_PAYROLL, iCnt).Value.ToString <> "" Then
                     ' Each date column has its own Try, so a blank or unparseable date leaves that
                     ' cell unchanged and the other dates in the row still advance.
                     Try
-                        holddate = .Item(2, iCnt).Value.ToString
+                        holddate = .Item(_GRD_START, iCnt).Value.ToString
                         day = holddate.Day
                         month = holddate.Month
                         year = holddate.Year
@@ -444,12 +444,12 @@ Partial Public Class frmPSMF
                         ' The date is built as a month/day/year string and parsed with the current
                         ' culture, so this relies on a month-first date format.
                         holddate = month & "/" & day & "/" & year
-                        .Item(2, iCnt).Value = holddate
+                        .Item(_GRD_START, iCnt).Value = holddate
                     Catch ex As Exception
                     End Try
 
                     Try
-                        holddate = .Item(3, iCnt).Value.ToString
+                        holddate = .Item(_GRD_END, iCnt).Value.ToString
                         day = holddate.Day
                         month = holddate.Month
                         year = holddate.Year
@@ -464,12 +464,12 @@ Partial Public Class frmPSMF
                             End If
                         End If
                         holddate = month & "/" & day & "/" & year
-                        .Item(3, iCnt).Value = holddate
+                        .Item(_GRD_END, iCnt).Value = holddate
                     Catch ex As Exception
                     End Try
 
                     Try
-                        holddate = .Item(4, iCnt).Value.ToString
+                        holddate = .Item(_GRD_PAID, iCnt).Value.ToString
                         day = holddate.Day
                         month = holddate.Month
                         year = holddate.Year
@@ -511,7 +511,7 @@ Partial Public Class frmPSMF
                             day = 28
                             holddate = month & "/" & day & "/" & year
                         End If
-                        .Item(4, iCnt).Value = holddate
+                        .Item(_GRD_PAID, iCnt).Value = holddate
 
                     Catch ex As Exception
                     End Try

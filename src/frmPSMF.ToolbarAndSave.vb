@@ -427,31 +427,31 @@ Partial Public Class frmPSMF
 						' A row with an empty Payroll cell is not copied. Only its hours, days and
 						' weeks are set to zero; its payroll, deferral, date and user fields keep
 						' their defaults.
-						If Not qgrdPayrolls.Item(0, rowCount).Value.ToString = "" Then
+						If Not qgrdPayrolls.Item(_GRD_PAYROLL, rowCount).Value.ToString = "" Then
 
-							.MpsPayroll(count) = qgrdPayrolls.Item(0, rowCount).Value.ToString()
-							.MpsPayDefer(count) = qgrdPayrolls.Item(1, rowCount).Value.ToString()
+							.MpsPayroll(count) = qgrdPayrolls.Item(_GRD_PAYROLL, rowCount).Value.ToString()
+							.MpsPayDefer(count) = qgrdPayrolls.Item(_GRD_DEFERRED, rowCount).Value.ToString()
 							' CDate throws on an empty or unreadable date. The catch at the end
 							' then makes Save return False, so nothing is sent.
-							.MpsDateStart(count) = CDate(qgrdPayrolls.Item(2, rowCount).Value.ToString())
-							.MpsDateEnd(count) = CDate(qgrdPayrolls.Item(3, rowCount).Value.ToString())
-							.MpsDatePaid(count) = CDate(qgrdPayrolls.Item(4, rowCount).Value.ToString())
-							If qgrdPayrolls.Item(6, rowCount).Value.ToString = "" Then
+							.MpsDateStart(count) = CDate(qgrdPayrolls.Item(_GRD_START, rowCount).Value.ToString())
+							.MpsDateEnd(count) = CDate(qgrdPayrolls.Item(_GRD_END, rowCount).Value.ToString())
+							.MpsDatePaid(count) = CDate(qgrdPayrolls.Item(_GRD_PAID, rowCount).Value.ToString())
+							If qgrdPayrolls.Item(_GRD_HOURS, rowCount).Value.ToString = "" Then
 								.MpsPayHours(count) = 0.0
 							Else
-								.MpsPayHours(count) = CDbl(qgrdPayrolls.Item(6, rowCount).Value.ToString())
+								.MpsPayHours(count) = CDbl(qgrdPayrolls.Item(_GRD_HOURS, rowCount).Value.ToString())
 							End If
-							If qgrdPayrolls.Item(5, rowCount).Value.ToString = "" Then
+							If qgrdPayrolls.Item(_GRD_DAYS, rowCount).Value.ToString = "" Then
 								.MpsPayDays(count) = 0.0
 							Else
-								.MpsPayDays(count) = CDbl(qgrdPayrolls.Item(5, rowCount).Value.ToString())
+								.MpsPayDays(count) = CDbl(qgrdPayrolls.Item(_GRD_DAYS, rowCount).Value.ToString())
 							End If
-							If qgrdPayrolls.Item(7, rowCount).Value.ToString = "" Then
+							If qgrdPayrolls.Item(_GRD_WEEKS, rowCount).Value.ToString = "" Then
 								.MpsPayWeeks(count) = 0.0
 							Else
-								.MpsPayWeeks(count) = CDbl(qgrdPayrolls.Item(7, rowCount).Value.ToString())
+								.MpsPayWeeks(count) = CDbl(qgrdPayrolls.Item(_GRD_WEEKS, rowCount).Value.ToString())
 							End If
-							.MpsUserField(count) = qgrdPayrolls.Item(8, rowCount).Value.ToString()
+							.MpsUserField(count) = qgrdPayrolls.Item(_GRD_LOCAL_USE, rowCount).Value.ToString()
 						Else
 							'Add / clear values on the form if not entered.
 							.MpsPayHours(count) = 0.0

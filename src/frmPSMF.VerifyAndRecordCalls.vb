@@ -49,50 +49,50 @@ Partial Public Class frmPSMF
             For intCount = 0 To qgrdPayrolls.RowCount - 1
                 ' Rows with a blank first column are skipped entirely, so empty lines may stay in
                 ' the grid without failing Verify.
-                If Trim(qgrdPayrolls.Item(0, intCount).Value.ToString) <> "" Then
+                If Trim(qgrdPayrolls.Item(_GRD_PAYROLL, intCount).Value.ToString) <> "" Then
                     ' The blank-date checks come before the CDate comparisons below, so those
                     ' comparisons only see filled dates. Any exception in this Try, such as date
                     ' text CDate can't read or a Nothing cell or SelectedValue, goes to the Catch
                     ' and returns False with no status message.
-                    If isZeroDate(qgrdPayrolls.Item(2, intCount).Value.ToString) = True Then
+                    If isZeroDate(qgrdPayrolls.Item(_GRD_START, intCount).Value.ToString) = True Then
                         _IComplicatedMasterFile_DisplayMessage("Start Date is required")
                         qgrdPayrolls.Focus()
-                        qgrdPayrolls.GotoCell(intCount, 2, True)
+                        qgrdPayrolls.GotoCell(intCount, _GRD_START, True)
                         Return False
                     End If
-                    If isZeroDate(qgrdPayrolls.Item(3, intCount).Value.ToString) = True Then
+                    If isZeroDate(qgrdPayrolls.Item(_GRD_END, intCount).Value.ToString) = True Then
                         _IComplicatedMasterFile_DisplayMessage("End Date is required")
                         qgrdPayrolls.Focus()
-                        qgrdPayrolls.GotoCell(intCount, 3, True)
+                        qgrdPayrolls.GotoCell(intCount, _GRD_END, True)
                         Return False
                     End If
-                    If isZeroDate(qgrdPayrolls.Item(4, intCount).Value.ToString) = True Then
+                    If isZeroDate(qgrdPayrolls.Item(_GRD_PAID, intCount).Value.ToString) = True Then
                         _IComplicatedMasterFile_DisplayMessage("Paid Date is required")
                         qgrdPayrolls.Focus()
-                        qgrdPayrolls.GotoCell(intCount, 4, True)
+                        qgrdPayrolls.GotoCell(intCount, _GRD_PAID, True)
                         Return False
                     End If
                     ' Only a start date later than the end date fails. A start and end on the same
                     ' day passes.
-                    If CDate(qgrdPayrolls.Item(2, intCount).Value.ToString) > CDate(qgrdPayrolls.Item(3, intCount).Value.ToString) Then
+                    If CDate(qgrdPayrolls.Item(_GRD_START, intCount).Value.ToString) > CDate(qgrdPayrolls.Item(_GRD_END, intCount).Value.ToString) Then
                         _IComplicatedMasterFile_DisplayMessage("Start Date may not be greater than End date")
                         qgrdPayrolls.Focus()
-                        qgrdPayrolls.GotoCell(intCount, 2, True)
+                        qgrdPayrolls.GotoCell(intCount, _GRD_START, True)
                         Return False
                     End If
                     ' The paid date is compared with the start date, not the end date, so a paid
                     ' date before the end date passes as long as it isn't before the start.
-                    If CDate(qgrdPayrolls.Item(2, intCount).Value.ToString) > CDate(qgrdPayrolls.Item(4, intCount).Value.ToString) Then
+                    If CDate(qgrdPayrolls.Item(_GRD_START, intCount).Value.ToString) > CDate(qgrdPayrolls.Item(_GRD_PAID, intCount).Value.ToString) Then
                         _IComplicatedMasterFile_DisplayMessage("Start Date may not be greater than Paid date")
                         qgrdPayrolls.Focus()
-                        qgrdPayrolls.GotoCell(intCount, 2, True)
+                        qgrdPayrolls.GotoCell(intCount, _GRD_START, True)
                         Return False
                     End If
                     'Pay Schedule business rules -- Deferred is required for each payroll line
-                    If Trim(qgrdPayrolls.Item(1, intCount).Value.ToString) = "" Then
+                    If Trim(qgrdPayrolls.Item(_GRD_DEFERRED, intCount).Value.ToString) = "" Then
                         _IComplicatedMasterFile_DisplayMessage("Deferred is required")
                         qgrdPayrolls.Focus()
-                        qgrdPayrolls.GotoCell(intCount, 1, True)
+                        qgrdPayrolls.GotoCell(intCount, _GRD_DEFERRED, True)
                         Return False
                     End If
                 End If
@@ -101,12 +101,12 @@ Partial Public Class frmPSMF
             'Pay Schedule business rules -- Def Pay and Payback must differ when a deferment is defined.
             If Mid(USERSEC_PAYCTL.Buffer, 3, 1) = "R" Then
                 For intCount = 0 To qgrdPayrolls.RowCount - 1
-                    If Trim(qgrdPayrolls.Item(0, intCount).Value.ToString) <> "" Then
+                    If Trim(qgrdPayrolls.Item(_GRD_PAYROLL, intCount).Value.ToString) <> "" Then
                         ' The Def Pay and Payback combos apply to the whole form, so the first row
                         ' marked "R" decides the result. Exit For stops the scan as soon as the
                         ' two values differ, and _booDeferredEntered is set before that
                         ' comparison.
-                        If qgrdPayrolls.Item(1, intCount).Value.ToString = "R" Then
+                        If qgrdPayrolls.Item(_GRD_DEFERRED, intCount).Value.ToString = "R" Then
                             _booDeferredEntered = True
                             If qcmbDefPay.SelectedValue.ToString <> qcmbPayback.SelectedValue.ToString Then Exit For
                             _IComplicatedMasterFile_DisplayMessage("Def Pay value can't be the same as Payback value")
