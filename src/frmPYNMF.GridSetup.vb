@@ -52,103 +52,103 @@ Partial Public Class frmPYNMF
             .Columns.Add(_Column)
             ' Columns are named by index right after each Add, so the indexes here depend on the
             ' order of the Add calls.
-            .Columns(0).Name = _GRD_PAY_SCHEDULE_NAME
-            .Columns(0).HeaderText = "Field"
-            .Columns(0).ReadOnly = False
-            .Columns(0).Visible = True
-            .Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(0).Width = 475
-            .Columns(0).DefaultCellStyle.Font = New Drawing.Font("Courier New", 8.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+            .Columns(_GRD_PAY_SCHEDULE).Name = _GRD_PAY_SCHEDULE_NAME
+            .Columns(_GRD_PAY_SCHEDULE).HeaderText = "Field"
+            .Columns(_GRD_PAY_SCHEDULE).ReadOnly = False
+            .Columns(_GRD_PAY_SCHEDULE).Visible = True
+            .Columns(_GRD_PAY_SCHEDULE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_SCHEDULE).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_SCHEDULE).Width = 475
+            .Columns(_GRD_PAY_SCHEDULE).DefaultCellStyle.Font = New Drawing.Font("Courier New", 8.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
             _LookupColumn = New DataGridViewButtonColumn
             .Columns.Add(New DataGridViewButtonColumn)
-            .Columns(1).Name = _GRD_PAY_CODE_LOOKUP_NAME
-            .Columns(1).HeaderText = ""
-            .Columns(1).Width = 20
-            .Columns(1).ReadOnly = False
-            .Columns(1).Visible = True
-            .Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(_GRD_PAY_CODE_LOOKUP).Name = _GRD_PAY_CODE_LOOKUP_NAME
+            .Columns(_GRD_PAY_CODE_LOOKUP).HeaderText = ""
+            .Columns(_GRD_PAY_CODE_LOOKUP).Width = 20
+            .Columns(_GRD_PAY_CODE_LOOKUP).ReadOnly = False
+            .Columns(_GRD_PAY_CODE_LOOKUP).Visible = True
+            .Columns(_GRD_PAY_CODE_LOOKUP).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(2).Name = _GRD_PAY_CODE1_NAME
-            .Columns(2).HeaderText = "Pay Code 1"
-            .Columns(2).ReadOnly = False
-            .Columns(2).Visible = True
-            .Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(2).Width = 50
+            .Columns(_GRD_PAY_CODE1).Name = _GRD_PAY_CODE1_NAME
+            .Columns(_GRD_PAY_CODE1).HeaderText = "Pay Code 1"
+            .Columns(_GRD_PAY_CODE1).ReadOnly = False
+            .Columns(_GRD_PAY_CODE1).Visible = True
+            .Columns(_GRD_PAY_CODE1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE1).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(3).Name = _GRD_PAY_CODE2_NAME
-            .Columns(3).HeaderText = "Pay Code 2"
-            .Columns(3).ReadOnly = False
-            .Columns(3).Visible = True
-            .Columns(3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(3).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(3).Width = 50
+            .Columns(_GRD_PAY_CODE2).Name = _GRD_PAY_CODE2_NAME
+            .Columns(_GRD_PAY_CODE2).HeaderText = "Pay Code 2"
+            .Columns(_GRD_PAY_CODE2).ReadOnly = False
+            .Columns(_GRD_PAY_CODE2).Visible = True
+            .Columns(_GRD_PAY_CODE2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE2).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(4).Name = _GRD_PAY_CODE3_NAME
-            .Columns(4).HeaderText = "Pay Code 3"
-            .Columns(4).ReadOnly = False
-            .Columns(4).Visible = True
-            .Columns(4).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(4).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(4).Width = 50
+            .Columns(_GRD_PAY_CODE3).Name = _GRD_PAY_CODE3_NAME
+            .Columns(_GRD_PAY_CODE3).HeaderText = "Pay Code 3"
+            .Columns(_GRD_PAY_CODE3).ReadOnly = False
+            .Columns(_GRD_PAY_CODE3).Visible = True
+            .Columns(_GRD_PAY_CODE3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE3).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE3).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(5).Name = _GRD_PAY_CODE4_NAME
-            .Columns(5).HeaderText = "Pay Code 4"
-            .Columns(5).ReadOnly = False
-            .Columns(5).Visible = True
-            .Columns(5).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(5).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(5).Width = 50
+            .Columns(_GRD_PAY_CODE4).Name = _GRD_PAY_CODE4_NAME
+            .Columns(_GRD_PAY_CODE4).HeaderText = "Pay Code 4"
+            .Columns(_GRD_PAY_CODE4).ReadOnly = False
+            .Columns(_GRD_PAY_CODE4).Visible = True
+            .Columns(_GRD_PAY_CODE4).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE4).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE4).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(6).Name = _GRD_PAY_CODE5_NAME
-            .Columns(6).HeaderText = "Pay Code 5"
-            .Columns(6).ReadOnly = False
-            .Columns(6).Visible = True
-            .Columns(6).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(6).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(6).Width = 50
+            .Columns(_GRD_PAY_CODE5).Name = _GRD_PAY_CODE5_NAME
+            .Columns(_GRD_PAY_CODE5).HeaderText = "Pay Code 5"
+            .Columns(_GRD_PAY_CODE5).ReadOnly = False
+            .Columns(_GRD_PAY_CODE5).Visible = True
+            .Columns(_GRD_PAY_CODE5).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE5).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE5).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(7).Name = _GRD_PAY_CODE6_NAME
-            .Columns(7).HeaderText = "Pay Code 6"
-            .Columns(7).ReadOnly = False
-            .Columns(7).Visible = True
-            .Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(7).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(7).Width = 50
+            .Columns(_GRD_PAY_CODE6).Name = _GRD_PAY_CODE6_NAME
+            .Columns(_GRD_PAY_CODE6).HeaderText = "Pay Code 6"
+            .Columns(_GRD_PAY_CODE6).ReadOnly = False
+            .Columns(_GRD_PAY_CODE6).Visible = True
+            .Columns(_GRD_PAY_CODE6).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE6).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE6).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(8).Name = _GRD_PAY_CODE7_NAME
-            .Columns(8).HeaderText = "Pay Code 7"
-            .Columns(8).ReadOnly = False
-            .Columns(8).Visible = True
-            .Columns(8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(8).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(8).Width = 50
+            .Columns(_GRD_PAY_CODE7).Name = _GRD_PAY_CODE7_NAME
+            .Columns(_GRD_PAY_CODE7).HeaderText = "Pay Code 7"
+            .Columns(_GRD_PAY_CODE7).ReadOnly = False
+            .Columns(_GRD_PAY_CODE7).Visible = True
+            .Columns(_GRD_PAY_CODE7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE7).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE7).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
-            .Columns(9).Name = _GRD_PAY_CODE8_NAME
-            .Columns(9).HeaderText = "Pay Code 8"
-            .Columns(9).ReadOnly = False
-            .Columns(9).Visible = True
-            .Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(9).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(9).Width = 50
+            .Columns(_GRD_PAY_CODE8).Name = _GRD_PAY_CODE8_NAME
+            .Columns(_GRD_PAY_CODE8).HeaderText = "Pay Code 8"
+            .Columns(_GRD_PAY_CODE8).ReadOnly = False
+            .Columns(_GRD_PAY_CODE8).Visible = True
+            .Columns(_GRD_PAY_CODE8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE8).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE8).Width = 50
 
             _txtMoney = New TELTANORTextBoxColumn
             .Columns.Add(_txtMoney)
@@ -210,94 +210,94 @@ Partial Public Class frmPYNMF
             _col.ValueMember = "YearCode"
 
             .Columns.Add(_col)
-            .Columns(0).Name = _GRD_PAY_SCHEDULE_NAME
-            .Columns(0).HeaderText = "Field"
-            .Columns(0).ReadOnly = False
-            .Columns(0).Visible = True
-            .Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(0).Width = 475
-            .Columns(0).DefaultCellStyle.Font = New Drawing.Font("Courier New", 8.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+            .Columns(_GRD_PAY_SCHEDULE).Name = _GRD_PAY_SCHEDULE_NAME
+            .Columns(_GRD_PAY_SCHEDULE).HeaderText = "Field"
+            .Columns(_GRD_PAY_SCHEDULE).ReadOnly = False
+            .Columns(_GRD_PAY_SCHEDULE).Visible = True
+            .Columns(_GRD_PAY_SCHEDULE).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_SCHEDULE).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_SCHEDULE).Width = 475
+            .Columns(_GRD_PAY_SCHEDULE).DefaultCellStyle.Font = New Drawing.Font("Courier New", 8.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
             .Columns.Add(New DataGridViewButtonColumn)
-            .Columns(1).Name = _GRD_PAY_CODE_LOOKUP_NAME
-            .Columns(1).HeaderText = ""
-            .Columns(1).Width = 20
-            .Columns(1).ReadOnly = False
-            .Columns(1).Visible = True
-            .Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(_GRD_PAY_CODE_LOOKUP).Name = _GRD_PAY_CODE_LOOKUP_NAME
+            .Columns(_GRD_PAY_CODE_LOOKUP).HeaderText = ""
+            .Columns(_GRD_PAY_CODE_LOOKUP).Width = 20
+            .Columns(_GRD_PAY_CODE_LOOKUP).ReadOnly = False
+            .Columns(_GRD_PAY_CODE_LOOKUP).Visible = True
+            .Columns(_GRD_PAY_CODE_LOOKUP).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(2).Name = _GRD_PAY_CODE1_NAME
-            .Columns(2).HeaderText = "Pay Code 1"
-            .Columns(2).ReadOnly = False
-            .Columns(2).Visible = True
-            .Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(2).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(2).Width = 50
+            .Columns(_GRD_PAY_CODE1).Name = _GRD_PAY_CODE1_NAME
+            .Columns(_GRD_PAY_CODE1).HeaderText = "Pay Code 1"
+            .Columns(_GRD_PAY_CODE1).ReadOnly = False
+            .Columns(_GRD_PAY_CODE1).Visible = True
+            .Columns(_GRD_PAY_CODE1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE1).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE1).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(3).Name = _GRD_PAY_CODE2_NAME
-            .Columns(3).HeaderText = "Pay Code 2"
-            .Columns(3).ReadOnly = False
-            .Columns(3).Visible = True
-            .Columns(3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(3).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(3).Width = 50
+            .Columns(_GRD_PAY_CODE2).Name = _GRD_PAY_CODE2_NAME
+            .Columns(_GRD_PAY_CODE2).HeaderText = "Pay Code 2"
+            .Columns(_GRD_PAY_CODE2).ReadOnly = False
+            .Columns(_GRD_PAY_CODE2).Visible = True
+            .Columns(_GRD_PAY_CODE2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE2).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE2).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(4).Name = _GRD_PAY_CODE3_NAME
-            .Columns(4).HeaderText = "Pay Code 3"
-            .Columns(4).ReadOnly = False
-            .Columns(4).Visible = True
-            .Columns(4).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(4).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(4).Width = 50
+            .Columns(_GRD_PAY_CODE3).Name = _GRD_PAY_CODE3_NAME
+            .Columns(_GRD_PAY_CODE3).HeaderText = "Pay Code 3"
+            .Columns(_GRD_PAY_CODE3).ReadOnly = False
+            .Columns(_GRD_PAY_CODE3).Visible = True
+            .Columns(_GRD_PAY_CODE3).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE3).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE3).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(5).Name = _GRD_PAY_CODE4_NAME
-            .Columns(5).HeaderText = "Pay Code 4"
-            .Columns(5).ReadOnly = False
-            .Columns(5).Visible = True
-            .Columns(5).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(5).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(5).Width = 50
+            .Columns(_GRD_PAY_CODE4).Name = _GRD_PAY_CODE4_NAME
+            .Columns(_GRD_PAY_CODE4).HeaderText = "Pay Code 4"
+            .Columns(_GRD_PAY_CODE4).ReadOnly = False
+            .Columns(_GRD_PAY_CODE4).Visible = True
+            .Columns(_GRD_PAY_CODE4).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE4).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE4).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(6).Name = _GRD_PAY_CODE5_NAME
-            .Columns(6).HeaderText = "Pay Code 5"
-            .Columns(6).ReadOnly = False
-            .Columns(6).Visible = True
-            .Columns(6).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(6).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(6).Width = 50
+            .Columns(_GRD_PAY_CODE5).Name = _GRD_PAY_CODE5_NAME
+            .Columns(_GRD_PAY_CODE5).HeaderText = "Pay Code 5"
+            .Columns(_GRD_PAY_CODE5).ReadOnly = False
+            .Columns(_GRD_PAY_CODE5).Visible = True
+            .Columns(_GRD_PAY_CODE5).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE5).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE5).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(7).Name = _GRD_PAY_CODE6_NAME
-            .Columns(7).HeaderText = "Pay Code 6"
-            .Columns(7).ReadOnly = False
-            .Columns(7).Visible = True
-            .Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(7).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(7).Width = 50
+            .Columns(_GRD_PAY_CODE6).Name = _GRD_PAY_CODE6_NAME
+            .Columns(_GRD_PAY_CODE6).HeaderText = "Pay Code 6"
+            .Columns(_GRD_PAY_CODE6).ReadOnly = False
+            .Columns(_GRD_PAY_CODE6).Visible = True
+            .Columns(_GRD_PAY_CODE6).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE6).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE6).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(8).Name = _GRD_PAY_CODE7_NAME
-            .Columns(8).HeaderText = "Pay Code 7"
-            .Columns(8).ReadOnly = False
-            .Columns(8).Visible = True
-            .Columns(8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(8).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(8).Width = 50
+            .Columns(_GRD_PAY_CODE7).Name = _GRD_PAY_CODE7_NAME
+            .Columns(_GRD_PAY_CODE7).HeaderText = "Pay Code 7"
+            .Columns(_GRD_PAY_CODE7).ReadOnly = False
+            .Columns(_GRD_PAY_CODE7).Visible = True
+            .Columns(_GRD_PAY_CODE7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE7).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE7).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
-            .Columns(9).Name = _GRD_PAY_CODE8_NAME
-            .Columns(9).HeaderText = "Pay Code 8"
-            .Columns(9).ReadOnly = False
-            .Columns(9).Visible = True
-            .Columns(9).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(9).SortMode = DataGridViewColumnSortMode.NotSortable
-            .Columns(9).Width = 50
+            .Columns(_GRD_PAY_CODE8).Name = _GRD_PAY_CODE8_NAME
+            .Columns(_GRD_PAY_CODE8).HeaderText = "Pay Code 8"
+            .Columns(_GRD_PAY_CODE8).ReadOnly = False
+            .Columns(_GRD_PAY_CODE8).Visible = True
+            .Columns(_GRD_PAY_CODE8).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(_GRD_PAY_CODE8).SortMode = DataGridViewColumnSortMode.NotSortable
+            .Columns(_GRD_PAY_CODE8).Width = 50
 
             .Columns.Add(New TELTANORTextBoxColumn)
             .Columns(_GRD_PAY_CODE9).Name = _GRD_PAY_CODE9_NAME

@@ -89,7 +89,7 @@ Partial Public Class frmPYNMF
                 qchkPrintLeave.Checked = IIf(.PrintLeave = "Y", True, False)
                 txtUserDefined.Text = .User1
                 qcmbAPDClass.SelectedValue = .User3
-                dcc = CType(qgrdPaySchedules.Columns(0), DataGridViewComboBoxColumn)
+                dcc = CType(qgrdPaySchedules.Columns(_GRD_PAY_SCHEDULE), DataGridViewComboBoxColumn)
                 ' The list is limited to schedules for the fiscal year shown, plus rows whose Year
                 ' is an empty string.
                 dvMF = New DataView(_PayScheduleMF, "Year = '" & txtFY.Text & "' OR Year = ''", "Year ASC, Code ASC", DataViewRowState.CurrentRows)
@@ -208,7 +208,7 @@ Partial Public Class frmPYNMF
 
     Private Sub qgrdPaySchedules_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles qgrdPaySchedules.CellPainting, qgrdDeferredPaySchedule.CellPainting
         'Adds the image to the edit button
-        If e.ColumnIndex = 1 And e.RowIndex >= 0 Then
+        If e.ColumnIndex = _GRD_PAY_CODE_LOOKUP And e.RowIndex >= 0 Then
             ' The cell is painted in full first, then the icon is drawn on top. Handled stops the
             ' grid from painting over it again.
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
@@ -225,7 +225,7 @@ Partial Public Class frmPYNMF
         qgrdPaySchedules.EndEdit()
 
         Select Case e.ColumnIndex
-            Case 2 To 11
+            Case _GRD_PAY_CODE1 To _GRD_PAY_CODE10
                 Dim tb As TELTANORTextBoxEditingControl = CType(CType(sender, TELTANORGridNET).EditingControl, TELTANORTextBoxEditingControl)
                 If tb IsNot Nothing Then
                     If tb.Text <> "" Then
@@ -239,7 +239,7 @@ Partial Public Class frmPYNMF
         qgrdDeferredPaySchedule.EndEdit()
 
         Select Case e.ColumnIndex
-            Case 2 To 11
+            Case _GRD_PAY_CODE1 To _GRD_PAY_CODE10
                 Dim tb As TELTANORTextBoxEditingControl = CType(CType(sender, TELTANORGridNET).EditingControl, TELTANORTextBoxEditingControl)
                 If tb IsNot Nothing Then
                     If tb.Text <> "" Then
@@ -369,7 +369,7 @@ Partial Public Class frmPYNMF
     Private Sub qgrdPaySchedules_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPaySchedules.EditingControlShowing
         'Limit amount of text key in for number fields
         Select Case qgrdPaySchedules.CurrentCell.ColumnIndex
-            Case 2 To _GRD_PAY_CODE10
+            Case _GRD_PAY_CODE1 To _GRD_PAY_CODE10
                 Dim txtBox As TELTANORTextBoxEditingControl = TryCast(e.Control, TELTANORTextBoxEditingControl)
                 ' Two numeric digits match the two-character form that CellValidating pads to.
                 txtBox.MaxLength = 2
@@ -381,7 +381,7 @@ Partial Public Class frmPYNMF
     Private Sub qgrdDeferredPaySchedule_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdDeferredPaySchedule.EditingControlShowing
         'Limit amount of text key in for number fields
         Select Case qgrdDeferredPaySchedule.CurrentCell.ColumnIndex
-            Case 2 To _GRD_PAY_CODE10
+            Case _GRD_PAY_CODE1 To _GRD_PAY_CODE10
                 Dim txtBox As TELTANORTextBoxEditingControl = TryCast(e.Control, TELTANORTextBoxEditingControl)
                 txtBox.MaxLength = 2
                 txtBox.ContentSpec = TELTANORTextSpec.NumericCharactersOnly
@@ -395,14 +395,14 @@ Partial Public Class frmPYNMF
 
         Select Case tabctrlSchedules.SelectedIndex
             Case 0
-                For ndx = 2 To _GRD_PAY_CODE10
+                For ndx = _GRD_PAY_CODE1 To _GRD_PAY_CODE10
                     ' The picker returns ten codes, which go into columns 2 to 11 of the current
                     ' row of the grid on the active tab.
-                    qgrdPaySchedules(ndx, qgrdPaySchedules.RowIndex).Value = s(ndx - 2)
+                    qgrdPaySchedules(ndx, qgrdPaySchedules.RowIndex).Value = s(ndx - _GRD_PAY_CODE1)
                 Next ndx
             Case 1
-                For ndx = 2 To _GRD_PAY_CODE10
-                    qgrdDeferredPaySchedule(ndx, qgrdDeferredPaySchedule.RowIndex).Value = s(ndx - 2)
+                For ndx = _GRD_PAY_CODE1 To _GRD_PAY_CODE10
+                    qgrdDeferredPaySchedule(ndx, qgrdDeferredPaySchedule.RowIndex).Value = s(ndx - _GRD_PAY_CODE1)
                 Next ndx
         End Select
 
@@ -416,12 +416,12 @@ Partial Public Class frmPYNMF
 
         Select Case tabctrlSchedules.SelectedIndex
             Case 0
-                For ndx = 2 To _GRD_PAY_CODE10
-                    s(ndx - 2) = qgrdPaySchedules(ndx, qgrdPaySchedules.RowIndex).Value.ToString
+                For ndx = _GRD_PAY_CODE1 To _GRD_PAY_CODE10
+                    s(ndx - _GRD_PAY_CODE1) = qgrdPaySchedules(ndx, qgrdPaySchedules.RowIndex).Value.ToString
                 Next ndx
             Case 1
-                For ndx = 2 To _GRD_PAY_CODE10
-                    s(ndx - 2) = qgrdDeferredPaySchedule(ndx, qgrdDeferredPaySchedule.RowIndex).Value.ToString
+                For ndx = _GRD_PAY_CODE1 To _GRD_PAY_CODE10
+                    s(ndx - _GRD_PAY_CODE1) = qgrdDeferredPaySchedule(ndx, qgrdDeferredPaySchedule.RowIndex).Value.ToString
                 Next ndx
         End Select
 
@@ -437,7 +437,7 @@ Partial Public Class frmPYNMF
                 Select Case qgrdPaySchedules.ColIndex()
                     ' Column 1 is the button column painted with the icon. Enter on it opens the
                     ' pay code picker, and the picker lists only codes whose Value is not empty.
-                    Case 1
+                    Case _GRD_PAY_CODE_LOOKUP
                         'Select only codes with values in the Value column.
                         _selectform = New frmMasterFileSelect("useevents", "M_PAY_CODE", True, "", "", True, True)
                         With _selectform
@@ -454,7 +454,7 @@ Partial Public Class frmPYNMF
                 End Select
             Case 1
                 Select Case qgrdDeferredPaySchedule.ColIndex()
-                    Case 1
+                    Case _GRD_PAY_CODE_LOOKUP
                         'Select only codes with values in the Value column.
                         _selectform = New frmMasterFileSelect("useevents", "M_PAY_CODE", True, "", "", True, True)
                         With _selectform
@@ -480,7 +480,7 @@ Partial Public Class frmPYNMF
             Select Case tabctrlSchedules.SelectedIndex
                 Case 0
                     Select Case qgrdPaySchedules.ColIndex()
-                        Case 1
+                        Case _GRD_PAY_CODE_LOOKUP
                             'Select only codes with values in the Value column.
                             _selectform = New frmMasterFileSelect("useevents", "M_PAY_CODE", True, "", "", True, True)
                             With _selectform
@@ -497,7 +497,7 @@ Partial Public Class frmPYNMF
                     End Select
                 Case 1
                     Select Case qgrdDeferredPaySchedule.ColIndex()
-                        Case 1
+                        Case _GRD_PAY_CODE_LOOKUP
                             'Select only codes with values in the Value column.
                             _selectform = New frmMasterFileSelect("useevents", "M_PAY_CODE", True, "", "", True, True)
                             With _selectform
@@ -536,7 +536,7 @@ Partial Public Class frmPYNMF
     Private Sub txtFY_Validated(sender As Object, e As System.EventArgs) Handles txtFY.Validated
         ' During Setdata the filter is already applied, so the rebinding is skipped while loading.
         If _FormLoading Then Exit Sub
-        Dim dcc As DataGridViewComboBoxColumn = CType(qgrdPaySchedules.Columns(0), DataGridViewComboBoxColumn)
+        Dim dcc As DataGridViewComboBoxColumn = CType(qgrdPaySchedules.Columns(_GRD_PAY_SCHEDULE), DataGridViewComboBoxColumn)
         Dim dvMF As DataView = New DataView(_PayScheduleMF, "Year = '" & txtFY.Text & "' OR Year = ''", "Year ASC, Code ASC", DataViewRowState.CurrentRows)
         dcc.DisplayMember = Nothing
         dcc.ValueMember = Nothing

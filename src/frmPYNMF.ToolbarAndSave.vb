@@ -553,7 +553,7 @@ Partial Public Class frmPYNMF
                     ' The check runs before the row is used, so a new record starts only when an
                     ' eleventh non-blank schedule arrives. Rows with a blank schedule cell are
                     ' skipped and not counted.
-                    If intPayScheduleCount = _GRD_PAY_CODE9 AndAlso qgrdPaySchedules.Item(0, intRowCount).Value.ToString <> "" Then     'reset counter after 10 recores
+                    If intPayScheduleCount = _GRD_PAY_CODE9 AndAlso qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intRowCount).Value.ToString <> "" Then     'reset counter after 10 recores
 
                         intPayScheduleCount = 0
                         intColumnCount = 0
@@ -576,15 +576,15 @@ Partial Public Class frmPYNMF
                         End With
                     End If
 
-                    If qgrdPaySchedules.Item(0, intRowCount).Value.ToString <> "" Then
+                    If qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intRowCount).Value.ToString <> "" Then
                         With _PayName(intRecordNumberToUse)
-                            .Ps(intPayScheduleCount) = qgrdPaySchedules.Item(0, intRowCount).Value.ToString
-                            intColumnCount = 2
+                            .Ps(intPayScheduleCount) = qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intRowCount).Value.ToString
+                            intColumnCount = _GRD_PAY_CODE1
                             Do Until intColumnCount > _GRD_PAY_CODE10
                                 ' Pay code slot = schedule index × 10 + (grid column − 2). Grid
                                 ' columns 2 through 11 fill slots 0-9 of each schedule, so
                                 ' schedule 3 at column 5 lands in Pc(33). Column 1 is not read.
-                                .Pc(intPayScheduleCount * _GRD_PAY_CODE9 + intColumnCount - 2) = qgrdPaySchedules.Item(intColumnCount, intRowCount).Value.ToString
+                                .Pc(intPayScheduleCount * _GRD_PAY_CODE9 + intColumnCount - _GRD_PAY_CODE1) = qgrdPaySchedules.Item(intColumnCount, intRowCount).Value.ToString
                                 intColumnCount += 1
                             Loop
                             intPayScheduleCount += 1   'count pay schedule
@@ -608,7 +608,7 @@ Partial Public Class frmPYNMF
                 For intRowCount As Integer = 0 To (Me.qgrdDeferredPaySchedule.RowCount - 1)
                     ' Same packing as the regular schedules: ten per record, pay codes at schedule
                     ' index × 10 + (column − 2).
-                    If intPayScheduleCount = _GRD_PAY_CODE9 AndAlso qgrdDeferredPaySchedule.Item(0, intRowCount).Value.ToString <> "" Then     'reset counter after 10 recores
+                    If intPayScheduleCount = _GRD_PAY_CODE9 AndAlso qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intRowCount).Value.ToString <> "" Then     'reset counter after 10 recores
 
                         intPayScheduleCount = 0
                         intColumnCount = 0
@@ -626,17 +626,17 @@ Partial Public Class frmPYNMF
 
                     End If
 
-                    If qgrdDeferredPaySchedule.Item(0, intRowCount).Value.ToString <> "" Then
+                    If qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intRowCount).Value.ToString <> "" Then
                         booDefPayScheduleEntered = True
                         With _DefPayName(intRecordNumberToUse)
                             ' A deferred cell carries the year in characters 1-2 and the schedule
                             ' in characters 3-8. A shorter value yields a shorter or empty
                             ' schedule, and Mid does not throw.
-                            .Ps(intPayScheduleCount) = Mid(qgrdDeferredPaySchedule.Item(0, intRowCount).Value.ToString, 3, 6)
-                            .YrNo(intPayScheduleCount) = Mid(qgrdDeferredPaySchedule.Item(0, intRowCount).Value.ToString, 1, 2)
-                            intColumnCount = 2
+                            .Ps(intPayScheduleCount) = Mid(qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intRowCount).Value.ToString, 3, 6)
+                            .YrNo(intPayScheduleCount) = Mid(qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intRowCount).Value.ToString, 1, 2)
+                            intColumnCount = _GRD_PAY_CODE1
                             Do Until intColumnCount > _GRD_PAY_CODE10
-                                .PcNo(intPayScheduleCount * _GRD_PAY_CODE9 + intColumnCount - 2) = qgrdDeferredPaySchedule.Item(intColumnCount, intRowCount).Value.ToString
+                                .PcNo(intPayScheduleCount * _GRD_PAY_CODE9 + intColumnCount - _GRD_PAY_CODE1) = qgrdDeferredPaySchedule.Item(intColumnCount, intRowCount).Value.ToString
                                 intColumnCount += 1
                             Loop
                             intPayScheduleCount += 1   'count pay schedule

@@ -33,12 +33,12 @@ Partial Public Class frmPYNMF
             For intRow As Integer = 0 To qgrdPaySchedules.RowCount - 1
                 ' Column 0 holds the schedule name. A row with a blank name is skipped entirely,
                 ' even if pay codes are filled in.
-                If Trim(qgrdPaySchedules.Item(0, intRow).Value.ToString) <> "" Then
+                If Trim(qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intRow).Value.ToString) <> "" Then
                     booPayScheduleEntered = True
                     Dim booPayCodeEntered As Boolean = False
                     ' Columns 2 through _GRD_PAY_CODE10 are the pay code columns. Column 1 is not
                     ' checked here.
-                    For intPayCodeCtr As Integer = 2 To _GRD_PAY_CODE10
+                    For intPayCodeCtr As Integer = _GRD_PAY_CODE1 To _GRD_PAY_CODE10
                         If Trim(qgrdPaySchedules.Item(intPayCodeCtr, intRow).Value.ToString) <> "" Then
                             ' DataRowCollection.Find needs a primary key on _PayCodeDataTable.
                             ' Without one it throws, and the Catch below turns that into a silent
@@ -86,9 +86,9 @@ Partial Public Class frmPYNMF
                 Return False
             End If
             For intRow As Integer = 0 To qgrdDeferredPaySchedule.RowCount - 1
-                If Trim(qgrdDeferredPaySchedule.Item(0, intRow).Value.ToString) <> "" Then
+                If Trim(qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intRow).Value.ToString) <> "" Then
                     Dim booPayCodeEntered As Boolean = False
-                    For intPayCodeCtr As Integer = 2 To _GRD_PAY_CODE10
+                    For intPayCodeCtr As Integer = _GRD_PAY_CODE1 To _GRD_PAY_CODE10
                         If Trim(qgrdDeferredPaySchedule.Item(intPayCodeCtr, intRow).Value.ToString) <> "" Then
                             ' This flag is set only when a named deferred row has a non-blank
                             ' code. The regular flag is set as soon as a row has a name.
@@ -127,15 +127,15 @@ Partial Public Class frmPYNMF
             ' Names are compared after trimming, and each row is compared only with later rows.
             ' The cursor goes to the later of the two repeated names.
             For intFirstRow As Integer = 0 To qgrdPaySchedules.RowCount - 1
-                If Trim(qgrdPaySchedules.Item(0, intFirstRow).Value.ToString) <> "" Then
+                If Trim(qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intFirstRow).Value.ToString) <> "" Then
                     For intSecondRow As Integer = intFirstRow + 1 To qgrdPaySchedules.RowCount - 1
-                        If Trim(qgrdPaySchedules.Item(0, intSecondRow).Value.ToString) <> "" Then
-                            If Trim(qgrdPaySchedules.Item(0, intSecondRow).Value.ToString) =
-                                            Trim(qgrdPaySchedules.Item(0, intFirstRow).Value.ToString) Then
+                        If Trim(qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intSecondRow).Value.ToString) <> "" Then
+                            If Trim(qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intSecondRow).Value.ToString) =
+                                            Trim(qgrdPaySchedules.Item(_GRD_PAY_SCHEDULE, intFirstRow).Value.ToString) Then
                                 _IComplicatedMasterFile_DisplayMessage("Duplicate Pay Schedules are not allowed")
                                 tabctrlSchedules.SelectedIndex = 0
                                 qgrdPaySchedules.Focus()
-                                qgrdPaySchedules.GotoCell(intSecondRow, 0, True)
+                                qgrdPaySchedules.GotoCell(intSecondRow, _GRD_PAY_SCHEDULE, True)
                                 Return False
                             End If
                         End If
@@ -143,15 +143,15 @@ Partial Public Class frmPYNMF
                 End If
             Next
             For intFirstRow As Integer = 0 To qgrdDeferredPaySchedule.RowCount - 1
-                If Trim(qgrdDeferredPaySchedule.Item(0, intFirstRow).Value.ToString) <> "" Then
+                If Trim(qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intFirstRow).Value.ToString) <> "" Then
                     For intSecondRow As Integer = intFirstRow + 1 To qgrdDeferredPaySchedule.RowCount - 1
-                        If Trim(qgrdDeferredPaySchedule.Item(0, intSecondRow).Value.ToString) <> "" Then
-                            If Trim(qgrdDeferredPaySchedule.Item(0, intSecondRow).Value.ToString) =
-                                            Trim(qgrdDeferredPaySchedule.Item(0, intFirstRow).Value.ToString) Then
+                        If Trim(qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intSecondRow).Value.ToString) <> "" Then
+                            If Trim(qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intSecondRow).Value.ToString) =
+                                            Trim(qgrdDeferredPaySchedule.Item(_GRD_PAY_SCHEDULE, intFirstRow).Value.ToString) Then
                                 _IComplicatedMasterFile_DisplayMessage("Duplicate Deferred Pay Schedules are not allowed")
                                 tabctrlSchedules.SelectedIndex = 1
                                 qgrdDeferredPaySchedule.Focus()
-                                qgrdDeferredPaySchedule.GotoCell(intSecondRow, 0, True)
+                                qgrdDeferredPaySchedule.GotoCell(intSecondRow, _GRD_PAY_SCHEDULE, True)
                                 Return False
                             End If
                         End If
