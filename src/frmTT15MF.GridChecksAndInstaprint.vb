@@ -14,7 +14,7 @@ Partial Public Class frmTT15MF
         ' DataGridView reuses one editing control for all cells that share an editor type, so the
         ' limits for the column being edited are reset each time an editor is shown.
         Select Case qgrdMarried.CurrentCell.ColumnIndex
-            Case 0, 1 'Married  Over, But not over
+            Case _GRD_LOW, _GRD_HIGH 'Married  Over, But not over
                 Dim _txtNew As TELTANORMoneyTextBoxEditingControl = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
                 With _txtNew
                     .DisplayZeroWhenEmpty = True
@@ -26,7 +26,7 @@ Partial Public Class frmTT15MF
                     .AllowNegativeNumbers = False
                     .MaxLength = 6
                 End With
-            Case 2 'Married Of Amount over
+            Case _GRD_WITHHOLDING 'Married Of Amount over
                 Dim _txtNew As TELTANORMoneyTextBoxEditingControl = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
                 With _txtNew
                     .DisplayZeroWhenEmpty = True
@@ -39,7 +39,7 @@ Partial Public Class frmTT15MF
                     .AllowNegativeNumbers = False
                     .MaxLength = 8
                 End With
-            Case 3 '% over
+            Case _GRD_PERCENT '% over
                 Dim _txtNew As TELTANORMoneyTextBoxEditingControl = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
                 With _txtNew
                     .DisplayZeroWhenEmpty = True
@@ -62,8 +62,8 @@ Partial Public Class frmTT15MF
         Try
             Select Case e.ColumnIndex
 
-                Case 0 'Column 0 is the 'over' value and column four is the hidden column used for comparing the a virtual over from the backend to the grid.
-                    qgrdSingle.Item(4, e.RowIndex).Value = qgrdSingle.Item(0, e.RowIndex).Value.ToString
+                Case _GRD_LOW 'Column 0 is the 'over' value and column four is the hidden column used for comparing the a virtual over from the backend to the grid.
+                    qgrdSingle.Item(_GRD_OVER, e.RowIndex).Value = qgrdSingle.Item(_GRD_LOW, e.RowIndex).Value.ToString
             End Select
         Catch ex As Exception
 
@@ -77,8 +77,8 @@ Partial Public Class frmTT15MF
         Try
             Select Case e.ColumnIndex
 
-                Case 0 'Column 0 is the 'over' value and column four is the hidden column used for comparing the a virtual over from the backend to the grid.
-                    qgrdMarried.Item(4, e.RowIndex).Value = qgrdMarried.Item(0, e.RowIndex).Value.ToString
+                Case _GRD_LOW 'Column 0 is the 'over' value and column four is the hidden column used for comparing the a virtual over from the backend to the grid.
+                    qgrdMarried.Item(_GRD_OVER, e.RowIndex).Value = qgrdMarried.Item(_GRD_LOW, e.RowIndex).Value.ToString
             End Select
         Catch ex As Exception
 
@@ -88,7 +88,7 @@ Partial Public Class frmTT15MF
     Private Sub qgrdSingle_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdSingle.EditingControlShowing
         ' Same limits as the married grid, so both tables accept identical ranges.
         Select Case qgrdSingle.CurrentCell.ColumnIndex
-            Case 0, 1 'Single  Over, But not over
+            Case _GRD_LOW, _GRD_HIGH 'Single  Over, But not over
                 Dim _txtNew As TELTANORMoneyTextBoxEditingControl = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
                 With _txtNew
                     .DisplayZeroWhenEmpty = True
@@ -99,7 +99,7 @@ Partial Public Class frmTT15MF
                     .AllowNegativeNumbers = False
                     .MaxLength = 6
                 End With
-            Case 2 'Single Of Amount over
+            Case _GRD_WITHHOLDING 'Single Of Amount over
                 Dim _txtNew As TELTANORMoneyTextBoxEditingControl = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
                 With _txtNew
                     .DisplayZeroWhenEmpty = True
@@ -110,7 +110,7 @@ Partial Public Class frmTT15MF
                     .AllowNegativeNumbers = False
                     .MaxLength = 8
                 End With
-            Case 3 '% over
+            Case _GRD_PERCENT '% over
                 Dim _txtNew As TELTANORMoneyTextBoxEditingControl = TryCast(e.Control, TELTANORMoneyTextBoxEditingControl)
                 With _txtNew
                     .DisplayZeroWhenEmpty = True
@@ -159,42 +159,42 @@ Partial Public Class frmTT15MF
         Dim _bHasAnyData As Boolean = False
         For _irow = 0 To qgrdSingle.RowCount - 1
             'see if the grid has entered any information, no data is an ok scenario for this page.
-            If qgrdSingle.Item(0, _irow).Value.ToString <> "" Then
+            If qgrdSingle.Item(_GRD_LOW, _irow).Value.ToString <> "" Then
                 _bHasAnyData = True
             End If
 
             ' Prefixing "0" lets an empty cell parse as zero instead of throwing, while "0" &
             ' "1500" still reads as 1500. Any row whose 'but not over' value equals 999,999 closes
             ' the table; that row does not have to be the last one.
-            If CDbl("0" & qgrdSingle.Item(1, _irow).Value.ToString) = OVER_NOTOVER_MAX Then
+            If CDbl("0" & qgrdSingle.Item(_GRD_HIGH, _irow).Value.ToString) = OVER_NOTOVER_MAX Then
                 _iOverMaxRow = _irow
             End If
 
             ' Each row must open below its own upper limit, so 1,000 to 1,000 is rejected. A row
             ' with an empty 'over' cell is not checked here.
-            If qgrdSingle.Item(0, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdSingle.Item(0, _irow).Value.ToString) >= CDbl("0" & qgrdSingle.Item(1, _irow).Value.ToString) Then
+            If qgrdSingle.Item(_GRD_LOW, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdSingle.Item(_GRD_LOW, _irow).Value.ToString) >= CDbl("0" & qgrdSingle.Item(_GRD_HIGH, _irow).Value.ToString) Then
                 TabControl1.SelectedIndex = 1
-                qgrdSingle.CurrentCell = qgrdSingle.Item(0, _irow)
-                DisplayMessage("'Equal to or more than' value must less than the 'and less than' value. (" & qgrdSingle.Item(1, _irow).Value.ToString & ")")
+                qgrdSingle.CurrentCell = qgrdSingle.Item(_GRD_LOW, _irow)
+                DisplayMessage("'Equal to or more than' value must less than the 'and less than' value. (" & qgrdSingle.Item(_GRD_HIGH, _irow).Value.ToString & ")")
                 Return False
             End If
 
             If _irow <> 0 Then
                 ' Rows after the first whose two limits are both empty or zero are treated as
                 ' unused and skip the continuity check.
-                If ((qgrdSingle.Item(0, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdSingle.Item(0, _irow).Value.ToString) <> 0.0) OrElse (qgrdSingle.Item(1, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdSingle.Item(1, _irow).Value.ToString) <> 0.0)) Then
+                If ((qgrdSingle.Item(_GRD_LOW, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdSingle.Item(_GRD_LOW, _irow).Value.ToString) <> 0.0) OrElse (qgrdSingle.Item(_GRD_HIGH, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdSingle.Item(_GRD_HIGH, _irow).Value.ToString) <> 0.0)) Then
                     ' Brackets must be contiguous: if row 0 is 0 to 2,000, row 1 must start at
                     ' exactly 2,000.
-                    If CDbl("0" & qgrdSingle.Item(0, _irow).Value.ToString) <> CDbl("0" & qgrdSingle.Item(1, _irow - 1).Value.ToString) Then
+                    If CDbl("0" & qgrdSingle.Item(_GRD_LOW, _irow).Value.ToString) <> CDbl("0" & qgrdSingle.Item(_GRD_HIGH, _irow - 1).Value.ToString) Then
                         TabControl1.SelectedIndex = 1
-                        qgrdSingle.CurrentCell = qgrdSingle.Item(0, _irow)
-                        DisplayMessage("'Equal to or more than' value must be equal to the previous 'and less than' value. (" & qgrdSingle.Item(1, _irow - 1).Value.ToString & ")")
+                        qgrdSingle.CurrentCell = qgrdSingle.Item(_GRD_LOW, _irow)
+                        DisplayMessage("'Equal to or more than' value must be equal to the previous 'and less than' value. (" & qgrdSingle.Item(_GRD_HIGH, _irow - 1).Value.ToString & ")")
                         Return False
                     End If
                 End If
             End If
             'move the left hand number the hidden column for saving purposes. Using the hidden column to compair is used for look up column issues
-            qgrdSingle.Item(4, _irow).Value = qgrdSingle.Item(0, _irow).Value.ToString
+            qgrdSingle.Item(_GRD_OVER, _irow).Value = qgrdSingle.Item(_GRD_LOW, _irow).Value.ToString
 
         Next
 
@@ -221,36 +221,36 @@ Partial Public Class frmTT15MF
         Dim _bHasAnyData As Boolean = False
         For _irow = 0 To qgrdMarried.RowCount - 1
             'see if the grid has entered any information, no data is an ok scenario for this page.
-            If qgrdMarried.Item(0, _irow).Value.ToString <> "" Then
+            If qgrdMarried.Item(_GRD_LOW, _irow).Value.ToString <> "" Then
                 _bHasAnyData = True
             End If
 
             ' As in the single table, any row ending at 999,999 satisfies the closing rule.
-            If CDbl("0" & qgrdMarried.Item(1, _irow).Value.ToString) = OVER_NOTOVER_MAX Then
+            If CDbl("0" & qgrdMarried.Item(_GRD_HIGH, _irow).Value.ToString) = OVER_NOTOVER_MAX Then
                 _iOverMaxRow = _irow
             End If
 
-            If qgrdMarried.Item(0, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdMarried.Item(0, _irow).Value.ToString) >= CDbl("0" & qgrdMarried.Item(1, _irow).Value.ToString) Then
+            If qgrdMarried.Item(_GRD_LOW, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdMarried.Item(_GRD_LOW, _irow).Value.ToString) >= CDbl("0" & qgrdMarried.Item(_GRD_HIGH, _irow).Value.ToString) Then
                 TabControl1.SelectedIndex = 2
-                qgrdMarried.CurrentCell = qgrdMarried.Item(0, _irow)
-                DisplayMessage("'Equal to or more than' value must less than the 'and less than' value. (" & qgrdMarried.Item(1, _irow).Value.ToString & ")")
+                qgrdMarried.CurrentCell = qgrdMarried.Item(_GRD_LOW, _irow)
+                DisplayMessage("'Equal to or more than' value must less than the 'and less than' value. (" & qgrdMarried.Item(_GRD_HIGH, _irow).Value.ToString & ")")
                 Return False
             End If
 
             If _irow <> 0 Then
-                If ((qgrdMarried.Item(0, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdMarried.Item(0, _irow).Value.ToString) <> 0.0) OrElse (qgrdMarried.Item(1, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdMarried.Item(1, _irow).Value.ToString) <> 0.0)) Then
+                If ((qgrdMarried.Item(_GRD_LOW, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdMarried.Item(_GRD_LOW, _irow).Value.ToString) <> 0.0) OrElse (qgrdMarried.Item(_GRD_HIGH, _irow).Value.ToString <> "" AndAlso CDbl("0" & qgrdMarried.Item(_GRD_HIGH, _irow).Value.ToString) <> 0.0)) Then
                     ' Contiguity is checked against the previous row's 'but not over' value, the
                     ' same as for single.
-                    If CDbl("0" & qgrdMarried.Item(0, _irow).Value.ToString) <> CDbl("0" & qgrdMarried.Item(1, _irow - 1).Value.ToString) Then
+                    If CDbl("0" & qgrdMarried.Item(_GRD_LOW, _irow).Value.ToString) <> CDbl("0" & qgrdMarried.Item(_GRD_HIGH, _irow - 1).Value.ToString) Then
                         TabControl1.SelectedIndex = 2
-                        qgrdMarried.CurrentCell = qgrdMarried.Item(0, _irow)
-                        DisplayMessage("'Equal to or more than' value must be equal to the previous 'and less than' value. (" & qgrdMarried.Item(1, _irow - 1).Value.ToString & ")")
+                        qgrdMarried.CurrentCell = qgrdMarried.Item(_GRD_LOW, _irow)
+                        DisplayMessage("'Equal to or more than' value must be equal to the previous 'and less than' value. (" & qgrdMarried.Item(_GRD_HIGH, _irow - 1).Value.ToString & ")")
                         Return False
                     End If
                 End If
             End If
             'move the left hand number the hidden column for saving purposes. Using the hidden column to compair is used for look up column issues
-            qgrdMarried.Item(4, _irow).Value = qgrdMarried.Item(0, _irow).Value.ToString
+            qgrdMarried.Item(_GRD_OVER, _irow).Value = qgrdMarried.Item(_GRD_LOW, _irow).Value.ToString
         Next
 
         'if the max value(999,999) has not been entered stop the save
@@ -421,11 +421,11 @@ Partial Public Class frmTT15MF
 
         For _iIndex = 0 To qgrdSingle.RowCount - 1
             ' Fixed widths keep the columns aligned: 7 fits "999,999" and 5 fits "99.99".
-            _strbReportLine.Append(_sTab & qgrdSingle.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & "  ")
-            _strbReportLine.Append(qgrdSingle.Item(1, _iIndex).Value.ToString.PadLeft(7, " ") & "       ")
-            _strbReportLine.Append(qgrdSingle.Item(3, _iIndex).Value.ToString.PadLeft(5, " ") & "%   ")
-            _strbReportLine.Append(qgrdSingle.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
-            _strbReportLine.Append(qgrdSingle.Item(2, _iIndex).Value.ToString.PadLeft(9, " "))
+            _strbReportLine.Append(_sTab & qgrdSingle.Item(_GRD_LOW, _iIndex).Value.ToString.PadLeft(7, " ") & "  ")
+            _strbReportLine.Append(qgrdSingle.Item(_GRD_HIGH, _iIndex).Value.ToString.PadLeft(7, " ") & "       ")
+            _strbReportLine.Append(qgrdSingle.Item(_GRD_PERCENT, _iIndex).Value.ToString.PadLeft(5, " ") & "%   ")
+            _strbReportLine.Append(qgrdSingle.Item(_GRD_LOW, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
+            _strbReportLine.Append(qgrdSingle.Item(_GRD_WITHHOLDING, _iIndex).Value.ToString.PadLeft(9, " "))
             _strbDetailLines.AppendLine(_strbReportLine.ToString)
             _strbReportLine = New Text.StringBuilder
         Next
@@ -456,11 +456,11 @@ Partial Public Class frmTT15MF
         _strbReportLine = New Text.StringBuilder
 
         For _iIndex = 0 To qgrdMarried.RowCount - 1
-            _strbReportLine.Append(_sTab & qgrdMarried.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & "  ")
-            _strbReportLine.Append(qgrdMarried.Item(1, _iIndex).Value.ToString.PadLeft(7, " ") & "       ")
-            _strbReportLine.Append(qgrdMarried.Item(3, _iIndex).Value.ToString.PadLeft(5, " ") & "%   ")
-            _strbReportLine.Append(qgrdMarried.Item(0, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
-            _strbReportLine.Append(qgrdMarried.Item(2, _iIndex).Value.ToString.PadLeft(9, " "))
+            _strbReportLine.Append(_sTab & qgrdMarried.Item(_GRD_LOW, _iIndex).Value.ToString.PadLeft(7, " ") & "  ")
+            _strbReportLine.Append(qgrdMarried.Item(_GRD_HIGH, _iIndex).Value.ToString.PadLeft(7, " ") & "       ")
+            _strbReportLine.Append(qgrdMarried.Item(_GRD_PERCENT, _iIndex).Value.ToString.PadLeft(5, " ") & "%   ")
+            _strbReportLine.Append(qgrdMarried.Item(_GRD_LOW, _iIndex).Value.ToString.PadLeft(7, " ") & " +  ")
+            _strbReportLine.Append(qgrdMarried.Item(_GRD_WITHHOLDING, _iIndex).Value.ToString.PadLeft(9, " "))
             _strbDetailLines.AppendLine(_strbReportLine.ToString)
             _strbReportLine = New Text.StringBuilder
         Next

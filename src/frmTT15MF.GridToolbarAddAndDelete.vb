@@ -41,42 +41,42 @@ Partial Public Class frmTT15MF
             End With
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(0).Name = _GRD_NAME_LOW
-            .Columns(0).HeaderText = "Equal to or More than"
-            .Columns(0).Visible = True
-            .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(0).Width = 75
+            .Columns(_GRD_LOW).Name = _GRD_NAME_LOW
+            .Columns(_GRD_LOW).HeaderText = "Equal to or More than"
+            .Columns(_GRD_LOW).Visible = True
+            .Columns(_GRD_LOW).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_LOW).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(1).Name = _GRD_NAME_HIGH
-            .Columns(1).HeaderText = "and Less than"
-            .Columns(1).Visible = True
-            .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(1).Width = 75
+            .Columns(_GRD_HIGH).Name = _GRD_NAME_HIGH
+            .Columns(_GRD_HIGH).HeaderText = "and Less than"
+            .Columns(_GRD_HIGH).Visible = True
+            .Columns(_GRD_HIGH).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_HIGH).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(2).Name = _GRD_NAME_WITHHOLDING
-            .Columns(2).HeaderText = "Withholding is"
-            .Columns(2).Visible = True
-            .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(2).Width = 75
+            .Columns(_GRD_WITHHOLDING).Name = _GRD_NAME_WITHHOLDING
+            .Columns(_GRD_WITHHOLDING).HeaderText = "Withholding is"
+            .Columns(_GRD_WITHHOLDING).Visible = True
+            .Columns(_GRD_WITHHOLDING).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_WITHHOLDING).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(3).Name = _GRD_NAME_PERCENT
-            .Columns(3).HeaderText = "Percent"
-            .Columns(3).Visible = True
-            .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(3).Width = 75
+            .Columns(_GRD_PERCENT).Name = _GRD_NAME_PERCENT
+            .Columns(_GRD_PERCENT).HeaderText = "Percent"
+            .Columns(_GRD_PERCENT).Visible = True
+            .Columns(_GRD_PERCENT).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_PERCENT).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(4).Name = _GRD_NAME_OVER
-            .Columns(4).HeaderText = "of amount over"
-            .Columns(4).Visible = True
+            .Columns(_GRD_OVER).Name = _GRD_NAME_OVER
+            .Columns(_GRD_OVER).HeaderText = "of amount over"
+            .Columns(_GRD_OVER).Visible = True
             ' Read-only because the column only mirrors the lower bound. Edits to that value go
             ' through the first column.
-            .Columns(4).ReadOnly = True
-            .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(4).Width = 75
+            .Columns(_GRD_OVER).ReadOnly = True
+            .Columns(_GRD_OVER).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_OVER).Width = 75
 
             .DataSource = _UtahSingleRates
 
@@ -108,42 +108,42 @@ Partial Public Class frmTT15MF
             End With
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(0).Name = _GRD_NAME_LOW
-            .Columns(0).HeaderText = "Equal to or More than"
-            .Columns(0).Visible = True
-            .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(0).Width = 75
+            .Columns(_GRD_LOW).Name = _GRD_NAME_LOW
+            .Columns(_GRD_LOW).HeaderText = "Equal to or More than"
+            .Columns(_GRD_LOW).Visible = True
+            .Columns(_GRD_LOW).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_LOW).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(1).Name = _GRD_NAME_HIGH
-            .Columns(1).HeaderText = "and Less than"
-            .Columns(1).Visible = True
-            .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(1).Width = 75
+            .Columns(_GRD_HIGH).Name = _GRD_NAME_HIGH
+            .Columns(_GRD_HIGH).HeaderText = "and Less than"
+            .Columns(_GRD_HIGH).Visible = True
+            .Columns(_GRD_HIGH).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_HIGH).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(2).Name = _GRD_NAME_WITHHOLDING
-            .Columns(2).HeaderText = "Withholding is"
-            .Columns(2).Visible = True
-            .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(2).Width = 75
+            .Columns(_GRD_WITHHOLDING).Name = _GRD_NAME_WITHHOLDING
+            .Columns(_GRD_WITHHOLDING).HeaderText = "Withholding is"
+            .Columns(_GRD_WITHHOLDING).Visible = True
+            .Columns(_GRD_WITHHOLDING).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_WITHHOLDING).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(3).Name = _GRD_NAME_PERCENT
-            .Columns(3).HeaderText = "Percent"
-            .Columns(3).Visible = True
-            .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(3).Width = 75
+            .Columns(_GRD_PERCENT).Name = _GRD_NAME_PERCENT
+            .Columns(_GRD_PERCENT).HeaderText = "Percent"
+            .Columns(_GRD_PERCENT).Visible = True
+            .Columns(_GRD_PERCENT).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_PERCENT).Width = 75
 
             .Columns.Add(New TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxColumn2)
-            .Columns(4).Name = _GRD_NAME_OVER
-            .Columns(4).HeaderText = "of amount over"
-            .Columns(4).Visible = True
-            .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(4).Width = 75
+            .Columns(_GRD_OVER).Name = _GRD_NAME_OVER
+            .Columns(_GRD_OVER).HeaderText = "of amount over"
+            .Columns(_GRD_OVER).Visible = True
+            .Columns(_GRD_OVER).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(_GRD_OVER).Width = 75
             ' Read-only for the same reason as the single grid: it repeats the lower bound bound
             ' to the first column.
-            .Columns(4).ReadOnly = True
+            .Columns(_GRD_OVER).ReadOnly = True
 
             .DataSource = _UtahMarriedRates
 
