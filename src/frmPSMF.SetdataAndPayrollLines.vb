@@ -32,8 +32,8 @@ Partial Public Class frmPSMF
             ' Header fields come only from the first record. The loop below reads every record.
             With _PaySchedule(0)
 
-                ' In mode 2 the schedule code is left empty and only the other fields are filled.
-                If Mode <> 2 Then
+                ' In add mode the schedule code is left empty and only the other fields are filled.
+                If Mode <> TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE Then
                     txtPaySchedule.Text = .MpsPaySched
                 End If
                 txtFY.Text = .MpsYrNo

@@ -75,14 +75,14 @@ Partial Public Class frmTT03MF
         sbrMessage.Append("An effective date must be entered" & vbCrLf)
 
         ' Wage limits must be between 0 and 999999.99.
-        If txftbl.TxficaMediGrossMax < 0 Or txftbl.TxficaMediGrossMax > 999999.99 Then _
+        If txftbl.TxficaMediGrossMax < 0 Or txftbl.TxficaMediGrossMax > MAX_MEDIGROSSMAX Then _
             sbrMessage.Append("'Maximum wages subject to MEDICARE' is out of range" & vbCrLf)
 
         ' Buyout rates are capped at 0.9999, while tax rates allow up to 0.99999999. All values
         ' here are fractions, not the percents shown on screen.
-        If CDec(txftbl.TxficaMediRateBo) < 0 Or CDec(txftbl.TxficaMediRateBo) > 0.9999 Then _
+        If CDec(txftbl.TxficaMediRateBo) < 0 Or CDec(txftbl.TxficaMediRateBo) > MAX_MEDIRATEBO Then _
             sbrMessage.Append("'MEDICARE buyout rate' is out of range" & vbCrLf)
-        If CDec(txftbl.TxficaMediRateEe) < 0 Or CDec(txftbl.TxficaMediRateEe) > 0.99999999 Then _
+        If CDec(txftbl.TxficaMediRateEe) < 0 Or CDec(txftbl.TxficaMediRateEe) > MAX_MEDIRATEEE Then _
             sbrMessage.Append("'MEDICARE tax rate employee' is out of range" & vbCrLf)
 
         ' A buyout rate of zero means none was entered. Any other value must be strictly above the
@@ -95,15 +95,15 @@ Partial Public Class frmTT03MF
                 "' (if entered) MUST BE larger than '" & _
                 qlTxficaMediRateEe.Text.TrimEnd(":"c) & "'!" & vbCrLf)
 
-        If CDec(txftbl.TxficaMediRateEr) < 0 Or CDec(txftbl.TxficaMediRateEr) > 0.99999999 Then _
+        If CDec(txftbl.TxficaMediRateEr) < 0 Or CDec(txftbl.TxficaMediRateEr) > MAX_MEDIRATEER Then _
             sbrMessage.Append("'MEDICARE tax rate employer' is out of range" & vbCrLf)
 
-        If txftbl.TxficaPlusMediBase < 0 Or txftbl.TxficaPlusMediBase > 999999.99 Then _
+        If txftbl.TxficaPlusMediBase < 0 Or txftbl.TxficaPlusMediBase > MAX_PLUSMEDIBASE Then _
             sbrMessage.Append("'Base wages for +MEDICARE' is out of range" & vbCrLf)
 
-        If CDec(txftbl.TxficaPlusMediRateBo) < 0 Or CDec(txftbl.TxficaPlusMediRateBo) > 0.9999 Then _
+        If CDec(txftbl.TxficaPlusMediRateBo) < 0 Or CDec(txftbl.TxficaPlusMediRateBo) > MAX_PLUSMEDIRATEBO Then _
             sbrMessage.Append("'+MEDICARE buyout rate' is out of range" & vbCrLf)
-        If CDec(txftbl.TxficaPlusMediRateEe) < 0 Or CDec(txftbl.TxficaPlusMediRateEe) > 0.99999999 Then _
+        If CDec(txftbl.TxficaPlusMediRateEe) < 0 Or CDec(txftbl.TxficaPlusMediRateEe) > MAX_PLUSMEDIRATEEE Then _
             sbrMessage.Append("'+MEDICARE tax rate employee' is out of range" & vbCrLf)
         If CDec(txftbl.TxficaPlusMediRateBo) > 0 AndAlso
            CDec(txftbl.TxficaPlusMediRateBo) <= CDec(txftbl.TxficaPlusMediRateEe) Then
@@ -112,15 +112,15 @@ Partial Public Class frmTT03MF
                 "' (if entered) MUST BE larger than '" &
                 qlTxficaPlusMediRateEe.Text.TrimEnd(":"c) & "'!" & vbCrLf)
         End If
-        If CDec(txftbl.TxficaPlusMediRateEr) < 0 Or CDec(txftbl.TxficaPlusMediRateEr) > 0.99999999 Then _
+        If CDec(txftbl.TxficaPlusMediRateEr) < 0 Or CDec(txftbl.TxficaPlusMediRateEr) > MAX_PLUSMEDIRATEER Then _
             sbrMessage.Append("'+MEDICARE tax rate employer' is out of range" & vbCrLf)
 
-        If txftbl.TxficaOasdiGrossMax < 0 Or txftbl.TxficaOasdiGrossMax > 999999.99 Then _
+        If txftbl.TxficaOasdiGrossMax < 0 Or txftbl.TxficaOasdiGrossMax > MAX_OASDIGROSSMAX Then _
             sbrMessage.Append("'Maximum wages subject to OASDI' is out of range" & vbCrLf)
 
-        If CDec(txftbl.TxficaOasdiRateBo) < 0 Or CDec(txftbl.TxficaOasdiRateBo) > 0.9999 Then _
+        If CDec(txftbl.TxficaOasdiRateBo) < 0 Or CDec(txftbl.TxficaOasdiRateBo) > MAX_OASDIRATEBO Then _
             sbrMessage.Append("'OASDI buyout rate' is out of range" & vbCrLf)
-        If CDec(txftbl.TxficaOasdiRateEe) < 0 Or CDec(txftbl.TxficaOasdiRateEe) > 0.99999999 Then _
+        If CDec(txftbl.TxficaOasdiRateEe) < 0 Or CDec(txftbl.TxficaOasdiRateEe) > MAX_OASDIRATEEE Then _
             sbrMessage.Append("'OASDI tax rate employee' is out of range" & vbCrLf)
 
         If CDec(txftbl.TxficaOasdiRateBo) > 0 AndAlso
@@ -129,7 +129,7 @@ Partial Public Class frmTT03MF
                 "'" & qlTxficaOasdiRateBo.Text.TrimEnd(":"c) & _
                 "' (if entered) MUST BE larger than '" & _
                 qlTxficaOasdiRateEe.Text.TrimEnd(":"c) & "'!" & vbCrLf)
-        If CDec(txftbl.TxficaOasdiRateEr) < 0 Or CDec(txftbl.TxficaOasdiRateEr) > 0.99999999 Then _
+        If CDec(txftbl.TxficaOasdiRateEr) < 0 Or CDec(txftbl.TxficaOasdiRateEr) > MAX_OASDIRATEER Then _
             sbrMessage.Append("'OASDI tax rate employer' is out of range" & vbCrLf)
 
         msg = sbrMessage.ToString()

@@ -203,8 +203,8 @@ Partial Public Class frmTT08MF
             ' Any other key opens the list and is swallowed so it cannot be typed into the box.
             If (.DroppedDown OrElse e.Alt) Or e.Control Then
             ElseIf e.KeyCode = Keys.Tab Then
-            ElseIf e.KeyCode = 27 Then
-            ElseIf e.KeyCode = 43 Then
+            ElseIf e.KeyCode = Keys.Escape Then
+            ElseIf e.KeyCode = Keys.Execute Then
             ElseIf e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Return Then
             ElseIf IsKeyFunctionKey(e.KeyCode) = True Then
             Else

@@ -42,14 +42,14 @@ Partial Public Class frmTT23MF
                 ' Only content type 1 keeps a parsed value; every other type stores zero, and type
                 ' 2 also adds a row message. If TryParse fails, _diTemp becomes zero.
                 Select Case _col
-                    Case 3
+                    Case CNULLOREMPTY
                         _diTemp = 0.0#
-                    Case 2
+                    Case CTEXT
                         msg += "row " + (i + 1).ToString + ": Alpha character in " + GetColHeader(sColName) + " field.  "
                         _diTemp = 0.0#
-                    Case 1
+                    Case CNUMBER
                         Double.TryParse(sColVal, _diTemp)
-                    Case 4
+                    Case CINVALIDPARMS
                         _diTemp = 0.0#
                 End Select
                 ' LOOK AT THE BASIC STRING BEING PASSED: IF DIDN'T THROW AN ARG EXCEPTION, IF COULD BE CONVERTED TO A DOUBLE, A DOUBLE WAS PASSED TO THE FUNCTION
@@ -282,7 +282,7 @@ Partial Public Class frmTT23MF
         End If
         ' Always checks 12 rows. Each array has one element per grid row, so the grid must have at
         ' least 12 rows.
-        For i = 0 To 11
+        For i = 0 To _ROWCOUNT - 1
             ' Rows with both dates zero are skipped completely, including their rates, so rates on
             ' a row with no dates are never range-checked.
             If _16x12y.TxcastrhServBeg(i) <> 0 OrElse _16x12y.TxcastrhServEnd(i) <> 0 Then ' if one represents data

@@ -591,21 +591,21 @@ Partial Public Class frmTT23MF
             ValueOut = ""
             With qgDetails
                 If rowindex >= .Rows.Count OrElse rowindex < 0 OrElse .Columns(colname) Is Nothing Then
-                    Return 4    ' ROW or Column does not exist
+                    Return CINVALIDPARMS    ' ROW or Column does not exist
                 End If
 
                 If .Rows(rowindex).Cells(colname).Value Is Nothing OrElse _
                    .Rows(rowindex).Cells(colname).Value Is DBNull.Value Then
-                    Return 3    'Blank or Null
+                    Return CNULLOREMPTY    'Blank or Null
                 End If
 
                 ValueOut = .Rows(rowindex).Cells(colname).Value.ToString
                 If IsNumeric(ValueOut) Then
-                    Return 1
+                    Return CNUMBER
                 ElseIf BlankStringValue(ValueOut) Then
-                    Return 3    'Blank or Null
+                    Return CNULLOREMPTY    'Blank or Null
                 Else
-                    Return 2    'NonNumeric
+                    Return CTEXT    'NonNumeric
                 End If
             End With
         Catch ex As Exception
