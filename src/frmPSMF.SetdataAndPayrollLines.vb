@@ -374,9 +374,9 @@ Partial Public Class frmPSMF
 
         ' -1 means there is no current row.
         If iRow <> -1 Then
-            Dim CustName(qgrdPayrolls.Columns.Count) As String
+            Dim rowValues(qgrdPayrolls.Columns.Count) As String
             For cnt As Integer = 0 To qgrdPayrolls.Columns.Count - 1
-                CustName(cnt) = qgrdPayrolls.Rows(iRow).Cells(cnt).Value.ToString
+                rowValues(cnt) = qgrdPayrolls.Rows(iRow).Cells(cnt).Value.ToString
 
             Next cnt
 
@@ -389,7 +389,7 @@ Partial Public Class frmPSMF
             If range = 1 Or range = 2 Then
                 For icol = 0 To qgrdPayrolls.Columns.Count - 1
                     qgrdPayrolls.Rows(iRow).Cells(icol).Value = qgrdPayrolls.Rows(iNewRow).Cells(icol).Value
-                    qgrdPayrolls.Rows(iNewRow).Cells(icol).Value = CustName(icol)
+                    qgrdPayrolls.Rows(iNewRow).Cells(icol).Value = rowValues(icol)
                 Next icol
                 toSelect(iNewRow, iRow)
             End If

@@ -73,12 +73,12 @@ Partial Public Class frmTT05MF
     ''' </summary>
     Private Function DoesTT05Exist(ByVal EffDate As Date) As Boolean
         Dim WcmpTable As TXWCMP
-        Dim qHmax As String = qtbDiNo.Text
-        Dim qFyr As String = TELTANORClass.UserYear
+        Dim strDistrict As String = qtbDiNo.Text
+        Dim strYear As String = TELTANORClass.UserYear
 
         ' The date is sent as a CCYYMMDD string. A zero effective date in the result means no
         ' table was found.
-        WcmpTable = GlobalServerCalls.CallForTXWCMPTable(TELTANORClass.UserDiNo, qFyr, qHmax, getCCYYMMDDStringFromDate(EffDate))
+        WcmpTable = GlobalServerCalls.CallForTXWCMPTable(TELTANORClass.UserDiNo, strYear, strDistrict, getCCYYMMDDStringFromDate(EffDate))
         If Not isZeroDate(WcmpTable.TxwcmpEffDate) Then Return True
         Return False
     End Function

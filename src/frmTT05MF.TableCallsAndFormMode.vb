@@ -140,11 +140,11 @@ Partial Public Class frmTT05MF
 #Region "Data Access Methods"
 
     Private Sub GetWCMPTables()
-        Dim cdCode As TXWCMP
+        Dim wcmpRecord As TXWCMP
         Dim strEffDate As String
         Dim sdtEffDate As Date
         sdtEffDate = qdpTxwcmpEffDate.DateOnScreen
-        Dim iDino As String = qtbDiNo.Text
+        Dim strDiNo As String = qtbDiNo.Text
         ' With no usable date nothing is fetched, and the screen keeps what it shows.
         If IsDate(sdtEffDate) AndAlso Not isZeroDate(sdtEffDate) Then
             strEffDate = getCCYYMMDDStringFromDate(sdtEffDate)
@@ -152,8 +152,8 @@ Partial Public Class frmTT05MF
             ' _GettingTT05Tables is True only across the fetch and the assignment that loads or
             ' clears the controls.
             _GettingTT05Tables = True
-            cdCode = CallForTXWCMPTable(TELTANORClass.UserDiNo, TELTANORClass.UserYear, iDino, strEffDate)
-            txwcmp = cdCode
+            wcmpRecord = CallForTXWCMPTable(TELTANORClass.UserDiNo, TELTANORClass.UserYear, strDiNo, strEffDate)
+            txwcmp = wcmpRecord
             _GettingTT05Tables = False
 
         End If
@@ -161,13 +161,13 @@ Partial Public Class frmTT05MF
     End Sub
 
     Private Sub UpdateWCMPTable()
-        Dim MsgTitle As String = ""
-        Dim GetTable As String
-        Dim cdCode As TXWCMP
+        Dim strMessage As String = ""
+        Dim strResult As String
+        Dim wcmpRecord As TXWCMP
         Dim strEffDate As String
         Dim sdtEffDate As Date
         sdtEffDate = qdpTxwcmpEffDate.DateOnScreen
-        Dim iDino As String = qtbDiNo.Text
+        Dim strDiNo As String = qtbDiNo.Text
         ' The date is checked before the values, so a missing date is reported on its own.
         If IsDate(sdtEffDate) AndAlso Not isZeroDate(sdtEffDate) Then
             strEffDate = getCCYYMMDDStringFromDate(sdtEffDate)
@@ -175,46 +175,46 @@ Partial Public Class frmTT05MF
             MessageBox.Show("Please enter an effective date.", "Change Tax Table", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        ' The validation text comes back in MsgTitle. It is shown in a box and, with line breaks
+        ' The validation text comes back in strMessage. It is shown in a box and, with line breaks
         ' turned into ".  ", in the status message.
-        If Not VerifyTaxTable(MsgTitle) Then
-            MessageBox.Show(MsgTitle)
-            DisplayMessage(Replace(MsgTitle, vbNewLine, ".  "))
+        If Not VerifyTaxTable(strMessage) Then
+            MessageBox.Show(strMessage)
+            DisplayMessage(Replace(strMessage, vbNewLine, ".  "))
             Exit Sub
         End If
         TextBox1.Text = "UpdateWCMPTable()"
-        cdCode = FillWCMPTable()
+        wcmpRecord = FillWCMPTable()
         ' The last two flags are False, True here and True, False in AddWCMPTable, and they choose
         ' update rather than add.
-        GetTable = CallForTXWCMPTable_UpdateAdd(TELTANORClass.UserDiNo, TELTANORClass.UserYear, iDino, strEffDate, cdCode, False, True)
+        strResult = CallForTXWCMPTable_UpdateAdd(TELTANORClass.UserDiNo, TELTANORClass.UserYear, strDiNo, strEffDate, wcmpRecord, False, True)
         ' "03" is treated as success and "04" as failure. Any other result shows nothing and
         ' leaves _SaveSuceeded as it was.
-        If GetTable = "03" Then
+        If strResult = "03" Then
             DisplayMessage("Save Succeeded!")
             MessageBox.Show("Save Succeeded!", "UpdateWCMPTable")
             _SaveSuceeded = True
-        ElseIf GetTable = "04" Then
+        ElseIf strResult = "04" Then
             DisplayMessage(Replace(_LastErrorInfo, vbNewLine, ""))
             MessageBox.Show(_LastErrorInfo, "Update failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             _SaveSuceeded = False
         End If
         ' The controls are reloaded from the record that was sent, unless the server returned
         ' the failure code.
-        If GetTable <> "04" Then txwcmp = cdCode
+        If strResult <> "04" Then txwcmp = wcmpRecord
     End Sub
 
     Private Sub AddWCMPTable()
         Try
-            Dim cdCode As TXWCMP
+            Dim wcmpRecord As TXWCMP
             Dim sdtEffDate As Date
-            Dim GetTable As String
-            Dim MsgTitle As String = ""
-            cdCode = FillWCMPTable()
+            Dim strResult As String
+            Dim strMessage As String = ""
+            wcmpRecord = FillWCMPTable()
             ' For an add, the effective date is taken from the filled record rather than read
             ' straight from the date picker as in an update.
-            sdtEffDate = cdCode.TxwcmpEffDate
+            sdtEffDate = wcmpRecord.TxwcmpEffDate
             Dim strEffDate As String
-            Dim iDino As String = qtbDiNo.Text
+            Dim strDiNo As String = qtbDiNo.Text
             If IsDate(sdtEffDate) AndAlso Not isZeroDate(sdtEffDate) Then
                 strEffDate = getCCYYMMDDStringFromDate(sdtEffDate)
             Else
@@ -223,18 +223,18 @@ Partial Public Class frmTT05MF
             End If
             ' A duplicate effective date is refused before validation, so the user is not asked to
             ' correct values for a table that cannot be added.
-            If DoesTT05Exist(cdCode.TxwcmpEffDate) Then
+            If DoesTT05Exist(wcmpRecord.TxwcmpEffDate) Then
                 MessageBox.Show("A Tax Table with this Effective Date already exists", "Add Tax Table", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
-            If Not VerifyTaxTable(MsgTitle) Then
-                MessageBox.Show(MsgTitle)
-                DisplayMessage(Replace(MsgTitle, vbNewLine, ".  "))
+            If Not VerifyTaxTable(strMessage) Then
+                MessageBox.Show(strMessage)
+                DisplayMessage(Replace(strMessage, vbNewLine, ".  "))
                 Exit Sub
             End If
             TextBox1.Text = "AddWCMPTable()"
-            GetTable = CallForTXWCMPTable_UpdateAdd(TELTANORClass.UserDiNo, TELTANORClass.UserYear, iDino, strEffDate, cdCode, True, False)
-            If GetTable = "03" Then
+            strResult = CallForTXWCMPTable_UpdateAdd(TELTANORClass.UserDiNo, TELTANORClass.UserYear, strDiNo, strEffDate, wcmpRecord, True, False)
+            If strResult = "03" Then
                 DisplayMessage("Add Succeeded!")
                 MessageBox.Show("Add Succeeded!")
                 _SaveSuceeded = True
@@ -242,15 +242,15 @@ Partial Public Class frmTT05MF
                 ' Sibling entries take the form "<formatted date> : <trimmed comment>".
                 ' SetFormMode finds an entry by its "<formatted date> : " prefix, so the two must
                 ' stay in step.
-                Dim strSib As String = FormatTELTANORDate(cdCode.TxwcmpEffDate) & " : " & Strings.Trim(cdCode.TxwcmpComment)
+                Dim strSib As String = FormatTELTANORDate(wcmpRecord.TxwcmpEffDate) & " : " & Strings.Trim(wcmpRecord.TxwcmpComment)
                 Dim o As New TELTANORListItem(strSib)
                 qddSiblings.AddItem(o)
                 SetSiblingsLabel()
                 SelectItemByString(qddSiblings, strSib, True, True, -1)
-                txwcmp = cdCode
+                txwcmp = wcmpRecord
                 ' The main form is told of the new table, keyed by its formatted effective date.
-                _mainForm.MFAdded(MasterFile.Key, FormatTELTANORDate(cdCode.TxwcmpEffDate), 0)
-            ElseIf GetTable = "04" Then
+                _mainForm.MFAdded(MasterFile.Key, FormatTELTANORDate(wcmpRecord.TxwcmpEffDate), 0)
+            ElseIf strResult = "04" Then
                 DisplayMessage(Replace(_LastErrorInfo, vbNewLine, ""))
                 MessageBox.Show(_LastErrorInfo, "Add failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 _SaveSuceeded = False

@@ -439,11 +439,11 @@ qmbTxcapersNewSurvBen.TextChanged
     End Sub
 
     Private Sub CAPERSTable_Deleted(ByVal DeletedItem As String)
-        Dim DoingIndex As String = qddSiblings.Text.Trim
+        Dim sCurrentItem As String = qddSiblings.Text.Trim
 
         ' If the deleted table is the one on screen, the form is cleared and returned to view
         ' mode.
-        If DeletedItem = DoingIndex Then
+        If DeletedItem = sCurrentItem Then
             Mode = DATA_FORM_MODE.ViewRecordMode
             txcapers = New TXCAPERS
             ClearForm()
@@ -455,7 +455,7 @@ qmbTxcapersNewSurvBen.TextChanged
             _IgnoreQddSiblingsChange = True
 
             Try
-                RemoveListitem(qddSiblings, DeletedItem, DoingIndex)
+                RemoveListitem(qddSiblings, DeletedItem, sCurrentItem)
             Catch ex As Exception
 
             End Try

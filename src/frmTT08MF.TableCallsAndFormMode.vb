@@ -164,14 +164,14 @@ Partial Public Class frmTT08MF
          ' screen once the sibling list points at the new entry.
          Me._txcapers = CAPERSTable
          Mode = DATA_FORM_MODE.SELECT_MODE
-         Dim continuing_data As String
+         Dim strListItem As String
          ' Sibling entries use the form "date : comment". SetFormMode matches on the "date : "
          ' prefix, so both places must keep this format.
-         continuing_data = FormatTELTANORDate(CAPERSTable.TxcapersEffDate) & " : " & CAPERSTable.TxcapersComment.Trim()
-         Dim ctlItem As New TELTANORListItem(continuing_data)
+         strListItem = FormatTELTANORDate(CAPERSTable.TxcapersEffDate) & " : " & CAPERSTable.TxcapersComment.Trim()
+         Dim ctlItem As New TELTANORListItem(strListItem)
          qddSiblings.AddItem(ctlItem)
          SetSiblingsLabel()
-         SelectItemByString(qddSiblings, continuing_data, True, True, -1)
+         SelectItemByString(qddSiblings, strListItem, True, True, -1)
          LoadRecord()
          ' Runs only after a successful add, so the main form never lists a table the server
          ' rejected.

@@ -15,7 +15,7 @@ Partial Public Class frmTT15MF
         Dim NewInstPrnt As New ucPVInstaprint
         Dim NewDt As New DataTable
         Dim GridRow As DataRow
-        Dim ColumnWidths As Dictionary(Of Integer, Integer)
+        Dim RowHeights As Dictionary(Of Integer, Integer)
         Dim BoldFont As New Font("Courier New", 8)
 
         NewInstPrnt.grdPVInstaprint.ClearGrid()
@@ -43,14 +43,14 @@ Partial Public Class frmTT15MF
         GridRow = NewDt.NewRow()
         NewDt.Rows.Add(GridRow)
 
-        ColumnWidths = New Dictionary(Of Integer, Integer)
+        RowHeights = New Dictionary(Of Integer, Integer)
         Dim rowColors As New Dictionary(Of Integer, System.Drawing.Color)
 
         ' The key is the index of that blank row. For example, 5 source rows plus the blank row
         ' give 6 grid rows and key 5, assuming the grid shows one row per table row.
-        ColumnWidths(NewInstPrnt.grdPVInstaprint.Rows.Count - 1) = 3
+        RowHeights(NewInstPrnt.grdPVInstaprint.Rows.Count - 1) = 3
         rowColors(NewInstPrnt.grdPVInstaprint.Rows.Count - 1) = System.Drawing.Color.Black
-        NewInstPrnt.SetRowHeights(ColumnWidths)
+        NewInstPrnt.SetRowHeights(RowHeights)
         NewInstPrnt.SetRowColors(rowColors)
 
         NewInstPrnt.grdPVInstaprint.HeaderFont = BoldFont

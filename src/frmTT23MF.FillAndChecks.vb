@@ -30,7 +30,7 @@ Partial Public Class frmTT23MF
                 result.TxcastrhServEnd(i) = getCCYYMMDDStringFromDate(_colDate)
             End If
             _diTemp = 0.0#
-            Dim _col As Integer
+            Dim _contentType As Integer
             Dim sColVal As String = ""
             Dim sColName As String = ""
             ' Columns 0 and 1 are never read as rates, so rate columns must start at index 2.
@@ -38,10 +38,10 @@ Partial Public Class frmTT23MF
             For n = 2 To qgDetails.Columns.Count - 1
                 sColVal = ""
                 sColName = qgDetails.Columns(n).Name
-                _col = GetCellContentType(i, sColName, sColVal)
+                _contentType = GetCellContentType(i, sColName, sColVal)
                 ' Only content type 1 keeps a parsed value; every other type stores zero, and type
                 ' 2 also adds a row message. If TryParse fails, _diTemp becomes zero.
-                Select Case _col
+                Select Case _contentType
                     Case CNULLOREMPTY
                         _diTemp = 0.0#
                     Case CTEXT
@@ -273,11 +273,11 @@ Partial Public Class frmTT23MF
         Dim dMsg As String = ""
         ' Messages from building the record come first, so alpha-character errors appear before
         ' the range errors.
-        Dim _16x12y As TELTANORSystem.Databases.PERPAY.TXCASTRH = FillcastrhTable(dMsg)
+        Dim filledTable As TELTANORSystem.Databases.PERPAY.TXCASTRH = FillcastrhTable(dMsg)
         If dMsg <> "" Then
             sbMsg.AppendLine(dMsg)
         End If
-        If isZeroDate(_16x12y.TxcastrhEffDate) Then
+        If isZeroDate(filledTable.TxcastrhEffDate) Then
             sbMsg.AppendLine("An effective date must be entered")
         End If
         ' Always checks 12 rows. Each array has one element per grid row, so the grid must have at
@@ -285,66 +285,66 @@ Partial Public Class frmTT23MF
         For i = 0 To _ROWCOUNT - 1
             ' Rows with both dates zero are skipped completely, including their rates, so rates on
             ' a row with no dates are never range-checked.
-            If _16x12y.TxcastrhServBeg(i) <> 0 OrElse _16x12y.TxcastrhServEnd(i) <> 0 Then ' if one represents data
+            If filledTable.TxcastrhServBeg(i) <> 0 OrElse filledTable.TxcastrhServEnd(i) <> 0 Then ' if one represents data
                 ' if one is not zero, both should be valid dates and end>=start
-                If _16x12y.TxcastrhServBeg(i) > 0 AndAlso _16x12y.TxcastrhServEnd(i) > 0 Then
+                If filledTable.TxcastrhServBeg(i) > 0 AndAlso filledTable.TxcastrhServEnd(i) > 0 Then
                     ' Dates are CCYYMMDD numbers, so numeric order is date order. For example,
                     ' 20240101 < 20241231.
-                    If _16x12y.TxcastrhServBeg(i) > _16x12y.TxcastrhServEnd(i) Then
+                    If filledTable.TxcastrhServBeg(i) > filledTable.TxcastrhServEnd(i) Then
                         sbMsg.AppendLine("Row " + (i + 1).ToString + ": The End date cannot be earlier than the Begin Date")
                     End If
-                ElseIf _16x12y.TxcastrhServBeg(i) = 0 AndAlso _16x12y.TxcastrhServEnd(i) > 0 Then
+                ElseIf filledTable.TxcastrhServBeg(i) = 0 AndAlso filledTable.TxcastrhServEnd(i) > 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": invalid date range")
-                ElseIf _16x12y.TxcastrhServBeg(i) > 0 AndAlso _16x12y.TxcastrhServEnd(i) = 0 Then
+                ElseIf filledTable.TxcastrhServBeg(i) > 0 AndAlso filledTable.TxcastrhServEnd(i) = 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": invalid date range")
                 End If
                 ' test for a valid number (can't be bigger than the variable size), even if weonly have one char. This indicates an empty control, not a zero
-                If CType(_16x12y.TxcastrhEeRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhEeRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhEeRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhEeRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhEeRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhRwErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhRwErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhRwErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhRwErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhRwErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhEoErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhEoErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhEoErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhEoErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhEoErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhDbsEeRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhDbsEeRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhDbsEeRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhDbsEeRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhDbsEeRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhDbsErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhDbsErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhDbsErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhDbsErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhDbsErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhNewEeRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhNewEeRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhNewEeRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhNewEeRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhNewEeRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhNewErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhNewErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhNewErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhNewErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhNewErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhNewRwErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhNewRwErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhNewRwErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhNewRwErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhNewRwErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhNewEoErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhNewEoErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhNewEoErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhNewEoErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhNewEoErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhNewDbsEeRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhNewDbsEeRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhNewDbsEeRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhNewDbsEeRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhNewDbsEeRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhNewDbsErRate(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhNewDbsErRate(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhNewDbsErRate(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhNewDbsErRate(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhNewDbsErRate") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhRfuRate1(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhRfuRate1(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhRfuRate1(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhRfuRate1(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhRfuRate1") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhRfuRate2(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhRfuRate2(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhRfuRate2(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhRfuRate2(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhRfuRate2") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhRfuRate3(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhRfuRate3(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhRfuRate3(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhRfuRate3(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhRfuRate3") + "' is out of range")
                 End If
-                If CType(_16x12y.TxcastrhRfuRate4(i), Double) > MAX_RATE OrElse CType(_16x12y.TxcastrhRfuRate4(i), Double) < 0 Then
+                If CType(filledTable.TxcastrhRfuRate4(i), Double) > MAX_RATE OrElse CType(filledTable.TxcastrhRfuRate4(i), Double) < 0 Then
                     sbMsg.AppendLine("Row " + (i + 1).ToString + ": '" + GetColHeader("TxcastrhRfuRate4") + "' is out of range")
                 End If
             End If

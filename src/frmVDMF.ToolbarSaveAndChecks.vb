@@ -330,8 +330,8 @@ Partial Public Class frmVDMF
                 Return False
             End If
 
-            Dim bsfld As String
-            Dim msfid As GlobalServerCalls.MFOption
+            Dim strRecord As String
+            Dim saveOption As GlobalServerCalls.MFOption
 
             ' A delete sends only the key and current values, so field rules are not enforced.
             If _boofromDelete = False Then
@@ -374,23 +374,23 @@ Partial Public Class frmVDMF
             _GlobalSubj = cmbDefSubjectivity.SelectedValue.ToString
 
 
-            bsfld = ""
+            strRecord = ""
 
             ' The record sent is the serialized _VolDed followed directly by the subjectivity
             ' code. The server parses it by position, so the order of these two parts must stay
             ' the same.
-            bsfld &= _VolDed.AsString(EntryPoint._MySocketProxy.ServerDataType) & _GlobalSubj
+            strRecord &= _VolDed.AsString(EntryPoint._MySocketProxy.ServerDataType) & _GlobalSubj
 
 
             If Me.Mode = DATA_FORM_MODE.ADD_MODE Then
-                msfid = GlobalServerCalls.MFOption.MF_OPTION_ADD
+                saveOption = GlobalServerCalls.MFOption.MF_OPTION_ADD
             Else
-                msfid = GlobalServerCalls.MFOption.MF_OPTION_UPDATE
+                saveOption = GlobalServerCalls.MFOption.MF_OPTION_UPDATE
             End If
             ' The delete check comes after the add/update choice so that it overrides it. Delete
             ' is disabled in add mode, so in practice this replaces the update option.
             If Me._boofromDelete = True Then
-                msfid = GlobalServerCalls.MFOption.MF_OPTION_DELETE
+                saveOption = GlobalServerCalls.MFOption.MF_OPTION_DELETE
             End If
 
             Dim c As New ComplexMasterFileData
@@ -404,9 +404,9 @@ Partial Public Class frmVDMF
             c.code = txtCode.Text.PadLeft(4, "0"c)
             c.MFKey = txtCode.Text.PadLeft(4, "0"c)
 
-            c.mstrRecordToSave = bsfld
+            c.mstrRecordToSave = strRecord
             ' On failure the form stays in its mode and Dirty stays set, so the user can retry.
-            If c.SaveRecord(msfid, MasterFile, Me) = False Then
+            If c.SaveRecord(saveOption, MasterFile, Me) = False Then
                 Me.Cursor = Cursors.Default
                 Return False
             End If

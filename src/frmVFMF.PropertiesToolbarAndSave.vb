@@ -419,7 +419,7 @@ Partial Public Class frmVFMF
         If Mode = 0 Then Return False
 
         Try
-            Dim strSQLToExecute As String
+            Dim strRecord As String
             Dim mfOp As GlobalServerCalls.MFOption
             Dim errorMessage As String
             Dim primaryKey As String
@@ -459,9 +459,9 @@ Partial Public Class frmVFMF
                 Next
             End With
 
-            strSQLToExecute = ""
+            strRecord = ""
 
-            strSQLToExecute = strSQLToExecute & _VolDedFreq.AsString(EntryPoint._MySocketProxy.ServerDataType)
+            strRecord = strRecord & _VolDedFreq.AsString(EntryPoint._MySocketProxy.ServerDataType)
 
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.AddMode Then
                 mfOp = GlobalServerCalls.MFOption.MF_OPTION_ADD
@@ -485,7 +485,7 @@ Partial Public Class frmVFMF
             cmfd.mstrFY = TELTANORClass.UserYear.PadLeft(2, "0"c)
             cmfd.code = txtCode.Text
             cmfd.MFKey = txtCode.Text
-            cmfd.mstrRecordToSave = strSQLToExecute
+            cmfd.mstrRecordToSave = strRecord
 
             ' SaveRecord receives the form. On failure the cursor is reset here, because callers
             ' may still hold the wait cursor.

@@ -419,12 +419,12 @@ Partial Public Class frmVFMF
                 ' qchkPayroll1 and index 51 drives qchkPayroll52. Only "Y" checks a box; any other
                 ' flag clears it.
                 For lintCtr As Integer = 0 To 51
-                    Dim lstrdebug As String
-                    lstrdebug = "qchkPayroll" & (lintCtr + 1).ToString
+                    Dim lstrBoxName As String
+                    lstrBoxName = "qchkPayroll" & (lintCtr + 1).ToString
                     ' Boxes are looked up in GroupBox1.Controls, so each one must sit directly in
                     ' that group. A missing name throws here, the outer Catch takes it, and the
                     ' later boxes keep their old state.
-                    CType(GroupBox1.Controls.Item(lstrdebug), TELTANORCheckBox).Checked = CBool(IIf((.PeriodFlags(lintCtr) = "Y"), True, False))
+                    CType(GroupBox1.Controls.Item(lstrBoxName), TELTANORCheckBox).Checked = CBool(IIf((.PeriodFlags(lintCtr) = "Y"), True, False))
                 Next
             End With
         Catch ex As Exception
