@@ -450,7 +450,7 @@ Partial Public Class frmPSMF
                     ' 60 the name, each right-trimmed. For example, "A1" padded to 30 characters
                     ' followed by "Monthly" gives the key "A1" and the description "A1 - Monthly".
                     rowdata.Item("Key") = RTrim(Mid(strsibrecord, 1, 30))
-                    rowdata.Item("Description") = CStr(RTrim(Mid(strsibrecord, 1, 30)) & " - " & RTrim(Mid(strsibrecord, 31, 30)))
+                    rowdata.Item("Description") = RTrim(Mid(strsibrecord, 1, 30)) & " - " & RTrim(Mid(strsibrecord, 31, 30))
                     .Rows.Add(rowdata)
                 Next
             End With

@@ -671,9 +671,6 @@ Partial Public Class frmPYNMF
             End If
 
 
-            Dim x As Integer = PayRecReturned.Length
-
-
             If Mode = DATA_FORM_MODE.ADD_MODE Then
                 AddUpdateFlag = GlobalServerCalls.MFOption.MF_OPTION_ADD
             Else

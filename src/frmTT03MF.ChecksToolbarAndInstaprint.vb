@@ -671,7 +671,6 @@ Partial Public Class frmTT03MF
 
         Const strDistrict As String = "District"
 
-        Dim strResult As String
         Dim strSubTitle As String = ""
         Dim strLine As New StringBuilder
         Dim strSubLine As New StringBuilder
@@ -747,12 +746,10 @@ Partial Public Class frmTT03MF
             ' If anything fails, such as padding to a negative width when the district text is
             ' longer than the gap before the title, the header is empty and only the detail
             ' prints.
-            strResult = ""
-            Return strResult
+            Return ""
         End Try
 
-        strResult = strLine.ToString
-        Return strResult
+        Return strLine.ToString
 
     End Function
 

@@ -457,10 +457,10 @@ Partial Public Class frmTT05MF
                 If IsDate(txwcmp.TxwcmpEffDate) AndAlso Not isZeroDate(txwcmp.TxwcmpEffDate) Then
                     ' Selects the sibling entry whose text begins with the record's formatted date
                     ' and " : ", the same prefix AddWCMPTable builds.
-                    If Not CStr(qddSiblings.Text).StartsWith(FormatTELTANORDate(txwcmp.TxwcmpEffDate) & " : ") Then
+                    If Not qddSiblings.Text.StartsWith(FormatTELTANORDate(txwcmp.TxwcmpEffDate) & " : ") Then
                         SelectItemByString(qddSiblings, FormatTELTANORDate(txwcmp.TxwcmpEffDate) & " : ", True, True, -1)
                     End If
-                    If CStr(qddSiblings.Text).StartsWith(txwcmp.TxwcmpEffDate & " : ") Then
+                    If qddSiblings.Text.StartsWith(txwcmp.TxwcmpEffDate & " : ") Then
                         LoadWCMPTables()
                     End If
                 Else

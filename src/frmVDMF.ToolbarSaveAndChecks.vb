@@ -553,8 +553,7 @@ Partial Public Class frmVDMF
             ' A single-space entry is shown as "blank". For example, "A| |B" gives "A, blank, B,".
             varitem &= IIf(allowed(i) <> " ", allowed(i), "blank").ToString() & ", "
         Next
-        varitem = Trim(varitem)
-        Return varitem
+        Return Trim(varitem)
     End Function
 
 

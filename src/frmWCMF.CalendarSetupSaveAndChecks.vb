@@ -430,7 +430,6 @@ Partial Public Class frmWCMF
             Dim MyMFData As New ComplexMasterFileData
             With MyMFData
 
-                Dim sMFKey As String = ""
                 .mstrmasterfileID = Me._MasterFile.SecurityID.PadRight(4, " "c)
                 .mstrDistrict = TELTANORClass.UserDiNo.PadLeft(2, "0"c)
                 .mstrFY = Me.txtFY.Text
@@ -470,7 +469,7 @@ Partial Public Class frmWCMF
 
                 ' Grid columns 2, 3 and 4 hold the name, the last change date and the user name.
                 EntryPoint._mainForm.qgrdMasterFileData.SetCellValue(2, RowIDX, txtName.Text)
-                EntryPoint._mainForm.qgrdMasterFileData.SetCellValue(3, RowIDX, CStr(Today.ToShortDateString))
+                EntryPoint._mainForm.qgrdMasterFileData.SetCellValue(3, RowIDX, Today.ToShortDateString)
                 EntryPoint._mainForm.qgrdMasterFileData.SetCellValue(4, RowIDX, TELTANORClass.UserName)
 
                 Me.BringToFront()

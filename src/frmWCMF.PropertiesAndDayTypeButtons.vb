@@ -135,9 +135,6 @@ Partial Public Class frmWCMF
             End If
 
             ' Save Size and Location
-            Dim x As Integer = Me.Size.Width
-            Dim y As Integer = Me.Size.Height
-
             ' This runs on every close attempt, including one the user has just cancelled with No.
             SaveSettings()
 
