@@ -430,7 +430,7 @@ Partial Public Class frmPYNMF
 
     Private Sub qgrdPaySchedules_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles qgrdPaySchedules.KeyDown
         'Enter key was pressed
-        If e.KeyValue <> 13 Then Exit Sub
+        If e.KeyValue <> Keys.Enter Then Exit Sub
 
         Select Case tabctrlSchedules.SelectedIndex
             Case 0
