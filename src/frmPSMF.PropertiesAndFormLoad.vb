@@ -129,7 +129,7 @@ Partial Public Class frmPSMF
         Me.InitializeComponent()
     End Sub
 
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The prompt appears only when the form is dirty and in edit or add mode. Answering No
         ' sets e.Cancel, which keeps the form open.
         If Me.Dirty Then
@@ -145,7 +145,7 @@ Partial Public Class frmPSMF
         Me.SaveSettings()
     End Sub
 
-    Private Sub frmDSMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPSMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Mid is 1-based, so this tests the third character of the buffer. GroupBox1 stays
         ' visible only when that character is "R".
         If Mid(UserSecurityManager.USERSEC_PAYCTL.Buffer, 3, 1) <> "R" Then

@@ -229,19 +229,19 @@ Partial Public Class frmPSMF
 
     End Sub
 
-    Private Sub txtFiscalYear_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPaySchedule.TextChanged, txtFY.TextChanged, txtName.TextChanged
+    Private Sub HeaderTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPaySchedule.TextChanged, txtFY.TextChanged, txtName.TextChanged
         _Dirty = True
     End Sub
 
-    Private Sub qcmbRuleType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qcmbCycle.SelectedIndexChanged, qcmbDefPay.SelectedIndexChanged, qcmbExpectedPayPeriod.SelectedIndexChanged, qcmbPayback.SelectedIndexChanged
+    Private Sub ScheduleCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qcmbCycle.SelectedIndexChanged, qcmbDefPay.SelectedIndexChanged, qcmbExpectedPayPeriod.SelectedIndexChanged, qcmbPayback.SelectedIndexChanged
         _Dirty = True
     End Sub
 
-    Private Sub qchkDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qchkCycle.CheckedChanged
+    Private Sub qchkCycle_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qchkCycle.CheckedChanged
         _Dirty = True
     End Sub
 
-    Private Sub qgrdPaySchedules_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPayrolls.EditingControlShowing
+    Private Sub qgrdPayrolls_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPayrolls.EditingControlShowing
         Dim TextBoxEditingControl As TELTANORSystem.GUI.Controls.TELTANORTextBoxEditingControl
         Dim MoneyTextBoxEditingControl As TELTANORSystem.GUI.Controls.TELTANORMoneyTextBoxEditingControl
 

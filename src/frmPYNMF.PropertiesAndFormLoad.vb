@@ -111,7 +111,7 @@ Partial Public Class frmPYNMF
         InitializeComponent()
     End Sub
 
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPYNMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Dirty Then
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.Edit OrElse Mode = TELTANOREnumerations.DATA_FORM_MODE.Add Then
                 ' Yes lets the form close and discards the edits; No keeps the form open.
@@ -124,7 +124,7 @@ Partial Public Class frmPYNMF
         SaveSettings()
     End Sub
 
-    Private Sub frmDSMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPYNMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Mid is 1-based, so this tests the third character of the payroll security buffer;
         ' anything but "R" disables the second schedule tab.
         If Mid(UserSecurityManager.USERSEC_PAYCTL.Buffer, 3, 1) <> "R" Then

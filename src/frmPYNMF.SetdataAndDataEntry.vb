@@ -249,7 +249,7 @@ Partial Public Class frmPYNMF
         End Select
     End Sub
 
-    Private Sub qgrdRules_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdPaySchedules.CellValueChanged,
+    Private Sub ScheduleGrid_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdPaySchedules.CellValueChanged,
      qgrdDeferredPaySchedule.CellValueChanged
         _Dirty = True
     End Sub
@@ -317,15 +317,15 @@ Partial Public Class frmPYNMF
         _Dirty = True
     End Sub
 
-    Private Sub txtFiscalYear_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFY.TextChanged, txtPayrollName.TextChanged, txtUserDefined.TextChanged
+    Private Sub HeaderTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFY.TextChanged, txtPayrollName.TextChanged, txtUserDefined.TextChanged
         _Dirty = True
     End Sub
 
-    Private Sub qcmbRuleType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qcmbAPDClass.SelectedIndexChanged
+    Private Sub qcmbAPDClass_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles qcmbAPDClass.SelectedIndexChanged
         _Dirty = True
     End Sub
 
-    Private Sub qchkDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qchkPrintLeave.CheckedChanged, qchkIgnoreW4.CheckedChanged, qchkDirectDeposit.CheckedChanged
+    Private Sub OptionCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles qchkPrintLeave.CheckedChanged, qchkIgnoreW4.CheckedChanged, qchkDirectDeposit.CheckedChanged
         _Dirty = True
     End Sub
 

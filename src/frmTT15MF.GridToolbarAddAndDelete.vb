@@ -168,7 +168,7 @@ Partial Public Class frmTT15MF
 
 #End Region
 
-    Private Sub frmTT06MF_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
+    Private Sub frmTT15MF_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
         If Dirty Then
             ' The asterisk in the caption marks unsaved changes.
             SetupFormCaption(Me, Header, DistStr, "TELTANOR/OASIS *")

@@ -373,7 +373,7 @@ Partial Public Class frmTT15MF
         End Try
     End Sub
 
-    Private Sub frmTT06MF_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmTT15MF_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' The dump text box is visible only while the main form's hidden panel is visible.
         TextBox1.Visible = _mainForm.pnlHidden.Visible
 

@@ -19,7 +19,7 @@ Partial Public Class frmTT23MF
         Mode = ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.teltanorChange
     End Sub
 
-    Private Sub mnuAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub mnuOptions_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
     mnuOptions_Add.Click, _
     tsbAdd.Click
         Mode = ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.teltanorAdd

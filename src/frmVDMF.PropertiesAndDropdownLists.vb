@@ -106,7 +106,7 @@ Partial Public Class frmVDMF
     InitializeComponent()
   End Sub
 
-  Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+  Private Sub frmVDMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     If Dirty Then
       If Mode = DATA_FORM_MODE.DFM_MODE_EDIT OrElse Mode = DATA_FORM_MODE.DFM_MODE_ADD Then
         ' Answering No cancels the close and keeps the edits on screen. Yes closes without saving.

@@ -104,7 +104,7 @@ Partial Public Class frmVFMF
     ''' <summary>
     ''' sets the form on close, does a check for dirty, and denies the close if it is AND the user does not want to abandon
     ''' </summary>
-    Private Sub frmDSMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmVFMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The user is asked only in Add or Update mode. Answering No cancels the close and keeps
         ' the changes.
         If Dirty Then
@@ -125,7 +125,7 @@ Partial Public Class frmVFMF
     ''' <summary>
     ''' loads the form
     ''' </summary>
-    Private Sub frmDSMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVFMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()

@@ -473,7 +473,7 @@ Partial Public Class frmVFMF
 
     End Function
 
-    Private Sub qchkDisable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub PayrollCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         qchkPayroll49.CheckedChanged, qchkPayroll50.CheckedChanged, qchkPayroll51.CheckedChanged, qchkPayroll52.CheckedChanged, qchkPayroll48.CheckedChanged, _
         qchkPayroll41.CheckedChanged, qchkPayroll42.CheckedChanged, qchkPayroll43.CheckedChanged, qchkPayroll44.CheckedChanged, qchkPayroll45.CheckedChanged, qchkPayroll46.CheckedChanged, qchkPayroll47.CheckedChanged, qchkPayroll40.CheckedChanged, _
         qchkPayroll36.CheckedChanged, qchkPayroll37.CheckedChanged, qchkPayroll38.CheckedChanged, qchkPayroll39.CheckedChanged, qchkPayroll35.CheckedChanged, qchkPayroll28.CheckedChanged, qchkPayroll29.CheckedChanged, qchkPayroll30.CheckedChanged, _

@@ -82,7 +82,7 @@ Partial Public Class frmWCMF
         End Try
     End Sub
 
-    Private Sub btnMergeHolidays_Click(sender As Object, e As EventArgs) Handles tsbMergeHolidays.Click
+    Private Sub tsbMergeHolidays_Click(sender As Object, e As EventArgs) Handles tsbMergeHolidays.Click
         ' A wait cursor means another handler is still running; ignoring the click stops reentrant
         ' runs. Every handler here uses this guard and resets the cursor in Finally.
         If Me.Cursor Is Cursors.WaitCursor Then Return
