@@ -247,7 +247,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                     Try
                         Select Case MH.strStatus
                             Case "03"
-                                'CD-13018 - since we changed TELTANORDefault and changed the file layout, the new Single Checkbox made the file get larger.
+                                'since we changed TELTANORDefault and changed the file layout, the new Single Checkbox made the file get larger.
                                 '           we need to retrieve the rec correctly at the moment
                                 _PCScheduleRec = New D_PC_SCHEDULE
                                 ' A failure in Substring or FromString is swallowed. The record

@@ -147,7 +147,6 @@ Partial Public Class frmMain
                         newNode.ImageKey = "DOCLOCKED"
                     Else
 
-                        'item 63182
                         If mmfFiles(recCounter).EditInHRM2 = True Then
                             ' A blank flag counts the same as "W" here.
                             If mmfFiles(recCounter).GlobalSecurityFlag = "W" Or Trim(mmfFiles(recCounter).GlobalSecurityFlag) = "" Then
@@ -347,7 +346,6 @@ Partial Public Class frmMain
     End Function
 
 
-    'bug # 30335 
     Private Function ExcludeFromGlobal() As Boolean
         ' Returns True only for these three ids. mcmCurrentMasterFile must be set before this is
         ' called.

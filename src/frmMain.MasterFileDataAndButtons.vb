@@ -27,7 +27,6 @@ Partial Public Class frmMain
             DisplayStatus("Getting data")
             Cursor = Cursors.WaitCursor
 
-            '#261 03/12/2020
             If Node.GetNodeCount(False) = 0 Then
 
                 If VerifyFilter() Then
@@ -346,7 +345,6 @@ Partial Public Class frmMain
                         ' Salary schedule files show the copy button and always enable it in this
                         ' branch.
                         Case "SS", "SSN"
-                            'Added for ticket 7787
                             lblnCopySalarySchedules = True
                             lblnHasAccessToCopySalarySchedules = True
                     End Select
