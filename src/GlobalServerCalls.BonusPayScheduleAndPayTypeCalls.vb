@@ -28,14 +28,14 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
         _IsProcessing = True
-        Dim FY As String = "TT05"
+        Dim TableType As String = "TT05"
         Dim TaxTableNumber As String = GetFixedLengthString(TaxTableDistrict, 3, "0"c, False)
-        Dim TaxWithholdingID As String = "0000"
-        Dim EmployeeNumber As String = Space(15)
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
         Dim Action As String = "03"
         _MFStatus = STR_00
 
-        Dim sPayload As String = FY & Di & FY2 & TaxTableNumber & TaxWithholdingID & EffectiveDate & EmployeeNumber
+        Dim sPayload As String = TableType & Di & FY2 & TaxTableNumber & KeyFiller & EffectiveDate & KeyPadding
         Dim STI As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim SCI As New ServerCommandInfo(STI, STR_05, Action, STR_00, "N", sPayload)
         _MySocketProxy.SendCommand(STI, SCI)

@@ -45,11 +45,11 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim Database As String = "TT10"
-        Dim Options As String = "000"
-        Dim FY As String = "0000"
-        Dim PP As String = "00000000"
-        Dim Email As String = Space(15)
+        Dim TableType As String = "TT10"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim EffDt As String = "00000000"
+        Dim KeyPadding As String = Space(15)
 
         Dim InstructionCode As String = ""
         ' Returned unchanged if no reply handler sets a status.
@@ -73,7 +73,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         ' Fields are joined with no padding, so Di and FY2 must come in at their exact widths or
         ' every later field shifts.
-        Dim SendString As String = Database + Di + FY2 + Options + FY + PP + Email + TXCARSrec.AsString(EntryPoint._MySocketProxy.ServerDataType)
+        Dim SendString As String = TableType + Di + FY2 + TableDistrict + KeyFiller + EffDt + KeyPadding + TXCARSrec.AsString(EntryPoint._MySocketProxy.ServerDataType)
 
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, InstructionCode, STR_00, "N", SendString)
@@ -97,7 +97,7 @@ Partial Public NotInheritable Class GlobalServerCalls
     Private Shared Sub ProcessCallForTXCARSTable_UpdateAdd(ByVal sender As Object, ByRef MH As MessageHeaderNET,
                                                       ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
 
-        Dim Dim_Task As String = Trim(MH.strTask_App) & "." &
+        Dim ReplyKey As String = Trim(MH.strTask_App) & "." &
                      Trim(MH.strTask_Module) & "." &
                      Trim(MH.strTask_Task) & "." &
                      MH.strCmd & "." &
@@ -108,7 +108,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' Select Case True runs the first Case whose expression is True, here the Add or Update
         ' reply for this task.
         Select Case Dim_RightSide
-            Case Dim_Task = "HRE.HRMFMN2.GENERAL.05.02", Dim_Task = "HRE.HRMFMN2.GENERAL.05.04"
+            Case ReplyKey = "HRE.HRMFMN2.GENERAL.05.02", ReplyKey = "HRE.HRMFMN2.GENERAL.05.04"
                 If MH.strCmd = STR_05 And (MH.strOption = "02" Or MH.strOption = "04") Then
                 Else
                     Exit Sub
@@ -159,16 +159,16 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim Database As String = "TT10"
-        Dim Options As String = "000"
-        Dim FY As String = "0000"
-        Dim Email As String = Space(15)
-        Dim PP As String = "00000000"
+        Dim TableType As String = "TT10"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
+        Dim EffDt As String = "00000000"
 
         Dim InstructionCode As String = "03"
         _MFStatus = STR_00
 
-        Dim SendString As String = Database + Di + FY2 + Options + FY + PP + Email
+        Dim SendString As String = TableType + Di + FY2 + TableDistrict + KeyFiller + EffDt + KeyPadding
 
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, InstructionCode, STR_00, "N", SendString)
@@ -188,14 +188,14 @@ Partial Public NotInheritable Class GlobalServerCalls
     Private Shared Sub ProcessCallForTXCARSTable_Delete(ByVal sender As Object, ByRef MH As MessageHeaderNET,
                                                       ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
 
-        Dim Dim_RightSide As String = "HRE.HRMFMN2.GENERAL.05.03"
-        Dim Dim_Task As String = MH.strTask_App.Trim() & "." &
+        Dim ExpectedCommand As String = "HRE.HRMFMN2.GENERAL.05.03"
+        Dim ReplyKey As String = MH.strTask_App.Trim() & "." &
                      MH.strTask_Module.Trim() & "." &
                      MH.strTask_Task.Trim() & "." &
                      MH.strCmd & "." &
                      MH.strOption
 
-        If (Dim_Task = Dim_RightSide) Then
+        If (ReplyKey = ExpectedCommand) Then
             If MH.strCmd = STR_05 And MH.strOption = "03" Then
             Else
                 Exit Sub
@@ -244,12 +244,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyServerTimeout, New MySocketCallBack.NotifyServerTimeoutEventHandler(AddressOf HandleTimeout)
 
         _IsProcessing = True
-        Dim Database As String = "TT23"
-        Dim Options As String = "000"
-        Dim FY As String = "0000"
+        Dim TableType As String = "TT23"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
         Dim wFill As String = Space(15)
 
-        Dim SendString As String = Database + Di + FY2 + Options + FY + EffectiveDate + wFill
+        Dim SendString As String = TableType + Di + FY2 + TableDistrict + KeyFiller + EffectiveDate + wFill
         ' Cleared before sending so an error or empty reply returns Nothing instead of the
         ' previously read record.
         _TXCASTRHRec = Nothing
@@ -273,14 +273,14 @@ Partial Public NotInheritable Class GlobalServerCalls
     Private Shared Sub ProcessCallForTXCASTRHTable(ByVal sender As Object, ByRef MH As MessageHeaderNET,
                                                       ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
 
-        Dim Dim_RightSide As String = "HRE.HRMFMN2.GENERAL.05.01"
-        Dim Dim_Task As String = MH.strTask_App.Trim() & "." &
+        Dim ExpectedCommand As String = "HRE.HRMFMN2.GENERAL.05.01"
+        Dim ReplyKey As String = MH.strTask_App.Trim() & "." &
                      MH.strTask_Module.Trim() & "." &
                      MH.strTask_Task.Trim() & "." &
                      MH.strCmd & "." &
                      MH.strOption
 
-        If (Dim_Task = Dim_RightSide) Then
+        If (ReplyKey = ExpectedCommand) Then
             If MH.strCmd = STR_05 And MH.strOption = "01" Then
             Else
                 Exit Sub
@@ -307,13 +307,13 @@ Partial Public NotInheritable Class GlobalServerCalls
                 Case "03"
                     _TXCASTRHRec = Nothing
                     Dim LSize As Integer = TXCASTRH.GetSize(EntryPoint._MySocketProxy.ServerDataType)
-                    Dim Valu As String = _Records(0)
+                    Dim RecordText As String = _Records(0)
                     ' Short records are padded with spaces so Substring cannot throw. For example,
                     ' if LSize is 120 and 100 characters arrive, 20 spaces are appended.
-                    If Valu.Length < LSize Then
-                        Valu = Valu.PadRight(LSize)
+                    If RecordText.Length < LSize Then
+                        RecordText = RecordText.PadRight(LSize)
                     End If
-                    _TXCASTRHRec = _TXCASTRHRec.FromString(Valu.Substring(0, LSize), EntryPoint._MySocketProxy.ServerDataType)
+                    _TXCASTRHRec = _TXCASTRHRec.FromString(RecordText.Substring(0, LSize), EntryPoint._MySocketProxy.ServerDataType)
                     _LastErrorInfo = ""
                 Case "04"
                     _LastErrorInfo = strInfo
@@ -347,10 +347,10 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim Database As String = "TT23"
-        Dim Options As String = "000"
-        Dim FY As String = "0000"
-        Dim Email As String = Space(15)
+        Dim TableType As String = "TT23"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
 
         Dim InstructionCode As String = ""
         _MFStatus = STR_00
@@ -368,7 +368,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             Return "CallForTXCASTRHTable_UpdateAdd: incorrect calling convention - must be Add or Update"
         End If
 
-        Dim SendString As String = Database + Di + FY2 + Options + FY + EffectiveDate + Email + TXCASTRHrec.AsString(EntryPoint._MySocketProxy.ServerDataType)
+        Dim SendString As String = TableType + Di + FY2 + TableDistrict + KeyFiller + EffectiveDate + KeyPadding + TXCASTRHrec.AsString(EntryPoint._MySocketProxy.ServerDataType)
 
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, InstructionCode, STR_00, "N", SendString)
@@ -389,7 +389,7 @@ Partial Public NotInheritable Class GlobalServerCalls
     Private Shared Sub ProcessCallForTXCASTRHTable_UpdateAdd(ByVal sender As Object, ByRef MH As MessageHeaderNET,
                                                       ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
 
-        Dim Dim_Task As String = Trim(MH.strTask_App) & "." &
+        Dim ReplyKey As String = Trim(MH.strTask_App) & "." &
                      Trim(MH.strTask_Module) & "." &
                      Trim(MH.strTask_Task) & "." &
                      MH.strCmd & "." &
@@ -398,7 +398,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         Dim Dim_RightSide As Boolean = True
 
         Select Case Dim_RightSide
-            Case Dim_Task = "HRE.HRMFMN2.GENERAL.05.02", Dim_Task = "HRE.HRMFMN2.GENERAL.05.04"
+            Case ReplyKey = "HRE.HRMFMN2.GENERAL.05.02", ReplyKey = "HRE.HRMFMN2.GENERAL.05.04"
                 If MH.strCmd = STR_05 And (MH.strOption = "02" Or MH.strOption = "04") Then
                 Else
                     Exit Sub
@@ -444,15 +444,15 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim Database As String = "TT23"
-        Dim Options As String = "000"
-        Dim FY As String = "0000"
-        Dim Email As String = Space(15)
+        Dim TableType As String = "TT23"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
 
         Dim InstructionCode As String = "03"
         _MFStatus = STR_00
 
-        Dim SendString As String = Database + Di + FY2 + Options + FY + EffectiveDate + Email
+        Dim SendString As String = TableType + Di + FY2 + TableDistrict + KeyFiller + EffectiveDate + KeyPadding
 
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, InstructionCode, STR_00, "N", SendString)
@@ -469,14 +469,14 @@ Partial Public NotInheritable Class GlobalServerCalls
     Private Shared Sub ProcessCallForTXCASTRHTable_Delete(ByVal sender As Object, ByRef MH As MessageHeaderNET,
                                                       ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
 
-        Dim Dim_RightSide As String = "HRE.HRMFMN2.GENERAL.05.03"
-        Dim Dim_Task As String = MH.strTask_App.Trim() & "." &
+        Dim ExpectedCommand As String = "HRE.HRMFMN2.GENERAL.05.03"
+        Dim ReplyKey As String = MH.strTask_App.Trim() & "." &
                      MH.strTask_Module.Trim() & "." &
                      MH.strTask_Task.Trim() & "." &
                      MH.strCmd & "." &
                      MH.strOption
 
-        If (Dim_Task = Dim_RightSide) Then
+        If (ReplyKey = ExpectedCommand) Then
             If MH.strCmd = STR_05 And MH.strOption = "03" Then
             Else
                 Exit Sub
@@ -527,12 +527,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyServerTimeout, New MySocketCallBack.NotifyServerTimeoutEventHandler(AddressOf HandleTimeout)
 
         _IsProcessing = True
-        Dim Database As String = "TT02"
+        Dim TableType As String = "TT02"
         Dim wFill As String = Space(15)
 
         ' The fixed fields put the effective date at offset 15 (4 + 4 + 7); keep their widths if
         ' this layout changes.
-        Dim SendString As String = Database + "0000" + "0000000" + EffectiveDate + wFill
+        Dim SendString As String = TableType + "0000" + "0000000" + EffectiveDate + wFill
         _TXSIT03Rec = Nothing
 
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
@@ -550,14 +550,14 @@ Partial Public NotInheritable Class GlobalServerCalls
     Private Shared Sub ProcessCallForTXSIT03Table(ByVal sender As Object, ByRef MH As MessageHeaderNET,
                                                       ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
 
-        Dim Dim_RightSide As String = "HRE.HRMFMN2.GENERAL.05.01"
-        Dim Dim_Task As String = MH.strTask_App.Trim() & "." &
+        Dim ExpectedCommand As String = "HRE.HRMFMN2.GENERAL.05.01"
+        Dim ReplyKey As String = MH.strTask_App.Trim() & "." &
                      MH.strTask_Module.Trim() & "." &
                      MH.strTask_Task.Trim() & "." &
                      MH.strCmd & "." &
                      MH.strOption
 
-        If (Dim_Task = Dim_RightSide) Then
+        If (ReplyKey = ExpectedCommand) Then
             If MH.strCmd = STR_05 And MH.strOption = "01" Then
             Else
                 Exit Sub
@@ -619,9 +619,9 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim Database As String = "TT02"
+        Dim TableType As String = "TT02"
         Dim Filler1 As String = Space(22)
-        Dim Email As String = Space(15)
+        Dim KeyPadding As String = Space(15)
 
         Dim InstructionCode As String = ""
         _MFStatus = STR_00
@@ -629,13 +629,13 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' Add and Update send prefixes of equal length: Add is 4+4+date+22 spaces, Update is 4+4+7
         ' zeros+date+15 spaces, so both put the record body at 30 plus the date length. Only where
         ' the date sits differs, and Update rebuilds the string below.
-        Dim SendString As String = Database + "0000" + EffectiveDate + Filler1 + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
+        Dim SendString As String = TableType + "0000" + EffectiveDate + Filler1 + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
 
         If Add Then
             InstructionCode = "04"
         ElseIf Update Then
             InstructionCode = "02"
-            SendString = Database + "0000" + "0000000" + EffectiveDate + Email + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
+            SendString = TableType + "0000" + "0000000" + EffectiveDate + KeyPadding + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
         Else
             RemoveHandler EntryPoint._SCB.NotifyReceiveComplete,
                 New MySocketCallBack.NotifyReceiveCompleteEventHandler(AddressOf ProcessCallForTXSIT03Table_UpdateAdd)

@@ -115,10 +115,10 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         End With
 
         _IsProcessing = True
-        Dim TaskApp As String = "TT08"
-        Dim TaskModule As String = "000"
-        Dim TaskTask As String = "0000"
-        Dim XochHd As String = Space(15)
+        Dim TableType As String = "TT08"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
         Dim strMFOperator As String = ""
 
         ' The status stays "00" unless a matching reply arrives, so a caller that gets "00" back
@@ -143,8 +143,8 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         ' EffectiveDate, 15 spaces, then the record. With an 8-character date, the record starts
         ' at 34 + len(Di) + len(FY2). Nothing here pads or checks Di, FY2 or EffectiveDate, so any
         ' change in their length shifts every field after them.
-        Dim strData As String = TaskApp &
-            Di & FY2 & TaskModule & TaskTask & EffectiveDate & XochHd &
+        Dim strData As String = TableType &
+            Di & FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding &
             TXCAPERSrec.AsString(_MySocketProxy.ServerDataType)
 
         Dim ServerTask As New ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
@@ -227,10 +227,10 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         End With
 
         _IsProcessing = True
-        Dim TaskApp As String = "TT08"
-        Dim TaskModule As String = "000"
-        Dim TaskTask As String = "0000"
-        Dim XochHd As String = Space(15)
+        Dim TableType As String = "TT08"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
         ' Option "03" marks a delete. The request carries only the key fields, with no record
         ' text.
         Dim MFOperator As String = "03"
@@ -238,8 +238,8 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         _MFStatus = STR_00
         ' The key layout matches the add/update request without the record: "TT08", Di, FY2,
         ' "000", "0000", EffectiveDate, 15 spaces.
-        Dim strData As String = TaskApp & Di &
-            FY2 & TaskModule & TaskTask & EffectiveDate & XochHd
+        Dim strData As String = TableType & Di &
+            FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding
 
         Dim ServerTask As New ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim ServerCommand As New ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(ServerTask, STR_05, MFOperator, STR_00, "N", strData)
@@ -316,12 +316,12 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
 
         ' "TT09" selects the TXCASTRS table in the request key. "TT08" serves TXCAPERS and "TT10"
         ' serves TXCARS.
-        Dim TaskApp As String = "TT09"
-        Dim TaskModule As String = "000"
-        Dim TaskTask As String = "0000"
-        Dim XochHd As String = Space(15)
-        Dim strData As String = TaskApp & Di &
-            FY2 & TaskModule & TaskTask & EffectiveDate & XochHd
+        Dim TableType As String = "TT09"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
+        Dim strData As String = TableType & Di &
+            FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding
         ' The record is cleared before sending so that an empty result or a "04" reply cannot
         ' return a record left over from an earlier call.
         _TXCASTRSRec = Nothing
@@ -423,10 +423,10 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         End With
 
         _IsProcessing = True
-        Dim TaskApp As String = "TT09"
-        Dim TaskModule As String = "000"
-        Dim TaskTask As String = "0000"
-        Dim XochHd As String = Space(15)
+        Dim TableType As String = "TT09"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
         Dim strMFOperator As String = ""
 
         _MFStatus = STR_00
@@ -443,8 +443,8 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
 
         ' The record text follows the 15-space field directly. Its layout comes from AsString for
         ' the current ServerDataType.
-        Dim strData As String = TaskApp &
-            Di & FY2 & TaskModule & TaskTask & EffectiveDate & XochHd &
+        Dim strData As String = TableType &
+            Di & FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding &
             TXCASTRSrec.AsString(_MySocketProxy.ServerDataType)
 
         Dim ServerTask As New ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
@@ -514,15 +514,15 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
         End With
 
         _IsProcessing = True
-        Dim TaskApp As String = "TT09"
-        Dim TaskModule As String = "000"
-        Dim TaskTask As String = "0000"
-        Dim XochHd As String = Space(15)
+        Dim TableType As String = "TT09"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
         Dim MFOperator As String = "03"
 
         _MFStatus = STR_00
-        Dim strData As String = TaskApp & Di &
-            FY2 & TaskModule & TaskTask & EffectiveDate & XochHd
+        Dim strData As String = TableType & Di &
+            FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding
 
         Dim ServerTask As New ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim ServerCommand As New ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(ServerTask, STR_05, MFOperator, STR_00, "N", strData)
@@ -591,15 +591,15 @@ ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
 
         _IsProcessing = True
 
-        Dim TaskApp As String = "TT10"
-        Dim TaskModule As String = "000"
-        Dim TaskTask As String = "0000"
-        Dim XochHd As String = Space(15)
+        Dim TableType As String = "TT10"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
         ' The read request has no effective-date key, so eight zeros hold the date's place and
         ' keep the later fields at their usual offsets.
         Dim EffDt As String = "00000000"
-        Dim strData As String = TaskApp & Di &
-            FY2 & TaskModule & TaskTask & EffDt & XochHd
+        Dim strData As String = TableType & Di &
+            FY2 & TableDistrict & KeyFiller & EffDt & KeyPadding
         ' The record is cleared before sending so that an empty result or a "04" reply cannot
         ' return a record left over from an earlier call.
         _TXCARSRec = Nothing

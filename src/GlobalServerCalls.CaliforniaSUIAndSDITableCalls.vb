@@ -32,15 +32,15 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' Task, command and option are the same for every table. This security prefix is what
         ' selects the unemployment table (TT07). The disability table uses TT11 and the pension
         ' table uses TT08.
-        Dim strSecurity As String = "TT07"
-        Dim strSupervisor As String = "000"
-        Dim strSystem As String = "0000"
-        Dim strUser As String = Space(15)
+        Dim strTableType As String = "TT07"
+        Dim strTableDistrict As String = "000"
+        Dim strKeyFiller As String = "0000"
+        Dim strKeyPadding As String = Space(15)
 
         ' Fixed-width key with no padding applied here, so Di, FY2 and EffectiveDate must already
         ' be at the width the server expects. Excluding those three, the pieces are 4 + 3 + 4 + 15
         ' = 26 characters.
-        Dim strArguments As String = strSecurity & Di & FY2 & strSupervisor & strSystem & EffectiveDate & strUser
+        Dim strArguments As String = strTableType & Di & FY2 & strTableDistrict & strKeyFiller & EffectiveDate & strKeyPadding
 
         ' Starts from an empty record, so an empty record is returned whenever nothing is parsed
         ' from the reply.
@@ -123,21 +123,21 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
         _IsProcessing = True
 
-        Dim strSecurity As String = "TT07"
-        Dim strSupervisor As String = "000"
-        Dim strSystem As String = "0000"
-        Dim strUser As String = Space(15)
+        Dim strTableType As String = "TT07"
+        Dim strTableDistrict As String = "000"
+        Dim strKeyFiller As String = "0000"
+        Dim strKeyPadding As String = Space(15)
 
-        Dim strtransition As String = ""
+        Dim strOption As String = ""
         ' Holds "00" until the handler copies the reply status in.
         _MFStatus = STR_00
 
         ' Add is checked first, so Add wins when both flags are True. Option "04" adds and "02"
         ' updates.
         If Add = True Then
-            strtransition = "04"
+            strOption = "04"
         ElseIf Update = True Then
-            strtransition = "02"
+            strOption = "02"
         Else
             ' Returns before anything is sent.
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXSUI05Table_UpdateAdd
@@ -148,10 +148,10 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         ' The record is serialized in the server's data type and appended after the same 26 fixed
         ' characters plus the key.
-        Dim strArguments As String = strSecurity & Di & FY2 & strSupervisor & strSystem & EffectiveDate & strUser & TXSUI05rec.AsString(_MySocketProxy.ServerDataType)
+        Dim strArguments As String = strTableType & Di & FY2 & strTableDistrict & strKeyFiller & EffectiveDate & strKeyPadding & TXSUI05rec.AsString(_MySocketProxy.ServerDataType)
 
         Dim _ServerTaskInfo As New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strtransition, STR_00, "N", strArguments)
+        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strOption, STR_00, "N", strArguments)
         _MySocketProxy.SendCommand(_ServerTaskInfo, _ServerCommandInfo)
 
         Do While _IsProcessing
@@ -209,17 +209,17 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
         _IsProcessing = True
 
-        Dim strSecurity As String = "TT07"
-        Dim strSupervisor As String = "000"
-        Dim strSystem As String = "0000"
-        Dim strUser As String = Space(15)
-        Dim strTransition As String = "03"
+        Dim strTableType As String = "TT07"
+        Dim strTableDistrict As String = "000"
+        Dim strKeyFiller As String = "0000"
+        Dim strKeyPadding As String = Space(15)
+        Dim strOption As String = "03"
         _MFStatus = STR_00
 
-        Dim strArguments As String = strSecurity & Di & FY2 & strSupervisor & strSystem & EffectiveDate & strUser
+        Dim strArguments As String = strTableType & Di & FY2 & strTableDistrict & strKeyFiller & EffectiveDate & strKeyPadding
 
         Dim _ServerTaskInfo As New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strTransition, STR_00, "N", strArguments)
+        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strOption, STR_00, "N", strArguments)
         _MySocketProxy.SendCommand(_ServerTaskInfo, _ServerCommandInfo)
 
         Do While _IsProcessing
@@ -269,12 +269,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         _IsProcessing = True
 
         ' TT11 selects the disability table; everything else matches the unemployment read.
-        Dim strSecurity As String = "TT11"
-        Dim strSupervisor As String = "000"
-        Dim strSystem As String = "0000"
-        Dim strUser As String = Space(15)
+        Dim strTableType As String = "TT11"
+        Dim strTableDistrict As String = "000"
+        Dim strKeyFiller As String = "0000"
+        Dim strKeyPadding As String = Space(15)
 
-        Dim strArguments As String = strSecurity & Di & FY2 & strSupervisor & strSystem & EffectiveDate & strUser
+        Dim strArguments As String = strTableType & Di & FY2 & strTableDistrict & strKeyFiller & EffectiveDate & strKeyPadding
 
         _TXSDI05Rec = New TXSDI05
         Dim _ServerTaskInfo As New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
@@ -336,19 +336,19 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
         _IsProcessing = True
 
-        Dim strSecurity As String = "TT11"
-        Dim strSupervisor As String = "000"
-        Dim strSystem As String = "0000"
-        Dim strUser As String = Space(15)
+        Dim strTableType As String = "TT11"
+        Dim strTableDistrict As String = "000"
+        Dim strKeyFiller As String = "0000"
+        Dim strKeyPadding As String = Space(15)
 
-        Dim strtransition As String = ""
+        Dim strOption As String = ""
         _MFStatus = STR_00
 
         ' Add wins over Update. Neither flag returns a message string without sending.
         If Add = True Then
-            strtransition = "04"
+            strOption = "04"
         ElseIf Update = True Then
-            strtransition = "02"
+            strOption = "02"
         Else
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForTXSDI05Table_UpdateAdd
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
@@ -357,10 +357,10 @@ Partial Public NotInheritable Class GlobalServerCalls
         End If
 
         ' The disability record is serialized in the server data type after the key.
-        Dim strArguments As String = strSecurity & Di & FY2 & strSupervisor & strSystem & EffectiveDate & strUser & TXSDI05rec.AsString(_MySocketProxy.ServerDataType)
+        Dim strArguments As String = strTableType & Di & FY2 & strTableDistrict & strKeyFiller & EffectiveDate & strKeyPadding & TXSDI05rec.AsString(_MySocketProxy.ServerDataType)
 
         Dim _ServerTaskInfo As New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strtransition, STR_00, "N", strArguments)
+        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strOption, STR_00, "N", strArguments)
         _MySocketProxy.SendCommand(_ServerTaskInfo, _ServerCommandInfo)
 
         Do While _IsProcessing
@@ -415,17 +415,17 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
         _IsProcessing = True
 
-        Dim strSecurity As String = "TT11"
-        Dim strSupervisor As String = "000"
-        Dim strSystem As String = "0000"
-        Dim strUser As String = Space(15)
-        Dim strTransition As String = "03"
+        Dim strTableType As String = "TT11"
+        Dim strTableDistrict As String = "000"
+        Dim strKeyFiller As String = "0000"
+        Dim strKeyPadding As String = Space(15)
+        Dim strOption As String = "03"
         _MFStatus = STR_00
 
-        Dim strArguments As String = strSecurity & Di & FY2 & strSupervisor & strSystem & EffectiveDate & strUser
+        Dim strArguments As String = strTableType & Di & FY2 & strTableDistrict & strKeyFiller & EffectiveDate & strKeyPadding
 
         Dim _ServerTaskInfo As New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strTransition, STR_00, "N", strArguments)
+        Dim _ServerCommandInfo As New TELTANORDataStructures.ServerCommandInfo(_ServerTaskInfo, STR_05, strOption, STR_00, "N", strArguments)
         _MySocketProxy.SendCommand(_ServerTaskInfo, _ServerCommandInfo)
 
         Do While _IsProcessing
@@ -475,12 +475,12 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         ' TT08 selects the pension table. The reply goes to ProcessCallForTXCAPERSTable, which
         ' must clear _IsProcessing or this call never returns.
-        Dim strSecurity As String = "TT08"
-        Dim strSupervisor As String = "000"
-        Dim strSystem As String = "0000"
-        Dim strUser As String = Space(15)
+        Dim strTableType As String = "TT08"
+        Dim strTableDistrict As String = "000"
+        Dim strKeyFiller As String = "0000"
+        Dim strKeyPadding As String = Space(15)
 
-        Dim strArguments As String = strSecurity & Di & FY2 & strSupervisor & strSystem & EffectiveDate & strUser
+        Dim strArguments As String = strTableType & Di & FY2 & strTableDistrict & strKeyFiller & EffectiveDate & strKeyPadding
 
         ' Empty record returned if the reply fills nothing in.
         _TXCAPERSRec = New TXCAPERS

@@ -44,11 +44,11 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' The flag is raised before the send so that a reply arriving during SendCommand cannot be
         ' cleared before the wait loop starts.
         _IsProcessing = True
-        Dim STR_TRANS As String = "TT01"
-        Dim STR_I_SORTCODE As String = "000"
-        Dim STR_I_KEYCODE As String = "0000"
-        Dim STR_I_TABLELENGTH As String = Space(15)
-        Dim STR_I_EMPLOYEEID As String = "03" ' Delete command request
+        Dim STR_TABLE_TYPE As String = "TT01"
+        Dim STR_TABLE_DISTRICT As String = "000"
+        Dim STR_KEY_FILLER As String = "0000"
+        Dim STR_KEY_PADDING As String = Space(15)
+        Dim STR_OPTION As String = "03" ' Delete command request
         ' This value is returned unchanged if the wait ends without the reply handler running, so
         ' "00" alone does not show that the server answered.
         _MFStatus = STR_00 ' assume success
@@ -56,13 +56,13 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' Body layout is TT01 + Di + FY2 + "000" + "0000" + EffectiveDate + 15 spaces. Nothing is
         ' padded, so the caller fields must already be at their fixed widths; the constant parts
         ' add 4 + 3 + 4 + 15 = 26 characters.
-        Dim STR_BODY As String = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
+        Dim STR_BODY As String = STR_TABLE_TYPE + Di + FY2 + STR_TABLE_DISTRICT + STR_KEY_FILLER + EffectiveDate + STR_KEY_PADDING
         '--------------------------------------------------------
         ' Build the Command object
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         ' The option argument picks the action: "01" get, "02" update, "03" delete and "04" add.
         ' Each reply handler accepts only the option its call sent.
-        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_I_EMPLOYEEID, STR_00, "N", STR_BODY)
+        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_OPTION, STR_00, "N", STR_BODY)
         '--------------------------------------------------------
 
         ' Send the command to the server
@@ -162,15 +162,15 @@ Partial Public NotInheritable Class GlobalServerCalls
         '   TL06C.DAT contains the CA Code information used by the Payroll register.
 
         _IsProcessing = True
-        Dim STR_TRANS As String = "TT06"
-        Dim STR_I_SORTCODE As String = "000"
-        Dim STR_I_KEYCODE As String = "0000"
-        Dim STR_I_TABLELENGTH As String = Space(15)
+        Dim STR_TABLE_TYPE As String = "TT06"
+        Dim STR_TABLE_DISTRICT As String = "000"
+        Dim STR_KEY_FILLER As String = "0000"
+        Dim STR_KEY_PADDING As String = Space(15)
 
         ' The body has the same layout as the federal delete with TT06 in front. The function
         ' returns an empty record (zero date) on an error "04" or an empty completed reply, as the
         ' TT06 form tests the date without a Nothing check; Nothing only when parsing fails.
-        Dim STR_BODY As String = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
+        Dim STR_BODY As String = STR_TABLE_TYPE + Di + FY2 + STR_TABLE_DISTRICT + STR_KEY_FILLER + EffectiveDate + STR_KEY_PADDING
         '--------------------------------------------------------
         ' Build the Command object
         _TXSIT05Rec = New TXSIT05   ' Empty until the call back sets it. 
@@ -296,25 +296,25 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim STR_TRANS As String
-        Dim STR_I_SORTCODE As String
-        Dim STR_I_KEYCODE As String
-        Dim STR_I_TABLELENGTH As String
-        Dim STR_I_EMPLOYEEID As String
+        Dim STR_TABLE_TYPE As String
+        Dim STR_TABLE_DISTRICT As String
+        Dim STR_KEY_FILLER As String
+        Dim STR_KEY_PADDING As String
+        Dim STR_OPTION As String
 
-        STR_TRANS = "TT06"
-        STR_I_SORTCODE = "000"
-        STR_I_KEYCODE = "0000"
-        STR_I_TABLELENGTH = Space(15)
-        STR_I_EMPLOYEEID = ""
+        STR_TABLE_TYPE = "TT06"
+        STR_TABLE_DISTRICT = "000"
+        STR_KEY_FILLER = "0000"
+        STR_KEY_PADDING = Space(15)
+        STR_OPTION = ""
 
         _MFStatus = STR_00 ' Assume success to start
         ' Add takes precedence when both flags are True. With neither flag set, the function
         ' returns an error sentence instead of a two-character status and sends nothing.
         If Add = True Then
-            STR_I_EMPLOYEEID = "04"
+            STR_OPTION = "04"
         ElseIf Update = True Then
-            STR_I_EMPLOYEEID = "02"
+            STR_OPTION = "02"
         Else
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForCaliforniaStateTaxTable_UpdateAdd
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
@@ -327,7 +327,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         Dim STR_BODY As String
         ' This is the same 26-character fixed block plus the caller fields as the other TT06
         ' calls; the record text follows it.
-        STR_BODY = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
+        STR_BODY = STR_TABLE_TYPE + Di + FY2 + STR_TABLE_DISTRICT + STR_KEY_FILLER + EffectiveDate + STR_KEY_PADDING
 
         ' The record is serialized with the same server data type that the Get reply handler uses
         ' to parse it.
@@ -339,7 +339,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         '--------------------------------------------------------
         ' Build the Command object
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_I_EMPLOYEEID, STR_00, "N", STR_BODY)
+        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_OPTION, STR_00, "N", STR_BODY)
         '--------------------------------------------------------
 
         ' Send the command to the server
@@ -448,21 +448,21 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' TT06M = Mtax - California SIT, Withhold on Multiple Jobs (input with clerical but considered payroll input) 
 
         _IsProcessing = True
-        Dim STR_TRANS As String = "TT06"
-        Dim STR_I_SORTCODE As String = "000"
-        Dim STR_I_KEYCODE As String = "0000"
-        Dim STR_I_TABLELENGTH As String = Space(15)
-        Dim STR_I_EMPLOYEEID As String = "03" ' Delete command request
+        Dim STR_TABLE_TYPE As String = "TT06"
+        Dim STR_TABLE_DISTRICT As String = "000"
+        Dim STR_KEY_FILLER As String = "0000"
+        Dim STR_KEY_PADDING As String = Space(15)
+        Dim STR_OPTION As String = "03" ' Delete command request
         _MFStatus = STR_00 ' assume success
 
         ' Body layout is TT06 + Di + FY2 + "000" + "0000" + EffectiveDate + 15 spaces, with the
         ' caller fields at their fixed widths.
-        Dim STR_BODY As String = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
+        Dim STR_BODY As String = STR_TABLE_TYPE + Di + FY2 + STR_TABLE_DISTRICT + STR_KEY_FILLER + EffectiveDate + STR_KEY_PADDING
         '--------------------------------------------------------
         ' Build the Command object
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         ' Option "03" selects delete, and the reply handler accepts only "05.03".
-        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_I_EMPLOYEEID, STR_00, "N", STR_BODY)
+        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_OPTION, STR_00, "N", STR_BODY)
         '--------------------------------------------------------
 
         ' Send the command to the server
@@ -557,14 +557,14 @@ Partial Public NotInheritable Class GlobalServerCalls
         '   TL03.DAT contains the FICA Tax information used by the Payroll register.
 
         _IsProcessing = True
-        Dim STR_TRANS As String = "TT03"
-        Dim STR_I_SORTCODE As String = "000"
-        Dim STR_I_KEYCODE As String = "0000"
-        Dim STR_I_TABLELENGTH As String = Space(15)
+        Dim STR_TABLE_TYPE As String = "TT03"
+        Dim STR_TABLE_DISTRICT As String = "000"
+        Dim STR_KEY_FILLER As String = "0000"
+        Dim STR_KEY_PADDING As String = Space(15)
 
         ' Body layout is TT03 + Di + FY2 + "000" + "0000" + EffectiveDate + 15 spaces. The
         ' function returns Nothing on "04", on an empty completed reply or when parsing fails.
-        Dim STR_BODY As String = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
+        Dim STR_BODY As String = STR_TABLE_TYPE + Di + FY2 + STR_TABLE_DISTRICT + STR_KEY_FILLER + EffectiveDate + STR_KEY_PADDING
         '--------------------------------------------------------
         ' Build the Command object
         _TXFICARec = Nothing    ' Set to nothing since the call back sets this value
@@ -685,25 +685,25 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim STR_TRANS As String
-        Dim STR_I_SORTCODE As String
-        Dim STR_I_KEYCODE As String
-        Dim STR_I_TABLELENGTH As String
-        Dim STR_I_EMPLOYEEID As String
+        Dim STR_TABLE_TYPE As String
+        Dim STR_TABLE_DISTRICT As String
+        Dim STR_KEY_FILLER As String
+        Dim STR_KEY_PADDING As String
+        Dim STR_OPTION As String
 
-        STR_TRANS = "TT03"
-        STR_I_SORTCODE = "000"
-        STR_I_KEYCODE = "0000"
-        STR_I_TABLELENGTH = Space(15)
-        STR_I_EMPLOYEEID = ""
+        STR_TABLE_TYPE = "TT03"
+        STR_TABLE_DISTRICT = "000"
+        STR_KEY_FILLER = "0000"
+        STR_KEY_PADDING = Space(15)
+        STR_OPTION = ""
 
         _MFStatus = STR_00 ' Assume success to start
         ' Add takes precedence when both flags are True. With neither flag set, the function
         ' returns an error sentence and nothing is sent.
         If Add = True Then
-            STR_I_EMPLOYEEID = "04"
+            STR_OPTION = "04"
         ElseIf Update = True Then
-            STR_I_EMPLOYEEID = "02"
+            STR_OPTION = "02"
         Else
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForFICATable_UpdateAdd
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
@@ -714,7 +714,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
 
         Dim STR_BODY As String
-        STR_BODY = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
+        STR_BODY = STR_TABLE_TYPE + Di + FY2 + STR_TABLE_DISTRICT + STR_KEY_FILLER + EffectiveDate + STR_KEY_PADDING
 
         ' The record text follows the 26-character fixed block plus the caller fields and is
         ' serialized with the server data type used when parsing Get replies.
@@ -726,7 +726,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         '--------------------------------------------------------
         ' Build the Command object
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_I_EMPLOYEEID, STR_00, "N", STR_BODY)
+        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_OPTION, STR_00, "N", STR_BODY)
         '--------------------------------------------------------
 
         ' Send the command to the server
@@ -833,21 +833,21 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
         _IsProcessing = True
-        Dim STR_TRANS As String = "TT03"
-        Dim STR_I_SORTCODE As String = "000"
-        Dim STR_I_KEYCODE As String = "0000"
-        Dim STR_I_TABLELENGTH As String = Space(15)
-        Dim STR_I_EMPLOYEEID As String = "03" ' Delete command request
+        Dim STR_TABLE_TYPE As String = "TT03"
+        Dim STR_TABLE_DISTRICT As String = "000"
+        Dim STR_KEY_FILLER As String = "0000"
+        Dim STR_KEY_PADDING As String = Space(15)
+        Dim STR_OPTION As String = "03" ' Delete command request
         _MFStatus = STR_00 ' assume success
 
         ' Body layout is TT03 + Di + FY2 + "000" + "0000" + EffectiveDate + 15 spaces, with the
         ' caller fields at their fixed widths.
-        Dim STR_BODY As String = STR_TRANS + Di + FY2 + STR_I_SORTCODE + STR_I_KEYCODE + EffectiveDate + STR_I_TABLELENGTH
+        Dim STR_BODY As String = STR_TABLE_TYPE + Di + FY2 + STR_TABLE_DISTRICT + STR_KEY_FILLER + EffectiveDate + STR_KEY_PADDING
         '--------------------------------------------------------
         ' Build the Command object
         Dim TaskInfo As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         ' Option "03" selects delete, and the reply handler accepts only "05.03".
-        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_I_EMPLOYEEID, STR_00, "N", STR_BODY)
+        Dim CmdInfo As New ServerCommandInfo(TaskInfo, STR_05, STR_OPTION, STR_00, "N", STR_BODY)
         '--------------------------------------------------------
 
         ' Send the command to the server

@@ -222,12 +222,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' two-character Di and FY2, "000" starts at 9, "0000" at 12 and EffectiveDate at 16,
         ' followed by 15 spaces.
         Dim Table As String = "TT16"
-        Dim FD As String = "000"
-        Dim GGGG As String = "0000"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
 
-        Dim STR_15 As String = Space(15)
+        Dim KeyPadding As String = Space(15)
 
-        Dim SearchString As String = Table & Di & FY2 & FD & GGGG & EffectiveDate & STR_15
+        Dim SearchString As String = Table & Di & FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding
         ' This is cleared so that any reply without parsed data returns Nothing.
         _TXUTRETRec = Nothing
 
@@ -302,10 +302,10 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
         Dim Table As String = "TT16"
-        Dim FD As String = "000"
-        Dim GGGG As String = "0000"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
 
-        Dim STR_15 As String = Space(15)
+        Dim KeyPadding As String = Space(15)
 
         Dim SearchString As String = ""
         Dim Opt As String = ""
@@ -327,7 +327,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         ' The record text follows the same fixed-width key used for reads, so its position depends
         ' on Di, FY2 and EffectiveDate having exact widths.
-        SearchString = Table & Di & FY2 & FD & GGGG & EffectiveDate & STR_15 & txutretrec.AsString(_MySocketProxy.ServerDataType)
+        SearchString = Table & Di & FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding & txutretrec.AsString(_MySocketProxy.ServerDataType)
 
         Dim ST As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim SI As New ServerCommandInfo(ST, STR_05, Opt, STR_00, "N", SearchString)
@@ -343,11 +343,11 @@ Partial Public NotInheritable Class GlobalServerCalls
 
     Private Shared Sub ProcessCallForUtahStateRetirementTable_UpdateAdd(sender As Object, ByRef MH As TELTANORSocketProxy.MessageHeaderNET, strInfo As String, ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
 
-        Dim TaskModule As String = Trim$(MH.strTask_App) & "." & Trim$(MH.strTask_Module) & "." &
+        Dim ReplyKey As String = Trim$(MH.strTask_App) & "." & Trim$(MH.strTask_Module) & "." &
                 Trim$(MH.strTask_Task) & "." & MH.strCmd & "." & MH.strOption
         ' One handler serves both update (02) and add (04) replies.
         Select Case True
-            Case TaskModule = "HRE.HRMFMN2.GENERAL.05.02", TaskModule = "HRE.HRMFMN2.GENERAL.05.04"
+            Case ReplyKey = "HRE.HRMFMN2.GENERAL.05.02", ReplyKey = "HRE.HRMFMN2.GENERAL.05.04"
                 If MH.strCmd = STR_05 And (MH.strOption = "02" Or MH.strOption = "04") Then
                     RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessCallForUtahStateRetirementTable_UpdateAdd
                     RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
@@ -383,15 +383,15 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
         Dim Table As String = "TT16"
-        Dim FD As String = "000"
-        Dim GGGG As String = "0000"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
 
-        Dim STR_15 As String = Space(15)
+        Dim KeyPadding As String = Space(15)
 
         ' Option 03 deletes the row with this key. No record data is sent.
         Dim COption As String = "03"
         _MFStatus = STR_00
-        Dim SearchString As String = Table & Di & FY2 & FD & GGGG & EffectiveDate & STR_15
+        Dim SearchString As String = Table & Di & FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding
 
         Dim ST As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
         Dim SI As New ServerCommandInfo(ST, STR_05, COption, STR_00, "N", SearchString)
@@ -446,12 +446,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' "TT15" is the only difference from the retirement read key. Everything after it has the
         ' same layout.
         Dim Table As String = "TT15"
-        Dim FD As String = "000"
-        Dim GGGG As String = "0000"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
 
-        Dim STR_15 As String = Space(15)
+        Dim KeyPadding As String = Space(15)
 
-        Dim SearchString As String = Table & Di & FY2 & FD & GGGG & EffectiveDate & STR_15
+        Dim SearchString As String = Table & Di & FY2 & TableDistrict & KeyFiller & EffectiveDate & KeyPadding
         _TXSIT45Rec = Nothing
 
         Dim ST As New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")

@@ -25,17 +25,17 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' The key prefix is "TT15" + Di + FY2 + "000" + "0000" + EffectiveDate + 15 spaces. The
         ' literals add 11 fixed characters plus the 15 spaces. Field positions on the server only
         ' line up if callers pass Di, FY2 and EffectiveDate at fixed widths.
-        Dim M0 As String = "TT15"
-        Dim M1 As String = "000"
-        Dim M2 As String = "0000"
-        Dim M3 As String = Space(15)
-        Dim Option_Renamed As String = ""
+        Dim TableType As String = "TT15"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
+        Dim CmdOption As String = ""
         _MFStatus = STR_00
 
         If Add Then
-            Option_Renamed = "04"
+            CmdOption = "04"
         ElseIf Update Then
-            Option_Renamed = "02"
+            CmdOption = "02"
         Else
             RemoveHandler EntryPoint._SCB.NotifyReceiveComplete, AddressOf ProcessCallForUtahStateIncomeTaxTable_UpdateAdd
             RemoveHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
@@ -46,13 +46,13 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         ' Make the request to Server
 
-        Dim requestText As String = M0 & Di & FY2 & M1 & M2 & EffectiveDate + M3 + txsit45rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
+        Dim requestText As String = TableType & Di & FY2 & TableDistrict & KeyFiller & EffectiveDate + KeyPadding + txsit45rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
 
         ' The task and command "05" must stay identical to the string the reply handler compares,
         ' "HRE.HRMFMN2.GENERAL.05.0x". Otherwise the reply is ignored and the wait loop below
         ' never ends.
         Dim TaskInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim CommandInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(TaskInfo, STR_05, Option_Renamed, STR_00, "N", requestText)
+        Dim CommandInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(TaskInfo, STR_05, CmdOption, STR_00, "N", requestText)
 
         EntryPoint._MySocketProxy.SendCommand(TaskInfo, CommandInfo)
 
@@ -126,17 +126,17 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim M0 As String = "TT15"
-        Dim M1 As String = "000"
-        Dim M2 As String = "0000"
-        Dim M3 As String = Space(15)
-        Dim Option_Renamed As String = "03"
+        Dim TableType As String = "TT15"
+        Dim TableDistrict As String = "000"
+        Dim KeyFiller As String = "0000"
+        Dim KeyPadding As String = Space(15)
+        Dim CmdOption As String = "03"
         _MFStatus = STR_00
 
-        Dim requestText As String = M0 & Di & FY2 & M1 & M2 & EffectiveDate + M3
+        Dim requestText As String = TableType & Di & FY2 & TableDistrict & KeyFiller & EffectiveDate + KeyPadding
 
         Dim TaskInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        Dim CommandInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(TaskInfo, STR_05, Option_Renamed, STR_00, "N", requestText)
+        Dim CommandInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(TaskInfo, STR_05, CmdOption, STR_00, "N", requestText)
 
         EntryPoint._MySocketProxy.SendCommand(TaskInfo, CommandInfo)
 
@@ -595,18 +595,18 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         _IsProcessing = True
 
-        Dim MB1 As String = FY
+        Dim requestText As String = FY
         ' If Codes is empty, UBound is -1, and ReDim to -1 gives a zero-length array.
         ReDim _PayrollCodes(UBound(Codes))
 
         ' Codes are joined with no separator after FY. For example, codes "AB" and "CD" give FY &
         ' "ABCD". The server can only split them if every code has the same width.
         For i As Integer = LBound(Codes) To UBound(Codes)
-            MB1 = MB1 & Codes(i)
+            requestText = requestText & Codes(i)
         Next
 
         Dim TaskInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMNT", "GENERAL")
-        Dim CommandInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(TaskInfo, "13", "01", STR_00, "N", MB1)
+        Dim CommandInfo As New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(TaskInfo, "13", "01", STR_00, "N", requestText)
 
         ' The code count goes in its own header parameter, so the server knows how many codes
         ' follow FY.
