@@ -317,31 +317,31 @@ Partial Public Class frmMain
                             ' The security object is built and initialized once, then reused on
                             ' later selections. Change and add also need inspect rights, but add
                             ' without preload needs only AddOK.
-                            If pblnHasAccessSecurity.Initialized = False Then
-                                pblnHasAccessSecurity = New UserSecurityManager.USERSEC_PP0022
-                                pblnHasAccessSecurity.Initialize()
+                            If mDAPNSecurity.Initialized = False Then
+                                mDAPNSecurity = New UserSecurityManager.USERSEC_PP0022
+                                mDAPNSecurity.Initialize()
                             End If
-                            lblnHasAccessToList = pblnHasAccessSecurity.ListOK
-                            lblnHasAccessToInspect = pblnHasAccessSecurity.InspectOK
-                            lblnHasAccessToChange = pblnHasAccessSecurity.InspectOK AndAlso pblnHasAccessSecurity.ChangeOK
-                            lblnHasAccessToAdd = pblnHasAccessSecurity.InspectOK AndAlso pblnHasAccessSecurity.AddOK
-                            lblnHasAccessToAddNoPreload = pblnHasAccessSecurity.AddOK
+                            lblnHasAccessToList = mDAPNSecurity.ListOK
+                            lblnHasAccessToInspect = mDAPNSecurity.InspectOK
+                            lblnHasAccessToChange = mDAPNSecurity.InspectOK AndAlso mDAPNSecurity.ChangeOK
+                            lblnHasAccessToAdd = mDAPNSecurity.InspectOK AndAlso mDAPNSecurity.AddOK
+                            lblnHasAccessToAddNoPreload = mDAPNSecurity.AddOK
                             lblnHasAccessToDelete = False
                             lblnCopyDAPN = True
-                            lblnHasAccessToCopyDAPN = pblnHasAccessSecurity.CopyOK
+                            lblnHasAccessToCopyDAPN = mDAPNSecurity.CopyOK
                         Case "DAP"
-                            If pblnHasAccessSecurityDAP.Initialized = False Then
-                                pblnHasAccessSecurityDAP = New UserSecurityManager.USERSEC_PP0020
-                                pblnHasAccessSecurityDAP.Initialize()
+                            If mDAPSecurity.Initialized = False Then
+                                mDAPSecurity = New UserSecurityManager.USERSEC_PP0020
+                                mDAPSecurity.Initialize()
                             End If
-                            lblnHasAccessToList = pblnHasAccessSecurityDAP.ListOK
-                            lblnHasAccessToInspect = pblnHasAccessSecurityDAP.InspectOK
-                            lblnHasAccessToChange = pblnHasAccessSecurityDAP.InspectOK AndAlso pblnHasAccessSecurityDAP.ChangeOK
-                            lblnHasAccessToAdd = pblnHasAccessSecurityDAP.InspectOK AndAlso pblnHasAccessSecurityDAP.AddOK
-                            lblnHasAccessToAddNoPreload = pblnHasAccessSecurityDAP.AddOK
+                            lblnHasAccessToList = mDAPSecurity.ListOK
+                            lblnHasAccessToInspect = mDAPSecurity.InspectOK
+                            lblnHasAccessToChange = mDAPSecurity.InspectOK AndAlso mDAPSecurity.ChangeOK
+                            lblnHasAccessToAdd = mDAPSecurity.InspectOK AndAlso mDAPSecurity.AddOK
+                            lblnHasAccessToAddNoPreload = mDAPSecurity.AddOK
                             lblnHasAccessToDelete = False
                             lblnCopyDAPN = True
-                            lblnHasAccessToCopyDAPN = pblnHasAccessSecurityDAP.CopyOK
+                            lblnHasAccessToCopyDAPN = mDAPSecurity.CopyOK
                         ' Salary schedule files show the copy button and always enable it in this
                         ' branch.
                         Case "SS", "SSN"

@@ -374,9 +374,9 @@ Partial Public Class frmMain
             End If
 
             If ShowForm Then
-                ' The query form receives every grid row from GetAllSibilings together with the
+                ' The query form receives every grid row from GetAllGridRows together with the
                 ' record built above.
-                Dim SFMQuery As New frmSimpleQuery(GetAllSibilings, rd, FormMode)
+                Dim SFMQuery As New frmSimpleQuery(GetAllGridRows, rd, FormMode)
                 SFMQuery.ShowDialog()
                 SFMQuery.Dispose()
             End If
@@ -397,7 +397,7 @@ Partial Public Class frmMain
     ''' </summary>
     ''' <returns>A list of records, each made of the first two columns padded to 30</returns>
     ''' <remarks></remarks>
-    Private Function GetAllSibilings() As String()
+    Private Function GetAllGridRows() As String()
         Dim arrItems() As String = Nothing
         Dim strKey As String
         Dim strMFCode As String

@@ -204,8 +204,8 @@ Partial Public Class frmMain
     Friend Shared _LinkNodes() As LinkNode = Nothing
 
 #Region "IT Resizing Variables"
-    Private pblnHasAccessSecurityDAP As UserSecurityManager.USERSEC_PP0020
-    Private pblnHasAccessSecurity As UserSecurityManager.USERSEC_PP0022
+    Private mDAPSecurity As UserSecurityManager.USERSEC_PP0020
+    Private mDAPNSecurity As UserSecurityManager.USERSEC_PP0022
 #End Region
 
     ''' <summary>
