@@ -103,11 +103,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                      MH.strCmd & "." &
                      MH.strOption
 
-        Dim Dim_RightSide As Boolean = True
-
         ' Select Case True runs the first Case whose expression is True, here the Add or Update
         ' reply for this task.
-        Select Case Dim_RightSide
+        Select Case True
             Case ReplyKey = "HRE.HRMFMN2.GENERAL.05.02", ReplyKey = "HRE.HRMFMN2.GENERAL.05.04"
                 If MH.strCmd = STR_05 And (MH.strOption = "02" Or MH.strOption = "04") Then
                 Else
@@ -395,9 +393,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                      MH.strCmd & "." &
                      MH.strOption
 
-        Dim Dim_RightSide As Boolean = True
-
-        Select Case Dim_RightSide
+        Select Case True
             Case ReplyKey = "HRE.HRMFMN2.GENERAL.05.02", ReplyKey = "HRE.HRMFMN2.GENERAL.05.04"
                 If MH.strCmd = STR_05 And (MH.strOption = "02" Or MH.strOption = "04") Then
                 Else
