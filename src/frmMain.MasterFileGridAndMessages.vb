@@ -74,8 +74,8 @@ Partial Public Class frmMain
                     mcdColumnData(cntr).ColumnNumber = CShort(Mid(arrCodeStrings(cntr), 2, 2)) '- 1 won't work, just index at 0
                     mcdColumnData(cntr).BeginField = CShort(Mid(arrCodeStrings(cntr), 4, 3))
                     mcdColumnData(cntr).FieldLength = CShort(Mid(arrCodeStrings(cntr), 7, 2))
-                    mcdColumnData(cntr).DataType = CStr(Mid(arrCodeStrings(cntr), 9, 1))
-                    mcdColumnData(cntr).ColumnHeading = CStr(Trim(Mid(arrCodeStrings(cntr), 10, 60)))
+                    mcdColumnData(cntr).DataType = Mid(arrCodeStrings(cntr), 9, 1)
+                    mcdColumnData(cntr).ColumnHeading = Trim(Mid(arrCodeStrings(cntr), 10, 60))
                 Next cntr
             Catch ex As Exception
 
@@ -124,7 +124,7 @@ Partial Public Class frmMain
                         Case ListSortDirection.Descending
                             _ColumnSortDirections(SortColumn) = SortOrder.Descending
                     End Select
-                    SortResultsGrid(CInt(SortColumn), _ColumnSortDirections(SortColumn)) 'resort if the masterfile combo changes and sorttype needs to reflect a previous sort
+                    SortResultsGrid(SortColumn, _ColumnSortDirections(SortColumn)) 'resort if the masterfile combo changes and sorttype needs to reflect a previous sort
                 End If
 
                 If UBound(mstrGridData) >= 0 AndAlso mstrGridData(0) IsNot Nothing Then
@@ -258,8 +258,8 @@ Partial Public Class frmMain
                 cdColumnData(cntr).ColumnNumber = CInt(Mid(arrCodeStrings(cntr), 2, 2)) - 1
                 cdColumnData(cntr).BeginField = CShort(Mid(arrCodeStrings(cntr), 4, 3))
                 cdColumnData(cntr).FieldLength = CShort(Mid(arrCodeStrings(cntr), 7, 2))
-                cdColumnData(cntr).DataType = CStr(Mid(arrCodeStrings(cntr), 9, 1))
-                cdColumnData(cntr).ColumnHeading = CStr(Trim(Mid(arrCodeStrings(cntr), 10, 60)))
+                cdColumnData(cntr).DataType = Mid(arrCodeStrings(cntr), 9, 1)
+                cdColumnData(cntr).ColumnHeading = Trim(Mid(arrCodeStrings(cntr), 10, 60))
             Next cntr
 
             '  -2:     The key value. vbNullString in the case of the year, actual DI number, etc
