@@ -313,10 +313,10 @@ Partial Public Class frmTT06MF
         tTemp = CallForCaliforniaStateTaxTable(UserDiNo, UserYear, getCCYYMMDDStringFromDate(EffDate))
         If Not isZeroDate(tTemp.Txsit05EffDate) Then
             'This record exists
-            Return CBool(True)
+            Return True
         Else
             'This record DOES NOT exist
-            Return CBool(False)
+            Return False
         End If
 
     End Function

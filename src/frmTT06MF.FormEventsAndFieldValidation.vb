@@ -398,7 +398,7 @@ Partial Public Class frmTT06MF
                 End If
                 ' The control name carries the row index: "qmbTxsit05NotOver" is 17 characters, so
                 ' qmbTxsit05NotOver23 yields 23. Renaming these controls breaks this parse.
-                temp = CInt(CStr(.Name.Substring(17)))
+                temp = CInt(.Name.Substring(17))
 
 
                 ' Rows 0-9 are single, 10-19 married and 20-29 head of household, matching
@@ -435,7 +435,7 @@ qmbTxsit05EstDed.Validating, qmbTxsit05LowIncH.Validating, qmbTxsit05LowIncM1.Va
                 ' This handler also serves the deduction, low-income and similar single fields.
                 ' Only the TaxBase fields belong to a bracket row and trigger a page check.
                 If CType(sender, Control).Name.StartsWith("qmbTxsit05TaxBase") Then
-                    temp = CInt(CStr(.Name.Substring(17)))
+                    temp = CInt(.Name.Substring(17))
 
                     If temp < 10 Then
                         msg = VerifyPage2()
@@ -471,7 +471,7 @@ qmbTxsit05SupRate.Validating, qmbTxsit05TaxPct0.Validating, qmbTxsit05TaxPct1.Va
                 If CType(sender, Control).Name.StartsWith("qmbTxsit05TaxPct") Then
                     ' "qmbTxsit05TaxPct" is 16 characters, one shorter than the NotOver and
                     ' TaxBase prefixes, so qmbTxsit05TaxPct5 yields 5.
-                    temp = CInt(CStr(.Name.Substring(16)))
+                    temp = CInt(.Name.Substring(16))
 
                     If temp < 10 Then
                         msg = VerifyPage2()
