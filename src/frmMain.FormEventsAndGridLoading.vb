@@ -432,7 +432,7 @@ Partial Public Class frmMain
     Private Sub qgrdMasterFileData_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdMasterFileData.CellDoubleClick
         If e.RowIndex >= 0 Then
             If tsmInspect.Enabled = True Then
-                Call RespondToToolBar(6)
+                Call RespondToToolBar(COOL_INSPECT)
             End If
         End If
 

@@ -427,11 +427,11 @@ Partial Public Class frmMain
             ' Index 6 is inspect, 7 is change, and 8 and 9 are both add (the toolbar's
             ' COOL_INSPECT, COOL_UPDATE, COOL_ADD and COOL_ADD_NO_PRELOAD). Any other index is
             ' undefined.
-            Case 6
+            Case COOL_INSPECT
                 Return TELTANOREnumerations.DATA_FORM_MODE.INSPECT_MODE
-            Case 8, 9
+            Case COOL_ADD, COOL_ADD_NO_PRELOAD
                 Return TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE
-            Case 7
+            Case COOL_UPDATE
                 Return TELTANOREnumerations.DATA_FORM_MODE.EDIT_MODE
             Case Else
                 Return TELTANOREnumerations.DATA_FORM_MODE.UNDEFINED_MODE

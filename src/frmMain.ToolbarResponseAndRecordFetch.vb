@@ -31,7 +31,7 @@ Partial Public Class frmMain
         Dim MFID As String
 
         Select Case Index
-            Case 1
+            Case COOL_PROCESS
                 With qgrdMasterFileData
                     .ClearGrid()
                     .Columns.Clear()
@@ -63,7 +63,7 @@ Partial Public Class frmMain
                             tsbCopySalarySchedules.Visible = False
                     End Select
                 End With
-            Case 6, 7, 8, 9
+            Case COOL_INSPECT, COOL_UPDATE, COOL_ADD, COOL_ADD_NO_PRELOAD
                 'wait for the previous action to finish
                 If mFilterChanged Then
                     qgrdMasterFileData.Visible = True
@@ -77,16 +77,16 @@ Partial Public Class frmMain
                 Loop
                 ' Query (6) and edit (7) need a current row. An add (8) on an empty row becomes an
                 ' add without preload (9), and 9 is never checked.
-                If Index <> 8 And Index <> 9 Then
+                If Index <> COOL_ADD And Index <> COOL_ADD_NO_PRELOAD Then
                     If IsRowEmpty(qgrdMasterFileData, qgrdMasterFileData.GetCurrentRow()) Then
                         DisplayStatus("No record available for review/update")
                         ' Exit Select still falls through to the cursor reset at the end of the
                         ' method.
                         Exit Select
                     End If
-                ElseIf Index = 8 Then
+                ElseIf Index = COOL_ADD Then
                     If IsRowEmpty(qgrdMasterFileData, qgrdMasterFileData.GetCurrentRow()) Then
-                        Index = 9
+                        Index = COOL_ADD_NO_PRELOAD
                     End If
                 End If
 
@@ -114,21 +114,21 @@ Partial Public Class frmMain
                     Mode = DATA_FORM_MODE.QueryMode
                     AddNoPreload = False
                     Select Case Index
-                        Case 6
+                        Case COOL_INSPECT
                             Mode = DATA_FORM_MODE.QueryMode
-                        Case 8 'not preload: it is the add additional data dialog
+                        Case COOL_ADD 'not preload: it is the add additional data dialog
                             Mode = DATA_FORM_MODE.AddRecord
-                        Case 9
+                        Case COOL_ADD_NO_PRELOAD
                             Mode = DATA_FORM_MODE.AddRecord
                             AddNoPreload = True
-                        Case 7
+                        Case COOL_UPDATE
                             Mode = DATA_FORM_MODE.EditRecord
                     End Select
                     GetMasterFileRecord(True, Mode, AddNoPreload)
 
                 Else
                     ' Index 9 is passed as the flag for adding without preload.
-                    ComplexMFObject = ShowComplexMasterFile(GetModeByIndex(Index), Index = 9)
+                    ComplexMFObject = ShowComplexMasterFile(GetModeByIndex(Index), Index = COOL_ADD_NO_PRELOAD)
                     If Not ComplexMFObject Is Nothing Then
                         ' The IDs listed here build the sibling list from GetAllSiblings(0, 1,
                         ' -1). All other complex files use GetAllSiblings(1, 2, -1).
@@ -158,16 +158,16 @@ Partial Public Class frmMain
                     End If
                 End If
 
-            Case 15
+            Case COOL_CLEAR_FILTER
                 ClearFilter()
 
-            Case 17
+            Case COOL_PRINT_GRID
                 qgrdMasterFileData.OutputGrid()
 
-            Case 19
+            Case COOL_PRINT_FORM
                 TELTANORSystem.TELTANORNetBase.TELTANORFormPrinter.PrintForm(Me, True, False)
 
-            Case 14
+            Case COOL_REPORT
                 ' Nothing is checked before Trim, so a report request without a loaded masterfile
                 ' shows a message instead of throwing.
                 If mcmCurrentMasterFile Is Nothing OrElse mcmCurrentMasterFile.SecurityID.Trim() = "" Then
@@ -238,7 +238,7 @@ Partial Public Class frmMain
                         dlgCustRpt.ShowDialog(Me)
                         dlgCustRpt.Dispose()
                 End Select
-            Case 13
+            Case COOL_AUTO_SELECT
                 ' Toggles auto-select. The flag, the menu check state and the image are kept
                 ' together.
                 If Not tsmAutoSelect.Checked Then
@@ -253,19 +253,19 @@ Partial Public Class frmMain
                 ' The toolbar button always mirrors the menu item's image.
                 tsbAutoSelect.Image = tsmAutoSelect.Image
 
-            Case 3
+            Case COOL_EXPAND_TREE
                 tsmExpandAllBranches_Click(tsmExpandAllBranches, New System.EventArgs)
 
-            Case 4
+            Case COOL_COLLAPSE_TREE
                 tsmCollapseAllBranches_Click(tsmCollapseAllBranches, New System.EventArgs)
 
-            Case 20
+            Case COOL_DELETE
                 DeleteMF()
 
-            Case 10
+            Case COOL_COPY_SAL_SCHED
                 CopySalarySchedules()
 
-            Case 11
+            Case COOL_COPY_DAPN
                 CopyDAPN()
 
             Case Else 'a separator has been clicked

@@ -361,11 +361,11 @@ Partial Public Class frmMain
 	Private Sub mnuOptions_CopySalarySchedules_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmCopySalarySchedules.Click
 		' Fixed command numbers such as 10 and 11 must stay in step with RespondToToolBar and with
 		' the position of the toolbar buttons.
-		RespondToToolBar(10)
+		RespondToToolBar(COOL_COPY_SAL_SCHED)
 	End Sub
 	'copies district authorized positions to the new year DAPN master file
 	Private Sub mnuOptions_CopyDAPNs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmCopyDAPN.Click
-		RespondToToolBar(11)
+		RespondToToolBar(COOL_COPY_DAPN)
 	End Sub
 	''' <summary>
 	''' Rows are keyed by a text form of the sort column and written back in key order. Dates are
@@ -484,25 +484,25 @@ Partial Public Class frmMain
 	''' </summary>
 	Private Sub cmdHidden0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHidden0.Click
 		
-		RespondToToolBar(6)
+		RespondToToolBar(COOL_INSPECT)
 		
 	End Sub
 	
 	Private Sub cmdHidden1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHidden1.Click
 		
-		RespondToToolBar(7)
+		RespondToToolBar(COOL_UPDATE)
 		
 	End Sub
 	
 	Private Sub cmdHidden2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHidden2.Click
 		
-		RespondToToolBar(8)
+		RespondToToolBar(COOL_ADD)
 		
 	End Sub
 	
 	Private Sub cmdHidden3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHidden3.Click
 		
-        RespondToToolBar(9)
+        RespondToToolBar(COOL_ADD_NO_PRELOAD)
 		
 	End Sub
 	
@@ -551,7 +551,7 @@ Partial Public Class frmMain
         _ClickDisabled = True
         tsmProcess.Enabled = False
         tsbProcess.Enabled = False
-        RespondToToolBar(1)
+        RespondToToolBar(COOL_PROCESS)
         _ClickDisabled = False
         tsmProcess.Enabled = True
         tsbProcess.Enabled = True
@@ -572,31 +572,31 @@ Partial Public Class frmMain
         tsbAutoSelect.Image = tsmAutoSelect.Image
     End Sub
     Public Sub tsmClearFilter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmClearFilter.Click
-        RespondToToolBar(15)
+        RespondToToolBar(COOL_CLEAR_FILTER)
     End Sub
     Public Sub tsmInspect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmInspect.Click
-        RespondToToolBar(6)
+        RespondToToolBar(COOL_INSPECT)
     End Sub
     Public Sub mnuOptionsNewDownloadDefinition_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmAddNewDownloadDefinition.Click
-        RespondToToolBar(8)
+        RespondToToolBar(COOL_ADD)
     End Sub
     Public Sub tsmAddNewDownloadDefinitionNoPreload_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmAddNewDownloadDefinitionNoPreload.Click
-        RespondToToolBar(9)
+        RespondToToolBar(COOL_ADD_NO_PRELOAD)
     End Sub
     Public Sub tsmPrintGrid_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmPrintGrid.Click
-        RespondToToolBar(17)
+        RespondToToolBar(COOL_PRINT_GRID)
     End Sub
     Public Sub tsmPrintScreen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmPrintScreen.Click
-        RespondToToolBar(19)
+        RespondToToolBar(COOL_PRINT_FORM)
     End Sub
     Public Sub tsmSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmSave.Click
-        RespondToToolBar(0)
+        RespondToToolBar(COOL_SAVE)
     End Sub
     Public Sub tsmChange_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmChange.Click
-        RespondToToolBar(7)
+        RespondToToolBar(COOL_UPDATE)
     End Sub
     Public Sub tsmCreateReport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmCreateReport.Click
-        RespondToToolBar(14)
+        RespondToToolBar(COOL_REPORT)
     End Sub
 
     Public Sub tsmPreserveExpandedBranches_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tsmPreserveExpandedBranches.Click
@@ -655,7 +655,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tsmDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmDelete.Click
-        RespondToToolBar(20)
+        RespondToToolBar(COOL_DELETE)
     End Sub
 
     ''' <summary>
