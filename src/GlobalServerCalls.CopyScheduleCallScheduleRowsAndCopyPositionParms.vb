@@ -21,11 +21,11 @@ Partial Public NotInheritable Class GlobalServerCalls
                 ' The blank test runs before padding, so an unused group stays as two spaces in
                 ' the record instead of going through the "0" padding.
                 If BlankStringValue(_SSFromSchedule_5) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMSCHEDULE_5_LEN)
                 Else
                     ' Only TrimEnd is applied, so leading spaces stay part of the value and count
                     ' toward the two characters.
-                    Return GetFixedLengthString(CStr(_SSFromSchedule_5).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromSchedule_5).TrimEnd(), C_SSFROMSCHEDULE_5_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -40,9 +40,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromModel_5) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMMODEL_5_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromModel_5).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromModel_5).TrimEnd(), C_SSFROMMODEL_5_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSToYear4_5 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSToYear4_5).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSToYear4_5).TrimEnd(), C_SSTOYEAR4_5_LEN, " ", True)
             End Get
         End Property
 
@@ -70,9 +70,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToSchedule_5) Then
-                    Return Space(2)
+                    Return Space(C_SSTOSCHEDULE_5_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToSchedule_5).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToSchedule_5).TrimEnd(), C_SSTOSCHEDULE_5_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -87,9 +87,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToModel_5) Then
-                    Return Space(2)
+                    Return Space(C_SSTOMODEL_5_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToModel_5).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToModel_5).TrimEnd(), C_SSTOMODEL_5_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -107,9 +107,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                 ' numeric conversion happens. For example, "1500" goes out as its four characters
                 ' padded with "0" to 8.
                 If Not IsNumeric(_SSProjectionAmt_5) Then
-                    Return Space(8)
+                    Return Space(C_SSPROJECTIONAMT_5_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionAmt_5).TrimEnd(), 8, "0", False)
+                    Return GetFixedLengthString(CStr(_SSProjectionAmt_5).TrimEnd(), C_SSPROJECTIONAMT_5_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -126,11 +126,11 @@ Partial Public NotInheritable Class GlobalServerCalls
                 ' This tests the amount field, not the type. A type entered without a numeric
                 ' amount is blanked, so the type reaches the record only together with its amount.
                 If Not IsNumeric(_SSProjectionAmt_5) Then
-                    Return Space(1)
+                    Return Space(C_SSPROJECTIONTYPE_5_LEN)
                 Else
                     ' The type is padded with spaces, unlike the "0" padding on the amount before
                     ' it.
-                    Return GetFixedLengthString(CStr(_SSProjectionType_5).TrimEnd(), 1, " ", True)
+                    Return GetFixedLengthString(CStr(_SSProjectionType_5).TrimEnd(), C_SSPROJECTIONTYPE_5_LEN, " ", True)
                 End If
             End Get
         End Property
@@ -146,7 +146,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             Get
                 ' The from-year is padded with spaces to 4 and has no blank test, like the
                 ' to-year.
-                Return GetFixedLengthString(CStr(_SSFromYear4_6).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSFromYear4_6).TrimEnd(), C_SSFROMYEAR4_6_LEN, " ", True)
             End Get
         End Property
 
@@ -156,9 +156,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromSchedule_6) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMSCHEDULE_6_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromSchedule_6).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromSchedule_6).TrimEnd(), C_SSFROMSCHEDULE_6_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -169,9 +169,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromModel_6) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMMODEL_6_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromModel_6).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromModel_6).TrimEnd(), C_SSFROMMODEL_6_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -181,7 +181,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSToYear4_6 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSToYear4_6).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSToYear4_6).TrimEnd(), C_SSTOYEAR4_6_LEN, " ", True)
             End Get
         End Property
 
@@ -191,9 +191,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToSchedule_6) Then
-                    Return Space(2)
+                    Return Space(C_SSTOSCHEDULE_6_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToSchedule_6).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToSchedule_6).TrimEnd(), C_SSTOSCHEDULE_6_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -204,9 +204,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToModel_6) Then
-                    Return Space(2)
+                    Return Space(C_SSTOMODEL_6_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToModel_6).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToModel_6).TrimEnd(), C_SSTOMODEL_6_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -217,9 +217,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If Not IsNumeric(_SSProjectionAmt_6) Then
-                    Return Space(8)
+                    Return Space(C_SSPROJECTIONAMT_6_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionAmt_6).TrimEnd(), 8, "0", False)
+                    Return GetFixedLengthString(CStr(_SSProjectionAmt_6).TrimEnd(), C_SSPROJECTIONAMT_6_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -232,9 +232,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                 ' The group 6 type is blanked when the group 6 amount is not numeric, the same
                 ' coupling as in group 5.
                 If Not IsNumeric(_SSProjectionAmt_6) Then
-                    Return Space(1)
+                    Return Space(C_SSPROJECTIONTYPE_6_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionType_6).TrimEnd(), 1, " ", True)
+                    Return GetFixedLengthString(CStr(_SSProjectionType_6).TrimEnd(), C_SSPROJECTIONTYPE_6_LEN, " ", True)
                 End If
             End Get
         End Property
@@ -247,7 +247,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSFromYear4_7 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSFromYear4_7).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSFromYear4_7).TrimEnd(), C_SSFROMYEAR4_7_LEN, " ", True)
             End Get
         End Property
 
@@ -257,9 +257,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromSchedule_7) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMSCHEDULE_7_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromSchedule_7).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromSchedule_7).TrimEnd(), C_SSFROMSCHEDULE_7_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -270,9 +270,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromModel_7) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMMODEL_7_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromModel_7).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromModel_7).TrimEnd(), C_SSFROMMODEL_7_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -282,7 +282,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSToYear4_7 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSToYear4_7).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSToYear4_7).TrimEnd(), C_SSTOYEAR4_7_LEN, " ", True)
             End Get
         End Property
 
@@ -292,9 +292,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToSchedule_7) Then
-                    Return Space(2)
+                    Return Space(C_SSTOSCHEDULE_7_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToSchedule_7).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToSchedule_7).TrimEnd(), C_SSTOSCHEDULE_7_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -305,9 +305,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToModel_7) Then
-                    Return Space(2)
+                    Return Space(C_SSTOMODEL_7_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToModel_7).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToModel_7).TrimEnd(), C_SSTOMODEL_7_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -318,9 +318,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If Not IsNumeric(_SSProjectionAmt_7) Then
-                    Return Space(8)
+                    Return Space(C_SSPROJECTIONAMT_7_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionAmt_7).TrimEnd(), 8, "0", False)
+                    Return GetFixedLengthString(CStr(_SSProjectionAmt_7).TrimEnd(), C_SSPROJECTIONAMT_7_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -333,9 +333,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                 ' The type is tied to _SSProjectionAmt_7. If the amount field of another group is
                 ' tested here by mistake, types would appear or vanish in the wrong group.
                 If Not IsNumeric(_SSProjectionAmt_7) Then
-                    Return Space(1)
+                    Return Space(C_SSPROJECTIONTYPE_7_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionType_7).TrimEnd(), 1, " ", True)
+                    Return GetFixedLengthString(CStr(_SSProjectionType_7).TrimEnd(), C_SSPROJECTIONTYPE_7_LEN, " ", True)
                 End If
             End Get
         End Property
@@ -348,7 +348,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSFromYear4_8 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSFromYear4_8).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSFromYear4_8).TrimEnd(), C_SSFROMYEAR4_8_LEN, " ", True)
             End Get
         End Property
 
@@ -358,9 +358,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromSchedule_8) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMSCHEDULE_8_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromSchedule_8).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromSchedule_8).TrimEnd(), C_SSFROMSCHEDULE_8_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -371,9 +371,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromModel_8) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMMODEL_8_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromModel_8).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromModel_8).TrimEnd(), C_SSFROMMODEL_8_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -383,7 +383,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSToYear4_8 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSToYear4_8).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSToYear4_8).TrimEnd(), C_SSTOYEAR4_8_LEN, " ", True)
             End Get
         End Property
 
@@ -393,9 +393,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToSchedule_8) Then
-                    Return Space(2)
+                    Return Space(C_SSTOSCHEDULE_8_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToSchedule_8).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToSchedule_8).TrimEnd(), C_SSTOSCHEDULE_8_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -406,9 +406,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToModel_8) Then
-                    Return Space(2)
+                    Return Space(C_SSTOMODEL_8_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToModel_8).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToModel_8).TrimEnd(), C_SSTOMODEL_8_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -419,9 +419,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If Not IsNumeric(_SSProjectionAmt_8) Then
-                    Return Space(8)
+                    Return Space(C_SSPROJECTIONAMT_8_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionAmt_8).TrimEnd(), 8, "0", False)
+                    Return GetFixedLengthString(CStr(_SSProjectionAmt_8).TrimEnd(), C_SSPROJECTIONAMT_8_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -432,9 +432,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If Not IsNumeric(_SSProjectionAmt_8) Then
-                    Return Space(1)
+                    Return Space(C_SSPROJECTIONTYPE_8_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionType_8).TrimEnd(), 1, " ", True)
+                    Return GetFixedLengthString(CStr(_SSProjectionType_8).TrimEnd(), C_SSPROJECTIONTYPE_8_LEN, " ", True)
                 End If
             End Get
         End Property
@@ -447,7 +447,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSFromYear4_9 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSFromYear4_9).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSFromYear4_9).TrimEnd(), C_SSFROMYEAR4_9_LEN, " ", True)
             End Get
         End Property
 
@@ -457,9 +457,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromSchedule_9) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMSCHEDULE_9_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromSchedule_9).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromSchedule_9).TrimEnd(), C_SSFROMSCHEDULE_9_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -470,9 +470,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromModel_9) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMMODEL_9_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromModel_9).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromModel_9).TrimEnd(), C_SSFROMMODEL_9_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -482,7 +482,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSToYear4_9 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSToYear4_9).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSToYear4_9).TrimEnd(), C_SSTOYEAR4_9_LEN, " ", True)
             End Get
         End Property
 
@@ -492,9 +492,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToSchedule_9) Then
-                    Return Space(2)
+                    Return Space(C_SSTOSCHEDULE_9_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToSchedule_9).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToSchedule_9).TrimEnd(), C_SSTOSCHEDULE_9_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -505,9 +505,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToModel_9) Then
-                    Return Space(2)
+                    Return Space(C_SSTOMODEL_9_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToModel_9).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToModel_9).TrimEnd(), C_SSTOMODEL_9_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -518,9 +518,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If Not IsNumeric(_SSProjectionAmt_9) Then
-                    Return Space(8)
+                    Return Space(C_SSPROJECTIONAMT_9_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionAmt_9).TrimEnd(), 8, "0", False)
+                    Return GetFixedLengthString(CStr(_SSProjectionAmt_9).TrimEnd(), C_SSPROJECTIONAMT_9_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -531,9 +531,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If Not IsNumeric(_SSProjectionAmt_9) Then
-                    Return Space(1)
+                    Return Space(C_SSPROJECTIONTYPE_9_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionType_9).TrimEnd(), 1, " ", True)
+                    Return GetFixedLengthString(CStr(_SSProjectionType_9).TrimEnd(), C_SSPROJECTIONTYPE_9_LEN, " ", True)
                 End If
             End Get
         End Property
@@ -546,7 +546,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSFromYear4_10 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSFromYear4_10).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSFromYear4_10).TrimEnd(), C_SSFROMYEAR4_10_LEN, " ", True)
             End Get
         End Property
 
@@ -556,9 +556,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromSchedule_10) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMSCHEDULE_10_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromSchedule_10).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromSchedule_10).TrimEnd(), C_SSFROMSCHEDULE_10_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -569,9 +569,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSFromModel_10) Then
-                    Return Space(2)
+                    Return Space(C_SSFROMMODEL_10_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSFromModel_10).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSFromModel_10).TrimEnd(), C_SSFROMMODEL_10_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -581,7 +581,7 @@ Partial Public NotInheritable Class GlobalServerCalls
                 _SSToYear4_10 = Value
             End Set
             Get
-                Return GetFixedLengthString(CStr(_SSToYear4_10).TrimEnd(), 4, " ", True)
+                Return GetFixedLengthString(CStr(_SSToYear4_10).TrimEnd(), C_SSTOYEAR4_10_LEN, " ", True)
             End Get
         End Property
 
@@ -591,9 +591,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToSchedule_10) Then
-                    Return Space(2)
+                    Return Space(C_SSTOSCHEDULE_10_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToSchedule_10).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToSchedule_10).TrimEnd(), C_SSTOSCHEDULE_10_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -604,9 +604,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If BlankStringValue(_SSToModel_10) Then
-                    Return Space(2)
+                    Return Space(C_SSTOMODEL_10_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSToModel_10).TrimEnd(), 2, "0", False)
+                    Return GetFixedLengthString(CStr(_SSToModel_10).TrimEnd(), C_SSTOMODEL_10_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -617,9 +617,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             End Set
             Get
                 If Not IsNumeric(_SSProjectionAmt_10) Then
-                    Return Space(8)
+                    Return Space(C_SSPROJECTIONAMT_10_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionAmt_10).TrimEnd(), 8, "0", False)
+                    Return GetFixedLengthString(CStr(_SSProjectionAmt_10).TrimEnd(), C_SSPROJECTIONAMT_10_LEN, "0", False)
                 End If
             End Get
         End Property
@@ -631,9 +631,9 @@ Partial Public NotInheritable Class GlobalServerCalls
             Get
                 ' The group 10 type is blanked when the group 10 amount is not numeric.
                 If Not IsNumeric(_SSProjectionAmt_10) Then
-                    Return Space(1)
+                    Return Space(C_SSPROJECTIONTYPE_10_LEN)
                 Else
-                    Return GetFixedLengthString(CStr(_SSProjectionType_10).TrimEnd(), 1, " ", True)
+                    Return GetFixedLengthString(CStr(_SSProjectionType_10).TrimEnd(), C_SSPROJECTIONTYPE_10_LEN, " ", True)
                 End If
             End Get
         End Property
