@@ -16,7 +16,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         Public Property EndingStepNo() As String
             Get
                 ' Reading before a value is set throws, since TrimEnd is called on Nothing.
-                Return GetFixedLengthString(_EndingStepNo.TrimEnd(), 2, " ", True)
+                Return GetFixedLengthString(_EndingStepNo.TrimEnd(), C_ENDINGSTEPNO_LEN, " ", True)
             End Get
 
             Set(value As String)

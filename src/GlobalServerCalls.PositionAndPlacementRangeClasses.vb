@@ -28,7 +28,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             Get
                 ' Trim of an unset field yields an empty string, so a District that was never
                 ' assigned still goes through the zero fill instead of failing.
-                Return GetFixedLengthString(Trim(_District), 3, "0"c, False)
+                Return GetFixedLengthString(Trim(_District), _C_DISTRICT_LEN, "0"c, False)
             End Get
             Set(ByVal Value As String)
                 _District = Value
@@ -37,7 +37,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         Public Property YearFrom As String
             Get
-                Return GetFixedLengthString(Trim(_YearFrom), 4)
+                Return GetFixedLengthString(Trim(_YearFrom), _C_YEARFROM_LEN)
             End Get
             Set(ByVal Value As String)
                 _YearFrom = Value
@@ -48,8 +48,8 @@ Partial Public NotInheritable Class GlobalServerCalls
             Get
                 ' Anything IsNumeric rejects, including an unset or empty value, is sent as six
                 ' spaces instead of going through the zero fill.
-                If Not IsNumeric(_PositionFrom) Then Return Space(6)
-                Return GetFixedLengthString(Trim(_PositionFrom), 6, "0"c, False)
+                If Not IsNumeric(_PositionFrom) Then Return Space(_C_POSITIONFROM_LEN)
+                Return GetFixedLengthString(Trim(_PositionFrom), _C_POSITIONFROM_LEN, "0"c, False)
             End Get
             Set(ByVal Value As String)
                 _PositionFrom = Value
@@ -59,7 +59,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         Public Property YearTo As String
             Get
-                Return GetFixedLengthString(Trim(_YearTo), 4)
+                Return GetFixedLengthString(Trim(_YearTo), _C_YEARTO_LEN)
             End Get
             Set(ByVal Value As String)
                 _YearTo = Value
@@ -70,8 +70,8 @@ Partial Public NotInheritable Class GlobalServerCalls
         Public Property PositionTo As String
             Get
                 ' Same rule as PositionFrom: a non-numeric target position goes as six spaces.
-                If Not IsNumeric(_PositionTo) Then Return Space(6)
-                Return GetFixedLengthString(Trim(_PositionTo), 6, "0"c, False)
+                If Not IsNumeric(_PositionTo) Then Return Space(_C_POSITIONTO_LEN)
+                Return GetFixedLengthString(Trim(_PositionTo), _C_POSITIONTO_LEN, "0"c, False)
             End Get
             Set(ByVal Value As String)
                 _PositionTo = Value
@@ -80,7 +80,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         Public Property CopyDescriptionFlag As String
             Get
-                Return GetFixedLengthString(Trim(_CopyDescriptionFlag), 1)
+                Return GetFixedLengthString(Trim(_CopyDescriptionFlag), _C_COPYDESCRIPTIONFLAG_LEN)
             End Get
             Set(ByVal Value As String)
                 _CopyDescriptionFlag = Value
@@ -89,7 +89,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         Public Property CopyRequirementsFlag As String
             Get
-                Return GetFixedLengthString(Trim(_CopyRequirementsFlag), 1)
+                Return GetFixedLengthString(Trim(_CopyRequirementsFlag), _C_COPYREQUIREMENTSFLAG_LEN)
             End Get
             Set(ByVal Value As String)
                 _CopyRequirementsFlag = Value
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         Public Property CopyAccountsFlag As String
             Get
-                Return GetFixedLengthString(Trim(_CopyAccountsFlag), 1)
+                Return GetFixedLengthString(Trim(_CopyAccountsFlag), _C_COPYACCOUNTSFLAG_LEN)
             End Get
             Set(ByVal Value As String)
                 _CopyAccountsFlag = Value

@@ -9,7 +9,7 @@ Partial Public NotInheritable Class GlobalServerCalls
 
         Public Property StepValidFlag As String
             Get
-                Return GetFixedLengthString(Trim(_StepValidFlag), 1, " "c, True)
+                Return GetFixedLengthString(Trim(_StepValidFlag), _C_STEPVALIDFLAG_LEN, " "c, True)
             End Get
             Set(value As String)
                 _StepValidFlag = value
