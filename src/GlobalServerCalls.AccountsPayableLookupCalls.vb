@@ -33,11 +33,11 @@ Partial Public NotInheritable Class GlobalServerCalls
         ' below therefore returns the field as it stands, which is still Nothing.
         bExecuted = True
 
-        Dim strMessageCenter As String
+        Dim strRequestData As String
         Dim SI As ServerTaskInfo
         Dim SC As ServerCommandInfo
 
-        strMessageCenter = ""
+        strRequestData = ""
 
         ' Records cached for an earlier request are cleared before sending, so the handler reads
         ' only this reply.
@@ -59,7 +59,7 @@ Partial Public NotInheritable Class GlobalServerCalls
         _getCSSFOptionRecordResult = Nothing
 
         SI = New ServerTaskInfo("GLD", "AP", "GENERAL")
-        SC = New ServerCommandInfo(SI, "10", "03", STR_00, "N", strMessageCenter)
+        SC = New ServerCommandInfo(SI, "10", "03", STR_00, "N", strRequestData)
 
         SearchSocket.SendCommand(SI, SC)
 
@@ -236,14 +236,14 @@ Partial Public NotInheritable Class GlobalServerCalls
 
                             Dim aString() As String = modGlobal.SplitRecords(aRecords, WarrantInfo.SIZE, False)
 
-                            Dim CustomerInfo As WarrantInfo
+                            Dim warrant As WarrantInfo
 
                             For X As Integer = 0 To aString.Length - 1
-                                CustomerInfo = WarrantInfo.Parse(aString(X))
+                                warrant = WarrantInfo.Parse(aString(X))
                                 ' Add throws on a repeated WarrantNo. The Catch below swallows
                                 ' that, so the dictionary keeps only the warrants parsed before
                                 ' the duplicate.
-                                _GetWarrantsResult.Add(CustomerInfo.WarrantNo, CustomerInfo)
+                                _GetWarrantsResult.Add(warrant.WarrantNo, warrant)
                             Next X
 
                             _IsProcessing = False

@@ -19,8 +19,8 @@ Partial Public NotInheritable Class GlobalServerCalls
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessPositionRecordNew
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
-            Dim varDummy As String() = _SCB.Records
-            If varDummy(LBound(varDummy)) Is Nothing Then
+            Dim rawRecords As String() = _SCB.Records
+            If rawRecords(LBound(rawRecords)) Is Nothing Then
                 _Positions = New D_PC_POSITION(0) {}
                 _IsProcessing = False
                 Exit Sub
@@ -29,16 +29,16 @@ Partial Public NotInheritable Class GlobalServerCalls
             ' -- for speed, build all records in a single step and then reference them as required
             '    we are operating directly on a pointer to the _SCB.Records() array
             '    so we are not 'physically' relocating the data. This is FAR faster
-            Dim strDummy() As String = SplitRecords(varDummy, MH.strRec_Size, False)
+            Dim recordRows() As String = SplitRecords(rawRecords, MH.strRec_Size, False)
 
             Try
                 Select Case MH.strStatus
                     Case "03"
                         Dim WorkUnitSize As Integer = D_PC_POSITION.GetSize(_MySocketProxy.ServerDataType)
-                        ReDim _Positions(UBound(strDummy))
-                        For intcnt As Integer = 0 To UBound(strDummy)
+                        ReDim _Positions(UBound(recordRows))
+                        For intcnt As Integer = 0 To UBound(recordRows)
                             Dim WorkUnit As New D_PC_POSITION
-                            WorkUnit = WorkUnit.FromString(Mid(strDummy(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
+                            WorkUnit = WorkUnit.FromString(Mid(recordRows(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
                             _Positions(intcnt) = WorkUnit
                         Next
                     Case "04"
@@ -123,11 +123,11 @@ Partial Public NotInheritable Class GlobalServerCalls
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessExperienceRecord
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
-            Dim varDummy As String() = _SCB.Records
+            Dim rawRecords As String() = _SCB.Records
             ' An empty first slot means no records were cached. The result is then a one-element
             ' array holding a default entry, never a zero-length array, so callers see Length 1
             ' either way.
-            If varDummy(LBound(varDummy)) Is Nothing Then
+            If rawRecords(LBound(rawRecords)) Is Nothing Then
                 ReDim _Experience(0)
                 _IsProcessing = False
                 Exit Sub
@@ -136,7 +136,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             ' -- for speed, build all records in a single step and then reference them as required
             '    we are operating directly on a pointer to the _SCB.Records() array
             '    so we are not 'physically' relocating the data. This is FAR faster
-            Dim strDummy() As String = SplitRecords(varDummy, MH.strRec_Size, False)
+            Dim recordRows() As String = SplitRecords(rawRecords, MH.strRec_Size, False)
 
             Try
                 Select Case MH.strStatus
@@ -144,10 +144,10 @@ Partial Public NotInheritable Class GlobalServerCalls
                         Dim WorkUnitSize As Integer = M_EXP_TYPE.GetSize(_MySocketProxy.ServerDataType)
                         ' One output slot is made per split record. Each record is cut to the
                         ' structure's size, which depends on ServerDataType.
-                        ReDim _Experience(UBound(strDummy))
-                        For intcnt As Integer = 0 To UBound(strDummy)
+                        ReDim _Experience(UBound(recordRows))
+                        For intcnt As Integer = 0 To UBound(recordRows)
                             Dim WorkUnit As New M_EXP_TYPE
-                            WorkUnit = WorkUnit.FromString(Mid(strDummy(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
+                            WorkUnit = WorkUnit.FromString(Mid(recordRows(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
                             _Experience(intcnt) = WorkUnit
                         Next
                     ' Status "04" and any exception both leave one default element. Status "05",
@@ -216,8 +216,8 @@ Partial Public NotInheritable Class GlobalServerCalls
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessBonusCodeRecord
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
-            Dim varDummy As String() = _SCB.Records
-            If varDummy(LBound(varDummy)) Is Nothing Then
+            Dim rawRecords As String() = _SCB.Records
+            If rawRecords(LBound(rawRecords)) Is Nothing Then
                 ReDim _BonusCode(0)
                 _IsProcessing = False
                 Exit Sub
@@ -226,17 +226,17 @@ Partial Public NotInheritable Class GlobalServerCalls
             ' -- for speed, build all records in a single step and then reference them as required
             '    we are operating directly on a pointer to the _SCB.Records() array
             '    so we are not 'physically' relocating the data. This is FAR faster
-            Dim strDummy() As String = SplitRecords(varDummy, MH.strRec_Size, False)
+            Dim recordRows() As String = SplitRecords(rawRecords, MH.strRec_Size, False)
 
             Try
                 Select Case MH.strStatus
                     Case "03"
                         Dim WorkUnitSize As Integer = M_PC_BONUS_CODE.GetSize(_MySocketProxy.ServerDataType)
-                        ReDim _BonusCode(UBound(strDummy))
-                        For intcnt As Integer = 0 To UBound(strDummy)
+                        ReDim _BonusCode(UBound(recordRows))
+                        For intcnt As Integer = 0 To UBound(recordRows)
 
                             Dim WorkUnit As New M_PC_BONUS_CODE
-                            WorkUnit = WorkUnit.FromString(Mid(strDummy(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
+                            WorkUnit = WorkUnit.FromString(Mid(recordRows(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
 
                             _BonusCode(intcnt) = WorkUnit
 
@@ -305,8 +305,8 @@ Partial Public NotInheritable Class GlobalServerCalls
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessTestMasterRecord
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
-            Dim varDummy As String() = _SCB.Records
-            If varDummy(LBound(varDummy)) Is Nothing Then
+            Dim rawRecords As String() = _SCB.Records
+            If rawRecords(LBound(rawRecords)) Is Nothing Then
                 ReDim _TestCodes(0)
                 _IsProcessing = False
                 Exit Sub
@@ -315,19 +315,19 @@ Partial Public NotInheritable Class GlobalServerCalls
             ' -- for speed, build all records in a single step and then reference them as required
             '    we are operating directly on a pointer to the _SCB.Records() array
             '    so we are not 'physically' relocating the data. This is FAR faster
-            Dim strDummy() As String = SplitRecords(varDummy, MH.strRec_Size, False)
+            Dim recordRows() As String = SplitRecords(rawRecords, MH.strRec_Size, False)
 
             Try
                 Select Case MH.strStatus
                     Case "03"
-                        ReDim _TestCodes(UBound(strDummy))
-                        For intcnt As Integer = 0 To UBound(strDummy)
+                        ReDim _TestCodes(UBound(recordRows))
+                        For intcnt As Integer = 0 To UBound(recordRows)
                             ' These are fixed columns: Code 1–4, Name 5–34, Abbr 35–42 and RFU
                             ' 43–92, for 4+30+8+50 = 92 characters.
-                            _TestCodes(intcnt).Code = Mid(strDummy(intcnt), 1, 4)
-                            _TestCodes(intcnt).Name = Mid(strDummy(intcnt), 5, 30)
-                            _TestCodes(intcnt).Abbr = Mid(strDummy(intcnt), 35, 8)
-                            _TestCodes(intcnt).RFU = Mid(strDummy(intcnt), 43, 50)
+                            _TestCodes(intcnt).Code = Mid(recordRows(intcnt), 1, 4)
+                            _TestCodes(intcnt).Name = Mid(recordRows(intcnt), 5, 30)
+                            _TestCodes(intcnt).Abbr = Mid(recordRows(intcnt), 35, 8)
+                            _TestCodes(intcnt).RFU = Mid(recordRows(intcnt), 43, 50)
                         Next
                     Case "04"
                         ReDim _TestCodes(0)
@@ -387,8 +387,8 @@ Partial Public NotInheritable Class GlobalServerCalls
             RemoveHandler _SCB.NotifyReceiveComplete, AddressOf ProcessGetProgOptionRecord
             RemoveHandler _SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
-            Dim varDummy As String() = _SCB.Records
-            If varDummy(LBound(varDummy)) Is Nothing Then
+            Dim rawRecords As String() = _SCB.Records
+            If rawRecords(LBound(rawRecords)) Is Nothing Then
                 _IsProcessing = False
                 Exit Sub
             End If
@@ -396,7 +396,7 @@ Partial Public NotInheritable Class GlobalServerCalls
             ' -- for speed, build all records in a single step and then reference them as required
             '    we are operating directly on a pointer to the _SCB.Records() array
             '    so we are not 'physically' relocating the data. This is FAR faster
-            Dim strDummy() As String = SplitRecords(varDummy, MH.strRec_Size, False)
+            Dim recordRows() As String = SplitRecords(rawRecords, MH.strRec_Size, False)
 
             Try
                 Select Case MH.strStatus
@@ -404,9 +404,9 @@ Partial Public NotInheritable Class GlobalServerCalls
                         Dim WorkUnitSize As Integer = PROG_OPTION.GetSize(_MySocketProxy.ServerDataType)
                         ' Each record overwrites _ProgOption, so when several come back the last
                         ' one is returned.
-                        For intcnt As Integer = 0 To UBound(strDummy)
+                        For intcnt As Integer = 0 To UBound(recordRows)
                             Dim WorkUnit As New PROG_OPTION
-                            WorkUnit = WorkUnit.FromString(Mid(strDummy(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
+                            WorkUnit = WorkUnit.FromString(Mid(recordRows(intcnt), 1, WorkUnitSize), _MySocketProxy.ServerDataType)
                             _ProgOption = WorkUnit
                         Next
                     Case "04"

@@ -119,14 +119,14 @@ Partial Public NotInheritable Class GlobalServerCalls
         _IsProcessing = True
         ' Request data is the two keys followed by 50 blanks. With Di "01" and FY "24" it is 54
         ' characters.
-        Dim MssgId As String = Di & FY & Space(50)
+        Dim requestData As String = Di & FY & Space(50)
         ' Reset before sending so a 05 reply or a reply with no data returns one default element
         ' rather than the previous call's headers.
         ReDim _CalendarHeaders(0)
         Dim MyServerTask As TELTANORDataStructures.ServerTaskInfo = Nothing
         Dim MyServerCmd As TELTANORDataStructures.ServerCommandInfo = Nothing
         MyServerTask = New TELTANORDataStructures.ServerTaskInfo("HRE", "HRPPMN", "GENERAL")
-        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "17", STR_00, "N", MssgId)
+        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "17", STR_00, "N", requestData)
         EntryPoint._MySocketProxy.SendCommand(MyServerTask, MyServerCmd)
         Do While _IsProcessing = True
             System.Windows.Forms.Application.DoEvents()
@@ -201,14 +201,14 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
         _IsProcessing = True
-        Dim MssgId As String = rc.AsString()
+        Dim requestData As String = rc.AsString()
         ' Each call replaces the shared array through ReDim, so an array returned by an earlier
         ' call is not refilled by this one.
         ReDim _RangeDefs(0)
         Dim MyServerTask As TELTANORDataStructures.ServerTaskInfo = Nothing
         Dim MyServerCmd As TELTANORDataStructures.ServerCommandInfo = Nothing
         MyServerTask = New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "07", STR_00, "N", MssgId)
+        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "07", STR_00, "N", requestData)
         EntryPoint._MySocketProxy.SendCommand(MyServerTask, MyServerCmd)
         Do While _IsProcessing = True
             System.Windows.Forms.Application.DoEvents()
@@ -274,12 +274,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
         _IsProcessing = True
-        Dim MssgId As String = cc.AsString()
+        Dim requestData As String = cc.AsString()
         ReDim _CellValues(0)
         Dim MyServerTask As TELTANORDataStructures.ServerTaskInfo = Nothing
         Dim MyServerCmd As TELTANORDataStructures.ServerCommandInfo = Nothing
         MyServerTask = New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "30", STR_00, "N", MssgId)
+        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "30", STR_00, "N", requestData)
         _callstart = Now()
         EntryPoint._MySocketProxy.SendCommand(MyServerTask, MyServerCmd)
         Do While _IsProcessing = True
@@ -348,12 +348,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
         _IsProcessing = True
-        Dim MssgId As String = smcall.AsString()
+        Dim requestData As String = smcall.AsString()
         ReDim _ScheduleMatrices(0)
         Dim MyServerTask As TELTANORDataStructures.ServerTaskInfo = Nothing
         Dim MyServerCmd As TELTANORDataStructures.ServerCommandInfo = Nothing
         MyServerTask = New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "24", STR_00, "N", MssgId)
+        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, "12", "24", STR_00, "N", requestData)
         EntryPoint._MySocketProxy.SendCommand(MyServerTask, MyServerCmd)
         Do While _IsProcessing = True
             System.Windows.Forms.Application.DoEvents()
@@ -422,12 +422,12 @@ Partial Public NotInheritable Class GlobalServerCalls
         AddHandler EntryPoint._SCB.NotifyServerTimeout, AddressOf HandleTimeout
 
         _IsProcessing = True
-        Dim MssgId As String = smcall.AsString()
+        Dim requestData As String = smcall.AsString()
         ReDim _ScheduleMatrices(0)
         Dim MyServerTask As TELTANORDataStructures.ServerTaskInfo = Nothing
         Dim MyServerCmd As TELTANORDataStructures.ServerCommandInfo = Nothing
         MyServerTask = New TELTANORDataStructures.ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, STR_05, "02", STR_00, "N", MssgId)
+        MyServerCmd = New TELTANORDataStructures.ServerCommandInfo(MyServerTask, STR_05, "02", STR_00, "N", requestData)
         EntryPoint._MySocketProxy.SendCommand(MyServerTask, MyServerCmd)
         Do While _IsProcessing = True
             System.Windows.Forms.Application.DoEvents()

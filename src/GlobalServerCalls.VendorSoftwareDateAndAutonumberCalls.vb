@@ -65,13 +65,13 @@ Partial Public NotInheritable Class GlobalServerCalls
             If Not Integer.TryParse(V_MsgFlag, Value) Then
                 Return Nothing
             End If
-            Dim customertext As String = Nothing
+            Dim holdMessage As String = Nothing
             Try
                 ' An index with no entry throws here, and the caller then gets Nothing.
-                customertext = _VendorHoldMsgInfo.ProgOptionMessages(Value)
+                holdMessage = _VendorHoldMsgInfo.ProgOptionMessages(Value)
             Catch ex As Exception
             End Try
-            Return customertext
+            Return holdMessage
         Else
             Return Trim(_VendorHoldMsgInfo.DefaultMessage)
         End If
