@@ -119,12 +119,11 @@ Partial Public NotInheritable Class GlobalServerCalls
       ' starts.
       _IsProcessing = True
 
-      Dim ip14ByteData = ip122ByteData
       Dim STI As ServerTaskInfo
       Dim SCI As ServerCommandInfo
 
       STI = New ServerTaskInfo("HRE", "HRMFMN2", "GENERAL")
-      SCI = New ServerCommandInfo(STI, "11", "01", STR_00, "N", ip14ByteData)
+      SCI = New ServerCommandInfo(STI, "11", "01", STR_00, "N", ip122ByteData)
       ' The form mode is sent as its integer value.
       SCI.MessParm_2_1 = CInt(_FormMode)
       SCI.MessParm_2_2 = FormName
