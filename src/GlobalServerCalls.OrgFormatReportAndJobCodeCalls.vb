@@ -26,7 +26,7 @@ Partial Public NotInheritable Class GlobalServerCalls
    Private Shared Sub ProcessGetOrgLevelFormats(ByVal sender As Object, ByRef MH As MessageHeaderNET, ByVal strInfo As String, ByVal ServerReqStatus As ServerRequestStatus)
       Dim strTaskCmdOpt As String
       Dim intI As Integer
-      Dim CurrentBox() As Boolean
+      Dim levelPresent() As Boolean
 
       strTaskCmdOpt = "HRE.HRMFMN2.GENERAL.11.04"
       ' Replies from every request arrive on the shared _SCB callback, so this handler acts only
@@ -35,29 +35,29 @@ Partial Public NotInheritable Class GlobalServerCalls
       If ((MH.strTask_App.Trim & "." & MH.strTask_Module.Trim & "." & MH.strTask_Task.Trim & "." & MH.strCmd & "." & MH.strOption) = strTaskCmdOpt) AndAlso MH.strCmd = "11" And MH.strOption = "04" Then
          Dim strMF00Status As String
          Dim strRec() As String
-         Dim ROLC As System.Data.DataTable
-         Dim ROLCRow As System.Data.DataRow
+         Dim orgTable As System.Data.DataTable
+         Dim orgRow As System.Data.DataRow
 
          strMF00Status = MH.strStatus
          Select Case strMF00Status
             Case "01"
             Case "02"
-               ' CurrentBox records which levels exist, so each later record fills only the Desc
+               ' levelPresent records which levels exist, so each later record fills only the Desc
                ' columns that have a matching level.
-               ReDim CurrentBox(5)
+               ReDim levelPresent(5)
                For intI = 0 To 4
-                  ROLC = modGlobal._OrgLevelFormats
+                  orgTable = modGlobal._OrgLevelFormats
                   ' The first 60 characters hold five 12-character slots, one for each org level,
                   ' and a blank slot means that level is absent. For level 3, the slot is
                   ' characters 25-36 and the description is the 10 characters starting at 27.
                   If Trim(Mid(strInfo, intI * 12 + 1, 12)) <> "" Then
-                     ROLCRow = ROLC.NewRow
-                     With ROLCRow
+                     orgRow = orgTable.NewRow
+                     With orgRow
                         .Item("Description") = Trim(Mid(strInfo, intI * 12 + 3, 10))
-                        ROLC.Rows.Add(ROLCRow)
-                        CurrentBox(intI) = True
+                        orgTable.Rows.Add(orgRow)
+                        levelPresent(intI) = True
                      End With
-                     ROLC = Nothing
+                     orgTable = Nothing
                   End If
                Next
 
@@ -66,26 +66,26 @@ Partial Public NotInheritable Class GlobalServerCalls
                strRec = modGlobal.SplitRecords(New String() {Mid(strInfo, 61)}, 58, False)
                For intI = 0 To strRec.Length - 1
                   If Trim(Mid(strRec(intI), 1, 4)) <> "" Then
-                     ROLC = modGlobal._OrgLevels
+                     orgTable = modGlobal._OrgLevels
                      Dim strValue As String = ""
-                     ROLCRow = ROLC.NewRow
-                     With ROLCRow
+                     orgRow = orgTable.NewRow
+                     With orgRow
 
                         ' Level codes are 4 characters each, at positions 1, 5, 9, 13 and 17.
                         ' Value joins the untrimmed codes of the present levels, so inner padding
                         ' is kept and only the ends are trimmed. For example, "01  " and "A   "
                         ' give "01  A".
-                        If CurrentBox(0) Then .Item("Desc1") = Trim(Mid(strRec(intI), 1, 4)) : strValue = Mid(strRec(intI), 1, 4)
-                        If CurrentBox(1) Then .Item("Desc2") = Trim(Mid(strRec(intI), 5, 4)) : strValue &= Mid(strRec(intI), 5, 4)
-                        If CurrentBox(2) Then .Item("Desc3") = Trim(Mid(strRec(intI), 9, 4)) : strValue &= Mid(strRec(intI), 9, 4)
-                        If CurrentBox(3) Then .Item("Desc4") = Trim(Mid(strRec(intI), 13, 4)) : strValue &= Mid(strRec(intI), 13, 4)
-                        If CurrentBox(4) Then .Item("Desc5") = Trim(Mid(strRec(intI), 17, 4)) : strValue &= Mid(strRec(intI), 17, 4)
+                        If levelPresent(0) Then .Item("Desc1") = Trim(Mid(strRec(intI), 1, 4)) : strValue = Mid(strRec(intI), 1, 4)
+                        If levelPresent(1) Then .Item("Desc2") = Trim(Mid(strRec(intI), 5, 4)) : strValue &= Mid(strRec(intI), 5, 4)
+                        If levelPresent(2) Then .Item("Desc3") = Trim(Mid(strRec(intI), 9, 4)) : strValue &= Mid(strRec(intI), 9, 4)
+                        If levelPresent(3) Then .Item("Desc4") = Trim(Mid(strRec(intI), 13, 4)) : strValue &= Mid(strRec(intI), 13, 4)
+                        If levelPresent(4) Then .Item("Desc5") = Trim(Mid(strRec(intI), 17, 4)) : strValue &= Mid(strRec(intI), 17, 4)
                         ' Characters 21-50 are the name, and the text from 51 onward is shown in
                         ' parentheses.
                         .Item("OverallDesc") = Trim(Mid(strRec(intI), 21, 30)) & " ( " & Trim(Mid(strRec(intI), 51, 58)) & " )"
 
                         .Item("Value") = Trim(strValue)
-                        ROLC.Rows.Add(ROLCRow)
+                        orgTable.Rows.Add(orgRow)
                      End With
                   End If
                Next
