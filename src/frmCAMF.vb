@@ -117,7 +117,7 @@ Partial Public Class frmCAMF
 
 #Region " Form Events "
 
-    Private Sub frmPosCtlBonusCode_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) _
+    Private Sub frmCAMF_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) _
         Handles Me.FormClosing
         ' The prompt appears only in Add and Update modes. Settings are saved even when the close
         ' is cancelled.

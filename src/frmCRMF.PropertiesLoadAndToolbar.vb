@@ -113,7 +113,7 @@ Partial Public Class frmCRMF
     End Sub
 
 #Region " Form events "
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmCRMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Answering No cancels the close and keeps the form open with its edits.
         If Dirty Then
             If Mode = TELTANOREnumerations.DATA_FORM_MODE.EDIT_MODE OrElse Mode = TELTANOREnumerations.DATA_FORM_MODE.ADD_MODE Then
@@ -129,7 +129,7 @@ Partial Public Class frmCRMF
         SaveSettings()
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmCRMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Status strips must exist before anything sets Dirty, or the DirtyPanel marker is not
         ' shown.
         LoadSettings()

@@ -130,7 +130,7 @@ Partial Public Class frmJCMF
 #Region "Form Events"
 
 
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmJCMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If _Dirty Then
             ' Only add and error-correction modes ask before losing changes. Other modes close
             ' without a prompt.
@@ -152,7 +152,7 @@ Partial Public Class frmJCMF
     ''' The order matters here. The tables get their columns before the drop-downs and master files
     ''' fill them, and the record is read only after the lists exist.
     ''' </summary>
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmJCMF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadSettings()
         SetUpStatusStrips()
         SetupIcons()
@@ -429,7 +429,7 @@ Partial Public Class frmJCMF
     ''' <summary>
     ''' Typing in the code, name, abbreviation, EEO or years fields marks the form as changed.
     ''' </summary>
-    Private Sub qtxtLevel1_TextChanged(sender As Object, e As EventArgs) _
+    Private Sub qtxtAbbr_TextChanged(sender As Object, e As EventArgs) _
         Handles qtxtAbbr.TextChanged, txtName.TextChanged, txtCode.TextChanged, qtxtEEO1.TextChanged, qtxtEEO2.TextChanged, qtxtYears3.TextChanged, qtxtYears2.TextChanged, qtxtYears1.TextChanged
 
         Dirty = True

@@ -123,7 +123,7 @@ Partial Public Class frmPBMF
         InitializeComponent()
     End Sub
 
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPBMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Closing prompts only when there are unsaved edits in add or modify mode. Answering No
         ' cancels the close.
@@ -140,7 +140,7 @@ Partial Public Class frmPBMF
         SaveSettings()
 
     End Sub
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPBMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         LoadSettings()
         SetUpStatusStrips()

@@ -123,7 +123,7 @@ Partial Public Class frmPFMF
 
 #End Region
 
-    Private Sub frmPosCtlBonusCode_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmPFMF_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' The user is asked only when there are changes in add or edit mode; answering No cancels
         ' the close.
@@ -142,7 +142,7 @@ Partial Public Class frmPFMF
         SaveSettings()
     End Sub
 
-    Private Sub frmPosCtlBonusCode_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPFMF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Processing that should happen every time the form is displayed goes here.
         'If it just happens once, then it should be in the initialization section of IAppGateway.CreateInstance
