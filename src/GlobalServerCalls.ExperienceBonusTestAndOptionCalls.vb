@@ -342,7 +342,7 @@ Partial Public NotInheritable Class GlobalServerCalls
     End Sub
 #End Region
 
-    Friend Shared Function GetProgamOptionRecord(ByRef SearchSocket As TELTANORSocketProxy, ByVal District As String, ByVal Program As String) As PROG_OPTION
+    Friend Shared Function GetProgramOptionRecord(ByRef SearchSocket As TELTANORSocketProxy, ByVal District As String, ByVal Program As String) As PROG_OPTION
 
         _SCB.Caching = MySocketCallBack.CACHING_MODE.CACHE_RECORDS
         _SCB.ResetRecords()

@@ -439,7 +439,7 @@ Partial Public Class frmDAPMF
             Dim progOption As New TELTANORSystem.Databases.PERPAY.PROG_OPTION
             ' Only a ParmData of exactly "Y" after trimming turns factor hours on. A missing
             ' value, any other text, lower-case "y", or a failed call leaves it off.
-            progOption = GlobalServerCalls.GetProgamOptionRecord(EntryPoint._MySocketProxy, CurrentDistrict, "PP0020")
+            progOption = GlobalServerCalls.GetProgramOptionRecord(EntryPoint._MySocketProxy, CurrentDistrict, "PP0020")
             Try
                 If IsNothing(progOption.ParmData) Then
                     _op_factor_hours = False

@@ -23,7 +23,7 @@ Partial Public Class frmDAPNMF
     ''' </summary>
     Private Sub LoadProgramOptionRecord()
         Try
-            Dim poData As TELTANORSystem.Databases.PERPAY.PROG_OPTION = GlobalServerCalls.GetProgamOptionRecord(EntryPoint._MySocketProxy, CurrentDistrict, "PP0022")
+            Dim poData As TELTANORSystem.Databases.PERPAY.PROG_OPTION = GlobalServerCalls.GetProgramOptionRecord(EntryPoint._MySocketProxy, CurrentDistrict, "PP0022")
             Try
                 If poData.DiNo Is Nothing Then
                     _op_factor_hours = False

@@ -16,7 +16,7 @@ Partial Public Class frmTT15MF
         Dim NewDt As New DataTable
         Dim GridRow As DataRow
         Dim RowHeights As Dictionary(Of Integer, Integer)
-        Dim BoldFont As New Font("Courier New", 8)
+        Dim GridFont As New Font("Courier New", 8)
 
         NewInstPrnt.grdPVInstaprint.ClearGrid()
         ' Recreates the target grid's columns from qg; the loop below indexes them, so the target
@@ -53,17 +53,17 @@ Partial Public Class frmTT15MF
         NewInstPrnt.SetRowHeights(RowHeights)
         NewInstPrnt.SetRowColors(rowColors)
 
-        NewInstPrnt.grdPVInstaprint.HeaderFont = BoldFont
+        NewInstPrnt.grdPVInstaprint.HeaderFont = GridFont
         NewInstPrnt.grdPVInstaprint.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         ' Fixed indexes 0 to 2 need a source grid with at least three columns.
         NewInstPrnt.grdPVInstaprint.Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-        NewInstPrnt.grdPVInstaprint.Columns(0).DefaultCellStyle.Font = BoldFont
+        NewInstPrnt.grdPVInstaprint.Columns(0).DefaultCellStyle.Font = GridFont
         NewInstPrnt.grdPVInstaprint.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-        NewInstPrnt.grdPVInstaprint.Columns(1).DefaultCellStyle.Font = BoldFont
+        NewInstPrnt.grdPVInstaprint.Columns(1).DefaultCellStyle.Font = GridFont
         NewInstPrnt.grdPVInstaprint.Columns(1).DefaultCellStyle.Format = "N"
         NewInstPrnt.grdPVInstaprint.Columns(1).Width = 100
         NewInstPrnt.grdPVInstaprint.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-        NewInstPrnt.grdPVInstaprint.Columns(2).DefaultCellStyle.Font = BoldFont
+        NewInstPrnt.grdPVInstaprint.Columns(2).DefaultCellStyle.Font = GridFont
         NewInstPrnt.Width = 10000
         ' Grows the view by 15 per row; 6 rows add 90.
         NewInstPrnt.Height += (15 * NewInstPrnt.grdPVInstaprint.Rows.Count)
