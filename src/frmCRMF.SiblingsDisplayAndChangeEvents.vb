@@ -110,7 +110,7 @@ Partial Public Class frmCRMF
 #End Region
 
 #Region "Event Handlers"
-    Private Sub qcmbBSubject_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub qcmbCertType_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles qcmbCertType.SelectedValueChanged, _
     qcmbCertLevel.SelectedValueChanged, _
     qcmbSubject12.SelectedValueChanged, qcmbSubject6.SelectedValueChanged, _
@@ -129,7 +129,7 @@ Partial Public Class frmCRMF
         Dirty = True
     End Sub
 
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub qtxtAbbr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles qtxtAbbr.TextChanged, _
     txtName.TextChanged, txtCode.TextChanged
         Dirty = True

@@ -1117,7 +1117,7 @@ Partial Public Class frmHOMF
     ''' person, comments or type do not mark the form changed, so the abandon-changes prompts never
     ''' fire for those fields alone.
     ''' </summary>
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, qtxtAbbr.TextChanged
+    Private Sub txtCode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged, txtName.TextChanged, qtxtAbbr.TextChanged
         Dirty = True
     End Sub
     Private Sub txtCode_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCode.Validated

@@ -902,7 +902,7 @@ Partial Public Class frmLOMF
         _IsProcessing = False
     End Sub
 
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub txtCode1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles txtCode1.TextChanged, txtCode5.TextChanged, txtCode4.TextChanged, txtCode3.TextChanged, _
     txtCode2.TextChanged, qtxtAbbr.TextChanged, txtName.TextChanged
         Dirty = True

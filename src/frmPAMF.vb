@@ -840,7 +840,7 @@ Partial Public Class frmPAMF
     ''' Every edit marks the form dirty, including edits made from code. Setdata resets the flag for
     ''' that reason.
     ''' </summary>
-    Private Sub qtxtLevel1_TextChanged(sender As Object, e As EventArgs) Handles txtCode.TextChanged, qtxtAbbr.TextChanged, txtName.TextChanged
+    Private Sub txtCode_TextChanged(sender As Object, e As EventArgs) Handles txtCode.TextChanged, qtxtAbbr.TextChanged, txtName.TextChanged
         Dirty = True
     End Sub
 #End Region

@@ -1675,7 +1675,7 @@ Partial Public Class frmPEMF
         Return retCode
     End Function
 
-    Private Sub qgrdRules_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles qgrdPayrollEditRules.CellValidating
+    Private Sub qgrdPayrollEditRules_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles qgrdPayrollEditRules.CellValidating
         Try
             ' Ends the edit first so the row state is marked as changed.
             qgrdPayrollEditRules.EndEdit() 'Need to stop editing to set the rowstate to dirty
@@ -1709,13 +1709,13 @@ Partial Public Class frmPEMF
 
     End Sub
 
-    Private Sub qgrdRules_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdPayrollEditRules.CellValueChanged
+    Private Sub qgrdPayrollEditRules_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdPayrollEditRules.CellValueChanged
         ' These handlers write the backing field directly, so neither the DM_LOCKED override nor
         ' the "*" marker in the Dirty property applies to them.
         _Dirty = True
     End Sub
 
-    Private Sub qgrdRules_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPayrollEditRules.EditingControlShowing
+    Private Sub qgrdPayrollEditRules_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPayrollEditRules.EditingControlShowing
 
         Select Case qgrdPayrollEditRules.CurrentCell.ColumnIndex
             Case _GRD_LOW1, _GRD_HIGH1, _GRD_LOW2, _GRD_HIGH2, _GRD_LOW3, _GRD_HIGH3        '"strLowValue1, strHighValue1, strLowValue2, strHighValue2, strLowValue3, strHighValue3
@@ -1782,7 +1782,7 @@ Partial Public Class frmPEMF
 
     End Sub
 
-    Private Sub txtFiscalYear_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRuleID.TextChanged, txtName.TextChanged, txtErrorClass.TextChanged
+    Private Sub txtRuleID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRuleID.TextChanged, txtName.TextChanged, txtErrorClass.TextChanged
         _Dirty = True
     End Sub
 

@@ -140,7 +140,7 @@ Partial Public Class frmPFMF
 #End Region
 
 #Region "Control events"
- Private Sub qtxtLevel1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCode.TextChanged, qtxtAbbr.TextChanged, txtName.TextChanged, qtxtPAFTitle2.TextChanged, qtxtPAFTitle6.TextChanged, qtxtPAFTitle5.TextChanged, qtxtPAFTitle4.TextChanged, qtxtPAFTitle3.TextChanged, qtxtPAFTitle1.TextChanged
+ Private Sub txtCode_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCode.TextChanged, qtxtAbbr.TextChanged, txtName.TextChanged, qtxtPAFTitle2.TextChanged, qtxtPAFTitle6.TextChanged, qtxtPAFTitle5.TextChanged, qtxtPAFTitle4.TextChanged, qtxtPAFTitle3.TextChanged, qtxtPAFTitle1.TextChanged
    ' Any text edit marks the form dirty, including changes made while loading; Setdata clears the
    ' flag at the end.
    Me.Dirty = True

@@ -858,10 +858,10 @@ Partial Public Class frmPSImport
         _Dirty = True
     End Sub
 
-    Private Sub txtFiscalYear_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFY.TextChanged
+    Private Sub txtFY_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFY.TextChanged
     End Sub
 
-    Private Sub qgrdPaySchedules_EditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPayrolls.EditingControlShowing
+    Private Sub qgrdPayrolls_EditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles qgrdPayrolls.EditingControlShowing
         Select Case qgrdPayrolls.CurrentCell.ColumnIndex
             Case _GRD_PAYROLL
                 Dim tb As GUI.Controls.QSSTextBoxEditingControl = TryCast(e.Control, GUI.Controls.QSSTextBoxEditingControl)

@@ -1205,7 +1205,7 @@ Partial Public Class frmREMF
 #End Region
 
 #Region " Events go after this."
-    Private Sub txtFiscalYear_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtPC.TextChanged, txtAC.TextChanged, txtCC.TextChanged
+    Private Sub txtPC_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtPC.TextChanged, txtAC.TextChanged, txtCC.TextChanged
         ' None of the text boxes should really do anything.
         _Dirty = True
     End Sub

@@ -1039,7 +1039,7 @@ Partial Public Class frmSDMF
 
         End Select
     End Sub
-    Private Sub qgrdRules_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdStatDeds.CellValueChanged
+    Private Sub qgrdStatDeds_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles qgrdStatDeds.CellValueChanged
         ' Sets the field, not the property, so the "*" status marker is not updated and the
         ' query-mode rule in the setter is not applied.
         _Dirty = True

@@ -822,7 +822,7 @@ Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
 
 #End Region
 
-    Private Sub qchk1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles qchkUseValue.CheckedChanged
+    Private Sub qchkUseValue_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles qchkUseValue.CheckedChanged
         Dirty = True
     End Sub
 

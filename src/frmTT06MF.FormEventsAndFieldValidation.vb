@@ -337,7 +337,7 @@ Partial Public Class frmTT06MF
         End With
     End Sub
 
-    Private Sub _frmDeleteCaliforniaStateTaxTable_DeleteFailed(ByVal msg As String) Handles _frmDeleteTT06.DeleteFailed
+    Private Sub _frmDeleteTT06_DeleteFailed(ByVal msg As String) Handles _frmDeleteTT06.DeleteFailed
         DisplayMessage(msg)
         EntryPoint._mainForm.DisplayStatus(msg)
     End Sub

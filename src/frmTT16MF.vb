@@ -1147,7 +1147,7 @@ Partial Public Class frmTT16MF : Implements _IComplicatedMasterFile
     End Sub
 #End Region
 #Region " DATA ENTRY EVENTS "
-    Private Sub qtxtLevel1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescription.TextChanged, qgFTE.CellValueChanged
+    Private Sub txtDescription_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescription.TextChanged, qgFTE.CellValueChanged
         If _FormLoading OrElse _GettingTT16Tables Then Exit Sub
         Dirty = True
     End Sub

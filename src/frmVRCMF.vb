@@ -990,7 +990,7 @@ Partial Public Class frmVRCMF
         _Dirty = True
     End Sub
 
-    Private Sub qtxtAbbr_TextChanged(sender As Object, e As EventArgs) Handles txtAbbrev.TextChanged, txtName.TextChanged
+    Private Sub txtAbbrev_TextChanged(sender As Object, e As EventArgs) Handles txtAbbrev.TextChanged, txtName.TextChanged
         ' Like txtCode, this sets _Dirty directly, so Setdata must clear Dirty after filling these
         ' boxes.
         _Dirty = True
