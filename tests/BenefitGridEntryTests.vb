@@ -1,4 +1,5 @@
-' The faults a run shows, driven through frmMain as the user drives the forms.
+' Benefit grids: all twenty FTE ranges of a download definition are saved (J106 BMFT), and reference number 25 picked
+' from a rate line's list is taken (J102 BPR), driven through frmMain as the user drives the forms.
 
 Partial Public Class ComplexFileTests
 

@@ -1,4 +1,5 @@
-' The faults a run shows, driven through frmMain as the user drives the forms.
+' Edits made after a save are asked about (J49 on Inspect, J52 an edited description on Close), driven through frmMain
+' as the user drives the forms.
 
 Partial Public Class CaliforniaAndUtahTaxTableTests
 
