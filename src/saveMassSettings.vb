@@ -699,9 +699,30 @@ DefaultTo:
         Dim arr As Byte() = Convert.FromBase64String(str)
         Using stream As New MemoryStream(arr)
             Dim formatter As New BinaryFormatter
+            formatter.Binder = New SettingsBinder
             Return formatter.Deserialize(stream)
         End Using
     End Function
+#End Region
+
+#Region "SettingsBinder"
+    ''' <summary>Binds only the types the saved settings are made of; any other type in a stored string is refused.</summary>
+    Private NotInheritable Class SettingsBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Private Shared ReadOnly _AllowedTypes() As Type = {GetType(SettingsLayout()), GetType(SettingsLayout), GetType(CodeType), GetType(DatesType), _
+            GetType(TELTANORSystem.TELTANORNetBase.WorkCalendarSettings.MassChangeSettingsLayout()), _
+            GetType(TELTANORSystem.TELTANORNetBase.WorkCalendarSettings.MassChangeSettingsLayout), _
+            GetType(TELTANORSystem.TELTANORNetBase.WorkCalendarSettings.MassChangeSettingsLayout.CodeType), _
+            GetType(TELTANORSystem.TELTANORNetBase.WorkCalendarSettings.MassChangeSettingsLayout.DatesType)}
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            For Each t As Type In _AllowedTypes
+                If t.FullName = typeName Then Return t
+            Next
+            Throw New System.Runtime.Serialization.SerializationException("Type not allowed in saved settings: " & typeName)
+        End Function
+    End Class
 #End Region
 
 #Region "RemoveAt()"
