@@ -290,7 +290,7 @@ DefaultTo:
 
             If IsNothing(_AllSettings) = False Then
                 For Each aSetting As TELTANORSystem.TELTANORNetBase.WorkCalendarSettings.MassChangeSettingsLayout In _AllSettings
-                    If aSetting.SavedName.Trim = pName.Trim Then
+                    If aSetting.SavedName.Trim = pName.Trim AndAlso aSetting.District = TELTANORSystem.TELTANORNetBase.TELTANORClass.UserDiNo AndAlso aSetting.Year = TELTANORSystem.TELTANORNetBase.TELTANORClass.UserYear Then
                         blnFound = True
 
                         aSetting.SavedName = pName.Trim

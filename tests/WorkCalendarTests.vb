@@ -3,7 +3,7 @@
 ' frmMassChange as frmWCMF's Mass Change menu does (mnuMassChange_Click, ProcessMassChange).
 
 <Collection("Program")>
-Public Class WorkCalendarTests
+Partial Public Class WorkCalendarTests
 
     Private ReadOnly h As ProgramHarness
     Private ReadOnly m As frmMain

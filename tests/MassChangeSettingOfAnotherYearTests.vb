@@ -1,0 +1,34 @@
+' A mass-change setting (J66) saved under a name that another fiscal year of the district already uses is added
+' for this year: the other year keeps its own setting.
+
+Partial Public Class WorkCalendarTests
+
+    <Fact>
+    Public Sub J66_SavingANameAnotherYearUsesKeepsThatYearsSetting()
+        Dim engine As Object = TELTANORSystem.StandIn.ServerLocator.Engine
+        Dim store As Object = engine.GetType().GetField("_store", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(engine)
+        Dim session = CType(store.GetType().GetField("Session").GetValue(store), Dictionary(Of String, String))
+        Dim year As String = session("UserYear")
+        Dim save = Sub(pick As Func(Of frmMassChange, RadioButton))
+                       Using dialog As New frmMassChange(9, 2026)
+                           pick(dialog).Checked = True
+                           SaveMassSettings.AddSettings("SAME NAME", dialog)
+                       End Using
+                       SaveMassSettings.SaveSettings()
+                   End Sub
+        h.Ui(Sub() save(Function(d) d.btnPH))
+        session("UserYear") = (CInt(year) + 1).ToString("00")
+        Try
+            h.Ui(Sub() save(Function(d) d.btnNW))
+        Finally
+            session("UserYear") = year
+        End Try
+        Dim kept = h.Ui(Function()
+                            SaveMassSettings.LoadSettings()
+                            Return SaveMassSettings.GetSettings("SAME NAME")
+                        End Function)
+        Assert.NotNull(kept)
+        Assert.Equal(TELTANORSystem.TELTANORNetBase.WorkCalendarSettings.MassChangeSettingsLayout.CodeType.PaidHoliday, kept.SelectedCode)
+    End Sub
+
+End Class
