@@ -230,12 +230,11 @@ Partial Public NotInheritable Class GlobalServerCalls
         _IsProcessing = True
         '15 spaces to create index name followed by EffectiveDate
         Dim strTT_Type As String = "TT04"
-        Dim strFiller1 As String = Space(22)
         Dim strIndexName As String = Space(15)
         Dim strOption As String = ""
         _MFStatus = STR_00
         'Bundle up values returned form screen
-        Dim strRemainder As String = strTT_Type & "0000" & EffectiveDate & strFiller1 & TXAZRETrec.AsString(EntryPoint._MySocketProxy.ServerDataType)
+        Dim strRemainder As String = strTT_Type & "0000" & "0000000" & EffectiveDate & strIndexName & TXAZRETrec.AsString(EntryPoint._MySocketProxy.ServerDataType)
         If Add = True Then
             strOption = "04"
         ElseIf Update = True Then
