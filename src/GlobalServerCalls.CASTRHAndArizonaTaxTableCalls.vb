@@ -596,8 +596,7 @@ Partial Public NotInheritable Class GlobalServerCalls
     End Sub
 
     ''' <summary>
-    ''' Adds or updates the TXSIT03 record for EffectiveDate, using a different key layout for each
-    ''' instruction.
+    ''' Adds or updates the TXSIT03 record for EffectiveDate, under the key its read and delete use.
     ''' </summary>
     Public Shared Function CallForTXSIT03Table_UpdateAdd(ByVal EffectiveDate As String,
                                                  ByVal TXSIT03rec As TXSIT03, Optional ByVal Add As Boolean = False,
@@ -616,16 +615,14 @@ Partial Public NotInheritable Class GlobalServerCalls
         _IsProcessing = True
 
         Dim TableType As String = "TT02"
-        Dim Filler1 As String = Space(22)
         Dim KeyPadding As String = Space(15)
 
         Dim InstructionCode As String = ""
         _MFStatus = STR_00
 
-        ' Add and Update send prefixes of equal length: Add is 4+4+date+22 spaces, Update is 4+4+7
-        ' zeros+date+15 spaces, so both put the record body at 30 plus the date length. Only where
-        ' the date sits differs, and Update rebuilds the string below.
-        Dim SendString As String = TableType + "0000" + EffectiveDate + Filler1 + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
+        ' Add and Update send the same key, 4+4+7 zeros+date+15 spaces, as the read and the delete
+        ' do, so the record body sits at 30 plus the date length. Update rebuilds the string below.
+        Dim SendString As String = TableType + "0000" + "0000000" + EffectiveDate + KeyPadding + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
 
         If Add Then
             InstructionCode = "04"

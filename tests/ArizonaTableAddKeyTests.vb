@@ -1,5 +1,5 @@
-' An Arizona retirement table (J42) is added under the key that its read, change and delete send: "0000"
-' district/year, then "0000000", the effective date and 15 spaces.
+' An Arizona retirement table (J42) and an Arizona state income tax table (J40) are added under the key that their
+' read, change and delete send: "0000" district/year, then "0000000", the effective date and 15 spaces.
 
 Imports TELTANORSystem.StandIn
 
@@ -32,18 +32,20 @@ Partial Public Class TaxTableTests
     End Class
 
     <Fact>
-    Public Sub J42_ArizonaRetirementTableIsAddedUnderTheKeyItIsReadBy()
+    Public Sub J40_J42_ArizonaTablesAreAddedUnderTheKeyTheyAreReadBy()
         Dim recorder As RequestRecorder = h.Ui(Function() New RequestRecorder)
         h.Ui(Sub() ServerLocator.Engine = recorder)
         Try
             Assert.Equal("03", h.Ui(Function() GlobalServerCalls.CallForTXAZRETTable_UpdateAdd("20380701", Table("TXAZRET", #7/1/2038#, "KEYED 2038"), True)))
             h.Ui(Function() GlobalServerCalls.CallForTXAZRETTable("20380701"))
+            Assert.Equal("03", h.Ui(Function() GlobalServerCalls.CallForTXSIT03Table_UpdateAdd("20380101", Table("TXSIT03", #1/1/2038#, "KEYED 2038"), True)))
+            h.Ui(Function() GlobalServerCalls.CallForTXSIT03Table("20380101"))
         Finally
             h.Ui(Sub() ServerLocator.Engine = recorder.Server)
         End Try
         Dim keys As List(Of String) = recorder.Requests.Where(Function(r) r.Cmd = "05").Select(Function(r) r.Opt & " " & Left(r.Data, 38)).ToList()
-        Dim retirement As String = "TT04" & "0000" & "0000000" & "20380701" & Space(15)
-        Assert.Equal({"04 " & retirement, "01 " & retirement}, keys)
+        Dim retirement As String = "TT04" & "0000" & "0000000" & "20380701" & Space(15), income As String = "TT02" & "0000" & "0000000" & "20380101" & Space(15)
+        Assert.Equal({"04 " & retirement, "01 " & retirement, "04 " & income, "01 " & income}, keys)
     End Sub
 
 End Class
