@@ -163,7 +163,10 @@ Partial Public Class frmDAPMF
 
             End If
         Catch ex As Exception
-
+            _booAccountRecordUpdated = False
+            DisplayMessage("Update failed.")
+            MessageBox.Show(ex.Message, ApplicationFriendlyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return ReturnValue
         End Try
         DisplayMessage("Registering Callback Delegate..")
         ' Handlers are added again on every call. The callback detaches them on each terminal
