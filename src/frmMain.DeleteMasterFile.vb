@@ -31,9 +31,10 @@ Partial Public Class frmMain
                 ' "24". Text shorter than two characters is passed whole, and empty text gives "".
                 .FY = VB.Right(qcboFilter.Text, 2)
                 .MFID = mcmCurrentMasterFile.SecurityID
-                ' Salary schedules take the selected row's key from grid column 1. The tax table
+                ' Salary schedules take the selected row's key from grid column 1 ("" with no row
+                ' selected: the dialog then lists the schedules with none chosen). The tax table
                 ' branches below use column 0.
-                .ScheduleModels(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow()).ToString, "") = GetAllSiblings(1, 2, -1)
+                .ScheduleModels(Convert.ToString(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow())), "") = GetAllSiblings(1, 2, -1)
                 ' ShowDialog is modal. The dialog's Deleted and DeleteFailed events are handled
                 ' while this call is still blocked, before DeleteMF returns.
                 .ShowDialog()
@@ -45,7 +46,7 @@ Partial Public Class frmMain
                 .Di = qtbDiNo.Text
                 .FY = VB.Right(qcboFilter.Text, 2)
                 .MFID = mcmCurrentMasterFile.SecurityID
-                .ScheduleModels(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow()).ToString, "") = GetAllSiblings(1, 2, -1)
+                .ScheduleModels(Convert.ToString(qgrdMasterFileData.GetCellValue(1, qgrdMasterFileData.GetCurrentRow())), "") = GetAllSiblings(1, 2, -1)
                 .ShowDialog()
                 .Dispose()
             End With
