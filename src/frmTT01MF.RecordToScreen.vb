@@ -20,7 +20,7 @@ Partial Public Class frmTT01MF
     ''' <remarks></remarks>
     Private Sub LoadFederalTaxTables()
 
-        ' Any exception inside this block ends the load at that point, and the Catch discards it.
+        ' Any exception inside this block ends the load at that point, and the Catch shows it.
         ' Controls not yet reached keep their previous contents, and Dirty is still cleared below.
         Try
 
@@ -406,10 +406,11 @@ Partial Public Class frmTT01MF
             End With
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' Dirty is cleared even when the Try block ended early, so a partly failed load still
-        ' leaves the form marked as unchanged.
+        ' leaves the form marked as unchanged, after the message above has said so.
         Dirty = False
 
     End Sub
