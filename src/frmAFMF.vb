@@ -1218,7 +1218,7 @@ Partial Public Class frmAFMF
         _IsProcessing = False
     End Sub
 
-    Private Sub txtCode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged
+    Private Sub txtCode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCode.TextChanged, qgFTE.CurrentCellDirtyStateChanged
         Me.Dirty = True
     End Sub
 
