@@ -723,7 +723,8 @@ Partial Public Class frmAFMF
                     Next
 
                 Catch ex As Exception
-
+                    Me._IComplicatedMasterFile_DisplayMessage("Unable to verify entry: " & ex.Message)
+                    Return False
                 End Try
 
             End With
