@@ -887,7 +887,9 @@ Partial Public Class frmSimpleQuery
 
             End If
         Catch ex As Exception
-
+            DisplayMessage("Unable to verify entry: " & ex.Message)
+            _LastVerifyError = "Unable to verify entry: " & ex.Message
+            Return False
         End Try
         Return True
     End Function
