@@ -30,8 +30,8 @@ Partial Public Class frmWCMF
                     tsbLast.Enabled = False
                     mnuClear.Enabled = True
                     tsbClear.Enabled = True
-                    ' The default calendar "0000" cannot merge holidays from itself. Nothing in
-                    ' this method turns the button back on for other codes.
+                    ' The default calendar "0000" cannot merge holidays from itself. In add mode
+                    ' nothing turns the button back on for other codes.
                     If txtCode.Text = "0000" Then
                         tsbMergeHolidays.Enabled = False
                     End If
@@ -48,9 +48,12 @@ Partial Public Class frmWCMF
                     tsbNext.Enabled = Not _mainForm.OnLastRow
                     mnuLast.Enabled = Not _mainForm.OnLastRow
                     tsbLast.Enabled = Not _mainForm.OnLastRow
-                    ' Same rule as in add mode: "0000" cannot merge from itself.
+                    ' Same rule as in add mode: "0000" cannot merge from itself. Moving on to any
+                    ' other code turns the button back on.
                     If txtCode.Text = "0000" Then
                         tsbMergeHolidays.Enabled = False
+                    Else
+                        tsbMergeHolidays.Enabled = True
                     End If
                     txtCode.Enabled = False
                     txtFY.Enabled = False
