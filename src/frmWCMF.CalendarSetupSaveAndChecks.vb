@@ -478,6 +478,7 @@ Partial Public Class frmWCMF
             Return True
 
         Catch ex As Exception
+            _IComplicatedMasterFile_DisplayMessage("Save failed: " & ex.Message)
             Return False
         End Try
     End Function
@@ -522,7 +523,8 @@ Partial Public Class frmWCMF
             End If
 
         Catch ex As Exception
-
+            MsgBox("Unable to verify entry: " & ex.Message, MsgBoxStyle.OkOnly, _MyTitle)
+            Return False
         End Try
         Return True
     End Function
