@@ -283,9 +283,10 @@ Partial Public Class frmWCMF
             Me.Cursor = Cursors.WaitCursor
             ' Set before _Save so that this call runs as a delete.
             _boofromDelete = True
-            _Save()
+            If Not CBool(_Save()) Then Exit Sub
             ' Cleared so the record just removed does not count as an unsaved change when the form
-            ' closes. If _Save throws, these two lines are skipped and the form stays open.
+            ' closes. If the delete fails, these two lines are skipped and the form stays open with
+            ' its message.
             Me.Dirty = False
             Me.Close()
         Catch ex As Exception
