@@ -254,7 +254,7 @@ Namespace TELTANORSystem.StandIn
 
         Private Shared Function ComplexKey(mfid As String, mfKey As String) As String
             Dim k As String = mfKey.TrimEnd
-            ' TT02/TT04 read back under "0000000" & date but are added under the date alone.
+            ' TT02/TT04 keys are "0000000" & date; stored without the leading zeros.
             If mfid.Trim = "TT02" OrElse mfid.Trim = "TT04" Then k = k.TrimStart("0"c)
             Return k
         End Function
