@@ -3,16 +3,9 @@
 
 Partial Public Class ComplexFileTests
 
-    ''' <summary>The stand-in server's store of the running program.</summary>
-    Private Shared Function ServerStore() As Object
-        Dim engine As Object = TELTANORSystem.StandIn.ServerLocator.Engine
-        Return engine.GetType().GetField("_store", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(engine)
-    End Function
-
     ''' <summary>Runs the action with the stand-in server's session of that data type (QDBN or QDBI).</summary>
     Private Sub WithDataType(dataType As String, action As Action)
-        Dim store As Object = ServerStore()
-        Dim session = CType(store.GetType().GetField("Session").GetValue(store), Dictionary(Of String, String))
+        Dim session = ProgramHarness.ServerSession()
         Dim before As String = session("ServerDataType")
         session("ServerDataType") = dataType
         Try
@@ -77,7 +70,7 @@ Partial Public Class ComplexFileTests
     Public Sub J59_PositionOpensInAYearWithNoBonusCodes()
         CloseLeftForms()
         ' This year's position bonus codes (stored under Di|FY|code) are set aside while the position is opened.
-        Dim bonusCodes As IDictionary = h.Ui(Function() CType(ServerStore().GetType().GetMethod("Records").Invoke(ServerStore(), New Object() {"PB"}), IDictionary))
+        Dim bonusCodes As IDictionary = h.Ui(Function() CType(ProgramHarness.ServerStore().GetType().GetMethod("Records").Invoke(ProgramHarness.ServerStore(), New Object() {"PB"}), IDictionary))
         Dim setAside = h.Ui(Function() bonusCodes.Keys.Cast(Of String)().Where(Function(k) k.Split("|"c)(1) = TELTANORClass.UserYear).ToDictionary(Function(k) k, Function(k) bonusCodes(k)))
         h.Ui(Sub() setAside.Keys.ToList().ForEach(Sub(k) bonusCodes.Remove(k)))
         Try

@@ -5,9 +5,7 @@ Partial Public Class WorkCalendarTests
 
     <Fact>
     Public Sub J66_SavingANameAnotherYearUsesKeepsThatYearsSetting()
-        Dim engine As Object = TELTANORSystem.StandIn.ServerLocator.Engine
-        Dim store As Object = engine.GetType().GetField("_store", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(engine)
-        Dim session = CType(store.GetType().GetField("Session").GetValue(store), Dictionary(Of String, String))
+        Dim session = ProgramHarness.ServerSession()
         Dim year As String = session("UserYear")
         Dim save = Sub(pick As Func(Of frmMassChange, RadioButton))
                        Using dialog As New frmMassChange(9, 2026)

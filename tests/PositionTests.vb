@@ -425,9 +425,7 @@ Public Class PositionTests
     ''' <summary>Runs the action with the stand-in server's site keeping position-control function allocations (server
     ''' data type QDBI: frmDAPNMF then shows its Functions tab and Add Allocation).</summary>
     Private Sub AtAllocationSite(action As Action)
-        Dim engine As Object = TELTANORSystem.StandIn.ServerLocator.Engine
-        Dim store As Object = engine.GetType().GetField("_store", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(engine)
-        Dim session = CType(store.GetType().GetField("Session").GetValue(store), Dictionary(Of String, String))
+        Dim session = ProgramHarness.ServerSession()
         Dim dataType As String = session("ServerDataType")
         session("ServerDataType") = "QDBI"
         Try

@@ -182,6 +182,18 @@ Public Class ProgramHarness
         FinalizerGate.Set()
     End Sub
 
+    ''' <summary>The stand-in server's store of the running program.</summary>
+    Public Shared Function ServerStore() As Object
+        Dim engine As Object = TELTANORSystem.StandIn.ServerLocator.Engine
+        Return engine.GetType().GetField("_store", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(engine)
+    End Function
+
+    ''' <summary>The stand-in server's session (user, year, server data type), which a test may switch for a while.</summary>
+    Public Shared Function ServerSession() As Dictionary(Of String, String)
+        Dim store As Object = ServerStore()
+        Return CType(store.GetType().GetField("Session").GetValue(store), Dictionary(Of String, String))
+    End Function
+
     Public Shared Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "velrilia-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
