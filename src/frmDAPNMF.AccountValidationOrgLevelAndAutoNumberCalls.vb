@@ -102,8 +102,8 @@ Partial Public Class frmDAPNMF
         End With
         ' Process Document Control Record
         strQueryStr = ""
-        ' An exception while building is swallowed. Fields not yet written stay as spaces, and the
-        ' request is still sent.
+        ' An exception while building stops here: nothing is sent, and the caller gets the error in
+        ' _booValidatedSuccessful and _booValidateError.
         Try
 
             ' The request is fixed width: district in columns 1-3, four-digit year in 4-7,
@@ -154,6 +154,9 @@ Partial Public Class frmDAPNMF
             Mid(strQueryStr, 51, intStartPos) = strSendString
 
         Catch Ex As Exception
+            _booValidatedSuccessful = False
+            _booValidateError = Ex.Message
+            Return strReturnArray
         End Try
         DisplayMessage("Registering Callback Delegate..")
         ' Handlers are attached before the send so the reply cannot arrive unobserved. This
