@@ -1036,7 +1036,7 @@ Partial Public Class frmAFMF
         Dim rc As New RecordCall
 
         Try
-            Dim lmyboardDates As M_BOARD_DATES = Nothing
+            Dim lFteTable As M_FTE_TABLE = Nothing
 
             With rc
                 .District = TELTANORClass.UserDiNo
@@ -1050,15 +1050,15 @@ Partial Public Class frmAFMF
             Select Case strResponse
                 Case "03" 'MF_RECALL_RECORD_FOUND
                     Try
-                        lmyboardDates = Nothing
-                        lmyboardDates = lmyboardDates.FromString(_LastMFRecord.Substring(0, M_BOARD_DATES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
+                        lFteTable = Nothing
+                        lFteTable = lFteTable.FromString(_LastMFRecord.Substring(0, M_FTE_TABLE.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     Catch ex As Exception
                     End Try
             End Select
 
             ' On any exception, including a failed parse, this returns False, so Save treats the
             ' code as new.
-            If Not IsNothing(lmyboardDates.MbdYrNo) Then
+            If Not IsNothing(lFteTable.FteDiNo) Then
                 Return True
             Else
                 Return False
