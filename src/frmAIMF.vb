@@ -927,6 +927,7 @@ Partial Public Class frmAIMF
             If Mode = QSSEnumerations.DATA_FORM_MODE.QssFormMode_Add Then
                 ' VerifyRecordExistence - MF_STATUS
                 If DoesRecordExist() Then
+                    DisplayMessage("This record already exists")
                     Me.Cursor = Cursors.Default
                     Return False
                 End If
@@ -1430,7 +1431,7 @@ Partial Public Class frmAIMF
 
 
             Dim MySearchCall As New GlobalServerCalls.RecordCall
-            Dim MasterFileRecord As QSSSystem.Databases.PERPAY.M_BOARD_DATES
+            Dim MasterFileRecord As QSSSystem.Databases.PERPAY.M_ABT_INDICES
 
             MasterFileRecord = Nothing
 
@@ -1459,7 +1460,7 @@ Partial Public Class frmAIMF
                     MasterFileRecord = Nothing
 
                     MasterFileRecord = MasterFileRecord.FromString _
-                    (GlobalServerCalls._LastMFRecord.Substring(0, QSSSystem.Databases.PERPAY.M_BOARD_DATES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
+                    (GlobalServerCalls._LastMFRecord.Substring(0, QSSSystem.Databases.PERPAY.M_ABT_INDICES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
 
                 Catch ex As Exception
 
@@ -1468,7 +1469,7 @@ Partial Public Class frmAIMF
             End If
 
 
-            Return Not IsNothing(MasterFileRecord.MbdYrNo)
+            Return Not IsNothing(MasterFileRecord.AbiDiNo)
 
         Catch ex As Exception
             Return False
