@@ -294,7 +294,7 @@ Partial Public Class frmDAPMF
             Mid(strTempDataString, 4, 4) = _CurrentYear4Digits
             Mid(strTempDataString, 8, 6) = _PositionRecord.Code.ToString.PadLeft(6, "0")
             ' The count is the array length, so three rows give "03". If the array is Nothing,
-            ' UBound throws here and the Catch sends whatever was already written.
+            ' UBound throws here and the Catch returns without sending, with the error for the caller.
             Mid(strTempDataString, 14, 2) = (UBound(_HoldAccountRecord) + 1).ToString.PadLeft(2, "0")
 
             Dim lenData As Integer              '*** Length of Data Per Item Selected
@@ -326,7 +326,9 @@ Partial Public Class frmDAPMF
             Mid(strTempDataString, 51, lenTotData) = strTemp
 
         Catch ex As Exception
-
+            _booValidatedSuccessful = False
+            _booValidateError = ex.Message
+            Return ReturnValue
         End Try
         DisplayMessage("Registering Callback Delegate..")
         AddHandler _SCB.NotifyProcessCommand, AddressOf ProcessValidateAccountRecord
