@@ -566,7 +566,7 @@ Partial Public Class frmTT23MF
         End If
     End Sub
 
-    Private Sub tsbAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAdd.Click
+    Private Sub tsbAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAdd.Click, mnuOptions_Add.Click
         Mode = ConstantsAndStructures.TELTANOREnumerations.DATA_FORM_MODE.teltanorAdd
         AddTT23()
     End Sub
