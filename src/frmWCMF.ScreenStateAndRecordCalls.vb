@@ -292,15 +292,16 @@ Partial Public Class frmWCMF
 
                         _WorkCalendar = _WorkCalendar.FromString(_LastMFRecord.Substring(0, _WorkCalendar.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        _IComplicatedMasterFile_DisplayMessage("Unable to read the calendar: " & ex.Message)
                     End Try
                 Case "04"
                     _IComplicatedMasterFile_DisplayMessage("Server did not respond")
                 Case Else
                     _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End Select
-            ' _WorkCalendar is created before the call, so Setdata runs even when the fetch fails.
-            ' The only exception is when FromString returns Nothing.
-            If Not IsNothing(_WorkCalendar) Then
+            ' _WorkCalendar is a structure, never Nothing. Its Calendar stays Nothing unless a record
+            ' was read, so a failed fetch or parse leaves the form as it was.
+            If Not IsNothing(_WorkCalendar.Calendar) Then
                 Setdata(Nothing)
             End If
         Catch ex As Exception
