@@ -1005,8 +1005,8 @@ Partial Public Class frmAFMF
             strResponse = CallForMasterfileRecord(rc, MFOption.MF_OPTION_GET, 0, 0)
             ' Get the object from the returned code
             Select Case strResponse
-                ' Only "03" yields a table. For any other reply _FTETable stays Nothing, Setdata
-                ' is skipped, and the grid is left with no rows.
+                ' Only "03" yields a table. For any other reply, or one that cannot be read,
+                ' FteDiNo stays Nothing, Setdata is skipped, and the grid is left with no rows.
                 Case "03" 'MF_RECALL_RECORD_FOUND
                     Try
                         _FTETable = Nothing
@@ -1015,6 +1015,7 @@ Partial Public Class frmAFMF
                         _FTETable = _FTETable.FromString(_LastMFRecord.Substring(0, M_FTE_TABLE.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
 
                     Catch ex As Exception
+                        _IComplicatedMasterFile_DisplayMessage("Unable to read the FTE table: " & ex.Message)
                     End Try
                 Case "04" 'MF_RECALL_RECORD_NOT_FOUND
                     _IComplicatedMasterFile_DisplayMessage("Server did not respond")
@@ -1023,7 +1024,7 @@ Partial Public Class frmAFMF
                     _IComplicatedMasterFile_DisplayMessage("Server did not respond")
             End Select
 
-            If Not IsNothing(_FTETable) Then
+            If Not IsNothing(_FTETable.FteDiNo) Then
                 Setdata(Nothing)
             End If
         Catch ex As Exception
