@@ -564,11 +564,12 @@ Partial Public Class frmACMF
 						End If
 
 						_ACRules = Nothing
-						' A parse failure leaves _ACRules Nothing, so the form is not filled from
+						' A parse failure leaves AcrDiNo Nothing, so the form is not filled from
 						' it.
 						_ACRules = _ACRules.FromString(GlobalServerCalls._LastMFRecord.Substring(0, iSize), EntryPoint._MySocketProxy.ServerDataType)
 
 					Catch ex As Exception
+						DisplayMessage("Unable to read the accrual rules: " & ex.Message)
 					End Try
 
 
@@ -586,7 +587,7 @@ Partial Public Class frmACMF
 
 			End Select
 
-			If Not IsNothing(_ACRules) Then Setdata(Nothing)
+			If Not IsNothing(_ACRules.AcrDiNo) Then Setdata(Nothing)
 
 		Catch ex As Exception
 
