@@ -1401,7 +1401,7 @@ Partial Public Class frmAIMF
                             (GlobalServerCalls._LastMFRecord.Substring(0, QSSSystem.Databases.PERPAY.M_ABT_INDICES.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
 
                     Catch ex As Exception
-
+                        Call DisplayMessage("Unable to read the absence indices: " & ex.Message)
                     End Try
 
                 Case "04"
@@ -1414,7 +1414,7 @@ Partial Public Class frmAIMF
             End Select
 
 
-            If Not IsNothing(_AbsenceIndices) Then
+            If Not IsNothing(_AbsenceIndices.AbiDiNo) Then
                 Setdata(Nothing)
             End If
 
