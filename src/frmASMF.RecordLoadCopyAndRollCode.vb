@@ -177,8 +177,8 @@ Partial Public Class frmASMF
             Dim pobjRecCall As New RecordCall()
             Dim lstrStatus As String
 
-            ' The target record is cleared first so a failed fetch leaves it Nothing and Setdata
-            ' is skipped.
+            ' The target record is cleared first so a failed fetch leaves its AcsDiNo Nothing and
+            ' Setdata is skipped.
             If _boofromCopy Then
                 _ACScheduleCopy = Nothing
                 _DoNotShowMessageBox = True
@@ -222,7 +222,7 @@ Partial Public Class frmASMF
                             _ACSchedule = _ACSchedule.FromString(_LastMFRecord.Substring(0, iRecLength), EntryPoint._MySocketProxy.ServerDataType)
                         End If
                     Catch ex As Exception
-
+                        DisplayMessage("Unable to read the accrual schedule: " & ex.Message)
                     End Try
                 Case "04"
                     If _boofromCopy Then
@@ -235,10 +235,10 @@ Partial Public Class frmASMF
             End Select
 
             If _boofromCopy Then
-                If Not IsNothing(_ACScheduleCopy) Then
+                If Not IsNothing(_ACScheduleCopy.AcsDiNo) Then
                     Setdata(Nothing)
                 End If
-            ElseIf Not IsNothing(_ACSchedule) Then
+            ElseIf Not IsNothing(_ACSchedule.AcsDiNo) Then
                 Setdata(Nothing)
             End If
         Catch lobjError As Exception
