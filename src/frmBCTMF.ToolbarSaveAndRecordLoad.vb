@@ -505,11 +505,13 @@ Partial Public Class frmBCTMF
                         Dim size As Integer = BENEFIT_CTL.GetSize(EntryPoint._MySocketProxy.ServerDataType)
                         ReDim _BenefitCtl(1)
                         ' The reply must hold at least two full records. A shorter one throws
-                        ' here, is swallowed, and leaves _BenefitCtl allocated, so Setdata
-                        ' still runs.
+                        ' here; the Catch says so and resets _BenefitCtl, so Setdata is
+                        ' skipped.
                         _BenefitCtl(0) = _BenefitCtl(0).FromString(GlobalServerCalls._LastMFRecord.Substring(0, size), EntryPoint._MySocketProxy.ServerDataType)
                         _BenefitCtl(1) = _BenefitCtl(1).FromString(GlobalServerCalls._LastMFRecord.Substring(size, size), EntryPoint._MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        DisplayMessage("Unable to read the benefit control records: " & ex.Message)
+                        _BenefitCtl = Nothing
                     End Try
                 Case "04"
                     DisplayMessage("Server did not respond")
