@@ -796,10 +796,10 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
 
                         ' Only the first GetSize characters of the reply are parsed as the record.
                         ' If parsing fails, _BoardDates keeps the fresh empty instance made just
-                        ' above.
+                        ' above, whose MbdDiNo is Nothing, so Setdata is skipped.
                         _BoardDates = _BoardDates.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_BOARD_DATES.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
-
+                        Me.DisplayMessage("Unable to read the board dates: " & ex.Message)
                     End Try
 
                 Case "04"  ' Can not find record
@@ -809,7 +809,7 @@ Partial Public Class frmBDMF : Inherits System.Windows.Forms.Form : Implements _
 
             End Select
 
-            If Not IsNothing(_BoardDates) Then
+            If Not IsNothing(_BoardDates.MbdDiNo) Then
                 Me.Setdata(Nothing)
             End If
 
