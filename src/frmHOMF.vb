@@ -925,14 +925,15 @@ Partial Public Class frmHOMF
 
             Select Case GlobalServerCalls.CallForMasterfileRecord(RC, GlobalServerCalls.MFOption.MF_OPTION_GET, 0, 0)
                 ' "03" is the only reply that loads a record. The record is cut from the leading
-                ' GetSize characters of the last reply. If parsing fails, _Hospital stays Nothing
-                ' and the screen keeps its old values.
+                ' GetSize characters of the last reply. If parsing fails, _Hospital.Code stays
+                ' Nothing and the screen keeps its old values.
                 Case "03"
                     Try
                         _Hospital = Nothing
 
                         _Hospital = _Hospital.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_HOSPITAL.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        DisplayMessage("Unable to read the hospital: " & ex.Message)
                     End Try
 
                 Case "04"
@@ -943,7 +944,7 @@ Partial Public Class frmHOMF
 
 
             'Move the record to the screen.
-            If Not IsNothing(_Hospital) Then
+            If Not IsNothing(_Hospital.Code) Then
                 Call Me.Setdata(Nothing)
             End If
 
