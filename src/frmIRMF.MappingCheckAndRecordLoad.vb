@@ -478,7 +478,7 @@ Partial Public Class frmIRMF
             End Select
 
 
-            If IsNothing(_IntRules) = False Then
+            If IsNothing(_IntRules.DaiDiNo) = False Then
                 Setdata(Nothing)
             End If
 
