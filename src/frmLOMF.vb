@@ -753,8 +753,8 @@ Partial Public Class frmLOMF
 #Region " Compex MasterFile related routines "
     ''' <summary>
     ''' Fetches the record whose key is in the last column of the current grid row. If the fetch
-    ''' fails, _LocOrg stays Nothing, the controls keep their old values, and only the status
-    ''' message changes.
+    ''' fails, _LocOrg.MolDiNo stays Nothing, the controls keep their old values, and only the
+    ''' status message changes.
     ''' </summary>
     Public Sub GetComplicatedMasterFileRecord() Implements _IComplicatedMasterFile.GetComplicatedMasterFileRecord
         Try
@@ -788,7 +788,7 @@ Partial Public Class frmLOMF
                 Case Else
                     DisplayMessage("Server did not respond")
             End Select
-            If Not IsNothing(_LocOrg) Then
+            If Not IsNothing(_LocOrg.MolDiNo) Then
                 Setdata(Nothing)
             End If
         Catch ex As Exception
