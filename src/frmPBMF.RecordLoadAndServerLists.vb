@@ -128,9 +128,9 @@ Partial Public Class frmPBMF
 
             End Select
 
-            ' Every failing status also leaves the blank instance from above, so the form is
-            ' filled from an empty record.
-            If Not IsNothing(_BonusCode) Then
+            ' Every failing status also leaves the blank instance from above, whose MpbDiNo is
+            ' Nothing, so the form is not filled from it.
+            If Not IsNothing(_BonusCode.MpbDiNo) Then
                 Setdata(Nothing)
             End If
 
