@@ -694,9 +694,10 @@ Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
                     Try
                         _STRSCodes = Nothing
                         ' Parses only the first GetSize characters of the reply. A parse failure
-                        ' is swallowed and leaves the fields as they were.
+                        ' is shown and leaves the fields as they were.
                         _STRSCodes = _STRSCodes.FromString(_LastMFRecord.Substring(0, _STRSCodes.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        DisplayMessage("Unable to read the STRS code: " & ex.Message)
                     End Try
 
                 Case "04"
@@ -706,7 +707,7 @@ Partial Public Class frmSTRSCodes : Inherits System.Windows.Forms.Form
                     DisplayMessage("Server did not respond")
             End Select
 
-            If Not IsNothing(_STRSCodes) Then
+            If Not IsNothing(_STRSCodes.Code) Then
                 Setdata(Nothing)
             End If
         Catch ex As Exception
