@@ -911,6 +911,7 @@ Partial Public Class frmCBMF
                             mCredExpDesc(intNoOfLines) = mCredExpDesc(intNoOfLines).FromString(strData, _MySocketProxy.ServerDataType)
                         Next
                     Catch ex As Exception
+                        DisplayMessage("Unable to read the credential master: " & ex.Message)
                     End Try
 
                 Case "04"
@@ -918,7 +919,7 @@ Partial Public Class frmCBMF
                 Case Else
                     DisplayMessage("Server did not respond")
             End Select
-            If Not IsNothing(mCredMasters) Then
+            If Not IsNothing(mCredMasters.CrmCode) Then
                 Setdata(Nothing)
             End If
         Catch
