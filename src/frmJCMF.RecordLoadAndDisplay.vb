@@ -132,18 +132,18 @@ Partial Public Class frmJCMF
             End With
 
             ' Only "03" is treated as a returned record. Every other result, including "04", shows
-            ' the same message and leaves _JobCode as Nothing.
+            ' the same message and leaves _JobCode blank.
             strResult = CallForMasterfileRecord(objRecCall, MFOption.MF_OPTION_GET, 0, 0)
             Select Case strResult
                 Case "03"
                     Try
-                        ' _JobCode is cleared first so that a failed parse leaves it Nothing. The
-                        ' check below then skips Setdata instead of redisplaying the previously
-                        ' loaded record.
+                        ' _JobCode is cleared first so that a failed parse leaves its Dist Nothing.
+                        ' The check below then skips Setdata instead of filling the form from a
+                        ' blank record.
                         _JobCode = Nothing
                         ' Only the first GetSize bytes of _LastMFRecord are parsed, and that size
                         ' depends on the server data type. A shorter buffer makes Substring throw,
-                        ' and the catch leaves _JobCode as Nothing.
+                        ' and the catch leaves _JobCode blank.
                         _JobCode =
                             _JobCode.FromString(_LastMFRecord.Substring(0, M_JOB_CODE.GetSize(
                                                     _MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
@@ -156,7 +156,7 @@ Partial Public Class frmJCMF
                     DisplayStatusMessage("Server did not respond")
             End Select
 
-            If Not IsNothing(_JobCode) Then
+            If Not IsNothing(_JobCode.Dist) Then
                 Setdata(_JobCode)
             End If
         Catch ex As Exception
