@@ -820,9 +820,9 @@ Partial Public Class frmLOCMF
                 .RC_AdditionalData = ""
             End With
             strResult = GlobalServerCalls.CallForMasterfileRecord(rcMasterFile, GlobalServerCalls.MFOption.MF_OPTION_GET, 0, 0)
-            ' "03" is the only result that loads data. On any other result _Location is still the
-            ' empty record created at the top, and Setdata fills the screen from it. _LocationExt
-            ' keeps the previous record's values.
+            ' "03" is the only result that loads data. On any other result, or one that cannot be
+            ' read, _Location is still the empty record created at the top, its DiNo is Nothing,
+            ' and Setdata is skipped, so the screen keeps what it showed.
             Select Case strResult
                 Case "03"
                     Try
@@ -833,13 +833,14 @@ Partial Public Class frmLOCMF
                         _Location = _Location.FromString(GlobalServerCalls._LastMFRecord.Substring(0, PERPAY.LOCATION.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                         _LocationExt = _LocationExt.FromString(GlobalServerCalls._LastMFRecord.Substring(PERPAY.LOCATION.GetSize(EntryPoint._MySocketProxy.ServerDataType), PERPAY.M_LOCATION_EXT.GetSize(EntryPoint._MySocketProxy.ServerDataType)), EntryPoint._MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        DisplayMessage("Unable to read the location: " & ex.Message)
                     End Try
                 Case "04"
                     DisplayMessage("Server did not respond")
                 Case Else
                     DisplayMessage("Server did not respond")
             End Select
-            If Not IsNothing(_Location) Then
+            If Not IsNothing(_Location.DiNo) Then
                 Setdata(Nothing)
             End If
         Catch ex As Exception
