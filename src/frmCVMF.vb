@@ -754,7 +754,7 @@ Partial Public Class frmCVMF
             Dim RecordReturnValue As String = CallForMasterfileRecord(objCustomSocketRequest, MFOption.MF_OPTION_GET, 0, 0)
 
             Select Case RecordReturnValue
-                ' Only "03" carries a record in _LastMFRecord. A parse failure is swallowed here.
+                ' Only "03" carries a record in _LastMFRecord. A parse failure is shown here.
                 Case "03"
                     Try
                         mCredMasters = Nothing 'Clear out the variable
@@ -783,6 +783,7 @@ Partial Public Class frmCVMF
                         Next
 
                     Catch ex As Exception
+                        DisplayMessage("Unable to read the credential master: " & ex.Message)
                     End Try
                 Case "04"
                     DisplayMessage("Server did not respond")
@@ -790,7 +791,7 @@ Partial Public Class frmCVMF
                     DisplayMessage("Server did not respond")
             End Select
             ' Setdata runs only when a master record was parsed.
-            If Not IsNothing(mCredMasters) Then Setdata(Nothing)
+            If Not IsNothing(mCredMasters.CrmCode) Then Setdata(Nothing)
         Catch ex As Exception
         End Try
         ' Runs after every fetch so the navigation buttons follow the main grid's first-row and
