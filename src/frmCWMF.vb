@@ -794,7 +794,7 @@ Partial Public Class frmCWMF
             Dim mlrcGrid As New GlobalServerCalls.RecordCall
             Dim mlstrResult As String
             ' A fresh, empty record and description are created before the call. If the reply is
-            ' not "03", Setdata shows this empty record rather than the previous one.
+            ' not "03", or cannot be read, CrmCode stays Nothing and Setdata is skipped.
             mCredMasters = New M_CRED_MASTERS
             mCredExpDesc = New D_CRED_EXP_DESC() {}
             With mlrcGrid
@@ -839,13 +839,14 @@ Partial Public Class frmCWMF
                             mCredExpDesc(xctr) = mCredExpDesc(xctr).FromString(mlsrow, _MySocketProxy.ServerDataType)
                         Next xctr
                     Catch ex As Exception
+                        DisplayMessage("Unable to read the credential master: " & ex.Message)
                     End Try
                 Case "04"
                     DisplayMessage("Server did not respond")
                 Case Else
                     DisplayMessage("Server did not respond")
             End Select
-            If Not IsNothing(mCredMasters) Then Setdata(Nothing)
+            If Not IsNothing(mCredMasters.CrmCode) Then Setdata(Nothing)
         Catch ex As Exception
 
         End Try
