@@ -1067,15 +1067,16 @@ Partial Public Class frmDPMF
             strRecordIn = GlobalServerCalls.CallForMasterfileRecord(rcRecordCall, GlobalServerCalls.MFOption.MF_OPTION_GET, 0, 0)
 
             ' "03" is the only reply treated as success. The record is cut from the first
-            ' DISTRICT.GetSize characters of the last reply. If parsing fails, _District stays a
-            ' new empty DISTRICT, and any other reply code shows a message and an empty record.
+            ' DISTRICT.GetSize characters of the last reply. If parsing fails, or on any other
+            ' reply code, _District stays a new empty DISTRICT whose No is Nothing, and Setdata
+            ' is skipped so the form keeps what it showed.
             Select Case strRecordIn
                 Case "03"
                     Try
                         _District = New DISTRICT
                         _District = _District.FromString(GlobalServerCalls._LastMFRecord.Substring(0, DISTRICT.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
-                        'Do nothing
+                        Me.DisplayMessage("Unable to read the district: " & ex.Message)
                     End Try
 
                 Case "04"
@@ -1086,7 +1087,7 @@ Partial Public Class frmDPMF
             End Select
 
             'Display the record
-            If Not IsNothing(_District) Then Me.Setdata(Nothing)
+            If Not IsNothing(_District.No) Then Me.Setdata(Nothing)
 
         Catch ex As Exception
             'Do nothing
