@@ -1206,7 +1206,7 @@ Partial Public Class frmDSMF
                     DisplayMessage("Server did not respond")
             End Select
 
-            If Not IsNothing(_DedSchedule(0)) Then
+            If Not IsNothing(_DedSchedule(0).MdsDiNo) Then
                 Setdata(Nothing)
             End If
         Catch ex As Exception
