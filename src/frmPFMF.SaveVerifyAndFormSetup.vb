@@ -180,6 +180,8 @@ Partial Public Class frmPFMF
                         _PAFAction = New M_PAF_CODES
                         _PAFAction = _PAFAction.FromString(GlobalServerCalls._LastMFRecord.Substring(0, M_PAF_CODES.GetSize(_MySocketProxy.ServerDataType)), _MySocketProxy.ServerDataType)
                     Catch ex As Exception
+                        _PAFAction = Nothing
+                        DisplayMessage("Unable to read the PAF action code: " & ex.Message)
                     End Try
                 Case Else
                     DisplayMessage("Server did not respond")
