@@ -239,9 +239,6 @@ Partial Public NotInheritable Class GlobalServerCalls
             strOption = "04"
         ElseIf Update = True Then
             strOption = "02"
-            ' Update rebuilds the whole remainder, so the add layout built above is used only when
-            ' Add is set.
-            strRemainder = strTT_Type & "0000" & "0000000" & EffectiveDate & strIndexName & TXAZRETrec.AsString(EntryPoint._MySocketProxy.ServerDataType)
         Else
             ' With neither flag set, this text comes back in place of a status code and no request
             ' is sent.

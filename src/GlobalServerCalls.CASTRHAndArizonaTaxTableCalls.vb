@@ -621,14 +621,13 @@ Partial Public NotInheritable Class GlobalServerCalls
         _MFStatus = STR_00
 
         ' Add and Update send the same key, 4+4+7 zeros+date+15 spaces, as the read and the delete
-        ' do, so the record body sits at 30 plus the date length. Update rebuilds the string below.
+        ' do, so the record body sits at 30 plus the date length.
         Dim SendString As String = TableType + "0000" + "0000000" + EffectiveDate + KeyPadding + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
 
         If Add Then
             InstructionCode = "04"
         ElseIf Update Then
             InstructionCode = "02"
-            SendString = TableType + "0000" + "0000000" + EffectiveDate + KeyPadding + TXSIT03rec.AsString(EntryPoint._MySocketProxy.ServerDataType)
         Else
             RemoveHandler EntryPoint._SCB.NotifyReceiveComplete,
                 New MySocketCallBack.NotifyReceiveCompleteEventHandler(AddressOf ProcessCallForTXSIT03Table_UpdateAdd)
